@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# Starts the program with the stand-ins (use xvfb-run -a to start it without a display).
+set -euo pipefail
+cd "$(dirname "$0")/.."
+bash scripts/prepare.sh
+dotnet build src/calvaTix.vbproj -v q -nologo
+export MONO_IOMAP=all
+cd src/bin/Debug/net48
+exec mono calvaTix.exe
