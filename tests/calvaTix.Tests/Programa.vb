@@ -13,6 +13,7 @@ Public Module Programa
         If _principal Is Nothing Then
             Dim puerto = If(Environment.GetEnvironmentVariable("CALVATIX_SQL_PORT"), "1433")
             Conexiones.CadenaConexion = "Data Source=127.0.0.1," & puerto & ";Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False"
+            Responde()
             _principal = Global.calvaTix.My.MyProject.Forms.MdiPrincipal
             _principal.Show()
             Application.DoEvents()
@@ -28,6 +29,44 @@ Public Module Programa
         Application.DoEvents()
         Return p.ActiveMdiChild
     End Function
+
+    Private WithEvents Reloj As Timer
+    Private Botones As New Queue(Of String)
+    ''' <summary>The texts of the message boxes answered since the last Responde.</summary>
+    Public Mensajes As New List(Of String)
+    ''' <summary>Called for every other modal dialog the program opens while a test runs; it must close it.</summary>
+    Public AlMostrar As Action(Of Form)
+
+    ''' <summary>
+    ''' Answers the program's message boxes as a user would: each with the next of the given
+    ''' buttons ("Yes", "No", "OK", ...), and with its default button when none is left.
+    ''' </summary>
+    Public Sub Responde(ParamArray BotonesEnOrden() As String)
+        Botones = New Queue(Of String)(BotonesEnOrden)
+        Mensajes.Clear()
+        AlMostrar = Nothing
+        If Reloj Is Nothing Then
+            Reloj = New Timer With {.Interval = 50}
+            Reloj.Start()
+        End If
+    End Sub
+
+    Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Not f.Visible Then Continue For
+            If f.GetType.Name = "MessageBoxForm" Then
+                Dim campo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                Dim quiero = If(Botones.Count > 0, Botones.Dequeue(), "")
+                Dim botonesForma = f.Controls.OfType(Of Button).ToList()
+                Dim b = botonesForma.FirstOrDefault(Function(x) String.Equals(x.Text.Replace("&", ""), quiero, StringComparison.OrdinalIgnoreCase))
+                If b Is Nothing Then b = If(TryCast(f.AcceptButton, Button), botonesForma.FirstOrDefault())
+                If b IsNot Nothing Then b.PerformClick() Else f.Close()
+            ElseIf AlMostrar IsNot Nothing Then
+                AlMostrar(f)
+            End If
+        Next
+    End Sub
 
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
