@@ -22,6 +22,7 @@ CREATE TABLE Gob_Empresas (
 
 CREATE TABLE Gob_Sucursales (
     Id_Sucursal citext PRIMARY KEY,
+    Id serial UNIQUE,
     Nombre citext NOT NULL DEFAULT '',
     Cve_Tipo citext NOT NULL DEFAULT 'ALMACEN'
 );
@@ -74,7 +75,7 @@ CREATE TABLE Gob_Usuarios (
 INSERT INTO Gob_Empresas VALUES
  ('EAGLE', 'EAGLE', 'Eagle Equipos SA de CV', 'Av. Industria 100', 'Monterrey, NL, México', 'EEQ010101AB1', '8181000000'),
  ('LINCOLN', 'LINCOLN', 'Lincoln Maquinaria SA de CV', 'Calle Norte 20', 'Saltillo, COAH, México', 'LMA020202CD2', '8442000000');
-INSERT INTO Gob_Sucursales VALUES ('MATRIZ', 'Matriz Monterrey', 'ALMACEN'), ('SALTILLO', 'Sucursal Saltillo', 'ALMACEN');
+INSERT INTO Gob_Sucursales (Id_Sucursal, Nombre, Cve_Tipo) VALUES ('MATRIZ', 'Matriz Monterrey', 'ALMACEN'), ('SALTILLO', 'Sucursal Saltillo', 'ALMACEN');
 INSERT INTO Gob_Rel_DirEmpSuc VALUES
  ('EAGLE', 'MATRIZ', 'MTY', 'Matriz Monterrey', 'Av. Industria 100', 'NORTE'),
  ('EAGLE', 'SALTILLO', 'SAL', 'Sucursal Saltillo', 'Calle Norte 20', 'NORTE'),
