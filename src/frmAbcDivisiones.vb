@@ -40,7 +40,7 @@ L0:
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then
             ' This runs again after the grid is filled, so the last button state comes from
             ' NetFunciones.
-            Call NetFunciones.EvaluarAcciones(Me.Name, Me.cmdNuevo, Me.CmdModificar, Me.CmdConsultar, Me.CmdEliminar)
+            Call VOficina.EvaluarAcciones(Me.Name, Me.cmdNuevo, Me.CmdModificar, Me.CmdConsultar, Me.CmdEliminar)
         End If
 
     End Sub

@@ -54,7 +54,7 @@ L0:
         ' This second evaluation runs after all loading, so its result is the last one applied to
         ' the four action buttons.
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then
-            NetFunciones.EvaluarAcciones(Name, cmdNuevo, CmdModificar, CmdConsultar, CmdEliminar)
+            VOficina.EvaluarAcciones(Name, cmdNuevo, CmdModificar, CmdConsultar, CmdEliminar)
         End If
     End Sub
     Private Sub frmAbcFamilias_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
