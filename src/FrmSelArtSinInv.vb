@@ -1,4 +1,4 @@
-Public Class FrmSelArtSinInv
+Public Class FrmSelArtTaldedex
     Public Sub Limpiar()
         Glb_Articulo = ""
         Glb_NombreArticulo = ""
