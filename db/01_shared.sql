@@ -180,5 +180,61 @@ INSERT INTO Nom_Empleados (Id_Empleado, Id_Empresa, Id_Sucursal, s_Empleado, Nom
 INSERT INTO MovtosInvent (Id_Empresa, Id_Sucursal, Movimiento, Tipo, Folio, Estatus, Proveedor, Renglones, CantArt, Costo) VALUES
  ('EAGLE', 'MATRIZ', 'MATRIZ-REC-1', 'RECPED', 1, 'Capturado', '100', 1, 10, 1500) ON CONFLICT DO NOTHING;
 
--- Supervisor permissions that the shared frmSupervisor checks (profile 2 = SUPER).
-INSERT INTO Gob_PerfilesPermisos (Id_Perfil, Permiso) VALUES (2, 'AUTORIZA_SUPERVISOR') ON CONFLICT DO NOTHING;
+
+-- Purchase orders (the receipts part adds its columns); frmArticulosFincados reads the pending lines.
+CREATE TABLE IF NOT EXISTS Pedidos (
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL DEFAULT '',
+    Pedido citext NOT NULL,
+    Fecha timestamp DEFAULT now(),
+    Proveedor citext NOT NULL DEFAULT '',
+    Estatus citext NOT NULL DEFAULT '',
+    PRIMARY KEY (Id_Empresa, Pedido)
+);
+CREATE TABLE IF NOT EXISTS PedidosDet (
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL DEFAULT '',
+    Pedido citext NOT NULL,
+    Renglon integer NOT NULL,
+    Articulo citext NOT NULL DEFAULT '',
+    Pedida numeric(18,4) NOT NULL DEFAULT 0,
+    Recibida numeric(18,4) NOT NULL DEFAULT 0,
+    CantPendiente numeric(18,4) NOT NULL DEFAULT 0,
+    CostoNeto numeric(18,4) NOT NULL DEFAULT 0,
+    Iva numeric(18,4) NOT NULL DEFAULT 0,
+    PRIMARY KEY (Id_Empresa, Pedido, Renglon)
+);
+
+-- Accounting policies that frmVerCtbPoliza shows.
+CREATE TABLE IF NOT EXISTS Ctb_Polizas (
+    Id_Empresa citext NOT NULL,
+    Poliza citext NOT NULL,
+    Fecha timestamp DEFAULT now(),
+    Concepto citext NOT NULL DEFAULT '',
+    PRIMARY KEY (Id_Empresa, Poliza)
+);
+CREATE TABLE IF NOT EXISTS Ctb_PolizasDet (
+    Id_Empresa citext NOT NULL,
+    Poliza citext NOT NULL,
+    Renglon integer NOT NULL,
+    Cuenta citext NOT NULL DEFAULT '',
+    Nombre citext NOT NULL DEFAULT '',
+    Concepto citext NOT NULL DEFAULT '',
+    Debe numeric(18,2) NOT NULL DEFAULT 0,
+    Haber numeric(18,2) NOT NULL DEFAULT 0,
+    PRIMARY KEY (Id_Empresa, Poliza, Renglon)
+);
+
+INSERT INTO Pedidos (Id_Empresa, Id_Sucursal, Pedido, Fecha, Proveedor, Estatus) VALUES
+ ('EAGLE', 'MATRIZ', 'OC-1', '2024-05-02', '100', 'Actualizad') ON CONFLICT DO NOTHING;
+INSERT INTO PedidosDet (Id_Empresa, Id_Sucursal, Pedido, Renglon, Articulo, Pedida, Recibida, CantPendiente, CostoNeto, Iva) VALUES
+ ('EAGLE', 'MATRIZ', 'OC-1', 1, '000001', 20, 5, 15, 150, 16) ON CONFLICT DO NOTHING;
+INSERT INTO Ctb_Polizas (Id_Empresa, Poliza, Fecha, Concepto) VALUES ('EAGLE', 'D-1', '2024-05-03', 'Entrada de almacén OC-1') ON CONFLICT DO NOTHING;
+INSERT INTO Ctb_PolizasDet (Id_Empresa, Poliza, Renglon, Cuenta, Nombre, Concepto, Debe, Haber) VALUES
+ ('EAGLE', 'D-1', 1, '115-01', 'Inventarios', 'Entrada OC-1', 750, 0),
+ ('EAGLE', 'D-1', 2, '201-01', 'Proveedores', 'Entrada OC-1', 0, 750) ON CONFLICT DO NOTHING;
+
+-- Named permissions that the shared frmSupervisor checks for the supervisor (profile 2 = SUPER).
+INSERT INTO Gob_PerfilesPermisos (Id_Perfil, Permiso) VALUES
+ (2, 'SUPERVISOR'), (2, 'MODIFICAR_ESTATUSCASO'), (2, 'DESMARCAR_FACT_REPARTO'), (2, 'ELIMINA_REPARTIDOR'),
+ (2, 'MODIFICA_BITACORAPIPAS'), (2, 'ELIMINAR_BITACORAPIPAS'), (2, 'DESACTUALIZA_PEDIDOTALLER') ON CONFLICT DO NOTHING;
