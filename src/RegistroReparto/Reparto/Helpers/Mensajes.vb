@@ -2,10 +2,11 @@ Namespace RegistroReparto.Reparto.Helpers
     ''' <summary>
     ''' The delivery forms' messages by key. Some are String.Format patterns ({0} the field, {1}
     ''' a limit); the LATITUD_/LONGITUD_ keys are the bounds of Mexico's territory in degrees.
-    ''' An unknown key (or "") gives the message for a row not selected.
+    ''' An unknown key (or "") gives a general message.
     ''' </summary>
     Public Class Mensajes
         Private Shared ReadOnly _mensajes As New Dictionary(Of String, String) From {
+            {"", "Operación no válida: verifique la información y la selección."},
             {"RENGLON_NO_SEL", "Seleccione un renglón."},
             {"EXCEDE_LONG", "El campo {0} excede la longitud máxima de {1} caracteres."},
             {"TD_DECIMAL", "El campo {0} debe ser un número decimal."},
@@ -23,7 +24,7 @@ Namespace RegistroReparto.Reparto.Helpers
         Public Shared Function ObtenerMensaje(ByVal llave As String) As String
             Dim msg As String = Nothing
             If llave IsNot Nothing AndAlso _mensajes.TryGetValue(llave, msg) Then Return msg
-            Return _mensajes("RENGLON_NO_SEL")
+            Return _mensajes("")
         End Function
     End Class
 End Namespace
