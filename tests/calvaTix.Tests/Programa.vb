@@ -68,6 +68,12 @@ Public Module Programa
         Next
     End Sub
 
+    ''' <summary>Clicks a button of the form, found by its name, as a user would.</summary>
+    Public Sub Clic(ByVal Forma As Form, ByVal Boton As String)
+        CType(Forma.Controls.Find(Boton, True)(0), ButtonBase).PerformClick()
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
         Using cmd As New SqlCommand(Sql, Conexiones.Glb_cnnServer)
