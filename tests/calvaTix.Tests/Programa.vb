@@ -70,7 +70,7 @@ Public Module Programa
 
     ''' <summary>Clicks a button of the form, found by its name, as a user would.</summary>
     Public Sub Clic(ByVal Forma As Form, ByVal Boton As String)
-        CType(Forma.Controls.Find(Boton, True)(0), ButtonBase).PerformClick()
+        CType(Forma.Controls.Find(Boton, True)(0), IButtonControl).PerformClick()
         Application.DoEvents()
     End Sub
 
