@@ -36,6 +36,7 @@ Public Module Programa
     Public Mensajes As New List(Of String)
     ''' <summary>Called for every other modal dialog the program opens while a test runs; it must close it.</summary>
     Public AlMostrar As Action(Of Form)
+    Private Atendida As Form
 
     ''' <summary>
     ''' Answers the program's message boxes as a user would: each with the next of the given
@@ -62,8 +63,12 @@ Public Module Programa
                 Dim b = botonesForma.FirstOrDefault(Function(x) String.Equals(x.Text.Replace("&", ""), quiero, StringComparison.OrdinalIgnoreCase))
                 If b Is Nothing Then b = If(TryCast(f.AcceptButton, Button), botonesForma.FirstOrDefault())
                 If b IsNot Nothing Then b.PerformClick() Else f.Close()
-            ElseIf AlMostrar IsNot Nothing Then
-                AlMostrar(f)
+            ElseIf AlMostrar IsNot Nothing AndAlso f IsNot Atendida Then
+                ' Run outside the timer's tick, so that the message boxes the dialog opens are
+                ' answered too.
+                Atendida = f
+                Dim Accion = AlMostrar
+                f.BeginInvoke(Sub() Accion(f))
             End If
         Next
     End Sub
