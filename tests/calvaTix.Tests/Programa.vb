@@ -68,7 +68,14 @@ Public Module Programa
                 ' answered too.
                 Atendida = f
                 Dim Accion = AlMostrar
-                f.BeginInvoke(Sub() Accion(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      Accion(f)
+                                  Catch ex As Exception
+                                      Mensajes.Add("Error: " & ex.ToString)
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
     End Sub
