@@ -4,6 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 bash scripts/prepare.sh
 dotnet build src/calvaTix.vbproj -v q -nologo
-export MONO_IOMAP=all
+# The program is used in Mexico: dates and numbers in the es-MX culture.
+export MONO_IOMAP=all LANG=es_MX.UTF-8
 cd src/bin/Debug/net48
 exec mono calvaTix.exe

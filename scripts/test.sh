@@ -3,5 +3,6 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 bash scripts/prepare.sh
-export MONO_IOMAP=all CALVATIX_SQL_PORT=${PORT:-1433}
+# The program is used in Mexico: dates and numbers in the es-MX culture.
+export MONO_IOMAP=all LANG=es_MX.UTF-8 CALVATIX_SQL_PORT=${PORT:-1433}
 xvfb-run -a dotnet test tests/calvaTix.Tests --logger "console;verbosity=normal"
