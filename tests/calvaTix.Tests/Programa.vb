@@ -88,6 +88,7 @@ Public Module Programa
 
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
+        Principal()
         Using cmd As New SqlCommand(Sql, Conexiones.Glb_cnnServer)
             For i = 0 To Parametros.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, Parametros(i))
