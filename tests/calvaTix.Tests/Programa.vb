@@ -13,7 +13,7 @@ Public Module Programa
         If _principal Is Nothing Then
             Dim puerto = If(Environment.GetEnvironmentVariable("CALVATIX_SQL_PORT"), "1433")
             Conexiones.CadenaConexion = "Data Source=127.0.0.1," & puerto & ";Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False"
-            Responde()
+            IniciaReloj()
             _principal = Global.calvaTix.My.MyProject.Forms.MdiPrincipal
             _principal.Show()
             Application.DoEvents()
@@ -46,6 +46,10 @@ Public Module Programa
         Botones = New Queue(Of String)(BotonesEnOrden)
         Mensajes.Clear()
         AlMostrar = Nothing
+        IniciaReloj()
+    End Sub
+
+    Private Sub IniciaReloj()
         If Reloj Is Nothing Then
             Reloj = New Timer With {.Interval = 50}
             Reloj.Start()
