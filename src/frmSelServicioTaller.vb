@@ -139,7 +139,7 @@ Public Class frmSelServicioTaller
         End If
     End Sub
 
-    Private Sub cmdAceptar_Click(sender As Object, e As EventArgs)
+    Private Sub cmdAceptar_Click(sender As Object, e As EventArgs) Handles cmdAceptar.Click
         If Len(sPedidoServicioTaller) = 0 Then sPedidoServicioTaller = ""
 
         Me.Close()
