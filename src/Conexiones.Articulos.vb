@@ -75,4 +75,140 @@ Partial Public Module Conexiones
                                                 "@Tipo", iTipo, "@Marca", iMarca), Todos, 0)
     End Sub
 
+    ''' <summary>The units of measure (value c_ClaveUnidad, text Unidad); Todos puts 0/TODOS first.</summary>
+    Public Sub CargaUnidadMedida(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
+        LlenaComboArticulos(Cbo, TablaArticulos("SELECT c_ClaveUnidad, Unidad FROM alm.UnidadesMedida ORDER BY Unidad"), Todos)
+    End Sub
+
+    ''' <summary>The sales units (frmNuevoArticulo stores the text).</summary>
+    Public Sub pubCargaUnidadesVenta(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
+        CargaUnidadMedida(Cbo, Todos)
+    End Sub
+
+    ''' <summary>The warehouse locations (kept in the articles' Arancel column); Todos puts 0/TODOS first.</summary>
+    Public Sub CargaUbicacionesAlmacen(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
+        LlenaComboArticulos(Cbo, TablaArticulos("SELECT Ubicacion, Ubicacion AS Nombre FROM alm.UbicacionesAlmacen ORDER BY Ubicacion"), Todos)
+    End Sub
+
+    ' ---- Existence checks (counts) --------------------------------------------------------
+
+    Private Function CuentaArticulos(ByVal Sql As String, ByVal ParamArray Parametros() As Object) As Integer
+        Using Cmd As New SqlCommand(Sql, Glb_cnnServer())
+            For i = 0 To Parametros.Length - 1 Step 2
+                Cmd.Parameters.AddWithValue(Parametros(i), Parametros(i + 1))
+            Next
+            Return CInt(Cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    Public Function ExisteDivisiones(ByVal Division As Object) As Integer
+        Return CuentaArticulos("SELECT COUNT(*) FROM alm.Divisiones WHERE Division = @Division", "@Division", Trim(If(Division, "").ToString))
+    End Function
+
+    Public Function ExisteDeptos(ByVal Depto As Object) As Integer
+        Return CuentaArticulos("SELECT COUNT(*) FROM alm.Departamentos WHERE Depto = @Depto", "@Depto", Trim(If(Depto, "").ToString))
+    End Function
+
+    Public Function ExisteFamilia(ByVal Familia As Object) As Integer
+        Return CuentaArticulos("SELECT COUNT(*) FROM alm.Familias WHERE Familia = @Familia", "@Familia", Trim(If(Familia, "").ToString))
+    End Function
+
+    ''' <summary>Brands with that name, or with that id when a number is given.</summary>
+    Public Function ExisteMarca(ByVal Marca As Object) As Integer
+        Dim Texto = Trim(If(Marca, "").ToString)
+        Return CuentaArticulos("SELECT COUNT(*) FROM Marcas WHERE Marca = @Marca OR Id_Marca = @Id",
+                               "@Marca", Texto, "@Id", If(IsNumeric(Texto), CInt(Val(Texto)), -1))
+    End Function
+
+    ' ---- Articles -------------------------------------------------------------------------
+
+    ''' <summary>The next numeric article code (alm.Articulos.Codigo + 1).</summary>
+    Public Function SiguienteArticulo(ByVal Transaccion As SqlTransaction) As Integer
+        Using Cmd As New SqlCommand("SELECT COALESCE(MAX(Codigo), 0) + 1 FROM alm.Articulos", If(Transaccion Is Nothing, Glb_cnnServer(), Transaccion.Connection), Transaccion)
+            Return CInt(Cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    ''' <summary>The next numeric code of the company's non-stock articles.</summary>
+    Public Function SiguienteArticuloSinInv(ByVal Transaccion As SqlTransaction) As Integer
+        Using Cmd As New SqlCommand("SELECT COALESCE(MAX(Codigo), 0) + 1 FROM ArticulosSinInv WHERE Id_Empresa = @Empresa", If(Transaccion Is Nothing, Glb_cnnServer(), Transaccion.Connection), Transaccion)
+            Cmd.Parameters.AddWithValue("@Empresa", Trim(Glb_Id_Empresa))
+            Return CInt(Cmd.ExecuteScalar())
+        End Using
+    End Function
+
+    ''' <summary>The article's sales movements (invoice lines).</summary>
+    Public Function NumMovtosArticulo(ByVal Articulo As String) As Integer
+        Return CuentaArticulos("SELECT COUNT(*) FROM facturasdet WHERE Articulo = @Articulo", "@Articulo", Trim(Articulo))
+    End Function
+
+    ''' <summary>Nonzero (its sales movements) when the article may NOT be deleted.</summary>
+    Public Function ArticuloSePuedeEliminar(ByVal Articulo As String) As Integer
+        Return NumMovtosArticulo(Articulo)
+    End Function
+
+    ' ---- Quick inserts --------------------------------------------------------------------
+
+    ''' <summary>
+    ''' A new family under the division and department; its key is "DIV-DEP-CODE" as frmAbcFamilias
+    ''' builds it. False (after a message) when the insert fails.
+    ''' </summary>
+    Public Function InsertaFamilia(ByVal Division As String, ByVal NomDivision As String, ByVal Depto As String, ByVal NomDepto As String,
+                                   ByVal Familia As String, ByVal Nombre As String, ByVal ClaveProdServ As String) As Boolean
+        Try
+            Using Cmd As New SqlCommand("INSERT INTO alm.Familias (Division, Depto, Familia, Nombre, c_ClaveProdServ, Fum, IdUsuario) " &
+                                        "VALUES (@Division, @Depto, @Familia, @Nombre, @Clave, @Fum, @Usuario)", Glb_cnnServer())
+                Cmd.Parameters.AddWithValue("@Division", Trim(Division))
+                Cmd.Parameters.AddWithValue("@Depto", Trim(Depto))
+                Cmd.Parameters.AddWithValue("@Familia", Trim(Division) & "-" & Trim(Depto) & "-" & Trim(Familia))
+                Cmd.Parameters.AddWithValue("@Nombre", Trim(Nombre))
+                Cmd.Parameters.AddWithValue("@Clave", Trim(ClaveProdServ))
+                Cmd.Parameters.AddWithValue("@Fum", Date.Now)
+                Cmd.Parameters.AddWithValue("@Usuario", Trim(Glb_Usuario))
+                Cmd.ExecuteNonQuery()
+            End Using
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error ( InsertaFamilia )")
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>A new active brand shown for the kind of item (ARTICULOS, MAQUINARIA, ...).</summary>
+    Public Function InsertaMarca(ByVal Nombre As String, ByVal Tipo As String) As Boolean
+        Dim Columna As String
+        Select Case UCase(Trim(Tipo))
+            Case "HERRAMIENTA" : Columna = "Ver_Herramienta"
+            Case "MAQUINARIA" : Columna = "Ver_Maquinaria"
+            Case "VEHICULOS" : Columna = "Ver_Vehiculos"
+            Case "EQCOMPUTO" : Columna = "Ver_EqComputo"
+            Case "MOBILIARIO" : Columna = "Ver_Mobiliario"
+            Case Else : Columna = "Ver_Articulos"
+        End Select
+        Try
+            Using Cmd As New SqlCommand("INSERT INTO Marcas (Marca, " & Columna & ", Estatus, Fum, Id_Usuario) VALUES (@Marca, 1, 1, @Fum, @Usuario)", Glb_cnnServer())
+                Cmd.Parameters.AddWithValue("@Marca", Trim(Nombre))
+                Cmd.Parameters.AddWithValue("@Fum", Date.Now)
+                Cmd.Parameters.AddWithValue("@Usuario", Glb_Id_Usuario)
+                Cmd.ExecuteNonQuery()
+            End Using
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Error ( InsertaMarca )")
+            Return False
+        End Try
+    End Function
+
+    ' ---- Accounting -----------------------------------------------------------------------
+
+    ''' <summary>The name of the company's ledger account ("" when there is none).</summary>
+    Public Function TraeNomCuentaCtb(ByVal Empresa As String, ByVal Id_CuentaCtb As Object) As String
+        Using Cmd As New SqlCommand("SELECT Nombre FROM CtbCuentas WHERE Id_Empresa = @Empresa AND Id_CuentaCtb = @Cuenta", Glb_cnnServer())
+            Cmd.Parameters.AddWithValue("@Empresa", Trim(Empresa))
+            Cmd.Parameters.AddWithValue("@Cuenta", Trim(If(Id_CuentaCtb, "").ToString))
+            Dim R = Cmd.ExecuteScalar()
+            Return If(R Is Nothing OrElse IsDBNull(R), "", Trim(R.ToString))
+        End Using
+    End Function
+
 End Module

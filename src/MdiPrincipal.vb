@@ -58,6 +58,14 @@ Public Class MdiPrincipal
     ''' <summary>One entry a form, grouped by part.</summary>
     Private Sub AgregaMenus()
         ' articles and catalogues
+        Agrega(MnuCatalogos, "Articulos", Sub() AbreForma(frmArticulos))
+        Agrega(MnuCatalogos, "Articulos sin Inventario", Sub() AbreForma(frmArticulosSinInv))
+        Agrega(MnuCatalogos, "Articulos de Produccion", Sub() AbreForma(frmArticulosProd))
+        Agrega(MnuCatalogos, "Nuevo Articulo Rapido", Sub() frmNuevoArticulo.ShowDialog(Me))
+        Agrega(MnuCatalogos, "Marcas", Sub() AbreForma(FrmMarcas))
+        Agrega(MnuCatalogos, "Divisiones", Sub() AbreForma(frmAbcDivisiones))
+        Agrega(MnuCatalogos, "Departamentos", Sub() AbreForma(frmAbcDeptos))
+        Agrega(MnuCatalogos, "Familias", Sub() AbreForma(frmAbcFamilias))
         ' transfers
         ' receipts, adjustments, returns, counts
         ' delivery orders

@@ -37,7 +37,7 @@ L0:
         Call RellenaGrid()
 
         If UCase((Trim(Glb_TipoPerfil))) = "INCLUYENTE" Then
-            Call NetFunciones.EvaluarAcciones(Me.Name, cmdNuevo, CmdModificar, CmdConsultar, CmdEliminar)
+            Call VOficina.EvaluarAcciones(Me.Name, cmdNuevo, CmdModificar, CmdConsultar, CmdEliminar)
         End If
     End Sub
 

@@ -18,7 +18,7 @@ Partial Public Class frmArticulos
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub
 
-    Private Sub frmArticulos_Load(ByVal sender As System.Object, e As System.EventArgs)
+    Private Sub frmArticulos_Load(ByVal sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Per-form button permissions are applied only for INCLUYENTE profiles. Other profiles
         ' keep the buttons as designed.
@@ -58,7 +58,7 @@ Partial Public Class frmArticulos
         Me.cmbIvaFron.Value = 8 ' Valor Predeterminado
 
     End Sub
-    Private Sub frmArticulos_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmArticulos_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' Layout errors while resizing are ignored so the form can still resize.
         On Error Resume Next
 
@@ -215,6 +215,7 @@ Partial Public Class frmArticulos
                                  "      A.Estatus, " +
                                  "      A.fum,     " +
                                  "      A.id_usuario  ,A.Inventariable ,  "
+        EstableceSql = EstableceSql + " A.Articulo, A.Codigo, 0 as Costo_Compra, 0 as Precio_Venta, coalesce(A.Comentarios,'') as Comentarios, " ' read by GeneraReporteArticulos
         EstableceSql = EstableceSql + " (Select  COUNT(Id_Aplicacion) from Aplicaciones_Art_Maq "
         ' This counts only active applications of the current company for each article.
         EstableceSql = EstableceSql + " where id_empresa = '" + Glb_Id_Empresa + "' and estatus=1 and Articulo = A.Articulo ) as NumAplicaciones, "

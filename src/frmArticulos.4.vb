@@ -81,7 +81,7 @@ Partial Public Class frmArticulos
         cmmXml.Parameters.AddWithValue("@capacidad_operacion", IIf(txtCapacidadBase.Text.Trim.Length <= 0, 0, txtCapacidadBase.Text))
         cmmXml.Parameters.AddWithValue("@Inventariable", IIf(chkEsInventariable.Checked, 1, 0))
         cmmXml.Parameters.AddWithValue("@Iva", CmbIva.Text)
-        cmmXml.Parameters.AddWithValue("@IvaFron", CmbIva.Text)
+        cmmXml.Parameters.AddWithValue("@IvaFron", cmbIvaFron.Text)
         ' Every item saved here gets the same tax code and factor type, whatever the rates are.
         cmmXml.Parameters.AddWithValue("@c_Impuesto", "002")
         cmmXml.Parameters.AddWithValue("@c_TipoFactor", "Tasa")
@@ -94,7 +94,7 @@ Partial Public Class frmArticulos
         ' "/" in this pattern is the current culture's date separator, so the sent text follows
         ' the machine's regional settings.
         cmmXml.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
-        cmmXml.Parameters.AddWithValue("@Id_usuario", Trim(TxtCodigo.Text))
+        cmmXml.Parameters.AddWithValue("@Id_usuario", Trim(Glb_Usuario))
         cmmXml.Parameters.AddWithValue("@Es_ObjetoImpuesto", IIf(chkEsObjetoImpuesto.Checked, 1, 0))
 
         If IsNothing(imagen) Then
@@ -304,7 +304,7 @@ L0:
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteArticulos )")
     End Function
 
-    Private Sub txtArticuloConsulta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtArticuloConsulta_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodigoSDK.KeyPress
         ' Char 13 is Enter. Marking it handled keeps the key from reaching the text box.
         If e.KeyChar = Convert.ToChar(13) Then
             e.Handled = True
@@ -331,7 +331,7 @@ L0:
 
     Private Sub BtnNuevaMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuevaMarca.Click
         frmNuevaFamila.ShowDialog()
-        CargaFamilias(Me.CmbMarca, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
+        CargaFamilias(Me.CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
         Me.CmbFamilia.Text = Trim(aMarca)
     End Sub
 

@@ -36,10 +36,9 @@ Partial Public Class frmArticulos
     Dim CodArticulo As String
     Dim Contador As Integer
     ''' <summary>
-    ''' This typed table is Nothing until code assigns it, so any use before the list is first
-    ''' loaded must guard against a null reference.
+    ''' The typed table that GeneraReporteArticulos fills for the article report.
     ''' </summary>
-    Dim DtArticulos As dsAlmacen.dtPedidosAlmacenDataTable
+    Dim DtArticulos As New dsAlmacen.dtPedidosAlmacenDataTable
     ''' <summary>
     ''' This holds one row reference that is reused between operations. If its table is cleared or
     ''' reloaded, the row becomes detached and reading it fails.

@@ -8,7 +8,7 @@ Partial Public Class frmArticulosSinInv
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub
 
-    Private Sub frmArticulosSinInv_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmArticulosSinInv_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Only the INCLUYENTE profile has the four action buttons evaluated by
         ' VOficina.EvaluarAcciones; other profiles keep the buttons as the designer left them.
@@ -43,7 +43,7 @@ Partial Public Class frmArticulosSinInv
 
     End Sub
 
-    Private Sub frmArticulosSinInv_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmArticulosSinInv_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
 
         ' The tab is sized before the grid because the grid height is taken from it. With a form
@@ -188,6 +188,7 @@ Partial Public Class frmArticulosSinInv
                             " coalesce(M.Marca,'') as Marca , "
         CadenaSql += " coalesce(A.unidad_operacion,'') as Unidad_Operacion," & _
                              "A.Estatus,A.fum,A.id_usuario "
+        CadenaSql += " ,A.Articulo, A.Codigo, coalesce(A.unidad_operacion,'') as UnidadVta, '' as Iva, 0 as Costo_Compra, 0 as Precio_Venta, coalesce(A.Comentarios,'') as Comentarios " ' read by GeneraReporteArticulos
 
         CadenaSql += " From ArticulosSinInv  A "
 

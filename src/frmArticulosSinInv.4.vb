@@ -283,7 +283,7 @@ Errores:
 
     Private Sub BtnNuevaMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNuevaMarca.Click
         frmNuevaFamila.ShowDialog()
-        CargaFamilias(CmbMarca, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
+        CargaFamilias(CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
         CmbFamilia.Text = Trim(AMarca)
     End Sub
 
@@ -335,8 +335,8 @@ Errores:
     End Sub
 
     Private Sub btnNvaMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNvaMarca.Click
-        frmNuevaDivision.ShowDialog()
-        CargaDivisiones(CmbDivision, False)
+        frmNuevaMarca.txtTipo.Text = "ARTICULOS" : frmNuevaMarca.ShowDialog()
+        CargaMarcas(CmbMarca, "ARTICULOS", False)
         CmbDivision.Text = Trim(ADivision)
     End Sub
 

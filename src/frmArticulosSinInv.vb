@@ -58,10 +58,9 @@ Partial Public Class frmArticulosSinInv
     ''' </summary>
     Private Contador As Integer
     ''' <summary>
-    ''' DtArticulos is Nothing until it is assigned, so any read before then raises a
-    ''' NullReferenceException.
+    ''' The typed table that GeneraReporteArticulos fills for the article report.
     ''' </summary>
-    Private DtArticulos As dsAlmacen.dtPedidosAlmacenDataTable
+    Private DtArticulos As New dsAlmacen.dtPedidosAlmacenDataTable
     ''' <summary>
     ''' RowTemp is an untyped DataRow, so its fields are reached by column name or index and are not
     ''' checked at compile time.

@@ -297,14 +297,14 @@ Err_InsertaXmlArticuloOri:
         Text = My.Application.Info.ProductName & " ( Nuevo Articulo )"
     End Sub
 
-    Private Sub TxtArticulo_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TxtArticulo_LostFocus(sender As Object, e As EventArgs) Handles TxtArticulo.LostFocus
         If (AccionArticulos = 1) Then
             TxtArticulo.Text = String.Format("{0:000000}", SiguienteArticulo(Nothing))
         End If
     End Sub
 
 
-    Private Sub CmbDivision_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbDivision_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDivision.LostFocus
         aDivision = Trim(CmbDivision.SelectedValue)
         ' Families are reloaded only when both division and department hold a value other than
         ' "0".
@@ -317,13 +317,13 @@ Err_InsertaXmlArticuloOri:
         aFamilia = CmbFamilia.SelectedValue
     End Sub
 
-    Private Sub TxtStockMinimo_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TxtStockMinimo_LostFocus(sender As Object, e As EventArgs) Handles TxtStockMinimo.LostFocus
         ' Non-numeric input is replaced with "0" when the field loses focus; the save routine
         ' repeats this check.
         If Not IsNumeric(TxtStockMinimo.Text) Then TxtStockMinimo.Text = "0"
     End Sub
 
-    Private Sub TxtStockMaximo_LostFocus(sender As Object, e As EventArgs)
+    Private Sub TxtStockMaximo_LostFocus(sender As Object, e As EventArgs) Handles TxtStockMaximo.LostFocus
         If Not IsNumeric(TxtStockMaximo.Text) Then TxtStockMaximo.Text = "0"
     End Sub
 
@@ -343,7 +343,7 @@ Err_InsertaXmlArticuloOri:
         CmbDepartamento.Text = Trim(aDepartamento)
     End Sub
 
-    Private Sub BtnNuevaMarca_Click(sender As Object, e As EventArgs)
+    Private Sub BtnNuevaMarca_Click(sender As Object, e As EventArgs) Handles BtnNuevaMarca.Click
         frmNuevaMarca.txtTipo.Text = "ARTICULOS"
         frmNuevaMarca.ShowDialog()
         CargaMarcas(CmbMarca, "ARTICULOS", False)
