@@ -49,7 +49,7 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub UnaMarcaNuevaSeGuardaYSeLista()
-        Dim f = Programa.AbreDesdeMenu("Catalogos", "Marcas")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Marcas")
         Clic(f, "cmdNuevo")
         Ctl(Of TextBox)(f, "TxtTipoMaquinaria").Text = "ACME PRUEBA"
         Ctl(Of CheckBox)(f, "chkArticulos").Checked = True
@@ -63,7 +63,7 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub UnaFamiliaNuevaTomaLaClaveDivisionDeptoCodigo()
-        Dim f = Programa.AbreDesdeMenu("Catalogos", "Familias")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Familias")
         Clic(f, "cmdNuevo")
         Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "02"
         Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "02"
@@ -78,7 +78,7 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub UnArticuloSeDaDeAltaSeModificaYSeDaDeBaja()
-        Dim f = Programa.AbreDesdeMenu("Catalogos", "Articulos")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
         Clic(f, "cmdNuevo")
         Dim Codigo = Ctl(Of TextBox)(f, "TxtArticulo").Text
         Ctl(Of TextBox)(f, "TxtNombreArticulo").Text = "FILTRO HIDRAULICO PRUEBA"
@@ -121,7 +121,7 @@ Public Class ArticulosTests
     <Fact>
     Public Sub UnArticuloConVentasNoSeDaDeBaja()
         Programa.Valor("INSERT INTO FacturasDet (Movimiento, Articulo, Cantidad) VALUES ('F-1', @p0, 1)", "000002")
-        Dim f = Programa.AbreDesdeMenu("Catalogos", "Articulos")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
         Clic(f, "CmdRefrescar")
         Dim Grid = Ctl(Of DataGridView)(f, "Grid")
         Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColArticulo").Value) = "000002").Cells("ColArticulo")
@@ -133,7 +133,7 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub ElReporteDeArticulosLlevaLasFilasDelFiltro()
-        Dim f = Programa.AbreDesdeMenu("Catalogos", "Articulos")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
         Ctl(Of TextBox)(f, "txtFiltro").Text = "ELECTRODO"
         ConMensajes(Sub() Clic(f, "CmdReporte"))
         Dim Dt = CType(Campo(f, "DtArticulos"), DataTable)
@@ -145,7 +145,7 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub UnArticuloSinInventarioTomaElCodigoTAC()
-        Dim f = Programa.AbreDesdeMenu("Catalogos", "Articulos sin Inventario")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos sin Inventario")
         Clic(f, "cmdNuevo")
         Dim Codigo = Ctl(Of TextBox)(f, "TxtArticulo").Text
         Assert.Equal("TAC000002", Codigo)
