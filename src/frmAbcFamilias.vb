@@ -45,7 +45,7 @@ L0:
             CboEmpresaConsulta.SelectedIndex = -1
         End If
 
-        CboDivisionConsulta.SelectedValue = 0
+        CboDivisionConsulta.SelectedValue = "0"
         CboDepartamentoConsulta.Items.Add("TODOS")
         CboDepartamentoConsulta.Text = "TODOS"
         ' Resize is called once here to lay out the controls at their first size.

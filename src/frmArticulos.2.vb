@@ -8,7 +8,7 @@ Partial Public Class frmArticulos
     ''' </summary>
     Private Sub FormateaGrid()
         Grid.Columns.Item("ColArticulo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Grid.Columns.Item("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Grid.Columns.Item("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Grid.Columns.Item("ColIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Grid.Columns.Item("ColFum").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 

@@ -3,7 +3,7 @@ Partial Public Class frmArticulosSinInv
 
     Private Sub FormateaGrid()
         Me.Grid.Columns("ColArticulo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-        Me.Grid.Columns("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Me.Grid.Columns("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Me.Grid.Columns("ColFum").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub

@@ -113,11 +113,11 @@ Public Class frmSelTraEnv
     Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick
         ' Also runs from CellEnter, so moving with the keyboard updates the selection too.
         If Grid.Rows.Count() >= 1 Then
-            sTraEnv_Sel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("movimiento").Value.ToString)
-            sConceptoTraEnv_Sel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("concepto").Value.ToString)
+            sTraEnv_Sel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Movimiento").Value.ToString)
+            sConceptoTraEnv_Sel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Concepto").Value.ToString)
             ' The date is parsed back from the text shown in the Fecha cell.
-            dFechaTraEnv_Sel = CDate(Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("fecha").Value.ToString))
-            Me.Text = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("movimiento").Value.ToString) + " - " + Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("concepto").Value.ToString)
+            dFechaTraEnv_Sel = CDate(Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Fecha").Value.ToString))
+            Me.Text = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Movimiento").Value.ToString) + " - " + Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Concepto").Value.ToString)
         Else
             ' An empty grid clears the selection and sets the date to now.
             sTraEnv_Sel = ""
