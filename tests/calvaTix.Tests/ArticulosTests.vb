@@ -13,8 +13,10 @@ Public Class ArticulosTests
         AddHandler T.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                    If f.GetType.Name.Contains("MessageBox") Then
-                                       Textos.Add(f.Text & ": " & String.Join(" ", Todos(f).OfType(Of Label).Select(Function(l) l.Text)))
-                                       Dim b = Todos(f).OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK)
+                                       Textos.Add(f.Text & ": " & String.Join(" ", f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                                                  Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
+                                       Dim b = Todos(f).OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse
+                                                                                       {"YES", "OK", "SÍ", "SI", "ACEPTAR"}.Contains(x.Text.Replace("&", "").ToUpper))
                                        If b IsNot Nothing Then b.PerformClick() Else f.Close()
                                    End If
                                Next
@@ -43,6 +45,11 @@ Public Class ArticulosTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Runs the form's LostFocus handler of the control, as leaving it does.</summary>
+    Private Shared Sub Pierde(ByVal f As Form, ByVal Control As String)
+        f.GetType.GetMethod(Control & "_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Ctl(Of Control)(f, Control), EventArgs.Empty})
+    End Sub
+
     Private Shared Function Campo(ByVal f As Form, ByVal Nombre As String) As Object
         Return f.GetType.GetField(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
     End Function
@@ -66,6 +73,7 @@ Public Class ArticulosTests
         Dim f = Programa.AbreDesdeMenu("Catálogos", "Familias")
         Clic(f, "cmdNuevo")
         Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "02"
+        Pierde(f, "CmbDivision")
         Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "02"
         Ctl(Of TextBox)(f, "TxtFamilia").Text = "77"
         Ctl(Of TextBox)(f, "TxtDescripcion").Text = "ALAMBRES"
@@ -77,7 +85,7 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
-    Public Sub UnArticuloSeDaDeAltaSeModificaYSeDaDeBaja()
+    Public Sub UnArticuloSeDaDeAltaEnUnaFamilia()
         Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
         Clic(f, "cmdNuevo")
         Dim Codigo = Ctl(Of TextBox)(f, "TxtArticulo").Text
@@ -97,13 +105,23 @@ Public Class ArticulosTests
         Assert.Equal("40161500", CStr(Programa.Valor("SELECT c_ClaveProdServ FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal(0.16D, CDec(Programa.Valor("SELECT c_TasaoCuota FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Dim Grid = Ctl(Of DataGridView)(f, "Grid")
+        Assert.Contains(Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnArticuloSeModificaYSeDaDeBaja()
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
+        Clic(f, "CmdRefrescar")
+        Dim Codigo = "000001"
+        Dim Grid = Ctl(Of DataGridView)(f, "Grid")
         Dim Fila = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo)
 
         ' Modify: the frontier VAT is saved from its own box, the user id is the user's.
         Grid.CurrentCell = Fila.Cells("ColArticulo")
         Clic(f, "cmdModificar")
         Ctl(Of NumericUpDown)(f, "cmbIvaFron").Value = 0
-        m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
+        Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
         Assert.Contains(m, Function(x) x.Contains("Se Modifico Correctamente"))
         Assert.Equal(16D, CDec(Programa.Valor("SELECT Iva FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal(0D, CDec(Programa.Valor("SELECT IvaFron FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
@@ -155,6 +173,8 @@ Public Class ArticulosTests
         CargaFamilias(Ctl(Of ComboBox)(f, "CmbFamilia"), "01", "01", False)
         Ctl(Of ComboBox)(f, "CmbFamilia").SelectedValue = "01-01-01"
         Ctl(Of ComboBox)(f, "CmbUnidadUso").SelectedValue = "H87"
+        Ctl(Of ComboBox)(f, "CmbMarca").SelectedIndex = 0
+        Ctl(Of TextBox)(f, "TxtId_Maquinaria_R").Text = "1"
         ConMensajes(Sub() Clic(f, "CmdAceptar"))
         Assert.Equal("ESCOBILLA PRUEBA", CStr(Programa.Valor("SELECT Nombre FROM ArticulosSinInv WHERE Articulo = @p0 AND Id_Empresa = 'EAGLE'", Codigo)))
         f.Close()
