@@ -58,13 +58,14 @@ Public Class ArticulosTests
     Public Sub UnaMarcaNuevaSeGuardaYSeLista()
         Dim f = Programa.AbreDesdeMenu("Catálogos", "Marcas")
         Clic(f, "cmdNuevo")
-        Ctl(Of TextBox)(f, "TxtTipoMaquinaria").Text = "ACME PRUEBA"
+        Dim Marca = "ACME " & Now.Ticks
+        Ctl(Of TextBox)(f, "TxtTipoMaquinaria").Text = Marca
         Ctl(Of CheckBox)(f, "chkArticulos").Checked = True
         Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
         Assert.Contains(m, Function(x) x.Contains("Inserto Correctamente"))
-        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM Marcas WHERE Marca = @p0 AND Ver_Articulos = 1 AND Id_Usuario = 1", "ACME PRUEBA")))
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM Marcas WHERE Marca = @p0 AND Ver_Articulos = 1 AND Id_Usuario = 1", Marca)))
         Dim Grid = Ctl(Of DataGridView)(f, "Grid")
-        Assert.Contains(Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = "ACME PRUEBA")
+        Assert.Contains(Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = Marca)
         f.Close()
     End Sub
 
@@ -75,12 +76,13 @@ Public Class ArticulosTests
         Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "02"
         Pierde(f, "CmbDivision")
         Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "02"
-        Ctl(Of TextBox)(f, "TxtFamilia").Text = "77"
+        Dim Codigo = CStr(Now.Ticks Mod 100000)
+        Ctl(Of TextBox)(f, "TxtFamilia").Text = Codigo
         Ctl(Of TextBox)(f, "TxtDescripcion").Text = "ALAMBRES"
         Ctl(Of TextBox)(f, "Txtc_ClaveProdServ").Text = "23271700"
         Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
         Assert.Contains(m, Function(x) x.Contains("Inserto Correctamente"))
-        Assert.Equal("ALAMBRES", CStr(Programa.Valor("SELECT Nombre FROM alm.Familias WHERE Familia = @p0", "02-02-77")))
+        Assert.Equal("ALAMBRES", CStr(Programa.Valor("SELECT Nombre FROM alm.Familias WHERE Familia = @p0", "02-02-" & Codigo)))
         f.Close()
     End Sub
 
@@ -164,9 +166,10 @@ Public Class ArticulosTests
     <Fact>
     Public Sub UnArticuloSinInventarioTomaElCodigoTAC()
         Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos sin Inventario")
+        Dim Siguiente = CInt(Programa.Valor("SELECT COALESCE(MAX(Codigo), 0) + 1 FROM ArticulosSinInv WHERE Id_Empresa = 'EAGLE'"))
         Clic(f, "cmdNuevo")
         Dim Codigo = Ctl(Of TextBox)(f, "TxtArticulo").Text
-        Assert.Equal("TAC000002", Codigo)
+        Assert.Equal("TAC" & Siguiente.ToString("000000"), Codigo)
         Ctl(Of TextBox)(f, "TxtNombreArticulo").Text = "ESCOBILLA PRUEBA"
         Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "01"
         Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "01"
