@@ -53,7 +53,7 @@ Partial Public Class FrmTraspasos
         End If
     End Sub
 
-    Private Sub SSTab_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub SSTab_SelectedIndexChanged(sender As Object, e As EventArgs) Handles SSTab.SelectedIndexChanged
         TabActual()
     End Sub
 

@@ -37,7 +37,7 @@ Partial Class FrmTraspasosTodoTipoSuc
 		End If
 	End Sub
 
-	Private Sub SSTab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub SSTab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SSTab.SelectedIndexChanged
 		TabActual()
 	End Sub
 
