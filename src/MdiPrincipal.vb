@@ -59,6 +59,9 @@ Public Class MdiPrincipal
     Private Sub AgregaMenus()
         ' articles and catalogues
         ' transfers
+        Agrega(MnuAlmacen, "Traspasos entre Almacenes", Sub() AbreForma(FrmTraspasos))
+        Agrega(MnuAlmacen, "Traspasos (Todo Tipo de Sucursal)", Sub() AbreForma(FrmTraspasosTodoTipoSuc))
+        Agrega(MnuAlmacen, "Traspasos Recibidos", Sub() AbreForma(FrmTraspasosRecibidos))
         ' receipts, adjustments, returns, counts
         ' delivery orders
         ' deliveries, trips, delivery settings
