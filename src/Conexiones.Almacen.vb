@@ -283,7 +283,7 @@ Partial Module Conexiones
         Dim mov = AlmNuevoMovimiento(Empresa, Sucursal, Tipo, Tr, Folio)
         Dim cols = "Movimiento, Id_Empresa, id_sucursal, id_sucursal1, Tipo, Folio, estatus, fecha, movimiento1, Pedido1, coment1, coment2, fum, id_usuario"
         Dim vals = "@M, @E, @S, @S1, @T, @Fo, @Es, @Fe, @M1, @P1, @C1, @C2, @Fum, @U"
-        Dim prm As New List(Of Object) From {"@M", mov, "@E", Empresa, "@S", Sucursal, "@S1", Sucursal1, "@T", Tipo, "@Fo", Folio, "@Es", Estatus, "@Fe", Fecha,
+        Dim prm As New List(Of Object) From {"@M", mov, "@E", Empresa, "@S", Sucursal, "@S1", Sucursal1, "@T", Tipo, "@Fo", Folio.ToString("000000"), "@Es", Estatus, "@Fe", Fecha,
                                              "@M1", Movimiento1, "@P1", Pedido1, "@C1", Concepto, "@C2", Comentarios, "@Fum", Now, "@U", Glb_Usuario}
         If Extra IsNot Nothing Then
             Dim i = 0
@@ -318,7 +318,7 @@ Partial Module Conexiones
                                                           AlmEjecuta("UPDATE movtosinvent SET movimiento1 = @R WHERE Movimiento = @M AND Tipo = 'TRAENV'", tr, "@R", res(0), "@M", relacionado)
                                                       End If
                                                   End Sub) Then
-            res(1) = folio.ToString
+            res(1) = folio.ToString("000000")
             res(2) = "0"
         End If
         Return res
