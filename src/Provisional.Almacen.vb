@@ -158,3 +158,60 @@ Partial Public Module NetVariables
     Public sConceptoTraEnv_Sel As String = ""
     Public dFechaTraEnv_Sel As Date = Date.Now
 End Module
+
+' ---- shared branch: the Excel interop stand-in (stubs/ExcelInterop), reading workbooks through EPPlus.
+Namespace Global.Microsoft.Office.Interop.Excel
+    Public Class Range
+        Friend Celda As OfficeOpenXml.ExcelRange
+        Public Property Value As Object
+            Get
+                Return Celda.Value
+            End Get
+            Set(v As Object)
+                Celda.Value = v
+            End Set
+        End Property
+    End Class
+    Public Class Worksheet
+        Friend Hoja As OfficeOpenXml.ExcelWorksheet
+        Public ReadOnly Property Name As String
+            Get
+                Return Hoja.Name
+            End Get
+        End Property
+        Public ReadOnly Property Cells(ByVal Renglon As Integer, ByVal Columna As Integer) As Range
+            Get
+                Return New Range With {.Celda = Hoja.Cells(Renglon, Columna)}
+            End Get
+        End Property
+        Public Sub [Select]()
+        End Sub
+    End Class
+    Public Class Workbook
+        Friend Paquete As OfficeOpenXml.ExcelPackage
+        Public ReadOnly Property Sheets As List(Of Worksheet)
+            Get
+                Return Paquete.Workbook.Worksheets.Select(Function(h) New Worksheet With {.Hoja = h}).ToList()
+            End Get
+        End Property
+        Public ReadOnly Property Worksheets(ByVal Nombre As Object) As Worksheet
+            Get
+                Return New Worksheet With {.Hoja = Paquete.Workbook.Worksheets(CStr(Nombre))}
+            End Get
+        End Property
+        Public Sub Close(Optional ByVal Guardar As Object = Nothing)
+            Paquete.Dispose()
+        End Sub
+    End Class
+    Public Class Workbooks
+        Public Function Open(ByVal Ruta As String, Optional ByVal A As Object = Nothing, Optional ByVal B As Object = Nothing) As Workbook
+            Return New Workbook With {.Paquete = New OfficeOpenXml.ExcelPackage(New System.IO.FileInfo(Ruta))}
+        End Function
+    End Class
+    Public Class Application
+        Public ReadOnly Property Workbooks As New Workbooks
+        Public Property ScreenUpdating As Boolean
+        Public Sub Quit()
+        End Sub
+    End Class
+End Namespace
