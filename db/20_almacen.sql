@@ -80,6 +80,43 @@ CREATE TABLE IF NOT EXISTS movtosinvent (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
+-- The shared part creates MovtosInvent too: the columns the warehouse SQL names are added here.
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Movimiento1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Pedido1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TipoFactura citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS NumeroFactura citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TipoDocto citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TCambio numeric(18,4) NOT NULL DEFAULT 1;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Coment1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Coment2 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CantArt numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS IvaCosto numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CFDI_Traslado citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS XML_Traslado citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
+-- Folio is text, zero-padded ('000001'): the program reads it as COALESCE(M.Folio, '').
+DO $$ BEGIN
+  IF (SELECT data_type FROM information_schema.columns WHERE table_schema = 'public' AND table_name = 'movtosinvent' AND column_name = 'folio') <> 'USER-DEFINED' THEN
+    ALTER TABLE movtosinvent ALTER COLUMN Folio DROP DEFAULT;
+    ALTER TABLE movtosinvent ALTER COLUMN Folio TYPE citext USING lpad(Folio::text, 6, '0');
+    ALTER TABLE movtosinvent ALTER COLUMN Folio SET DEFAULT '';
+  END IF;
+END $$;
 CREATE INDEX IF NOT EXISTS movtosinvent_tipo ON movtosinvent (Id_Empresa, Id_Sucursal, Tipo, Folio);
 
 CREATE TABLE IF NOT EXISTS movtosinventdet (

@@ -93,7 +93,7 @@ Partial Module Conexiones
                     cantidad = CDec(AlmCampo(r, 0, "recibida", "cantidad"))
                 Case Else
                     cantidad = CDec(AlmCampo(r, 0, "cantidad", "Recibida", "recibida", "enviada"))
-                    pedida = CDec(AlmCampo(r, cantidad, "Pedida", "solicitada"))
+                    pedida = CDec(AlmCampo(r, cantidad, "Pedida", "solicitada", "enviada"))
             End Select
             AlmEjecuta("INSERT INTO movtosinventdet (movimiento, renglon, id_empresa, id_sucursal, id_sucursal1, cve_sucursal, cve_sucursal1, articulo, " &
                        "costoneto, Pedida, cantidad, pendiente, iva, pedido, fum, id_usuario) VALUES " &
@@ -134,8 +134,8 @@ Partial Module Conexiones
         For Each l As DataRow In lineas.Rows
             Dim q = Math.Abs(CDec(l("cantidad")))
             If signo <> 0 AndAlso q <> 0 Then AlmMueveExistencia(empresa, sucursal, Trim(CStr(l("articulo"))), signo * Factor * q, Tr)
-            ' A purchase-order receipt lowers what the order still has pending.
-            If UCase(tipo) = "RECPED" AndAlso Trim(CStr(If(M("Pedido1"), ""))) <> "" Then
+            ' A purchase-order receipt (or an adjustment tied to an order) lowers what the order still has pending.
+            If (UCase(tipo) = "RECPED" OrElse UCase(tipo) = "EAJ") AndAlso Trim(CStr(If(M("Pedido1"), ""))) <> "" Then
                 AlmEjecuta("UPDATE PedidosDet SET CantPendiente = CantPendiente - @Q WHERE Pedido = @P AND id_empresa = @E AND articulo = @A", Tr,
                            "@Q", Factor * q, "@P", Trim(CStr(M("Pedido1"))), "@E", empresa, "@A", Trim(CStr(l("articulo"))))
             End If
@@ -436,6 +436,280 @@ Partial Module Conexiones
                "FROM movtosinventdet D INNER JOIN movtosinvent M ON M.Movimiento = D.movimiento " &
                "LEFT JOIN alm.Articulos A ON A.articulo = D.articulo AND A.id_empresa = D.id_empresa " &
                "WHERE D.movimiento = '" & mov & "' ORDER BY D.renglon"
+    End Function
+
+    ' ---------------------------------------------------------------- receipts, adjustments, returns
+
+    ''' <summary>
+    ''' Captures a receipt (RECPED) or adjustment entry (EAJ) in CAPTURA. arrParam: 0 company,
+    ''' 1 branch, 3 date, 4 supplier, 5 type, 6 concept, 7 comments, 8 source document, 9 its date,
+    ''' 10 its folio, 11 purchase order. Gives (movement, folio, error): error "0" when done.
+    ''' </summary>
+    Public Function ALM_SP_Insertar_MovtosInvent_RecPed(ByVal arrParam() As String, ByVal dt As DataTable) As String()
+        Dim res() As String = {"", "", "1"}
+        Dim folio As Integer
+        If AlmTransaccion("Insertar Movimiento", Sub(tr)
+                                                      Dim extra As New Dictionary(Of String, Object) From {
+                                                          {"Proveedor", Trim(arrParam(4) & "")}, {"TipoFactura", Trim(arrParam(8) & "")},
+                                                          {"FechaFactura", AlmFecha(arrParam(9) & "")}, {"NumeroFactura", Trim(arrParam(10) & "")}}
+                                                      res(0) = AlmCreaMovimiento(Trim(arrParam(0)), Trim(arrParam(1)), Trim(arrParam(1)), UCase(Trim(arrParam(5))), "CAPTURA", AlmFecha(arrParam(3)),
+                                                                                 Trim(arrParam(6) & ""), Trim(arrParam(7) & ""), "", Trim(arrParam(11) & ""), dt, tr, extra, folio)
+                                                  End Sub) Then
+            res(1) = folio.ToString("000000")
+            res(2) = "0"
+        End If
+        Return res
+    End Function
+
+    ''' <summary>
+    ''' Modifies a receipt or adjustment in CAPTURA: arrParam 0 movement, 1 date, 2 supplier,
+    ''' 3 concept, 4 comments, 5 source document, 6 its date, 7 its folio, 8 order. Gives (error, ...).
+    ''' </summary>
+    Public Function ALM_SP_Modificar_MovtosInvent_RecPed(ByVal arrParam() As String, ByVal dt As DataTable) As String()
+        Dim res() As String = {"1", "", ""}
+        If AlmTransaccion("Modificar Movimiento", Sub(tr)
+                                                       Dim t = AlmTabla("SELECT * FROM movtosinvent WHERE Movimiento = @M", tr, "@M", Trim(arrParam(0)))
+                                                       If t.Rows.Count = 0 Then Throw New ApplicationException("No existe el movimiento " & Trim(arrParam(0)))
+                                                       Dim m = t.Rows(0)
+                                                       If UCase(Trim(CStr(m("estatus")))) <> "CAPTURA" Then Throw New ApplicationException("El movimiento no cuenta con un estatus CAPTURA")
+                                                       AlmEjecuta("UPDATE movtosinvent SET fecha = @Fe, proveedor = @P, coment1 = @C1, coment2 = @C2, TipoFactura = @TF, FechaFactura = @FF, " &
+                                                                  "NumeroFactura = @NF, Pedido1 = @OC, fum = @F, id_usuario = @U WHERE Movimiento = @M", tr,
+                                                                  "@Fe", AlmFecha(arrParam(1)), "@P", Trim(arrParam(2) & ""), "@C1", Trim(arrParam(3) & ""), "@C2", Trim(arrParam(4) & ""),
+                                                                  "@TF", Trim(arrParam(5) & ""), "@FF", AlmFecha(arrParam(6) & ""), "@NF", Trim(arrParam(7) & ""), "@OC", Trim(arrParam(8) & ""),
+                                                                  "@F", Now, "@U", Glb_Usuario, "@M", m("Movimiento"))
+                                                       AlmEjecuta("DELETE FROM movtosinventdet WHERE movimiento = @M", tr, "@M", m("Movimiento"))
+                                                       AlmInsertaDetalle(Trim(CStr(m("Movimiento"))), Trim(CStr(m("Id_Empresa"))), Trim(CStr(m("id_sucursal"))), Trim(CStr(m("id_sucursal"))),
+                                                                         Trim(CStr(m("Tipo"))), Trim(arrParam(8) & ""), dt, tr)
+                                                       AlmTotales(Trim(CStr(m("Movimiento"))), tr)
+                                                   End Sub) Then
+            res(0) = "0"
+        End If
+        Return res
+    End Function
+
+    ''' <summary>The return's lines: the articles with a returned quantity (CantDevPro, negative in the grid), stored positive.</summary>
+    Private Function AlmLineasDevPro(ByVal dt As DataTable) As DataTable
+        Dim lineas As New DataTable
+        lineas.Columns.Add("Articulo") : lineas.Columns.Add("cantidad", GetType(Decimal)) : lineas.Columns.Add("Pedida", GetType(Decimal))
+        lineas.Columns.Add("costo", GetType(Decimal)) : lineas.Columns.Add("iva", GetType(Decimal))
+        For Each r As DataRow In dt.Rows
+            If r.RowState = DataRowState.Deleted Then Continue For
+            Dim q = Math.Abs(CDec(AlmCampo(r, 0, "CantDevPro")))
+            If q = 0 Then Continue For
+            lineas.Rows.Add(Trim(CStr(AlmCampo(r, "", "articulo"))), q, Math.Abs(CDec(AlmCampo(r, q, "CantRecPed"))), CDec(AlmCampo(r, 0, "Costo")), CDec(AlmCampo(r, 0, "iva")))
+        Next
+        If lineas.Rows.Count = 0 Then Throw New ApplicationException("No hay cantidades por devolver")
+        Return lineas
+    End Function
+
+    ''' <summary>
+    ''' Captures a return to the supplier (DEVPRO, CAPTURA) of a posted receipt: same branch,
+    ''' supplier and order. Gives (error, folio, movement): error "0" when done.
+    ''' </summary>
+    Public Function ALM_SP_Genera_DevPro(ByVal dt As DataTable, ByVal MovimientoRecPed As String, ByVal Concepto As String, ByVal Fecha As String) As String()
+        Dim res() As String = {"1", "", ""}
+        Dim folio As Integer
+        If AlmTransaccion("Genera Devolucion", Sub(tr)
+                                                    Dim t = AlmTabla("SELECT * FROM movtosinvent WHERE Movimiento = @M AND Tipo = 'RECPED'", tr, "@M", Trim(MovimientoRecPed))
+                                                    If t.Rows.Count = 0 Then Throw New ApplicationException("No existe la recepcion " & Trim(MovimientoRecPed))
+                                                    Dim rec = t.Rows(0)
+                                                    If UCase(Trim(CStr(rec("estatus")))) <> "ACTUALIZAD" Then Throw New ApplicationException("Solo se devuelven recepciones ACTUALIZADAS")
+                                                    Dim extra As New Dictionary(Of String, Object) From {{"Proveedor", CStr(rec("proveedor"))}}
+                                                    res(2) = AlmCreaMovimiento(Trim(CStr(rec("Id_Empresa"))), Trim(CStr(rec("id_sucursal"))), Trim(CStr(rec("id_sucursal"))), "DEVPRO", "CAPTURA", AlmFecha(Fecha),
+                                                                               Trim(Concepto), "", Trim(CStr(rec("Movimiento"))), Trim(CStr(rec("Pedido1"))), AlmLineasDevPro(dt), tr, extra, folio)
+                                                End Sub) Then
+            res(0) = "0"
+            res(1) = folio.ToString("000000")
+        End If
+        Return res
+    End Function
+
+    ''' <summary>Modifies a return in CAPTURA: its concept, date and returned quantities. Gives (error, ...).</summary>
+    Public Function ALM_SP_Modificar_DevPro(ByVal dt As DataTable, ByVal Movimiento As String, ByVal Concepto As String, ByVal Fecha As String) As String()
+        Dim res() As String = {"1", "", Trim(Movimiento)}
+        If AlmTransaccion("Modificar Devolucion", Sub(tr)
+                                                       Dim t = AlmTabla("SELECT * FROM movtosinvent WHERE Movimiento = @M AND Tipo = 'DEVPRO'", tr, "@M", Trim(Movimiento))
+                                                       If t.Rows.Count = 0 Then Throw New ApplicationException("No existe la devolucion " & Trim(Movimiento))
+                                                       Dim m = t.Rows(0)
+                                                       If UCase(Trim(CStr(m("estatus")))) <> "CAPTURA" Then Throw New ApplicationException("La devolucion no cuenta con un estatus CAPTURA")
+                                                       Dim lineas = AlmLineasDevPro(dt)
+                                                       AlmEjecuta("UPDATE movtosinvent SET fecha = @Fe, coment1 = @C1, fum = @F, id_usuario = @U WHERE Movimiento = @M", tr,
+                                                                  "@Fe", AlmFecha(Fecha), "@C1", Trim(Concepto), "@F", Now, "@U", Glb_Usuario, "@M", m("Movimiento"))
+                                                       AlmEjecuta("DELETE FROM movtosinventdet WHERE movimiento = @M", tr, "@M", m("Movimiento"))
+                                                       AlmInsertaDetalle(Trim(CStr(m("Movimiento"))), Trim(CStr(m("Id_Empresa"))), Trim(CStr(m("id_sucursal"))), Trim(CStr(m("id_sucursal"))),
+                                                                         "DEVPRO", Trim(CStr(m("Pedido1"))), lineas, tr)
+                                                       AlmTotales(Trim(CStr(m("Movimiento"))), tr)
+                                                   End Sub) Then
+            res(0) = "0"
+        End If
+        Return res
+    End Function
+
+    ''' <summary>
+    ''' Fills a combo with the movement types of the company and branch whose Entrada_Salida is one
+    ''' of ES (given as "E" or as "E','S','TS','TE"); the value and the text are the type. Todos adds
+    ''' "TODOS" (value "0") first; SoloVisibles "SI" keeps the types marked visible.
+    ''' </summary>
+    Public Sub CargaTipoMovimientosAlmacen(ByVal Cbo As Object, ByVal Empresa As String, ByVal Sucursal As String, ByVal ES As String,
+                                           ByVal Todos As Boolean, ByVal SoloVisibles As String)
+        Dim dt As New DataTable
+        dt.Columns.Add("Tipo", GetType(String))
+        dt.Columns.Add("Descripcion", GetType(String))
+        If Todos Then dt.Rows.Add("0", "TODOS")
+        Using cmd As New SqlCommand("", Glb_cnnServer)
+            Dim lista As New List(Of String)
+            Dim i = 0
+            For Each v In Split(Replace(ES, "'", ""), ",")
+                lista.Add("@ES" & i) : cmd.Parameters.AddWithValue("@ES" & i, Trim(v)) : i += 1
+            Next
+            Dim sql = "SELECT DISTINCT Tipo FROM operacionesinv WHERE id_Empresa = @E AND Entrada_Salida IN (" & String.Join(", ", lista) & ")"
+            cmd.Parameters.AddWithValue("@E", Trim(Empresa))
+            Dim suc = UCase(Trim(Sucursal))
+            If suc <> "" AndAlso suc <> "TODOS" AndAlso suc <> "TODAS" AndAlso suc <> "0" Then sql &= " AND id_sucursal = @S" : cmd.Parameters.AddWithValue("@S", Trim(Sucursal))
+            If UCase(Trim(SoloVisibles)) = "SI" Then sql &= " AND Visible = 'SI'"
+            cmd.CommandText = sql & " ORDER BY Tipo"
+            Using dr = cmd.ExecuteReader()
+                While dr.Read()
+                    dt.Rows.Add(Trim(dr("Tipo").ToString), Trim(dr("Tipo").ToString))
+                End While
+            End Using
+        End Using
+        Cbo.DataSource = dt
+        Cbo.ValueMember = "Tipo"
+        Cbo.DisplayMember = "Descripcion"
+    End Sub
+
+    ' ---------------------------------------------------------------- physical counts
+
+    ''' <summary>The counts of the company for the branch, year and month ("0" = any), with their totals.</summary>
+    Public Function ALM_SP_InvFisicos(ByVal Sucursal As String, ByVal Ejercicio As String, ByVal Mes As String) As SqlDataReader
+        Dim cmd As New SqlCommand("", Glb_cnnServer)
+        Dim w = ""
+        cmd.Parameters.AddWithValue("@E", Trim(Glb_Id_Empresa))
+        If Trim(Sucursal) <> "" AndAlso Trim(Sucursal) <> "0" Then w &= " AND I.Id_Sucursal = @S" : cmd.Parameters.AddWithValue("@S", Trim(Sucursal))
+        If Val(Ejercicio) <> 0 Then w &= " AND I.Ejercicio = @Ej" : cmd.Parameters.AddWithValue("@Ej", CInt(Val(Ejercicio)))
+        If Val(Mes) <> 0 Then w &= " AND I.Periodo = @Pe" : cmd.Parameters.AddWithValue("@Pe", CInt(Val(Mes)))
+        cmd.CommandText = "SELECT I.Movimiento, I.Id_Sucursal, I.Ejercicio, I.Periodo, I.Estatus, I.FechaApertura, I.FechaCierre, I.Responsable, " &
+            "COALESCE((SELECT SUM(D.CostoTotalSistema) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS CostoTotalSistema, " &
+            "COALESCE((SELECT SUM(D.CostoTotalExistenciaFisica) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS CostoTotalFisico, " &
+            "COALESCE((SELECT SUM(D.CostoTotalExistenciaFisica - D.CostoTotalSistema) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS DifCosto, " &
+            "COALESCE((SELECT COUNT(*) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS NumArticulos, " &
+            "COALESCE((SELECT SUM(D.ExistenciaSistema) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS LtosTotalSistema, " &
+            "COALESCE((SELECT SUM(D.ExistenciaFisica) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS LtosTotalFisico, " &
+            "COALESCE((SELECT SUM(D.ExistenciaFisica - D.ExistenciaSistema) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS DifLtos, " &
+            "I.Fum, I.Id_Usuario AS id_Usuario FROM invfisicos I WHERE I.Id_Empresa = @E" & w & " ORDER BY I.Ejercicio, I.Periodo, I.Id_Sucursal"
+        Return cmd.ExecuteReader()
+    End Function
+
+    ''' <summary>
+    ''' Opens a count: Resultado 0 company, 1 branch, 2 year, 3 month, 4 responsible. Its lines are
+    ''' the branch's stock (Existencias) at that moment. Gives (movement, error): error "0" when done.
+    ''' </summary>
+    Public Function SP_InsertaInvFisico(ByVal Resultado() As String) As String()
+        Dim res() As String = {"", "1", ""}
+        If AlmTransaccion("Registro Inventario Fisico", Sub(tr)
+                                                             Dim empresa = Trim(Resultado(0)), suc = Trim(Resultado(1))
+                                                             Dim ej = CInt(Val(Resultado(2))), pe = CInt(Val(Resultado(3)))
+                                                             If CInt(AlmValor("SELECT COUNT(*) FROM invfisicos WHERE Id_Empresa = @E AND Id_Sucursal = @S AND Ejercicio = @Ej AND Periodo = @Pe", tr,
+                                                                              "@E", empresa, "@S", suc, "@Ej", ej, "@Pe", pe)) > 0 Then
+                                                                 Throw New ApplicationException("Ya existe un inventario fisico de " & suc & " para " & ej & "-" & pe)
+                                                             End If
+                                                             Dim n = CInt(AlmValor("SELECT COUNT(*) FROM invfisicos WHERE Id_Empresa = @E AND Id_Sucursal = @S", tr, "@E", empresa, "@S", suc)) + 1
+                                                             Dim mov = suc & "-INV-" & ej.ToString("0000") & pe.ToString("00") & "-" & n.ToString("000")
+                                                             AlmEjecuta("INSERT INTO invfisicos (Movimiento, Id_Empresa, Id_Sucursal, Ejercicio, Periodo, Estatus, FechaApertura, Responsable, Fum, Id_Usuario) " &
+                                                                        "VALUES (@M, @E, @S, @Ej, @Pe, 0, @F, @R, @F, @U)", tr,
+                                                                        "@M", mov, "@E", empresa, "@S", suc, "@Ej", ej, "@Pe", pe, "@F", Now, "@R", Trim(Resultado(4) & ""), "@U", Glb_Usuario)
+                                                             AlmEjecuta("INSERT INTO invfisicosdet (Movimiento, Id_Empresa, Id_Sucursal, Articulo, Descripcion, ExistenciaSistema, ExistenciaFisica, " &
+                                                                        "CostoPromedio, CostoTotalSistema, CostoTotalExistenciaFisica, Arancel) " &
+                                                                        "SELECT @M, X.Id_Empresa, X.Tienda, X.Articulo, COALESCE(A.Nombre, ''), X.Existencia, 0, X.CostoProm, X.Existencia * X.CostoProm, 0, X.Arancel " &
+                                                                        "FROM Existencias X LEFT JOIN alm.Articulos A ON A.Articulo = X.Articulo " &
+                                                                        "WHERE X.Id_Empresa = @E AND X.Tienda = @S", tr, "@M", mov, "@E", empresa, "@S", suc)
+                                                             res(0) = mov
+                                                         End Sub) Then
+            res(1) = "0"
+        End If
+        Return res
+    End Function
+
+    ''' <summary>Writes the physical quantities (and faltante, dañado, obsoleto, sobrante) of the count's lines.</summary>
+    Public Function SP_UpdateInventFisicosDet(ByVal dt As DataTable) As Boolean
+        Return AlmTransaccion("Actualiza Inventario Fisico", Sub(tr)
+                                                                  For Each r As DataRow In dt.Rows
+                                                                      If r.RowState = DataRowState.Deleted Then Continue For
+                                                                      Dim mov = Trim(CStr(AlmCampo(r, "", "Movimiento")))
+                                                                      If mov <> "" AndAlso CInt(If(AlmValor("SELECT Estatus FROM invfisicos WHERE Movimiento = @M", tr, "@M", mov), 0)) <> 0 Then
+                                                                          Throw New ApplicationException("El inventario " & mov & " esta cerrado")
+                                                                      End If
+                                                                      AlmUpdateLineaInvFisico(mov, Trim(CStr(AlmCampo(r, "", "Articulo"))), CDec(AlmCampo(r, 0, "ExistenciaFisica")),
+                                                                                              CDec(AlmCampo(r, 0, "Faltante")), CDec(AlmCampo(r, 0, "Dañado")), CDec(AlmCampo(r, 0, "Obsoleto")), CDec(AlmCampo(r, 0, "Sobrante")), tr)
+                                                                  Next
+                                                              End Sub)
+    End Function
+
+    Private Sub AlmUpdateLineaInvFisico(ByVal Mov As String, ByVal Articulo As String, ByVal Fisica As Decimal,
+                                        ByVal Faltante As Decimal, ByVal Danado As Decimal, ByVal Obsoleto As Decimal, ByVal Sobrante As Decimal, ByVal Tr As SqlTransaction)
+        AlmEjecuta("UPDATE invfisicosdet SET ExistenciaFisica = @Q, CostoTotalExistenciaFisica = @Q * CostoPromedio, " &
+                   "AjusteEntradas = CASE WHEN @Q > ExistenciaSistema THEN @Q - ExistenciaSistema ELSE 0 END, " &
+                   "AjusteSalidas = CASE WHEN @Q < ExistenciaSistema THEN ExistenciaSistema - @Q ELSE 0 END, " &
+                   "Faltante = @Fa, Dañado = @Da, Obsoleto = @Ob, Sobrante = @So WHERE Movimiento = @M AND Articulo = @A", Tr,
+                   "@Q", Fisica, "@Fa", Faltante, "@Da", Danado, "@Ob", Obsoleto, "@So", Sobrante, "@M", Mov, "@A", Articulo)
+    End Sub
+
+    ''' <summary>
+    ''' Adds an article to an open count (or sets its physical quantity when it is there):
+    ''' params 0 movement, 1 article, 2 physical quantity, 3 tariff. Gives (error, ..., message).
+    ''' </summary>
+    Public Function SP_UpdateInventFisicosDetXArticulo(ByVal params() As String) As String()
+        Dim res() As String = {"1", "", ""}
+        Dim tr = Glb_cnnServer.BeginTransaction()
+        Try
+            Dim mov = Trim(params(0)), art = Trim(params(1))
+            Dim t = AlmTabla("SELECT * FROM invfisicos WHERE Movimiento = @M", tr, "@M", mov)
+            If t.Rows.Count = 0 Then Throw New ApplicationException("No existe el inventario " & mov)
+            If CInt(t.Rows(0)("Estatus")) <> 0 Then Throw New ApplicationException("El inventario " & mov & " esta cerrado")
+            Dim empresa = Trim(CStr(t.Rows(0)("Id_Empresa"))), suc = Trim(CStr(t.Rows(0)("Id_Sucursal")))
+            If AlmValor("SELECT Nombre FROM alm.Articulos WHERE Articulo = @A", tr, "@A", art) Is Nothing Then Throw New ApplicationException("No existe el articulo " & art)
+            If CInt(AlmValor("SELECT COUNT(*) FROM invfisicosdet WHERE Movimiento = @M AND Articulo = @A", tr, "@M", mov, "@A", art)) = 0 Then
+                AlmEjecuta("INSERT INTO invfisicosdet (Movimiento, Id_Empresa, Id_Sucursal, Articulo, Descripcion, ExistenciaSistema, CostoPromedio, CostoTotalSistema, Arancel) " &
+                           "SELECT @M, @E, @S, A.Articulo, A.Nombre, COALESCE(X.Existencia, 0), COALESCE(X.CostoProm, 0), COALESCE(X.Existencia * X.CostoProm, 0), @Ar " &
+                           "FROM alm.Articulos A LEFT JOIN Existencias X ON X.Articulo = A.Articulo AND X.Id_Empresa = @E AND X.Tienda = @S WHERE A.Articulo = @A", tr,
+                           "@M", mov, "@E", empresa, "@S", suc, "@Ar", CDec(Val(params(3) & "")), "@A", art)
+            End If
+            AlmUpdateLineaInvFisico(mov, art, CDec(Val(params(2))), 0, 0, 0, 0, tr)
+            tr.Commit()
+            res(0) = "0"
+        Catch ex As Exception
+            Try
+                tr.Rollback()
+            Catch
+            End Try
+            res(2) = ex.Message
+        End Try
+        Return res
+    End Function
+
+    ''' <summary>Deletes an open count and its lines. Gives (error, message).</summary>
+    Public Function SP_Elimina_InventFisicos(ByVal Movimiento As String) As String()
+        Dim res() As String = {"1", ""}
+        If AlmTransaccion("Elimina Inventario Fisico", Sub(tr)
+                                                            Dim est = AlmValor("SELECT Estatus FROM invfisicos WHERE Movimiento = @M", tr, "@M", Trim(Movimiento))
+                                                            If est Is Nothing Then Throw New ApplicationException("No existe el inventario " & Trim(Movimiento))
+                                                            If CInt(est) <> 0 Then Throw New ApplicationException("El inventario " & Trim(Movimiento) & " esta cerrado")
+                                                            AlmEjecuta("DELETE FROM invfisicosdet WHERE Movimiento = @M", tr, "@M", Trim(Movimiento))
+                                                            AlmEjecuta("DELETE FROM invfisicos WHERE Movimiento = @M", tr, "@M", Trim(Movimiento))
+                                                        End Sub) Then
+            res(0) = "0"
+        End If
+        Return res
+    End Function
+
+    ''' <summary>The status of a count: 0 open, 1 closed (-1 when there is none).</summary>
+    Public Function DameEstatusInvFisico(ByVal Movimiento As String) As Integer
+        Using cmd As New SqlCommand("SELECT Estatus FROM invfisicos WHERE Movimiento = @M", Glb_cnnServer)
+            cmd.Parameters.AddWithValue("@M", Trim(Movimiento))
+            Dim v = cmd.ExecuteScalar()
+            Return If(v Is Nothing OrElse v Is DBNull.Value, -1, CInt(v))
+        End Using
     End Function
 
 End Module

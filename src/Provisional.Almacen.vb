@@ -65,65 +65,6 @@ Partial Public Class dsAlmacen
     End Class
 End Class
 
-' ---- shared branch (issue 4): Conexiones helpers, minimal versions with the callers' signatures.
-Partial Module Conexiones
-    Public Function DameValorMovtoAlmacen(ByVal Empresa As String, ByVal Sucursal As String, ByVal Movimiento As String, ByVal Campo As String) As String
-        Using cmd As New SqlCommand("SELECT " & Campo.Replace("'", "").Replace(";", "") & " FROM movtosinvent WHERE Id_Empresa = @E AND id_sucursal = @S AND Movimiento = @M", Glb_cnnServer)
-            cmd.Parameters.AddWithValue("@E", Trim(Empresa))
-            cmd.Parameters.AddWithValue("@S", Trim(Sucursal))
-            cmd.Parameters.AddWithValue("@M", Trim(Movimiento))
-            Dim v = cmd.ExecuteScalar()
-            Return If(v Is Nothing OrElse v Is DBNull.Value, "", Trim(v.ToString))
-        End Using
-    End Function
-    Public Function Pub_FechayHora_Str(ByVal Fecha As Date, ByVal Opcion As Integer) As String
-        Select Case Opcion
-            Case 1 : Return Fecha.ToString("yyyy-MM-dd") & " 00:00:00"
-            Case 2 : Return Fecha.ToString("yyyy-MM-dd") & " 23:59:59"
-            Case Else : Return Fecha.ToString("yyyy-MM-dd HH:mm:ss")
-        End Select
-    End Function
-    Public Function Pub_Muestra_Fecha(ByVal Fecha As Object, ByVal Opcion As Integer) As Date
-        Return CDate(Fecha)
-    End Function
-    Private Sub ProvLlenaCombo(ByVal Cbo As Object, ByVal Sql As String, ByVal Todos As Boolean, ByVal ParamArray Valores() As Object)
-        Dim dt As New DataTable
-        dt.Columns.Add("Id", GetType(Object))
-        dt.Columns.Add("Texto", GetType(String))
-        If Todos Then dt.Rows.Add(0, "TODOS")
-        Using cmd As New SqlCommand(Sql, Glb_cnnServer)
-            For i = 0 To Valores.Length - 1 Step 2
-                cmd.Parameters.AddWithValue(CStr(Valores(i)), Valores(i + 1))
-            Next
-            Using dr = cmd.ExecuteReader()
-                While dr.Read()
-                    dt.Rows.Add(Trim(dr(0).ToString), Trim(dr(1).ToString))
-                End While
-            End Using
-        End Using
-        Cbo.DataSource = dt
-        Cbo.ValueMember = "Id"
-        Cbo.DisplayMember = "Texto"
-    End Sub
-    Public Sub pubRellenarCboSucursales(ByVal Cbo As Object, ByVal Todos As Boolean, Optional ByVal Tipo As String = "", Optional ByVal Otro As String = "")
-        ProvLlenaCombo(Cbo, "SELECT Id_Sucursal, Id_Sucursal FROM Gob_Sucursales ORDER BY Id_Sucursal", Todos)
-    End Sub
-    Public Sub pubRellenarCboSucursalesTrapasos(ByVal Cbo As Object, ByVal Empresa As String, ByVal Grupo As String, ByVal Opcion As Integer, ByVal Todos As Boolean, ByVal Otro As String)
-        ProvLlenaCombo(Cbo, "SELECT Id_Sucursal, Id_Sucursal FROM Gob_Sucursales ORDER BY Id_Sucursal", Todos)
-    End Sub
-    Public Sub pubRellenarCboSucursalesTodas(ByVal Cbo As Object, ByVal Otro As String)
-        ProvLlenaCombo(Cbo, "SELECT Id_Sucursal, Id_Sucursal FROM Gob_Sucursales ORDER BY Id_Sucursal", False)
-    End Sub
-    Public Sub CargaUsuarios(ByVal Cbo As Object, ByVal Todos As Boolean, ByVal Campo As String)
-        ProvLlenaCombo(Cbo, "SELECT Usuario, Usuario FROM Gob_Usuarios ORDER BY Usuario", Todos)
-    End Sub
-    Public Sub pubRellenarCboUsuarios(ByVal Cbo As Object, ByVal Todos As Boolean)
-        ProvLlenaCombo(Cbo, "SELECT Usuario, Usuario FROM Gob_Usuarios ORDER BY Usuario", Todos)
-    End Sub
-    Public Sub Exporta_a_Excel(ByVal Grid As DataGridView)
-    End Sub
-End Module
-
 ' ---- CFDI / Carta Porte helper: members FrmTraspasos calls.
 Partial Module Conexiones
     Public Function CFDI_INSERTAR_TRASLADO(ByVal Cliente As String, ByVal Movimiento As String, ByVal Opcion As Integer, ByVal Tipo As String) As Boolean
@@ -138,26 +79,17 @@ Public Class FrmTrasladoCartaPorte
     Public Movimiento As Boolean
 End Class
 
-' ---- shared branch: the accounting policy viewer.
+' ---- shared branch: the supervisor's authorisation, the supplier picker, the policy viewer.
+Public Class frmSupervisor
+    Inherits Form
+End Class
+Public Class frmSelProveedor
+    Inherits Form
+End Class
 Public Class frmVerCtbPoliza
     Inherits Form
     Public CmbEmpresa As New ComboBox, TxtPoliza As New TextBox, TxtAccion As New TextBox
 End Class
-
-' ---- articles branch: the sent-transfer picker and its globals.
-Public Class frmSelTraEnv
-    Inherits Form
-    Public Txt_Id_Sucursal_Ori As New TextBox, Txt_Id_Sucursal_Des As New TextBox
-End Class
-Partial Public Module NetVariables
-    Public sOC_Sel As String = ""
-    Public sConcepto_OC_Sel As String = ""
-    Public selMovtoRecPed As String = ""
-    Public selConceptoRecPed As String = ""
-    Public sTraEnv_Sel As String = ""
-    Public sConceptoTraEnv_Sel As String = ""
-    Public dFechaTraEnv_Sel As Date = Date.Now
-End Module
 
 ' ---- shared branch: the Excel interop stand-in (stubs/ExcelInterop), reading workbooks through EPPlus.
 Namespace Global.Microsoft.Office.Interop.Excel
