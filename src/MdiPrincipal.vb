@@ -63,6 +63,12 @@ Public Class MdiPrincipal
         Agrega(MnuAlmacen, "Traspasos (Todo Tipo de Sucursal)", Sub() AbreForma(FrmTraspasosTodoTipoSuc))
         Agrega(MnuAlmacen, "Traspasos Recibidos", Sub() AbreForma(FrmTraspasosRecibidos))
         ' receipts, adjustments, returns, counts
+        Agrega(MnuAlmacen, "Recepcion de Ordenes de Compra", Sub() AbreForma(frmRececpionPedidos))
+        Agrega(MnuAlmacen, "Entradas por Ajuste", Sub() AbreForma(frmEntradaPorAjuste))
+        Agrega(MnuAlmacen, "Devoluciones a Proveedor", Sub() AbreForma(frmDevolucion_Proveedor))
+        Agrega(MnuAlmacen, "Salidas de Almacen", Sub() AbreForma(FrmSalidas))
+        Agrega(MnuAlmacen, "Movimientos Diarios de Almacen", Sub() AbreForma(frmMovtosDiariosAlmacen))
+        Agrega(MnuAlmacen, "Inventarios Fisicos vs Sistema", Sub() AbreForma(frmInvFisicos))
         ' delivery orders
         ' deliveries, trips, delivery settings
         ' delivery reports
