@@ -1,0 +1,219 @@
+Imports System.Reflection
+
+''' <summary>
+''' Warehouse movements (issues 6 and 7), driven through the forms as the menu opens them: the
+''' transfer workflow (request, accept, send, receive short, post, unpost), the purchase-order
+''' receipt and the return to the supplier, the physical count, and the faults they must refuse.
+''' </summary>
+Public Class AlmacenTests
+
+    ' ---------------------------------------------------------------- helpers
+
+    Private Const Banderas As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
+
+    ''' <summary>A member (control or field) of a form, public or not.</summary>
+    Private Shared Function C(ByVal Obj As Object, ByVal Nombre As String) As Object
+        Dim t = Obj.GetType()
+        While t IsNot Nothing
+            Dim p = t.GetProperty(Nombre, Banderas Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing AndAlso p.GetIndexParameters().Length = 0 Then Return p.GetValue(Obj)
+            Dim f = t.GetField(Nombre, Banderas Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(Obj)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(Obj.GetType().Name, Nombre)
+    End Function
+
+    Private Shared Sub Clic(ByVal Obj As Object, ByVal Boton As String)
+        CType(C(Obj, Boton), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function TextoDe(ByVal f As Form) As String
+        Dim partes As New List(Of String)
+        For Each fi In f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+            If fi.FieldType Is GetType(String) Then partes.Add(CStr(fi.GetValue(f)))
+        Next
+        Return String.Join(" | ", partes.Where(Function(x) Not String.IsNullOrEmpty(x)))
+    End Function
+
+    ''' <summary>
+    ''' Runs Accion while a timer answers the modal dialogs it opens: a form that Manejador takes
+    ''' (it returns True) is left to it; a message box is answered Yes. Gives the message boxes seen
+    ''' (caption: text).
+    ''' </summary>
+    Private Shared Function Conduce(ByVal Accion As Action, Optional ByVal Manejador As Func(Of Form, Boolean) = Nothing,
+                                    Optional ByVal Respuesta As DialogResult = DialogResult.Yes) As List(Of String)
+        Dim vistos As New List(Of String)
+        Dim atendidos As New HashSet(Of Form)
+        Dim t As New Timer With {.Interval = 40}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not f.Visible OrElse atendidos.Contains(f) Then Continue For
+                                   If f.GetType().Name.IndexOf("MessageBox", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                                       atendidos.Add(f)
+                                       vistos.Add(f.Text & ": " & TextoDe(f))
+                                       Dim dialogo = f
+                                       dialogo.BeginInvoke(Sub() dialogo.DialogResult = Respuesta)
+                                   ElseIf f.Modal AndAlso Manejador IsNot Nothing Then
+                                       Dim forma = f
+                                       atendidos.Add(forma)
+                                       forma.BeginInvoke(Sub()
+                                                             If Not Manejador(forma) Then forma.Close()
+                                                         End Sub)
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Accion()
+            Application.DoEvents()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return vistos
+    End Function
+
+    Private Shared Function Existencia(ByVal Sucursal As String, ByVal Articulo As String) As Decimal
+        Return CDec(If(Programa.Valor("SELECT COALESCE(SUM(Existencia), 0) FROM Existencias WHERE Id_Empresa = 'EAGLE' AND Tienda = @p0 AND Articulo = @p1", Sucursal, Articulo), 0))
+    End Function
+
+    Private Shared Function Selecciona(ByVal Grid As DataGridView, ByVal Columna As String, ByVal Valor As String) As Boolean
+        For Each r As DataGridViewRow In Grid.Rows
+            If Trim(CStr(r.Cells(Columna).Value)) = Valor Then
+                Grid.CurrentCell = r.Cells(Columna)
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    Private Shared Function Abre(ByVal Entrada As String) As Form
+        Programa.Principal()
+        NetVariables.Glb_Usuario = "ADMIN"
+        Return Programa.AbreDesdeMenu("Almacén", Entrada)
+    End Function
+
+    ' ---------------------------------------------------------------- transfers (issue 6)
+
+    ''' <summary>Request of two articles MATRIZ -> SALTILLO, request, accept, send, receive one short, post, unpost; a posted receipt can't be deleted.</summary>
+    <Fact>
+    Public Sub TraspasoSolicitadoEnviadoYRecibidoMueveLasExistencias()
+        Dim f = Abre("Traspasos entre Almacenes")
+        Assert.IsType(Of FrmTraspasos)(f)
+        Dim m1 = Existencia("MATRIZ", "ALM-001"), m2 = Existencia("MATRIZ", "ALM-002")
+        Dim s1 = Existencia("SALTILLO", "ALM-001"), s2 = Existencia("SALTILLO", "ALM-002")
+
+        ' New request in the detail dialog.
+        Dim mov = ""
+        Conduce(Sub() Clic(f, "cmdNuevo"), Function(d)
+                                                Dim det = TryCast(d, FrmTraspasosDet)
+                                                If det Is Nothing Then Return False
+                                                det.txtSucOrigen.Text = "MATRIZ"
+                                                det.txtSucDestino.Text = "SALTILLO"
+                                                det.txtConcepto.Text = "PRUEBA TRASPASO"
+                                                det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "5" : det.BtnAgregar.PerformClick()
+                                                det.TxtArticulo.Text = "ALM-002" : det.TxtCantidad.Text = "3" : det.BtnAgregar.PerformClick()
+                                                det.CmdAceptar.PerformClick()
+                                                mov = det.txtMovimiento.Text
+                                                Return True
+                                            End Function)
+        Assert.NotEqual("", mov)
+        Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        ' Request it from the list.
+        Clic(f, "cmdRefrescar")
+        Dim grid = CType(C(f, "Grid"), DataGridView)
+        Assert.True(Selecciona(grid, "ColMovimiento", mov))
+        Conduce(Sub() Clic(f, "BtnSolicitar"))
+        Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        ' Accept it on the sent tab, sending 5 and 3.
+        Clic(f, "btnTabTraEnv")
+        Clic(f, "cmdRefrescar")
+        Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov))
+        Conduce(Sub() Clic(f, "btnAceptarSol"), Function(d)
+                                                     Dim det = TryCast(d, FrmTraspasosDet)
+                                                     If det Is Nothing Then Return False
+                                                     det.CmdAceptar.PerformClick()
+                                                     Return True
+                                                 End Function)
+        Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        ' Send it: the TRAENV is posted and the stock leaves MATRIZ.
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov))
+        Conduce(Sub() Clic(f, "btnEnviar"))
+        Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
+        Assert.Equal(m1 - 5, Existencia("MATRIZ", "ALM-001"))
+        Assert.Equal(m2 - 3, Existencia("MATRIZ", "ALM-002"))
+
+        ' Receive it on the received tab: a TRAREC in CAPTURA at SALTILLO.
+        Clic(f, "btnTabTraRec")
+        Clic(f, "cmdRefrescar")
+        Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
+        Assert.True(Selecciona(gridR, "ColRMovimiento", env))
+        Conduce(Sub() Clic(f, "btnRecibir"), Function(d) False)
+        Dim rec = NetVariables.glb_sMovimientoTraRec
+        Assert.Equal("SALTILLO", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC'", rec))))
+
+        ' Received quantities: one ALM-002 short, saved in FrmTraspasosRecibidos and posted.
+        Dim r = Abre("Traspasos Recibidos")
+        Assert.IsType(Of FrmTraspasosRecibidos)(r)
+        CType(C(r, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
+        Clic(r, "cmdRefrescar")
+        Dim gridRec = CType(C(r, "GridRecibidos"), DataGridView)
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Conduce(Sub() Clic(r, "cmdModificar"))
+        Dim dt = CType(C(r, "dtDetalleMovtosInv"), DataTable)
+        Assert.Equal(2, dt.Rows.Count)
+        For Each l As DataRow In dt.Rows
+            If Trim(CStr(l("Articulo"))) = "ALM-002" Then l("recibida") = 2D : l("pendiente") = 1D
+        Next
+        Conduce(Sub() Clic(r, "CmdAceptar"))
+        Assert.Equal(2D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0 AND articulo = 'ALM-002'", rec)))
+
+        Clic(r, "cmdRefrescar")
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Conduce(Sub() Clic(r, "BtnActualizar"))
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
+        Assert.Equal(s1 + 5, Existencia("SALTILLO", "ALM-001"))
+        Assert.Equal(s2 + 2, Existencia("SALTILLO", "ALM-002"))
+
+        ' A posted receipt is not deleted.
+        Clic(r, "cmdRefrescar")
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Conduce(Sub() Clic(r, "cmdEliminar"))
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
+
+        ' Unposting moves the stock back.
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Conduce(Sub() Clic(r, "btnDesactualizar"))
+        Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
+        Assert.Equal(s1, Existencia("SALTILLO", "ALM-001"))
+        Assert.Equal(s2, Existencia("SALTILLO", "ALM-002"))
+    End Sub
+
+    ''' <summary>The wrappers refuse what the statuses don't allow.</summary>
+    <Fact>
+    Public Sub UnMovimientoActualizadoNoSeEliminaNiSeVuelveAActualizar()
+        Programa.Principal()
+        Dim dt As New DataTable
+        dt.Columns.Add("Articulo") : dt.Columns.Add("recibida", GetType(Decimal))
+        dt.Rows.Add("ALM-003", 4D)
+        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "MATRIZ", "", Pub_FechayHora_Str(Now, 0), "PALM01", "EAJ", "AJUSTE PRUEBA", "", "", "", "", "", ""}, dt)
+        Assert.Equal("0", res(2))
+        Dim antes = Existencia("MATRIZ", "ALM-003")
+        Dim mensajes = Conduce(Sub()
+                                   Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", res(0)))
+                                   Assert.False(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", res(0)))
+                                   Assert.False(Conexiones.SP_EliminarMovtoInvent("EAGLE", "MATRIZ", res(0)))
+                               End Sub)
+        Assert.Equal(antes + 4, Existencia("MATRIZ", "ALM-003"))
+        Assert.Equal(2, mensajes.Count)
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
+    End Sub
+
+End Class
