@@ -289,9 +289,9 @@ INSERT INTO Proveedores (Id_Empresa, Proveedor, Nombre)
 SELECT 'EAGLE', 'PALM01', 'Aceros y Tornillos del Norte SA'
 WHERE NOT EXISTS (SELECT 1 FROM Proveedores WHERE Id_Empresa = 'EAGLE' AND Proveedor = 'PALM01');
 
--- An open purchase order of the supplier at MATRIZ: 50 + 30 pending.
+-- An open (posted) purchase order of the supplier at MATRIZ: 50 + 30 pending.
 INSERT INTO Pedidos (Pedido, Id_Empresa, Id_Sucursal, Proveedor, Estatus, Observ1) VALUES
- ('OC-ALM-0001', 'EAGLE', 'MATRIZ', 'PALM01', 'NORMAL', 'ORDEN DE COMPRA DE TORNILLERIA')
+ ('OC-ALM-0001', 'EAGLE', 'MATRIZ', 'PALM01', 'ACTUALIZAD', 'ORDEN DE COMPRA DE TORNILLERIA')
 ON CONFLICT DO NOTHING;
 INSERT INTO PedidosDet (Pedido, Renglon, Id_Empresa, Id_Sucursal, Id_Sucursal1, Articulo, Costo, CostoNeto, Iva, Pedida, CantPendiente) VALUES
  ('OC-ALM-0001', 1, 'EAGLE', 'MATRIZ', 'MATRIZ', 'ALM-001', 10, 10, 16, 50, 50),

@@ -136,7 +136,7 @@ Partial Module Conexiones
             If signo <> 0 AndAlso q <> 0 Then AlmMueveExistencia(empresa, sucursal, Trim(CStr(l("articulo"))), signo * Factor * q, Tr)
             ' A purchase-order receipt (or an adjustment tied to an order) lowers what the order still has pending.
             If (UCase(tipo) = "RECPED" OrElse UCase(tipo) = "EAJ") AndAlso Trim(CStr(If(M("Pedido1"), ""))) <> "" Then
-                AlmEjecuta("UPDATE PedidosDet SET CantPendiente = CantPendiente - @Q WHERE Pedido = @P AND id_empresa = @E AND articulo = @A", Tr,
+                AlmEjecuta("UPDATE PedidosDet SET CantPendiente = CantPendiente - @Q, Recibida = Recibida + @Q WHERE Pedido = @P AND id_empresa = @E AND articulo = @A", Tr,
                            "@Q", Factor * q, "@P", Trim(CStr(M("Pedido1"))), "@E", empresa, "@A", Trim(CStr(l("articulo"))))
             End If
         Next

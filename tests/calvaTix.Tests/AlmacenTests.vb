@@ -95,6 +95,12 @@ Public Class AlmacenTests
         Return Programa.AbreDesdeMenu("Almacén", Entrada)
     End Function
 
+    ''' <summary>Calls a form's own (private) handler, as its event would.</summary>
+    Private Shared Sub Invoca(ByVal Obj As Object, ByVal Metodo As String, ByVal ParamArray Args() As Object)
+        Obj.GetType().GetMethod(Metodo, Banderas).Invoke(Obj, Args)
+        Application.DoEvents()
+    End Sub
+
     ' ---------------------------------------------------------------- transfers (issue 6)
 
     ''' <summary>Request of two articles MATRIZ -> SALTILLO, request, accept, send, receive one short, post, unpost; a posted receipt can't be deleted.</summary>
@@ -214,6 +220,134 @@ Public Class AlmacenTests
         Assert.Equal(antes + 4, Existencia("MATRIZ", "ALM-003"))
         Assert.Equal(2, mensajes.Count)
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
+    End Sub
+
+    ' ---------------------------------------------------------------- receipts, returns, counts (issue 7)
+
+    ''' <summary>
+    ''' The seeded order OC-ALM-0001 (50 ALM-001, 30 ALM-002) received partly (20 and 30) and posted:
+    ''' the stock rises and the order's pending falls; then 5 ALM-001 of that receipt go back to the
+    ''' supplier and, posted, leave the stock.
+    ''' </summary>
+    <Fact>
+    Public Sub RecepcionParcialDeOrdenYDevolucionAlProveedor()
+        Dim f = Abre("Recepcion de Ordenes de Compra")
+        Assert.IsType(Of frmRececpionPedidos)(f)
+        Dim e1 = Existencia("MATRIZ", "ALM-001"), e2 = Existencia("MATRIZ", "ALM-002")
+        Dim p1 = CDec(Programa.Valor("SELECT CantPendiente FROM PedidosDet WHERE Pedido = 'OC-ALM-0001' AND Articulo = 'ALM-001'"))
+
+        Clic(f, "cmdNuevo")
+        CType(C(f, "cboSucursal"), ComboBox).Text = "MATRIZ"
+        CType(C(f, "TxtProovedor"), TextBox).Text = "PALM01"
+        Conduce(Sub() Clic(f, "btnBuscaOC"), Function(d)
+                                                  If Not TypeOf d Is frmSelOrdenCompra Then Return False
+                                                  Dim g = CType(C(d, "Grid"), DataGridView)
+                                                  For Each r As DataGridViewRow In g.Rows
+                                                      If Trim(CStr(r.Cells(0).Value)) = "OC-ALM-0001" Then g.CurrentCell = r.Cells(0)
+                                                  Next
+                                                  Clic(d, "cmdAceptar")
+                                                  Return True
+                                              End Function)
+        Assert.Equal("OC-ALM-0001", CType(C(f, "txtOC"), TextBox).Text)
+        Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
+        Dim linea = dt.Select("Articulo = 'ALM-001'").Single()
+        linea("recibida") = 20D
+        Dim vistos = Conduce(Sub() Clic(f, "CmdAceptar"))
+        Dim rec = CType(C(f, "txtMovimiento"), TextBox).Text
+        Assert.NotEqual("", rec)
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
+        Assert.Equal(e1 + 20, Existencia("MATRIZ", "ALM-001"))
+        Assert.Equal(p1 - 20, CDec(Programa.Valor("SELECT CantPendiente FROM PedidosDet WHERE Pedido = 'OC-ALM-0001' AND Articulo = 'ALM-001'")))
+
+        ' Return 5 ALM-001 of the receipt.
+        Dim d2 = Abre("Devoluciones a Proveedor")
+        Assert.IsType(Of frmDevolucion_Proveedor)(d2)
+        Clic(d2, "cmdNuevo")
+        CType(C(d2, "TxtProovedor"), TextBox).Text = "PALM01"
+        Conduce(Sub() Clic(d2, "btnSelRecPed"), Function(d)
+                                                     If Not TypeOf d Is frmSelRecPed Then Return False
+                                                     Dim g = CType(C(d, "Grid"), DataGridView)
+                                                     For Each r As DataGridViewRow In g.Rows
+                                                         If Trim(CStr(r.Cells("ColMovimiento").Value)) = rec Then
+                                                             g.CurrentCell = r.Cells("ColMovimiento")
+                                                             Invoca(d, "Grid_CellClick", g, New DataGridViewCellEventArgs(r.Cells("ColMovimiento").ColumnIndex, r.Index))
+                                                         End If
+                                                     Next
+                                                     Clic(d, "cmdAceptar")
+                                                     Return True
+                                                 End Function)
+        Assert.Equal(rec, CType(C(d2, "txtMovimientoRecPed"), TextBox).Text)
+        Dim dev = CType(C(d2, "dtDetalleDevolucion"), DataTable)
+        For Each r As DataRow In dev.Rows
+            r("CantDevPro") = If(Trim(CStr(r("articulo"))) = "ALM-001", -5.0, 0.0)
+        Next
+        CType(C(d2, "TxtConcepto"), TextBox).Text = "DEVOLUCION PRUEBA"
+        Conduce(Sub() Clic(d2, "CmdAceptar"))
+        Dim devpro = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'DEVPRO' AND movimiento1 = @p0", rec)))
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinventdet WHERE movimiento = @p0", devpro)))
+
+        CType(C(d2, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
+        Clic(d2, "cmdRefrescar")
+        Assert.True(Selecciona(CType(C(d2, "Grid"), DataGridView), "ColMovimiento", devpro))
+        Conduce(Sub() Clic(d2, "BtnActualizar"))
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", devpro))))
+        Assert.Equal(e1 + 15, Existencia("MATRIZ", "ALM-001"))
+    End Sub
+
+    ''' <summary>A cancelled receipt is deleted only with the supervisor's authorisation; without it, it stays.</summary>
+    <Fact>
+    Public Sub BorrarUnaRecepcionCanceladaSinSupervisorSeRechaza()
+        Dim f = Abre("Recepcion de Ordenes de Compra")
+        Dim dt As New DataTable
+        dt.Columns.Add("Articulo") : dt.Columns.Add("recibida", GetType(Decimal))
+        dt.Rows.Add("ALM-003", 1D)
+        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "MATRIZ", "", Pub_FechayHora_Str(Now, 0), "PALM01", "RECPED", "PARA BORRAR", "", "", "", "", "", ""}, dt)
+        Dim grid = CType(C(f, "Grid"), DataGridView)
+        CType(C(f, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
+        Clic(f, "cmdRefrescar")
+        Assert.True(Selecciona(grid, "ColMovimiento", res(0)))
+        Conduce(Sub() Clic(f, "cmdEliminar"))
+        Assert.Equal("CANCELADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
+
+        NetVariables.Supervisor = "NO"
+        Assert.True(Selecciona(grid, "ColMovimiento", res(0)))
+        Dim vistos = Conduce(Sub() Clic(f, "cmdEliminar"), Function(d) False)
+        Assert.Contains(vistos, Function(m) m.StartsWith("Permiso Denegado"))
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinvent WHERE Movimiento = @p0", res(0))))
+    End Sub
+
+    ''' <summary>A count of SALTILLO is opened with the branch's stock, an article's physical quantity is captured, and the count is closed.</summary>
+    <Fact>
+    Public Sub InventarioFisicoSeAbreCapturaYCierra()
+        Dim f = Abre("Inventarios Fisicos vs Sistema")
+        Assert.IsType(Of frmInvFisicos)(f)
+        Programa.Valor("DELETE FROM invfisicosdet WHERE Movimiento IN (SELECT Movimiento FROM invfisicos WHERE Id_Sucursal = 'SALTILLO' AND Ejercicio = 2026 AND Periodo = 1)")
+        Programa.Valor("DELETE FROM invfisicos WHERE Id_Sucursal = 'SALTILLO' AND Ejercicio = 2026 AND Periodo = 1")
+        Clic(f, "cmdNuevo")
+        CType(C(f, "cboSucursal"), ComboBox).Text = "SALTILLO"
+        CType(C(f, "CboEjercicio"), ComboBox).Text = "2026"
+        CType(C(f, "CboMes"), ComboBox).Text = "01"
+        Dim resp = CType(C(f, "CboResponsable"), ComboBox)
+        If resp.Items.Count > 0 Then resp.SelectedIndex = 0
+        Conduce(Sub() Clic(f, "CmdAceptar"))
+        Dim mov = Trim(CStr(Programa.Valor("SELECT Movimiento FROM invfisicos WHERE Id_Sucursal = 'SALTILLO' AND Ejercicio = 2026 AND Periodo = 1")))
+        Assert.NotEqual("", mov)
+        Assert.Equal(CInt(Programa.Valor("SELECT COUNT(*) FROM Existencias WHERE Id_Empresa = 'EAGLE' AND Tienda = 'SALTILLO'")),
+                     CInt(Programa.Valor("SELECT COUNT(*) FROM invfisicosdet WHERE Movimiento = @p0", mov)))
+
+        Dim r = Conexiones.SP_UpdateInventFisicosDetXArticulo({mov, "ALM-001", "7", "0", "3"})
+        Assert.Equal("0", r(0))
+        Assert.Equal(7D, CDec(Programa.Valor("SELECT ExistenciaFisica FROM invfisicosdet WHERE Movimiento = @p0 AND Articulo = 'ALM-001'", mov)))
+
+        CType(C(f, "CboEjercicioConsulta"), ComboBox).Text = "2026"
+        Clic(f, "cmdRefrescar")
+        Dim grid = CType(C(f, "Grid"), DataGridView)
+        Assert.True(Selecciona(grid, "ColMovimiento", mov))
+        Dim col = grid.Columns("ColAccion").Index
+        Conduce(Sub() Invoca(f, "Grid_CellContentClick", grid, New DataGridViewCellEventArgs(col, grid.CurrentCell.RowIndex)))
+        Assert.Equal(1, CInt(Programa.Valor("SELECT Estatus FROM invfisicos WHERE Movimiento = @p0", mov)))
+        ' A closed count takes no more quantities.
+        Assert.Equal("1", Conexiones.SP_UpdateInventFisicosDetXArticulo({mov, "ALM-002", "1", "0", "3"})(0))
     End Sub
 
 End Class
