@@ -95,7 +95,7 @@ Partial Public Class FrmTraspasosRecibidos
         dpFecha1.Value = Pub_Muestra_Fecha(Now.Date, 0)
 
         'Carga combo de Sucursalera Origen
-        pubRellenarCboSucursalesTrapasos(cboSucursalDesConsultaR, Glb_Id_Empresa, Glb_GrupoUsuario, 1, True, "")
+        pubRellenarCboSucursalesTrapasos(CboSucursalOriConsultaR, Glb_Id_Empresa, Glb_GrupoUsuario, 1, True, "")
 
 
         'Carga combo de Sucursalera
