@@ -38,7 +38,7 @@ ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Domicilio citext NOT NULL DEFAU
 ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'NORMAL';
 
 -- Movement types of each company and branch: E entry, S exit, TE transfer in, TS transfer out,
--- ES a request (no stock).
+-- N a request (no stock: the transfer it leads to moves it).
 CREATE TABLE IF NOT EXISTS operacionesinv (
     Id_Empresa citext NOT NULL,
     Id_Sucursal citext NOT NULL,
@@ -269,7 +269,7 @@ CREATE TABLE IF NOT EXISTS XmlMovtosAlmacen (
 INSERT INTO operacionesinv (Id_Empresa, Id_Sucursal, Tipo, Descripcion, Entrada_Salida)
 SELECT R.Id_Empresa, R.Id_Sucursal, T.Tipo, T.Descripcion, T.ES
 FROM Gob_Rel_DirEmpSuc R
-CROSS JOIN (VALUES ('SOLTRA', 'SOLICITUD DE TRASPASO', 'ES'), ('TRAENV', 'TRASPASO ENVIADO', 'TS'), ('TRAREC', 'TRASPASO RECIBIDO', 'TE'),
+CROSS JOIN (VALUES ('SOLTRA', 'SOLICITUD DE TRASPASO', 'N'), ('TRAENV', 'TRASPASO ENVIADO', 'TS'), ('TRAREC', 'TRASPASO RECIBIDO', 'TE'),
                    ('RECPED', 'RECEPCION DE ORDEN DE COMPRA', 'E'), ('EAJ', 'ENTRADA POR AJUSTE', 'E'), ('ENTRAD', 'ENTRADA', 'E'),
                    ('DEVPRO', 'DEVOLUCION A PROVEEDOR', 'S'), ('SAJ', 'SALIDA POR AJUSTE', 'S'), ('SALIDA', 'SALIDA', 'S')) AS T(Tipo, Descripcion, ES)
 ON CONFLICT DO NOTHING;
