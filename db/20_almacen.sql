@@ -313,3 +313,11 @@ SELECT 3, F.Forma, 'CONSULTAR'
 FROM (VALUES ('FrmTraspasos'), ('FrmTraspasosRecibidos'), ('frmRececpionPedidos'), ('frmEntradaPorAjuste'), ('frmDevolucion_Proveedor'),
              ('FrmSalidas'), ('frmMovtosDiariosAlmacen'), ('frmInvFisicos')) AS F(Forma)
 ON CONFLICT DO NOTHING;
+
+-- A posted exit (shown by the exits and daily-movement lists).
+INSERT INTO movtosinvent (Movimiento, Id_Empresa, Id_Sucursal, Id_Sucursal1, Tipo, Folio, Estatus, Fecha, Coment1, Renglones, CantArt, Costo, IvaCosto, Id_Usuario)
+VALUES ('MATRIZ-SALIDA-000001', 'EAGLE', 'MATRIZ', 'MATRIZ', 'SALIDA', '000001', 'ACTUALIZAD', now(), 'SALIDA DE MUESTRA', 1, 2, 20, 3.2, 'ADMIN')
+ON CONFLICT DO NOTHING;
+INSERT INTO movtosinventdet (Movimiento, Renglon, Id_Empresa, Id_Sucursal, Id_Sucursal1, Articulo, CostoNeto, Pedida, Cantidad, Iva, Id_Usuario)
+VALUES ('MATRIZ-SALIDA-000001', 1, 'EAGLE', 'MATRIZ', 'MATRIZ', 'ALM-003', 10, 2, 2, 16, 'ADMIN')
+ON CONFLICT DO NOTHING;
