@@ -12,12 +12,12 @@ Partial Public Class FrmTraspasosRecibidos
     ''' a renamed grid column must be renamed here too.
     ''' </summary>
     Private Sub FormateaGrid()
-        GridArti.Columns("Subtotal").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        GridArti.Columns("subtotal").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridArti.Columns("Dscto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridArti.Columns("PorcDscto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridArti.Columns("Importe").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        GridArti.Columns("ImpIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        GridArti.Columns("Iva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        GridArti.Columns("ImpIVA").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+        GridArti.Columns("iva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridArti.Columns("Enviada").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridArti.Columns("Recibida").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridArti.Columns("Pendiente").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -25,7 +25,7 @@ Partial Public Class FrmTraspasosRecibidos
         GridRecibidos.Columns("ColRImporte").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridRecibidos.Columns("ColRImpIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridRecibidos.Columns("ColRSubtotal").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        GridRecibidos.Columns("ColRestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        GridRecibidos.Columns("ColREstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         GridRecibidos.Columns("ColRFum").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         GridRecibidos.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub

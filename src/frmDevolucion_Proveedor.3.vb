@@ -45,7 +45,7 @@ Partial Public Class frmDevolucion_Proveedor
             .Columns("ColImporte").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns("ColImpIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
-            .Columns("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+            .Columns("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
             .Columns("ColFum").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 

@@ -298,10 +298,10 @@ L0:
     ''' </summary>
     Private Function ModificarColimnas(ByVal Accion As Boolean)
 
-        GridArti.Columns.Item("faltante").ReadOnly = Accion
-        GridArti.Columns.Item("dañado").ReadOnly = Accion
-        GridArti.Columns.Item("obsoleto").ReadOnly = Accion
-        GridArti.Columns.Item("sobrante").ReadOnly = Accion
+        GridArti.Columns.Item("Faltante").ReadOnly = Accion
+        GridArti.Columns.Item("Dañado").ReadOnly = Accion
+        GridArti.Columns.Item("Obsoleto").ReadOnly = Accion
+        GridArti.Columns.Item("Sobrante").ReadOnly = Accion
 
     End Function
 

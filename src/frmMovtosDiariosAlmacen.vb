@@ -29,7 +29,7 @@ Public Class frmMovtosDiariosAlmacen
         Grid.Columns("ColImpIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
 
         ' Column lookups by name ignore case, which lets "Colestatus" find ColEstatus.
-        Grid.Columns("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Grid.Columns("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Grid.Columns("ColFum").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)

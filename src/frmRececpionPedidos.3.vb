@@ -27,7 +27,7 @@ Partial Public Class frmRececpionPedidos
         Grid.Columns("ColImpIva").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         ' Columns are looked up by name without regard to case. A name with no matching column
         ' yields Nothing and fails here.
-        Grid.Columns("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        Grid.Columns("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         Grid.Columns("ColFum").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         '=========================> Ajusta el tamaño de la letra del Grid
