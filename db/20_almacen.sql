@@ -266,6 +266,11 @@ CREATE TABLE IF NOT EXISTS XmlMovtosAlmacen (
 );
 
 -- ---------------------------------------------------------------- seed
+-- A branch of the customer-facing type (Glb_TipoSucursales_Clientes): the receipt, adjustment and
+-- return forms list those branches.
+INSERT INTO Gob_Sucursales (Id_Sucursal, Nombre, Cve_Tipo) VALUES ('TIENDA', 'Tienda Monterrey', 'CLIENTES') ON CONFLICT DO NOTHING;
+INSERT INTO Gob_Rel_DirEmpSuc (Id_Empresa, Id_Sucursal, Clave, Nombre, Domicilio, Grupo) VALUES ('EAGLE', 'TIENDA', 'TDA', 'Tienda Monterrey', 'Av. Industria 120', 'NORTE') ON CONFLICT DO NOTHING;
+
 INSERT INTO operacionesinv (Id_Empresa, Id_Sucursal, Tipo, Descripcion, Entrada_Salida)
 SELECT R.Id_Empresa, R.Id_Sucursal, T.Tipo, T.Descripcion, T.ES
 FROM Gob_Rel_DirEmpSuc R
@@ -289,13 +294,13 @@ INSERT INTO Proveedores (Id_Empresa, Proveedor, Nombre)
 SELECT 'EAGLE', 'PALM01', 'Aceros y Tornillos del Norte SA'
 WHERE NOT EXISTS (SELECT 1 FROM Proveedores WHERE Id_Empresa = 'EAGLE' AND Proveedor = 'PALM01');
 
--- An open (posted) purchase order of the supplier at MATRIZ: 50 + 30 pending.
+-- An open (posted) purchase order of the supplier for TIENDA: 50 + 30 pending.
 INSERT INTO Pedidos (Pedido, Id_Empresa, Id_Sucursal, Proveedor, Estatus, Observ1) VALUES
- ('OC-ALM-0001', 'EAGLE', 'MATRIZ', 'PALM01', 'ACTUALIZAD', 'ORDEN DE COMPRA DE TORNILLERIA')
+ ('OC-ALM-0001', 'EAGLE', 'TIENDA', 'PALM01', 'ACTUALIZAD', 'ORDEN DE COMPRA DE TORNILLERIA')
 ON CONFLICT DO NOTHING;
 INSERT INTO PedidosDet (Pedido, Renglon, Id_Empresa, Id_Sucursal, Id_Sucursal1, Articulo, Costo, CostoNeto, Iva, Pedida, CantPendiente) VALUES
- ('OC-ALM-0001', 1, 'EAGLE', 'MATRIZ', 'MATRIZ', 'ALM-001', 10, 10, 16, 50, 50),
- ('OC-ALM-0001', 2, 'EAGLE', 'MATRIZ', 'MATRIZ', 'ALM-002', 12, 12, 16, 30, 30)
+ ('OC-ALM-0001', 1, 'EAGLE', 'TIENDA', 'TIENDA', 'ALM-001', 10, 10, 16, 50, 50),
+ ('OC-ALM-0001', 2, 'EAGLE', 'TIENDA', 'TIENDA', 'ALM-002', 12, 12, 16, 30, 30)
 ON CONFLICT DO NOTHING;
 
 INSERT INTO XmlProveedores (Proveedor, Nombre, Estatus, Plazo) VALUES ('PALM01', 'Aceros y Tornillos del Norte SA', 'ACTIVO', 30) ON CONFLICT DO NOTHING;

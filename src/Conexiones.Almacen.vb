@@ -184,14 +184,14 @@ Partial Module Conexiones
     Private Const AlmPoliza As String = " CASE WHEN COALESCE((SELECT COUNT(DISTINCT Poliza) FROM movtosinventdet Det WHERE Det.movimiento = {0}.movimiento), 0) > 1 THEN '...' " &
                                         "ELSE COALESCE((SELECT MAX(Poliza) FROM movtosinventdet Det WHERE Det.movimiento = {0}.movimiento), '') END "
 
-    ''' <summary>Transfer requests (SOLTRA) of the company, with the sent and received transfers they led to.</summary>
+    ''' <summary>Transfer requests (SOLTRA) of the company, with the sent and received transfers they led to (dates not yet reached show as 01/01/1999, as the forms' own SQL does).</summary>
     Public Function ALM_SP_Rpt_SolTra(ByVal Origen As String, ByVal Destino As String, ByVal Movimiento As String, ByVal FechaIni As String,
                                       ByVal FechaFin As String, ByVal Estatus As String) As SqlDataReader
         Dim cmd As New SqlCommand("", Glb_cnnServer)
         cmd.Parameters.AddWithValue("@Empresa", Trim(Glb_Id_Empresa))
         cmd.CommandText = "SELECT SOL.Movimiento, SOL.Tipo AS TipoMovimiento, SOL.Folio AS FolioAlmacen, SOL.id_sucursal AS SucOrigen, SOL.id_sucursal1 AS SucDestino, " &
-            "SOL.estatus AS Estatus, COALESCE(ENV.Movimiento, '') AS TraEnv, COALESCE(REC.Movimiento, '') AS TraRec, SOL.fecha AS Fecha, ENV.fecha AS FechaEnvio, " &
-            "REC.fecha AS FechaRecepcion, COALESCE(SOL.coment2, '') AS Comentarios, COALESCE(SOL.renglones, 0) AS Renglones, COALESCE(SOL.cantart, 0) AS CantArt, " &
+            "SOL.estatus AS Estatus, COALESCE(ENV.Movimiento, '') AS TraEnv, COALESCE(REC.Movimiento, '') AS TraRec, SOL.fecha AS Fecha, COALESCE(ENV.fecha, '1999-01-01') AS FechaEnvio, " &
+            "COALESCE(REC.fecha, '1999-01-01') AS FechaRecepcion, COALESCE(SOL.coment2, '') AS Comentarios, COALESCE(SOL.renglones, 0) AS Renglones, COALESCE(SOL.cantart, 0) AS CantArt, " &
             "COALESCE(SOL.costo, 0) AS SubTotal, COALESCE(SOL.ivacosto, 0) AS ImpIva, COALESCE(SOL.costo, 0) + COALESCE(SOL.ivacosto, 0) AS Importe, SOL.fum AS Fum, SOL.id_usuario AS id_Usuario " &
             "FROM movtosinvent SOL LEFT JOIN movtosinvent ENV ON ENV.Movimiento = SOL.movimiento1 AND ENV.Tipo = 'TRAENV' " &
             "LEFT JOIN movtosinvent REC ON REC.Movimiento = ENV.movimiento1 AND REC.Tipo = 'TRAREC' " &
@@ -589,7 +589,7 @@ Partial Module Conexiones
         If Trim(Sucursal) <> "" AndAlso Trim(Sucursal) <> "0" Then w &= " AND I.Id_Sucursal = @S" : cmd.Parameters.AddWithValue("@S", Trim(Sucursal))
         If Val(Ejercicio) <> 0 Then w &= " AND I.Ejercicio = @Ej" : cmd.Parameters.AddWithValue("@Ej", CInt(Val(Ejercicio)))
         If Val(Mes) <> 0 Then w &= " AND I.Periodo = @Pe" : cmd.Parameters.AddWithValue("@Pe", CInt(Val(Mes)))
-        cmd.CommandText = "SELECT I.Movimiento, I.Id_Sucursal, I.Ejercicio, I.Periodo, I.Estatus, I.FechaApertura, I.FechaCierre, I.Responsable, " &
+        cmd.CommandText = "SELECT I.Movimiento, I.Id_Sucursal, I.Ejercicio, I.Periodo, I.Estatus, I.FechaApertura, COALESCE(I.FechaCierre, '1999-01-01') AS FechaCierre, I.Responsable, " &
             "COALESCE((SELECT SUM(D.CostoTotalSistema) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS CostoTotalSistema, " &
             "COALESCE((SELECT SUM(D.CostoTotalExistenciaFisica) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS CostoTotalFisico, " &
             "COALESCE((SELECT SUM(D.CostoTotalExistenciaFisica - D.CostoTotalSistema) FROM invfisicosdet D WHERE D.Movimiento = I.Movimiento), 0) AS DifCosto, " &

@@ -24,10 +24,14 @@ Public Class AlmacenTests
         Throw New MissingMemberException(Obj.GetType().Name, Nombre)
     End Function
 
+    ''' <summary>Clicks a button of the form; a message box it shows is answered Yes.</summary>
     Private Shared Sub Clic(ByVal Obj As Object, ByVal Boton As String)
-        CType(C(Obj, Boton), Button).PerformClick()
-        Application.DoEvents()
+        Dim b = CType(C(Obj, Boton), Button)
+        Conduce(Sub() b.PerformClick())
     End Sub
+
+    ''' <summary>Every message box answered so far (for the failure messages).</summary>
+    Private Shared ReadOnly Mensajes As New List(Of String)
 
     Private Shared Function TextoDe(ByVal f As Form) As String
         Dim partes As New List(Of String)
@@ -53,6 +57,7 @@ Public Class AlmacenTests
                                    If f.GetType().Name.IndexOf("MessageBox", StringComparison.OrdinalIgnoreCase) >= 0 Then
                                        atendidos.Add(f)
                                        vistos.Add(f.Text & ": " & TextoDe(f))
+                                       Mensajes.Add(f.Text & ": " & TextoDe(f))
                                        Dim dialogo = f
                                        dialogo.BeginInvoke(Sub() dialogo.DialogResult = Respuesta)
                                    ElseIf f.Modal AndAlso Manejador IsNot Nothing Then
@@ -80,6 +85,7 @@ Public Class AlmacenTests
     End Function
 
     Private Shared Function Selecciona(ByVal Grid As DataGridView, ByVal Columna As String, ByVal Valor As String) As Boolean
+        Mensajes.Add("[" & Grid.Name & " " & Grid.Rows.Count & " renglones: " & String.Join("; ", Grid.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(Columna).Value))) & "]")
         For Each r As DataGridViewRow In Grid.Rows
             If Trim(CStr(r.Cells(Columna).Value)) = Valor Then
                 Grid.CurrentCell = r.Cells(Columna)
@@ -89,10 +95,24 @@ Public Class AlmacenTests
         Return False
     End Function
 
+    Private Shared ErrorDeForma As Exception
+
+    ''' <summary>Opens the menu entry; an exception the form's code throws (which would end the program) fails the test.</summary>
     Private Shared Function Abre(ByVal Entrada As String) As Form
+        ' The forms write dates as dd/MM/yyyy text and read them back (DpFecha.Value = Format(...)),
+        ' as under the Mexican regional settings they were written for.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         Programa.Principal()
         NetVariables.Glb_Usuario = "ADMIN"
-        Return Programa.AbreDesdeMenu("Almacén", Entrada)
+        Static unido As Boolean
+        If Not unido Then
+            AddHandler Application.ThreadException, Sub(o, e) ErrorDeForma = e.Exception
+            unido = True
+        End If
+        ErrorDeForma = Nothing
+        Dim f = Programa.AbreDesdeMenu("Almacén", Entrada)
+        If ErrorDeForma IsNot Nothing Then Throw New Exception("Al abrir " & Entrada, ErrorDeForma)
+        Return f
     End Function
 
     ''' <summary>Calls a form's own (private) handler, as its event would.</summary>
@@ -131,15 +151,16 @@ Public Class AlmacenTests
         ' Request it from the list.
         Clic(f, "cmdRefrescar")
         Dim grid = CType(C(f, "Grid"), DataGridView)
-        Assert.True(Selecciona(grid, "ColMovimiento", mov))
+        Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(f, "BtnSolicitar"))
         Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
-        ' Accept it on the sent tab, sending 5 and 3.
+        ' Accept it on the sent tab (receiving branch SALTILLO), sending 5 and 3.
         Clic(f, "btnTabTraEnv")
+        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "SALTILLO"
         Clic(f, "cmdRefrescar")
         Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
-        Assert.True(Selecciona(gridE, "ColEMovimiento", mov))
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(f, "btnAceptarSol"), Function(d)
                                                      Dim det = TryCast(d, FrmTraspasosDet)
                                                      If det Is Nothing Then Return False
@@ -149,18 +170,19 @@ Public Class AlmacenTests
         Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
         ' Send it: the TRAENV is posted and the stock leaves MATRIZ.
-        Assert.True(Selecciona(gridE, "ColEMovimiento", mov))
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(f, "btnEnviar"))
         Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
         Assert.Equal(m1 - 5, Existencia("MATRIZ", "ALM-001"))
         Assert.Equal(m2 - 3, Existencia("MATRIZ", "ALM-002"))
 
-        ' Receive it on the received tab: a TRAREC in CAPTURA at SALTILLO.
+        ' Receive it on the received tab (sending branch MATRIZ): a TRAREC in CAPTURA at SALTILLO.
         Clic(f, "btnTabTraRec")
+        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "MATRIZ"
         Clic(f, "cmdRefrescar")
         Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
-        Assert.True(Selecciona(gridR, "ColRMovimiento", env))
+        Assert.True(Selecciona(gridR, "ColRMovimiento", env), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(f, "btnRecibir"), Function(d) False)
         Dim rec = NetVariables.glb_sMovimientoTraRec
         Assert.Equal("SALTILLO", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC'", rec))))
@@ -171,7 +193,7 @@ Public Class AlmacenTests
         CType(C(r, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
         Clic(r, "cmdRefrescar")
         Dim gridRec = CType(C(r, "GridRecibidos"), DataGridView)
-        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(r, "cmdModificar"))
         Dim dt = CType(C(r, "dtDetalleMovtosInv"), DataTable)
         Assert.Equal(2, dt.Rows.Count)
@@ -182,7 +204,7 @@ Public Class AlmacenTests
         Assert.Equal(2D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0 AND articulo = 'ALM-002'", rec)))
 
         Clic(r, "cmdRefrescar")
-        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(r, "BtnActualizar"))
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1 + 5, Existencia("SALTILLO", "ALM-001"))
@@ -190,12 +212,12 @@ Public Class AlmacenTests
 
         ' A posted receipt is not deleted.
         Clic(r, "cmdRefrescar")
-        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(r, "cmdEliminar"))
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
 
         ' Unposting moves the stock back.
-        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec))
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(r, "btnDesactualizar"))
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1, Existencia("SALTILLO", "ALM-001"))
@@ -233,11 +255,11 @@ Public Class AlmacenTests
     Public Sub RecepcionParcialDeOrdenYDevolucionAlProveedor()
         Dim f = Abre("Recepcion de Ordenes de Compra")
         Assert.IsType(Of frmRececpionPedidos)(f)
-        Dim e1 = Existencia("MATRIZ", "ALM-001"), e2 = Existencia("MATRIZ", "ALM-002")
+        Dim e1 = Existencia("TIENDA", "ALM-001"), e2 = Existencia("TIENDA", "ALM-002")
         Dim p1 = CDec(Programa.Valor("SELECT CantPendiente FROM PedidosDet WHERE Pedido = 'OC-ALM-0001' AND Articulo = 'ALM-001'"))
 
         Clic(f, "cmdNuevo")
-        CType(C(f, "cboSucursal"), ComboBox).Text = "MATRIZ"
+        CType(C(f, "cboSucursal"), ComboBox).Text = "TIENDA"
         CType(C(f, "TxtProovedor"), TextBox).Text = "PALM01"
         Conduce(Sub() Clic(f, "btnBuscaOC"), Function(d)
                                                   If Not TypeOf d Is frmSelOrdenCompra Then Return False
@@ -256,7 +278,8 @@ Public Class AlmacenTests
         Dim rec = CType(C(f, "txtMovimiento"), TextBox).Text
         Assert.NotEqual("", rec)
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
-        Assert.Equal(e1 + 20, Existencia("MATRIZ", "ALM-001"))
+        Assert.Equal(e1 + 20, Existencia("TIENDA", "ALM-001"))
+        Assert.Equal(e2 + 30, Existencia("TIENDA", "ALM-002"))
         Assert.Equal(p1 - 20, CDec(Programa.Valor("SELECT CantPendiente FROM PedidosDet WHERE Pedido = 'OC-ALM-0001' AND Articulo = 'ALM-001'")))
 
         ' Return 5 ALM-001 of the receipt.
@@ -288,10 +311,10 @@ Public Class AlmacenTests
 
         CType(C(d2, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
         Clic(d2, "cmdRefrescar")
-        Assert.True(Selecciona(CType(C(d2, "Grid"), DataGridView), "ColMovimiento", devpro))
+        Assert.True(Selecciona(CType(C(d2, "Grid"), DataGridView), "ColMovimiento", devpro), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(d2, "BtnActualizar"))
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", devpro))))
-        Assert.Equal(e1 + 15, Existencia("MATRIZ", "ALM-001"))
+        Assert.Equal(e1 + 15, Existencia("TIENDA", "ALM-001"))
     End Sub
 
     ''' <summary>A cancelled receipt is deleted only with the supervisor's authorisation; without it, it stays.</summary>
@@ -301,16 +324,16 @@ Public Class AlmacenTests
         Dim dt As New DataTable
         dt.Columns.Add("Articulo") : dt.Columns.Add("recibida", GetType(Decimal))
         dt.Rows.Add("ALM-003", 1D)
-        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "MATRIZ", "", Pub_FechayHora_Str(Now, 0), "PALM01", "RECPED", "PARA BORRAR", "", "", "", "", "", ""}, dt)
+        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "TIENDA", "", Pub_FechayHora_Str(Now, 0), "PALM01", "RECPED", "PARA BORRAR", "", "", "", "", "", ""}, dt)
         Dim grid = CType(C(f, "Grid"), DataGridView)
         CType(C(f, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
         Clic(f, "cmdRefrescar")
-        Assert.True(Selecciona(grid, "ColMovimiento", res(0)))
+        Assert.True(Selecciona(grid, "ColMovimiento", res(0)), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(f, "cmdEliminar"))
         Assert.Equal("CANCELADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
 
         NetVariables.Supervisor = "NO"
-        Assert.True(Selecciona(grid, "ColMovimiento", res(0)))
+        Assert.True(Selecciona(grid, "ColMovimiento", res(0)), String.Join(" / ", Mensajes))
         Dim vistos = Conduce(Sub() Clic(f, "cmdEliminar"), Function(d) False)
         Assert.Contains(vistos, Function(m) m.StartsWith("Permiso Denegado"))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinvent WHERE Movimiento = @p0", res(0))))
@@ -335,14 +358,18 @@ Public Class AlmacenTests
         Assert.Equal(CInt(Programa.Valor("SELECT COUNT(*) FROM Existencias WHERE Id_Empresa = 'EAGLE' AND Tienda = 'SALTILLO'")),
                      CInt(Programa.Valor("SELECT COUNT(*) FROM invfisicosdet WHERE Movimiento = @p0", mov)))
 
-        Dim r = Conexiones.SP_UpdateInventFisicosDetXArticulo({mov, "ALM-001", "7", "0", "3"})
-        Assert.Equal("0", r(0))
+        ' The count stays open on its lines: the physical quantity is captured and saved.
+        Dim det = CType(C(f, "dtDetalleInvFisico"), DataTable)
+        det.Select("Articulo = 'ALM-001'").Single()("ExistenciaFisica") = 7D
+        Conduce(Sub() Clic(f, "CmdAceptar"))
         Assert.Equal(7D, CDec(Programa.Valor("SELECT ExistenciaFisica FROM invfisicosdet WHERE Movimiento = @p0 AND Articulo = 'ALM-001'", mov)))
 
+        CType(C(f, "CboSucursalConsulta"), ComboBox).Text = "SALTILLO"
         CType(C(f, "CboEjercicioConsulta"), ComboBox).Text = "2026"
+        CType(C(f, "CboMesConsulta"), ComboBox).Text = "01"
         Clic(f, "cmdRefrescar")
         Dim grid = CType(C(f, "Grid"), DataGridView)
-        Assert.True(Selecciona(grid, "ColMovimiento", mov))
+        Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
         Dim col = grid.Columns("ColAccion").Index
         Conduce(Sub() Invoca(f, "Grid_CellContentClick", grid, New DataGridViewCellEventArgs(col, grid.CurrentCell.RowIndex)))
         Assert.Equal(1, CInt(Programa.Valor("SELECT Estatus FROM invfisicos WHERE Movimiento = @p0", mov)))
