@@ -187,22 +187,25 @@ Public Class AlmacenTests
         Dim rec = NetVariables.glb_sMovimientoTraRec
         Assert.Equal("SALTILLO", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC'", rec))))
 
-        ' Received quantities: one ALM-002 short, saved in FrmTraspasosRecibidos and posted.
+        ' Received quantities: one ALM-002 short, captured in the detail dialog that a double click
+        ' on the receipt opens.
+        Clic(f, "cmdRefrescar")
+        Assert.True(Selecciona(gridR, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
+        Conduce(Sub() Invoca(f, "GridRecibidos_CellDoubleClick", gridR, New DataGridViewCellEventArgs(gridR.CurrentCell.ColumnIndex, gridR.CurrentCell.RowIndex)),
+                Function(d)
+                    Dim det = TryCast(d, FrmTraspasosDet)
+                    If det Is Nothing Then Return False
+                    det.dtDetalle.Select("Articulo = 'ALM-002'").Single()("recibida") = 2D
+                    det.CmdAceptar.PerformClick()
+                    Return True
+                End Function)
+        Assert.Equal(2D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0 AND articulo = 'ALM-002'", rec)))
+
+        ' Posted from FrmTraspasosRecibidos: the stock enters SALTILLO.
         Dim r = Abre("Traspasos Recibidos")
         Assert.IsType(Of FrmTraspasosRecibidos)(r)
         CType(C(r, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
-        Clic(r, "cmdRefrescar")
         Dim gridRec = CType(C(r, "GridRecibidos"), DataGridView)
-        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(r, "cmdModificar"))
-        Dim dt = CType(C(r, "dtDetalleMovtosInv"), DataTable)
-        Assert.Equal(2, dt.Rows.Count)
-        For Each l As DataRow In dt.Rows
-            If Trim(CStr(l("Articulo"))) = "ALM-002" Then l("recibida") = 2D : l("pendiente") = 1D
-        Next
-        Conduce(Sub() Clic(r, "CmdAceptar"))
-        Assert.Equal(2D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0 AND articulo = 'ALM-002'", rec)))
-
         Clic(r, "cmdRefrescar")
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Conduce(Sub() Clic(r, "BtnActualizar"))
