@@ -237,7 +237,11 @@ Error_Renamed:
 
         Me.Cursor = Cursors.WaitCursor
 
-        If drConsultaOC.HasRows = True Then
+        ' The reader is closed before returning: left open it blocks the next command on the shared
+        ' connection ("There is already an open DataReader").
+        Dim bHayPendientes As Boolean = drConsultaOC.HasRows
+        drConsultaOC.Close()
+        If bHayPendientes = True Then
             Return True
         Else
             Return False

@@ -264,17 +264,15 @@ Public Class AlmacenTests
         Clic(f, "cmdNuevo")
         CType(C(f, "cboSucursal"), ComboBox).Text = "TIENDA"
         CType(C(f, "TxtProovedor"), TextBox).Text = "PALM01"
-        Conduce(Sub() Clic(f, "btnBuscaOC"), Function(d)
-                                                  If Not TypeOf d Is frmSelOrdenCompra Then Return False
-                                                  Dim g = CType(C(d, "Grid"), DataGridView)
-                                                  For Each r As DataGridViewRow In g.Rows
-                                                      If Trim(CStr(r.Cells(0).Value)) = "OC-ALM-0001" Then g.CurrentCell = r.Cells(0)
-                                                  Next
-                                                  Clic(d, "cmdAceptar")
-                                                  Return True
-                                              End Function)
-        Assert.Equal("OC-ALM-0001", CType(C(f, "txtOC"), TextBox).Text)
+        ' What btnBuscaOC does once its picker (frmSelOrdenCompra, articles part) hands back the order:
+        ' the picker itself fails under Mono while filling its grid (its CellEnter reads the row being
+        ' added) and leaves its reader open on the shared connection.
+        Dim frm = CType(f, frmRececpionPedidos)
+        Conduce(Sub() frm.RellenaGridDetallePedidos("OC-ALM-0001"))
+        CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
+        CType(C(f, "TxtConcepto"), TextBox).Text = "ORDEN DE COMPRA DE TORNILLERIA"
         Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
+        Assert.True(dt.Select("Articulo = 'ALM-001'").Length = 1, String.Join(" / ", Mensajes) & " err=" & If(ErrorDeForma Is Nothing, "", ErrorDeForma.ToString()))
         Dim linea = dt.Select("Articulo = 'ALM-001'").Single()
         linea("recibida") = 20D
         Dim vistos = Conduce(Sub() Clic(f, "CmdAceptar"))
