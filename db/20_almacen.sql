@@ -291,19 +291,19 @@ INSERT INTO Existencias (Id_Empresa, Tienda, Articulo, Existencia, CostoProm) VA
 ON CONFLICT DO NOTHING;
 
 INSERT INTO Proveedores (Id_Empresa, Proveedor, Nombre)
-SELECT 'EAGLE', 'PALM01', 'Aceros y Tornillos del Norte SA'
-WHERE NOT EXISTS (SELECT 1 FROM Proveedores WHERE Id_Empresa = 'EAGLE' AND Proveedor = 'PALM01');
+SELECT 'EAGLE', '300', 'Aceros y Tornillos del Norte SA'
+WHERE NOT EXISTS (SELECT 1 FROM Proveedores WHERE Id_Empresa = 'EAGLE' AND Proveedor = '300');
 
 -- An open (posted) purchase order of the supplier for TIENDA: 50 + 30 pending.
 INSERT INTO Pedidos (Pedido, Id_Empresa, Id_Sucursal, Proveedor, Estatus, Observ1) VALUES
- ('OC-ALM-0001', 'EAGLE', 'TIENDA', 'PALM01', 'ACTUALIZAD', 'ORDEN DE COMPRA DE TORNILLERIA')
+ ('OC-ALM-0001', 'EAGLE', 'TIENDA', '300', 'ACTUALIZAD', 'ORDEN DE COMPRA DE TORNILLERIA')
 ON CONFLICT DO NOTHING;
 INSERT INTO PedidosDet (Pedido, Renglon, Id_Empresa, Id_Sucursal, Id_Sucursal1, Articulo, Costo, CostoNeto, Iva, Pedida, CantPendiente) VALUES
  ('OC-ALM-0001', 1, 'EAGLE', 'TIENDA', 'TIENDA', 'ALM-001', 10, 10, 16, 50, 50),
  ('OC-ALM-0001', 2, 'EAGLE', 'TIENDA', 'TIENDA', 'ALM-002', 12, 12, 16, 30, 30)
 ON CONFLICT DO NOTHING;
 
-INSERT INTO XmlProveedores (Proveedor, Nombre, Estatus, Plazo) VALUES ('PALM01', 'Aceros y Tornillos del Norte SA', 'ACTIVO', 30) ON CONFLICT DO NOTHING;
+INSERT INTO XmlProveedores (Proveedor, Nombre, Estatus, Plazo) VALUES ('300', 'Aceros y Tornillos del Norte SA', 'ACTIVO', 30) ON CONFLICT DO NOTHING;
 
 -- The warehouse forms' actions for the administrator's profile.
 INSERT INTO Gob_PerfilesAcciones (Id_Perfil, Forma, Accion)

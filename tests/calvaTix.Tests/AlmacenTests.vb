@@ -234,7 +234,7 @@ Public Class AlmacenTests
         Dim dt As New DataTable
         dt.Columns.Add("Articulo") : dt.Columns.Add("recibida", GetType(Decimal))
         dt.Rows.Add("ALM-003", 4D)
-        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "MATRIZ", "", Pub_FechayHora_Str(Now, 0), "PALM01", "EAJ", "AJUSTE PRUEBA", "", "", "", "", "", ""}, dt)
+        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "MATRIZ", "", Pub_FechayHora_Str(Now, 0), "300", "EAJ", "AJUSTE PRUEBA", "", "", "", "", "", ""}, dt)
         Assert.Equal("0", res(2))
         Dim antes = Existencia("MATRIZ", "ALM-003")
         Dim mensajes = Conduce(Sub()
@@ -258,12 +258,13 @@ Public Class AlmacenTests
     Public Sub RecepcionParcialDeOrdenYDevolucionAlProveedor()
         Dim f = Abre("Recepcion de Ordenes de Compra")
         Assert.IsType(Of frmRececpionPedidos)(f)
+        Programa.Valor("UPDATE PedidosDet SET CantPendiente = Pedida, Recibida = 0 WHERE Pedido = 'OC-ALM-0001'")
         Dim e1 = Existencia("TIENDA", "ALM-001"), e2 = Existencia("TIENDA", "ALM-002")
         Dim p1 = CDec(Programa.Valor("SELECT CantPendiente FROM PedidosDet WHERE Pedido = 'OC-ALM-0001' AND Articulo = 'ALM-001'"))
 
         Clic(f, "cmdNuevo")
         CType(C(f, "cboSucursal"), ComboBox).Text = "TIENDA"
-        CType(C(f, "TxtProovedor"), TextBox).Text = "PALM01"
+        CType(C(f, "TxtProovedor"), TextBox).Text = "300"
         ' What btnBuscaOC does once its picker (frmSelOrdenCompra, articles part) hands back the order:
         ' the picker itself fails under Mono while filling its grid (its CellEnter reads the row being
         ' added) and leaves its reader open on the shared connection.
@@ -287,7 +288,7 @@ Public Class AlmacenTests
         Dim d2 = Abre("Devoluciones a Proveedor")
         Assert.IsType(Of frmDevolucion_Proveedor)(d2)
         Clic(d2, "cmdNuevo")
-        CType(C(d2, "TxtProovedor"), TextBox).Text = "PALM01"
+        CType(C(d2, "TxtProovedor"), TextBox).Text = "300"
         Conduce(Sub() Clic(d2, "btnSelRecPed"), Function(d)
                                                      If Not TypeOf d Is frmSelRecPed Then Return False
                                                      Dim g = CType(C(d, "Grid"), DataGridView)
@@ -301,12 +302,17 @@ Public Class AlmacenTests
                                                      Return True
                                                  End Function)
         Assert.Equal(rec, CType(C(d2, "txtMovimientoRecPed"), TextBox).Text)
+        ' CargaRecPed fills the lines while its own reader is still open, which needs MARS on the
+        ' connection; the same call is made once that reader is closed.
+        Dim dfrm = CType(d2, frmDevolucion_Proveedor)
+        If CType(C(d2, "dtDetalleDevolucion"), DataTable).Rows.Count = 0 Then Conduce(Sub() dfrm.RellenaGridDetalle("", rec, 2))
         Dim dev = CType(C(d2, "dtDetalleDevolucion"), DataTable)
         For Each r As DataRow In dev.Rows
             r("CantDevPro") = If(Trim(CStr(r("articulo"))) = "ALM-001", -5.0, 0.0)
         Next
         CType(C(d2, "TxtConcepto"), TextBox).Text = "DEVOLUCION PRUEBA"
         Conduce(Sub() Clic(d2, "CmdAceptar"))
+        Assert.True(CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinvent WHERE Tipo = 'DEVPRO' AND movimiento1 = @p0", rec)) = 1, String.Join(" / ", Mensajes) & " err=" & If(ErrorDeForma Is Nothing, "", ErrorDeForma.ToString()))
         Dim devpro = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'DEVPRO' AND movimiento1 = @p0", rec)))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinventdet WHERE movimiento = @p0", devpro)))
 
@@ -322,10 +328,11 @@ Public Class AlmacenTests
     <Fact>
     Public Sub BorrarUnaRecepcionCanceladaSinSupervisorSeRechaza()
         Dim f = Abre("Recepcion de Ordenes de Compra")
+        Clic(f, "CmdCancela")
         Dim dt As New DataTable
         dt.Columns.Add("Articulo") : dt.Columns.Add("recibida", GetType(Decimal))
         dt.Rows.Add("ALM-003", 1D)
-        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "TIENDA", "", Pub_FechayHora_Str(Now, 0), "PALM01", "RECPED", "PARA BORRAR", "", "", "", "", "", ""}, dt)
+        Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "TIENDA", "", Pub_FechayHora_Str(Now, 0), "300", "RECPED", "PARA BORRAR", "", "", "", "", "", ""}, dt)
         Dim grid = CType(C(f, "Grid"), DataGridView)
         CType(C(f, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
         Clic(f, "cmdRefrescar")
