@@ -385,4 +385,18 @@ Public Class AlmacenTests
         Assert.Equal("1", Conexiones.SP_UpdateInventFisicosDetXArticulo({mov, "ALM-002", "1", "0", "3"})(0))
     End Sub
 
+    ''' <summary>The exits list and the daily line-level list show the seeded posted exit.</summary>
+    <Fact>
+    Public Sub SalidasYMovimientosDiariosListanLaSalidaSembrada()
+        Dim f = Abre("Salidas de Almacen")
+        Assert.IsType(Of FrmSalidas)(f)
+        Clic(f, "cmdRefrescar")
+        Assert.True(Selecciona(CType(C(f, "Grid"), DataGridView), "ColMovimiento", "MATRIZ-SALIDA-000001"), String.Join(" / ", Mensajes))
+
+        Dim d = Abre("Movimientos Diarios de Almacen")
+        Assert.IsType(Of frmMovtosDiariosAlmacen)(d)
+        Clic(d, "cmdRefrescar")
+        Assert.True(Selecciona(CType(C(d, "Grid"), DataGridView), "ColMovimiento", "MATRIZ-SALIDA-000001"), String.Join(" / ", Mensajes))
+    End Sub
+
 End Class
