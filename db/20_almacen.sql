@@ -48,6 +48,12 @@ CREATE TABLE IF NOT EXISTS operacionesinv (
     Visible citext NOT NULL DEFAULT 'SI',
     PRIMARY KEY (Id_Empresa, Id_Sucursal, Tipo)
 );
+ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
+ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Tipo citext;
+ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
+ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Entrada_Salida citext NOT NULL DEFAULT 'E';
+ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Visible citext NOT NULL DEFAULT 'SI';
 
 CREATE TABLE IF NOT EXISTS movtosinvent (
     Movimiento citext PRIMARY KEY,
@@ -144,6 +150,28 @@ CREATE TABLE IF NOT EXISTS movtosinventdet (
     Id_Usuario citext NOT NULL DEFAULT '',
     PRIMARY KEY (Movimiento, Renglon)
 );
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Movimiento citext;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Renglon integer;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Articulo citext;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Entrada numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Salida numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Poliza citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CPoliza citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- Stock of each article at each branch (tienda).
 CREATE TABLE IF NOT EXISTS Existencias (
@@ -161,8 +189,21 @@ CREATE TABLE IF NOT EXISTS Existencias (
     Pedimento citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Tienda, Articulo)
 );
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Tienda citext;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Articulo citext;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Existencia numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Arancel numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Faltante numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Dañado numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Obsoleto numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Sobrante numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Transito numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
 
--- Purchase orders and their lines (CantPendiente falls as receipts are posted).
+-- Purchase orders and their lines (CantPendiente falls as receipts are posted). Other parts create
+-- some of these tables too: each gets the columns the warehouse SQL names.
 CREATE TABLE IF NOT EXISTS Pedidos (
     Pedido citext PRIMARY KEY,
     Id_Empresa citext NOT NULL,
@@ -175,6 +216,16 @@ CREATE TABLE IF NOT EXISTS Pedidos (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Pedido citext;
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'NORMAL';
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Observ1 citext NOT NULL DEFAULT '';
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS ServicioTaller citext NOT NULL DEFAULT '';
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS PedidosDet (
     Pedido citext NOT NULL,
@@ -196,6 +247,23 @@ CREATE TABLE IF NOT EXISTS PedidosDet (
     CantPendiente numeric(18,4) NOT NULL DEFAULT 0,
     PRIMARY KEY (Pedido, Renglon)
 );
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedido citext;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Renglon integer;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Articulo citext;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Descto1 numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Recibida numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Devuelta numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4) NOT NULL DEFAULT 0;
 
 -- Physical counts: one per branch, year and month; Estatus 0 open, 1 closed.
 CREATE TABLE IF NOT EXISTS invfisicos (
@@ -211,6 +279,17 @@ CREATE TABLE IF NOT EXISTS invfisicos (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Movimiento citext;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Ejercicio integer;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Periodo integer;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DEFAULT 0;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS FechaApertura timestamp NOT NULL DEFAULT now();
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS FechaCierre timestamp;
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Responsable citext NOT NULL DEFAULT '';
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS invfisicosdet (
     Movimiento citext NOT NULL,
@@ -232,6 +311,23 @@ CREATE TABLE IF NOT EXISTS invfisicosdet (
     Sobrante numeric(18,4) NOT NULL DEFAULT 0,
     PRIMARY KEY (Movimiento, Articulo)
 );
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Movimiento citext;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Articulo citext;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS ExistenciaSistema numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS ExistenciaFisica numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoPromedio numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoTotalSistema numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoTotalExistenciaFisica numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS AjusteEntradas numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS AjusteSalidas numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Arancel numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Faltante numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Dañado numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Obsoleto numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Sobrante numeric(18,4) NOT NULL DEFAULT 0;
 
 -- Supplier XML documents waiting to become warehouse movements (frmGenerarMovimientoAlmacen).
 CREATE TABLE IF NOT EXISTS XmlProveedores (
@@ -240,6 +336,10 @@ CREATE TABLE IF NOT EXISTS XmlProveedores (
     Estatus citext NOT NULL DEFAULT 'ACTIVO',
     Plazo integer NOT NULL DEFAULT 0
 );
+ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Proveedor citext;
+ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
+ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
+ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Plazo integer NOT NULL DEFAULT 0;
 
 CREATE TABLE IF NOT EXISTS XmlMovtosAlmacen (
     Cve_Movimiento citext PRIMARY KEY,
@@ -264,6 +364,27 @@ CREATE TABLE IF NOT EXISTS XmlMovtosAlmacen (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Cve_Movimiento citext;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Referencia citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS TipoMovto citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Factura citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Remision citext NOT NULL DEFAULT '';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Subtotal numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Descuento numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Importe numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- ---------------------------------------------------------------- seed
 -- A branch of the customer-facing type (Glb_TipoSucursales_Clientes): the receipt, adjustment and

@@ -38,7 +38,5 @@ Partial Public Module NetVariables
     Public sConceptoTraEnv_Sel As String = ""
     Public dFechaTraEnv_Sel As Date = Date.Now
     Public sClave_ca_t_e As String = ""
-    Public sNombreEmpleadoSel As String = ""
-    Public iId_EmpleadoSel As Integer
 
 End Module
