@@ -248,7 +248,11 @@ L0:
         Cursor = Cursors.WaitCursor
 
         ' True when at least one line of the order still has CantPendiente above 0.
-        If Rs.HasRows Then
+        ' The reader is closed before returning: left open it blocks the next command on the shared
+        ' connection ("There is already an open DataReader").
+        Dim bHayPendientes As Boolean = Rs.HasRows
+        Rs.Close()
+        If bHayPendientes Then
             Return True
         Else
             Return False

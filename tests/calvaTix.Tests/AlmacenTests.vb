@@ -399,4 +399,31 @@ Public Class AlmacenTests
         Assert.True(Selecciona(CType(C(d, "Grid"), DataGridView), "ColMovimiento", "MATRIZ-SALIDA-000001"), String.Join(" / ", Mensajes))
     End Sub
 
+    ''' <summary>An adjustment entry tied to the seeded order, saved and posted from its form: the stock rises.</summary>
+    <Fact>
+    Public Sub EntradaPorAjusteSeGuardaYActualizaLaExistencia()
+        Programa.Principal()
+        Programa.Valor("UPDATE PedidosDet SET CantPendiente = Pedida, Recibida = 0 WHERE Pedido = 'OC-ALM-0001'")
+        Dim f = Abre("Entradas por Ajuste")
+        Assert.IsType(Of frmEntradaPorAjuste)(f)
+        Dim antes = Existencia("TIENDA", "ALM-001")
+        Clic(f, "cmdNuevo")
+        CType(C(f, "cboSucursal"), ComboBox).Text = "TIENDA"
+        CType(C(f, "TxtProovedor"), TextBox).Text = "300"
+        ' What btnBuscaOC does with the order its picker hands back.
+        Dim frm = CType(f, frmEntradaPorAjuste)
+        Conduce(Sub() frm.RellenaGridDetallePedidos("OC-ALM-0001"))
+        CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
+        CType(C(f, "TxtConcepto"), TextBox).Text = "AJUSTE DE ENTRADA"
+        Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
+        Assert.True(dt.Rows.Count = 2, String.Join(" / ", Mensajes))
+        For Each r As DataRow In dt.Rows
+            r("recibida") = If(Trim(CStr(r("Articulo"))) = "ALM-001", 3D, 0D)
+        Next
+        Conduce(Sub() Clic(f, "CmdAceptar"))
+        Dim mov = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'EAJ' AND Id_Sucursal = 'TIENDA'")))
+        Assert.True(Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))) = "ACTUALIZAD", String.Join(" / ", Mensajes))
+        Assert.Equal(antes + 3, Existencia("TIENDA", "ALM-001"))
+    End Sub
+
 End Class
