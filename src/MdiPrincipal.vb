@@ -67,7 +67,16 @@ Public Class MdiPrincipal
         Agrega(MnuCatalogos, "Departamentos", Sub() AbreForma(frmAbcDeptos))
         Agrega(MnuCatalogos, "Familias", Sub() AbreForma(frmAbcFamilias))
         ' transfers
+        Agrega(MnuAlmacen, "Traspasos entre Almacenes", Sub() AbreForma(FrmTraspasos))
+        Agrega(MnuAlmacen, "Traspasos (Todo Tipo de Sucursal)", Sub() AbreForma(FrmTraspasosTodoTipoSuc))
+        Agrega(MnuAlmacen, "Traspasos Recibidos", Sub() AbreForma(FrmTraspasosRecibidos))
         ' receipts, adjustments, returns, counts
+        Agrega(MnuAlmacen, "Recepcion de Ordenes de Compra", Sub() AbreForma(frmRececpionPedidos))
+        Agrega(MnuAlmacen, "Entradas por Ajuste", Sub() AbreForma(frmEntradaPorAjuste))
+        Agrega(MnuAlmacen, "Devoluciones a Proveedor", Sub() AbreForma(frmDevolucion_Proveedor))
+        Agrega(MnuAlmacen, "Salidas de Almacen", Sub() AbreForma(FrmSalidas))
+        Agrega(MnuAlmacen, "Movimientos Diarios de Almacen", Sub() AbreForma(frmMovtosDiariosAlmacen))
+        Agrega(MnuAlmacen, "Inventarios Fisicos vs Sistema", Sub() AbreForma(frmInvFisicos))
         ' delivery orders
         ' deliveries, trips, delivery settings
         ' delivery reports
