@@ -170,7 +170,7 @@ Partial Public Class frmOrdenReparto
                 sSql = sSql & " And R.Orden in(Select distinct orden From Alm_OrdenesRepartoDet RD Where RD.Id_Cliente ='" & Replace(TxtClienteConsulta.Text.Trim, "'", "''") & "')"
             End If
 
-            If CboVendedorC.SelectedValue <> "0" And CboVendedorC.SelectedValue = "TODOS" And CboVendedorC.Text = "" Then
+            If CboVendedorC.SelectedValue <> "0" And CboVendedorC.SelectedValue <> "TODOS" And CboVendedorC.Text <> "" Then
                 sSql = sSql & " And R.Orden in(select D.orden from ALM_OrdenesRepartoDet D "
                 sSql = sSql & " inner join facturas F on D.movimiento = F.movimiento "
                 sSql = sSql & " Where D.orden = R.orden"
@@ -178,8 +178,8 @@ Partial Public Class frmOrdenReparto
 
             End If
 
-            If Trim(UCase(CboSucursalConsulta.Text)) = "TODOS" And Trim(UCase(CboSucursalConsulta.Text)) = "TODAS" And Trim(UCase(CboSucursalConsulta.Text)) <> "0" Then
-                sSql = sSql & "And  R.Id_Sucursal '" & CboSucursalConsulta.Text & "'"
+            If Trim(UCase(CboSucursalConsulta.Text)) <> "TODOS" And Trim(UCase(CboSucursalConsulta.Text)) <> "TODAS" And Trim(UCase(CboSucursalConsulta.Text)) <> "0" Then
+                sSql = sSql & "And  R.Id_Sucursal = '" & CboSucursalConsulta.Text & "'"
             End If
 
             sSql = sSql & " And R.Fecha >= '" & Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00'"

@@ -66,12 +66,12 @@ Partial Public Class frmOrdenReparto
     ''' a rollback.
     ''' </summary>
     Private Transa As SqlTransaction
-    Private dtDetallePedidoMO As DataTable
+    Private dtDetallePedidoMO As New DataTable
     ''' <summary>
     ''' This is a typed table from dsAlmacen, so columns are reached through generated properties,
     ''' and a schema change there surfaces as a compile error here.
     ''' </summary>
-    Private dtOrdenServicio As dsAlmacen.dtOrdenRepartoDataTable
+    Private dtOrdenServicio As New dsAlmacen.dtOrdenRepartoDataTable
     Private RowTemDetalle As DataRow
     Private sEmpresa As String
     Private iOpcEx1 As Integer
