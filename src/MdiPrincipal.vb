@@ -61,6 +61,9 @@ Public Class MdiPrincipal
         ' transfers
         ' receipts, adjustments, returns, counts
         ' delivery orders
+        Agrega(MnuReparto, "Ordenes de Reparto", Sub() AbreForma(frmOrdenReparto))
+        Agrega(MnuReparto, "Facturas en Reparto", Sub() AbreForma(frmFacturasRepartoA))
+        Agrega(MnuReparto, "Repartidores", Sub() AbreForma(frmAbc_Repartidores))
         ' deliveries, trips, delivery settings
         ' delivery reports
         ' Carta Porte
