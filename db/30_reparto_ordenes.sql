@@ -11,6 +11,7 @@
 CREATE TABLE IF NOT EXISTS Nom_Empleados (
     Id_Empleado integer PRIMARY KEY
 );
+ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS s_Empleado citext NOT NULL DEFAULT '';
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
@@ -500,12 +501,12 @@ END $$;
 -- ---------------------------------------------------------------------------------------------
 -- Seed (company EAGLE)
 -- ---------------------------------------------------------------------------------------------
-INSERT INTO Nom_Empleados (Id_Empleado, s_Empleado, Nombre, Id_Sucursal, Estatus) VALUES
- (801, 'R01', 'JUAN PEREZ (REPARTO)', 'MATRIZ', 'ACTIVO'),
- (802, 'R02', 'LUIS GOMEZ (REPARTO)', 'MATRIZ', 'ACTIVO'),
- (803, 'V01', 'ANA LOPEZ (VENTAS)', 'MATRIZ', 'ACTIVO'),
- (804, 'R03', 'PEDRO RUIZ (REPARTO)', 'SALTILLO', 'ACTIVO'),
- (805, 'A05', 'MARIO DIAZ (ALMACEN)', 'MATRIZ', 'ACTIVO')
+INSERT INTO Nom_Empleados (Id_Empleado, Id_Empresa, s_Empleado, Nombre, Id_Sucursal, Estatus) VALUES
+ (801, 'EAGLE', 'R01', 'JUAN PEREZ (REPARTO)', 'MATRIZ', 'ACTIVO'),
+ (802, 'EAGLE', 'R02', 'LUIS GOMEZ (REPARTO)', 'MATRIZ', 'ACTIVO'),
+ (803, 'EAGLE', 'V01', 'ANA LOPEZ (VENTAS)', 'MATRIZ', 'ACTIVO'),
+ (804, 'EAGLE', 'R03', 'PEDRO RUIZ (REPARTO)', 'SALTILLO', 'ACTIVO'),
+ (805, 'EAGLE', 'A05', 'MARIO DIAZ (ALMACEN)', 'MATRIZ', 'ACTIVO')
 ON CONFLICT DO NOTHING;
 INSERT INTO Nom_Rel_Emp_Emp (Id_Empleado, Id_Empresa, Estatus) VALUES
  (801, 'EAGLE', 1), (802, 'EAGLE', 1), (803, 'EAGLE', 1), (804, 'EAGLE', 1), (805, 'EAGLE', 1)
