@@ -195,4 +195,44 @@ Partial Module Conexiones
                                 P("@Opcion", CInt(Param(4))), P("@Id_Empresa", Glb_Id_Empresa), P("@Id_Usuario", Glb_Usuario))
     End Function
 
+    ''' <summary>
+    ''' The filters of the delivery reports (frmReparto, frmReportePeriodosEntrega): table 0 the
+    ''' company's regions, table 1 the zones of the regions in dtRegiones (column VAL), table 2 the
+    ''' branches of the zones in dtZonas. Columns id and descripcion, the text shaped "ID-DESC".
+    ''' </summary>
+    Public Function RegistroRepartoCargaFiltros(ByVal Empresa As String, ByVal dtRegiones As DataTable, ByVal dtZonas As DataTable) As DataSet
+        Dim ds As New DataSet
+        ds.Tables.Add(ConsultaFiltro("SELECT R.idRegion AS id, R.idRegion + '-' + R.descripcion AS descripcion FROM regrep.Regiones R " &
+                                     "WHERE R.empresa = @Empresa", "R.idRegion", Empresa, Nothing, "R.idRegion"))
+        ds.Tables.Add(ConsultaFiltro("SELECT Z.idZona AS id, Z.idZona + '-' + Z.descripcion AS descripcion FROM regrep.Zonas Z " &
+                                     "WHERE Z.empresa = @Empresa", "Z.idRegion", Empresa, dtRegiones, "Z.idZona"))
+        ds.Tables.Add(ConsultaFiltro("SELECT S.Id_Sucursal AS id, S.Id_Sucursal + '-' + S.Nombre AS descripcion FROM regrep.ZonasSucursales ZS " &
+                                     "INNER JOIN Gob_Rel_DirEmpSuc S ON S.Id_Empresa = ZS.empresa AND S.Id_Sucursal = ZS.sucursal " &
+                                     "WHERE ZS.empresa = @Empresa", "ZS.idZona", Empresa, dtZonas, "S.Id_Sucursal"))
+        Return ds
+    End Function
+
+    ''' <summary>One filter list; with a VAL table, only the rows whose Columna is among its values.</summary>
+    Private Function ConsultaFiltro(ByVal Sql As String, ByVal Columna As String, ByVal Empresa As String, ByVal Valores As DataTable, ByVal Orden As String) As DataTable
+        Using cmd As New SqlCommand()
+            cmd.Connection = Glb_cnnServer()
+            cmd.Parameters.AddWithValue("@Empresa", If(Empresa, ""))
+            If Valores IsNot Nothing Then
+                Dim nombres As New List(Of String)
+                For i = 0 To Valores.Rows.Count - 1
+                    nombres.Add("@V" & i)
+                    cmd.Parameters.AddWithValue("@V" & i, Valores.Rows(i)("VAL").ToString)
+                Next
+                If nombres.Count = 0 Then nombres.Add("NULL")
+                Sql &= " AND " & Columna & " IN (" & String.Join(", ", nombres) & ")"
+            End If
+            cmd.CommandText = Sql & " ORDER BY " & Orden
+            Dim dt As New DataTable
+            Using da As New SqlDataAdapter(cmd)
+                da.Fill(dt)
+            End Using
+            Return dt
+        End Using
+    End Function
+
 End Module

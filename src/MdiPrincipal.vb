@@ -66,6 +66,8 @@ Public Class MdiPrincipal
         Agrega(MnuReparto, "Repartidores", Sub() AbreForma(frmAbc_Repartidores))
         ' deliveries, trips, delivery settings
         ' delivery reports
+        Agrega(MnuReparto, "Reporte de Costos de Reparto", Sub() AbreForma(frmReparto))
+        Agrega(MnuReparto, "Reporte de Periodos de Entrega", Sub() AbreForma(frmReportePeriodosEntrega))
         ' Carta Porte
         ' CFDI
         ' stock reports and kardex

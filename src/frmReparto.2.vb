@@ -134,21 +134,21 @@ Partial Public Class frmReparto
     End Sub
 
     Private Sub ConsultaZona(ByRef zonaEspecifica As String)
-        ConsultaInfo(Tipo.Zona, zonaEspecifica)
+        ConsultaInfo(Tipo.Zona, zonaEspecifica, String.Empty, String.Empty, 0)
     End Sub
 
     Private Sub ConsultaSucursal(ByRef sucursalEspecifica As String)
-        ' The blank positions leave ConsultaInfo's optional parameters at their defaults. The
-        ' order is zone, branch, trip, movement, so each value must sit in its own slot.
-        ConsultaInfo(Tipo.Sucursal, , sucursalEspecifica)
+        ' The order is zone, branch, trip, movement, so each value must sit in its own slot; the
+        ' others go empty.
+        ConsultaInfo(Tipo.Sucursal, String.Empty, sucursalEspecifica, String.Empty, 0)
     End Sub
 
     Private Sub ConsultaSalida(ByRef salidaEspecifica As String)
-        ConsultaInfo(Tipo.Salida, , , salidaEspecifica)
+        ConsultaInfo(Tipo.Salida, String.Empty, String.Empty, salidaEspecifica, 0)
     End Sub
 
     Private Sub ConsultaMovimiento(ByRef salidaEspecifica As String, ByRef movimiento As Integer)
-        ConsultaInfo(Tipo.Movimiento, , , salidaEspecifica, movimiento)
+        ConsultaInfo(Tipo.Movimiento, String.Empty, String.Empty, salidaEspecifica, movimiento)
     End Sub
 #End Region
 
