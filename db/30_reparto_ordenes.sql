@@ -16,6 +16,8 @@ ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS s_Empleado citext NOT NULL DE
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
+-- Daily wage (the delivery cost report charges one day a trip).
+ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Sueldo numeric(18,2) NOT NULL DEFAULT 0;
 
 -- Company an employee works for (Estatus 1 = current).
 CREATE TABLE IF NOT EXISTS Nom_Rel_Emp_Emp (
@@ -85,7 +87,8 @@ ALTER TABLE facturas ADD COLUMN IF NOT EXISTS c_MetodoPago citext;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS NoCtaPago citext NOT NULL DEFAULT '';
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS TCambio numeric(18,4) NOT NULL DEFAULT 1;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS c_Moneda citext;
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Vendedor citext NOT NULL DEFAULT '';
+ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Vendedor integer NOT NULL DEFAULT 0;
+ALTER TABLE facturas ADD COLUMN IF NOT EXISTS DomicilioEntrega citext;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
 -- Delivery: PROCESO (waiting), TRANSITO (on a delivery order that left), ENTREGADA.
@@ -376,7 +379,7 @@ LANGUAGE sql AS $$
            COALESCE((SELECT NE.Nombre FROM Alm_OrdenesReparto R JOIN Nom_Empleados NE ON NE.s_Empleado = R.Id_Repartidor
                       WHERE R.Id_Empresa = F.Id_Empresa AND R.Orden = F.OrdenReparto LIMIT 1), ''),
            F.Id_Cliente, F.NomFac,
-           COALESCE((SELECT NE.Nombre FROM Nom_Empleados NE WHERE NE.s_Empleado = F.Id_Vendedor LIMIT 1), ''),
+           COALESCE((SELECT NE.Nombre FROM Nom_Empleados NE WHERE NE.Id_Empleado = F.Id_Vendedor LIMIT 1), ''),
            F.Total
       FROM facturas F
      WHERE F.Id_Empresa = $1 AND F.iTipoEntrega IN (1, 2) AND F.Estatus <> 'CANCELADA'
@@ -385,7 +388,7 @@ LANGUAGE sql AS $$
             ELSE
                 (COALESCE($2, '') = '' OR F.Id_Sucursal = $2)
             AND (COALESCE($3, '') = '' OR F.Id_Cliente = $3)
-            AND (COALESCE($4, '') = '' OR F.Id_Vendedor = $4)
+            AND (COALESCE($4, '') = '' OR F.Id_Vendedor::text = $4)
             AND (COALESCE($5, '') = '' OR EXISTS (SELECT 1 FROM Alm_OrdenesReparto R WHERE R.Id_Empresa = F.Id_Empresa
                                                    AND R.Orden = F.OrdenReparto AND R.Id_Repartidor = $5))
             AND (COALESCE($6, '') = '' OR F.OrdenReparto = $6)
@@ -530,19 +533,19 @@ INSERT INTO facturas (Movimiento, Id_Empresa, Id_Sucursal, Tipo, TipoDocto, Esta
                       c_FormaPago, c_MetodoPago, c_Moneda, c_UsoCFDI, Id_Vendedor, Id_Usuario, Fum, Estatus_Reparto,
                       iAlmacen, iReparto, iCliente, iTipoEntrega, iE_Fac_Alm, Fecha_E_Fac_Alm) VALUES
  ('RP0001', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', current_date - 3 + time '10:00', '0001', 'CONSTRUCTORA DEL NORTE', 'Av. Constitucion 100, Monterrey',
-  'CNO010101AA1', 'A', 1001, 'VENTA DE MAQUINARIA', 2, 3, 1000, 160, 0, 1160, '03', 'PUE', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
+  'CNO010101AA1', 'A', 1001, 'VENTA DE MAQUINARIA', 2, 3, 1000, 160, 0, 1160, '03', 'PUE', 'MXN', 'G03', 803, 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
  ('RP0002', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', current_date - 2 + time '11:00', '0002', 'FERRETERIA LA PAZ', 'Calle Hidalgo 22, Guadalupe',
-  'FPA020202BB2', 'A', 1002, 'VENTA DE REFACCIONES', 3, 10, 2000, 320, 0, 2320, '03', 'PUE', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
+  'FPA020202BB2', 'A', 1002, 'VENTA DE REFACCIONES', 3, 10, 2000, 320, 0, 2320, '03', 'PUE', 'MXN', 'G03', 803, 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
  ('RP0003', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', current_date - 2 + time '12:30', '0003', 'TALLERES UNIDOS', 'Av. Ruiz Cortines 5, San Nicolas',
-  'TUN030303CC3', 'A', 1003, 'VENTA DE EQUIPO', 1, 1, 500, 80, 0, 580, '01', 'PUE', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
+  'TUN030303CC3', 'A', 1003, 'VENTA DE EQUIPO', 1, 1, 500, 80, 0, 580, '01', 'PUE', 'MXN', 'G03', 803, 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
  ('RP0004', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', current_date - 1 + time '09:15', '0001', 'CONSTRUCTORA DEL NORTE', 'Av. Constitucion 100, Monterrey',
-  'CNO010101AA1', 'A', 1004, 'VENTA DE CONSUMIBLES', 4, 40, 800, 128, 0, 928, '03', 'PPD', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
+  'CNO010101AA1', 'A', 1004, 'VENTA DE CONSUMIBLES', 4, 40, 800, 128, 0, 928, '03', 'PPD', 'MXN', 'G03', 803, 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL),
  ('RP0005', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', current_date - 1 + time '16:00', '0004', 'AGRICOLA EL SOL', 'Carretera a Laredo km 10',
-  'AES040404DD4', 'A', 1005, 'VENTA MOSTRADOR', 1, 2, 300, 48, 0, 348, '01', 'PUE', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'PROCESO', 1, 0, 0, 1, 1, now()),
+  'AES040404DD4', 'A', 1005, 'VENTA MOSTRADOR', 1, 2, 300, 48, 0, 348, '01', 'PUE', 'MXN', 'G03', 803, 'ADMIN', now(), 'PROCESO', 1, 0, 0, 1, 1, now()),
  ('RP0006', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', current_date - 5 + time '13:00', '0002', 'FERRETERIA LA PAZ', 'Calle Hidalgo 22, Guadalupe',
-  'FPA020202BB2', 'A', 1000, 'VENTA MOSTRADOR', 1, 1, 100, 16, 0, 116, '01', 'PUE', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'ENTREGADA', 1, 0, 1, 1, 1, now()),
+  'FPA020202BB2', 'A', 1000, 'VENTA MOSTRADOR', 1, 1, 100, 16, 0, 116, '01', 'PUE', 'MXN', 'G03', 803, 'ADMIN', now(), 'ENTREGADA', 1, 0, 1, 1, 1, now()),
  ('RP0007', 'EAGLE', 'SALTILLO', 'FACTURA', 'FAC', 'NORMAL', current_date - 1 + time '10:00', '0003', 'TALLERES UNIDOS', 'Blvd. Venustiano Carranza 9, Saltillo',
-  'TUN030303CC3', 'B', 2001, 'VENTA DE EQUIPO', 2, 2, 1500, 240, 0, 1740, '03', 'PUE', 'MXN', 'G03', 'V01', 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL)
+  'TUN030303CC3', 'B', 2001, 'VENTA DE EQUIPO', 2, 2, 1500, 240, 0, 1740, '03', 'PUE', 'MXN', 'G03', 803, 'ADMIN', now(), 'PROCESO', 1, 0, 0, 2, 0, NULL)
 ON CONFLICT DO NOTHING;
 UPDATE facturas SET Fecha_Entrega = Fecha + interval '2 hours' WHERE Movimiento = 'RP0006' AND Fecha_Entrega IS NULL;
 
@@ -572,4 +575,333 @@ SELECT 1, f, a FROM unnest(ARRAY['frmOrdenReparto', 'frmAbc_Repartidores', 'frmF
 ON CONFLICT DO NOTHING;
 INSERT INTO Gob_PerfilesPermisos (Id_Perfil, Permiso) VALUES
  (1, 'ELIMINA_REPARTIDOR'), (2, 'ELIMINA_REPARTIDOR'), (2, 'DESMARCAR_FACT_REPARTO')
+ON CONFLICT DO NOTHING;
+
+-- =============================================================================================
+-- Delivery cost and delivery period reports (issue 10): frmReparto, frmReportePeriodosEntrega.
+-- Regions and zones of the company's branches, and the trips (regrep.Salidas, whose tables the
+-- trips part also writes: created only when missing, my columns added) with their costs.
+-- =============================================================================================
+CREATE TABLE IF NOT EXISTS regrep.Regiones (
+    empresa citext NOT NULL,
+    idRegion citext NOT NULL,
+    descripcion citext NOT NULL DEFAULT '',
+    PRIMARY KEY (empresa, idRegion)
+);
+CREATE TABLE IF NOT EXISTS regrep.Zonas (
+    empresa citext NOT NULL,
+    idZona citext NOT NULL,
+    idRegion citext NOT NULL,
+    descripcion citext NOT NULL DEFAULT '',
+    PRIMARY KEY (empresa, idZona)
+);
+CREATE TABLE IF NOT EXISTS regrep.ZonasSucursales (
+    empresa citext NOT NULL,
+    idZona citext NOT NULL,
+    sucursal citext NOT NULL,
+    PRIMARY KEY (empresa, sucursal)
+);
+
+CREATE TABLE IF NOT EXISTS regrep.Salidas (
+    idSalida serial PRIMARY KEY
+);
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS empresa citext NOT NULL DEFAULT '';
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idEmpleado integer NOT NULL DEFAULT 0;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idVehiculo integer NOT NULL DEFAULT 0;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaSalida date;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS horaSalida citext NOT NULL DEFAULT '';
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaLlegada date;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS horaLlegada citext NOT NULL DEFAULT '';
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS kmPrevio numeric(18,2) NOT NULL DEFAULT 0;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS kmFinal numeric(18,2) NOT NULL DEFAULT 0;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
+-- Costs of the trip: fuel price a litre and other expenses (tolls, meals).
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS precioLitro numeric(18,2) NOT NULL DEFAULT 0;
+ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS otrosGastos numeric(18,2) NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS regrep.SalidasFacturas (
+    idSalida integer NOT NULL,
+    idMovimiento citext NOT NULL,
+    PRIMARY KEY (idSalida, idMovimiento)
+);
+ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
+ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS motivo citext;
+-- The row's number, the key the cost report drills into the items with.
+ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS renglon serial;
+
+CREATE TABLE IF NOT EXISTS regrep.SalidasFacturasArticulos (
+    idSalida integer NOT NULL,
+    idMovimiento citext NOT NULL,
+    renglon integer NOT NULL,
+    PRIMARY KEY (idSalida, idMovimiento, renglon)
+);
+ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS cantidadProgramada numeric(18,4) NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS regrep.VehiculoReparto (
+    id_vehiculo integer PRIMARY KEY
+);
+ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS esVehiculoReparto boolean NOT NULL DEFAULT true;
+ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS idDomicilio citext NOT NULL DEFAULT '';
+-- Kilometres a litre.
+ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS rendimiento numeric(18,2) NOT NULL DEFAULT 0;
+
+-- Hours a branch has to deliver an invoice.
+CREATE TABLE IF NOT EXISTS regrep.PeriodosEntrega (
+    id_empresa citext NOT NULL,
+    id_sucursal citext NOT NULL,
+    PRIMARY KEY (id_empresa, id_sucursal)
+);
+ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS cantidadHoras integer NOT NULL DEFAULT 0;
+ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
+ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
+
+-- The ids of a table-valued parameter (one column, VAL).
+CREATE OR REPLACE FUNCTION regrep.valores(p jsonb) RETURNS SETOF citext LANGUAGE sql IMMUTABLE AS $$
+    SELECT (r->>0)::citext FROM jsonb_array_elements(COALESCE(p, '[]'::jsonb)) r
+$$;
+
+-- One row a trip of the period with its zone, units and costs. Fuel: km / (km a litre) x price a
+-- litre; wage: the driver's daily wage; units: the scheduled quantity of each item (the invoiced
+-- one when none was scheduled), by the company that invoiced it.
+CREATE OR REPLACE FUNCTION regrep.costossalidas(inicio date, fin date)
+RETURNS TABLE (idSalida integer, empresa citext, idZona citext, zona citext, sucursal citext, fechaSalida date, horaSalida citext,
+               fechaLlegada date, horaLlegada citext, kmPrevio numeric, kmRegreso numeric, kmRecorridos numeric,
+               placasVehiculo citext, modelo citext, rendimientoKmLitros numeric, rendimientoDineroLitros numeric, nombre citext,
+               sueldo numeric, costoSueldoSalida numeric, costoOtrosGastos numeric, costoAproximadoGasolina numeric,
+               unidadesEagle numeric, unidadesLincoln numeric, unidadesRepartidas numeric)
+LANGUAGE sql AS $$
+    SELECT S.idSalida, S.empresa, Z.idZona, Z.descripcion, S.sucursal, S.fechaSalida, S.horaSalida, S.fechaLlegada, S.horaLlegada,
+           S.kmPrevio, S.kmFinal, S.kmFinal - S.kmPrevio, COALESCE(V.Matricula, ''), COALESCE(V.Marca || ' ' || V.Modelo, ''),
+           COALESCE(VR.rendimiento, 0), S.precioLitro, COALESCE(E.Nombre, ''), COALESCE(E.Sueldo, 0), COALESCE(E.Sueldo, 0),
+           S.otrosGastos,
+           round(CASE WHEN COALESCE(VR.rendimiento, 0) > 0 THEN (S.kmFinal - S.kmPrevio) / VR.rendimiento * S.precioLitro ELSE 0 END, 2),
+           COALESCE(U.eagle, 0), COALESCE(U.lincoln, 0), COALESCE(U.total, 0)
+      FROM regrep.Salidas S
+      JOIN regrep.ZonasSucursales ZS ON ZS.empresa = S.empresa AND ZS.sucursal = S.sucursal
+      JOIN regrep.Zonas Z ON Z.empresa = ZS.empresa AND Z.idZona = ZS.idZona
+      LEFT JOIN ActFijos_Vehiculo V ON V.Id_Vehiculo = S.idVehiculo
+      LEFT JOIN regrep.VehiculoReparto VR ON VR.id_vehiculo = S.idVehiculo
+      LEFT JOIN Nom_Empleados E ON E.Id_Empleado = S.idEmpleado
+      LEFT JOIN LATERAL (
+            SELECT SUM(Q.cantidad) FILTER (WHERE Q.empresa = 'EAGLE') AS eagle,
+                   SUM(Q.cantidad) FILTER (WHERE Q.empresa = 'LINCOLN') AS lincoln,
+                   SUM(Q.cantidad) AS total
+              FROM (SELECT F.Id_Empresa AS empresa, COALESCE(A.cantidadProgramada, D.Cantidad) AS cantidad
+                      FROM regrep.SalidasFacturas SF
+                      JOIN facturas F ON F.Movimiento = SF.idMovimiento
+                      JOIN facturasdet D ON D.Movimiento = SF.idMovimiento
+                      LEFT JOIN regrep.SalidasFacturasArticulos A ON A.idSalida = SF.idSalida AND A.idMovimiento = SF.idMovimiento AND A.renglon = D.Renglon
+                     WHERE SF.idSalida = S.idSalida AND SF.estatus <> 'IMPOSIBLE') Q) U ON true
+     WHERE S.fechaSalida BETWEEN $1 AND $2
+$$;
+
+-- Delivery cost report. ParIntOpcion 1: by zone; 2: the branches of ParCadZonaEspecifica; 3: the
+-- trips of ParCadSucursalEspecifica; 4: the trip ParCadSalidaEspecifica (header, invoices);
+-- 5: an invoice of that trip, ParIntMovimientoEspecifico being its row (header, items).
+-- Zones and branches are filtered by the table parameters when they carry ids.
+CREATE OR REPLACE FUNCTION regrep.reportecostosreparto(
+    parintopcion integer, partabzona jsonb DEFAULT '[]', partabsucursal jsonb DEFAULT '[]',
+    parcadzonaespecifica text DEFAULT '', parcadsucursalespecifica text DEFAULT '', parcadsalidaespecifica text DEFAULT '',
+    parintmovimientoespecifico integer DEFAULT 0, pardatefechainicio timestamp DEFAULT NULL, pardatefechafin timestamp DEFAULT NULL)
+RETURNS SETOF refcursor LANGUAGE plpgsql AS $$
+DECLARE
+    c1 refcursor := 'costos1';
+    c2 refcursor := 'costos2';
+    v_ini date := COALESCE(pardatefechainicio, '1900-01-01')::date;
+    v_fin date := COALESCE(pardatefechafin, '2999-12-31')::date;
+BEGIN
+    CREATE TEMP TABLE IF NOT EXISTS tmp_costos AS SELECT * FROM regrep.costossalidas(v_ini, v_fin) WITH NO DATA;
+    TRUNCATE tmp_costos;
+    INSERT INTO tmp_costos
+    SELECT * FROM regrep.costossalidas(v_ini, v_fin) T
+     WHERE (jsonb_array_length(COALESCE(partabzona, '[]')) = 0 OR T.idZona IN (SELECT regrep.valores(partabzona)))
+       AND (jsonb_array_length(COALESCE(partabsucursal, '[]')) = 0 OR T.sucursal IN (SELECT regrep.valores(partabsucursal)));
+
+    IF parintopcion IN (1, 2) THEN
+        OPEN c1 FOR
+        SELECT CASE WHEN parintopcion = 1 THEN T.idZona ELSE MIN(T.idZona) END AS "Id_Zona",
+               CASE WHEN parintopcion = 1 THEN T.zona ELSE MIN(T.zona) END AS "Zona",
+               CASE WHEN parintopcion = 2 THEN T.sucursal ELSE '' END AS "sucursal",
+               SUM(T.unidadesRepartidas) AS "unidadesRepartidas",
+               SUM(T.costoSueldoSalida + T.costoOtrosGastos + T.costoAproximadoGasolina) AS "costoTotal",
+               round(SUM(T.costoSueldoSalida + T.costoOtrosGastos + T.costoAproximadoGasolina) / NULLIF(SUM(T.unidadesRepartidas), 0), 4) AS "costoPorUnidad",
+               SUM(T.kmRecorridos) AS "kmRecorridos",
+               SUM(T.unidadesEagle) AS "unidadesEagle", SUM(T.unidadesLincoln) AS "unidadesLincoln",
+               round(SUM(T.costoSueldoSalida + T.costoOtrosGastos + T.costoAproximadoGasolina) / NULLIF(SUM(T.kmRecorridos), 0), 4) AS "costoPorKm",
+               SUM(T.costoSueldoSalida) AS "costoSueldoSalida", SUM(T.costoAproximadoGasolina) AS "costoAproximadoGasolina"
+          FROM tmp_costos T
+         WHERE parintopcion = 1 OR T.idZona = parcadzonaespecifica
+         GROUP BY CASE WHEN parintopcion = 1 THEN T.idZona ELSE T.sucursal END,
+                  CASE WHEN parintopcion = 1 THEN T.zona ELSE '' END, T.idZona, T.zona,
+                  CASE WHEN parintopcion = 2 THEN T.sucursal ELSE '' END
+         ORDER BY 1, 3;
+        RETURN NEXT c1;
+    ELSIF parintopcion = 3 THEN
+        OPEN c1 FOR
+        SELECT T.idSalida AS "idSalida", T.idZona AS "Id_Zona", T.zona AS "Zona", T.sucursal AS "sucursal",
+               T.fechaSalida AS "fechaSalida", T.horaSalida AS "horaSalida", T.fechaLlegada AS "fechaLlegada", T.horaLlegada AS "horaLlegada",
+               T.unidadesEagle AS "unidadesEagle", T.unidadesLincoln AS "unidadesLincoln", T.unidadesRepartidas AS "unidadesRepartidas",
+               T.kmPrevio AS "kmPrevio", T.kmRegreso AS "kmRegreso", T.kmRecorridos AS "kmRecorridos", T.placasVehiculo AS "placasVehiculo",
+               T.rendimientoKmLitros AS "RendimientoKmLitros", T.rendimientoDineroLitros AS "RendimientoDineroLitros",
+               T.nombre AS "Nombre", T.sueldo AS "Sueldo", T.costoSueldoSalida AS "costoSueldoSalida", T.costoOtrosGastos AS "costoOtrosGastos",
+               T.costoAproximadoGasolina AS "costoAproximadoGasolina",
+               T.costoSueldoSalida + T.costoOtrosGastos + T.costoAproximadoGasolina AS "costosTotales",
+               round((T.costoSueldoSalida + T.costoOtrosGastos + T.costoAproximadoGasolina) / NULLIF(T.unidadesRepartidas, 0), 4) AS "costoPorUnidad",
+               to_char(T.fechaSalida, 'DD/MM/YYYY') || ' ' || T.horaSalida AS "fechaHoraSalida"
+          FROM tmp_costos T
+         WHERE T.sucursal = parcadsucursalespecifica
+         ORDER BY T.fechaSalida, T.idSalida;
+        RETURN NEXT c1;
+    ELSIF parintopcion = 4 THEN
+        OPEN c1 FOR
+        SELECT S.fechaSalida AS "fechaSalida", S.horaSalida AS "horaSalida", S.fechaLlegada AS "fechaLlegada", S.horaLlegada AS "horaLlegada",
+               COALESCE(V.Marca || ' ' || V.Modelo, '') AS "modelo", COALESCE(E.Nombre, '') AS "Nombre",
+               S.kmFinal AS "kmFinal", S.kmPrevio AS "kmPrevio"
+          FROM regrep.Salidas S
+          LEFT JOIN ActFijos_Vehiculo V ON V.Id_Vehiculo = S.idVehiculo
+          LEFT JOIN Nom_Empleados E ON E.Id_Empleado = S.idEmpleado
+         WHERE S.idSalida::text = parcadsalidaespecifica;
+        RETURN NEXT c1;
+        OPEN c2 FOR
+        SELECT SF.idSalida AS "idSalida", SF.renglon AS "idMovimiento", F.Id_Empresa AS "idEmpresa", F.Movimiento AS "movimiento",
+               F.Fecha AS "fechaHoraFacturacion", F.Concepto AS "concepto", F.Total AS "precio",
+               COALESCE((SELECT NE.Nombre FROM Nom_Empleados NE WHERE NE.Id_Empleado = F.Id_Vendedor), '') AS "vendedor",
+               F.NomFac AS "cliente", COALESCE(F.DomicilioEntrega, F.Domicilio) AS "domicilio"
+          FROM regrep.SalidasFacturas SF
+          JOIN facturas F ON F.Movimiento = SF.idMovimiento
+         WHERE SF.idSalida::text = parcadsalidaespecifica
+         ORDER BY SF.renglon;
+        RETURN NEXT c2;
+    ELSIF parintopcion = 5 THEN
+        OPEN c1 FOR
+        SELECT F.Id_Sucursal AS "sucursal", F.Movimiento AS "movimiento",
+               COALESCE((SELECT NE.Nombre FROM Nom_Empleados NE WHERE NE.Id_Empleado = F.Id_Vendedor), '') AS "vendedor",
+               F.NomFac AS "cliente"
+          FROM regrep.SalidasFacturas SF
+          JOIN facturas F ON F.Movimiento = SF.idMovimiento
+         WHERE SF.idSalida::text = parcadsalidaespecifica AND SF.renglon = parintmovimientoespecifico;
+        RETURN NEXT c1;
+        OPEN c2 FOR
+        SELECT F.Id_Empresa AS "idEmpresa", D.Renglon AS "renglon", D.Articulo AS "articulo", D.Concepto AS "concepto",
+               D.UnidadVta AS "unidad", COALESCE(A.cantidadProgramada, D.Cantidad) AS "cantidadProgramada", D.Cantidad AS "cantidadTotal",
+               1::numeric AS "factorConversion", COALESCE(A.cantidadProgramada, D.Cantidad) AS "totalUnidades"
+          FROM regrep.SalidasFacturas SF
+          JOIN facturas F ON F.Movimiento = SF.idMovimiento
+          JOIN facturasdet D ON D.Movimiento = SF.idMovimiento
+          LEFT JOIN regrep.SalidasFacturasArticulos A ON A.idSalida = SF.idSalida AND A.idMovimiento = SF.idMovimiento AND A.renglon = D.Renglon
+         WHERE SF.idSalida::text = parcadsalidaespecifica AND SF.renglon = parintmovimientoespecifico
+         ORDER BY D.Renglon;
+        RETURN NEXT c2;
+    ELSE
+        RAISE EXCEPTION 'Opcion % no valida', parintopcion;
+    END IF;
+END $$;
+
+-- Delivery period report: the company invoices to deliver (iTipoEntrega 2) of the branches of the
+-- selected zones, dated in the period. An invoice is late when it was delivered, or is still
+-- pending now, after its date plus the branch's hours (regrep.PeriodosEntrega).
+-- ParIntOpcion 1: by zone; 2: the branches of ParCadZonaEspecifica; 3: the invoices of
+-- ParCadSucursalEspecifica.
+CREATE OR REPLACE FUNCTION regrep.reporteperiodosrepartocorregido(
+    parintopcion integer, pardatfechainicio timestamp DEFAULT NULL, pardatfechafin timestamp DEFAULT NULL,
+    partabzonas jsonb DEFAULT '[]', partabsucursales jsonb DEFAULT '[]',
+    parcadzonaespecifica text DEFAULT '', parcadsucursalespecifica text DEFAULT '')
+RETURNS SETOF refcursor LANGUAGE plpgsql AS $$
+DECLARE
+    c1 refcursor := 'periodos1';
+BEGIN
+    CREATE TEMP TABLE IF NOT EXISTS tmp_periodos (idZona citext, zona citext, idSucursal citext, movimiento citext, limite timestamp,
+                                                  llegada timestamp, entregada boolean, tarde boolean) ON COMMIT PRESERVE ROWS;
+    TRUNCATE tmp_periodos;
+    INSERT INTO tmp_periodos
+    SELECT Z.idZona, Z.descripcion, F.Id_Sucursal, F.Movimiento,
+           F.Fecha + make_interval(hours => COALESCE(P.cantidadHoras, 0)),
+           F.Fecha_Entrega, F.iCliente = 1,
+           COALESCE(F.Fecha_Entrega, now()::timestamp) > F.Fecha + make_interval(hours => COALESCE(P.cantidadHoras, 0))
+      FROM facturas F
+      JOIN regrep.ZonasSucursales ZS ON ZS.empresa = F.Id_Empresa AND ZS.sucursal = F.Id_Sucursal
+      JOIN regrep.Zonas Z ON Z.empresa = ZS.empresa AND Z.idZona = ZS.idZona
+      LEFT JOIN regrep.PeriodosEntrega P ON P.id_empresa = F.Id_Empresa AND P.id_sucursal = F.Id_Sucursal
+     WHERE F.iTipoEntrega = 2 AND F.Estatus <> 'CANCELADA'
+       AND F.Fecha::date BETWEEN COALESCE(pardatfechainicio, '1900-01-01')::date AND COALESCE(pardatfechafin, '2999-12-31')::date
+       AND (jsonb_array_length(COALESCE(partabzonas, '[]')) = 0 OR Z.idZona IN (SELECT regrep.valores(partabzonas)))
+       AND (jsonb_array_length(COALESCE(partabsucursales, '[]')) = 0 OR F.Id_Sucursal IN (SELECT regrep.valores(partabsucursales)));
+
+    IF parintopcion IN (1, 2) THEN
+        OPEN c1 FOR
+        SELECT MIN(T.idZona) AS "Id_Zona", MIN(T.zona) AS "Zona", CASE WHEN parintopcion = 2 THEN T.idSucursal ELSE '' END AS "idSucursal",
+               COUNT(*)::integer AS "totalFacturas",
+               COUNT(*) FILTER (WHERE T.entregada)::integer AS "entregada",
+               COUNT(*) FILTER (WHERE NOT T.entregada)::integer AS "pendiente",
+               COUNT(*) FILTER (WHERE T.entregada AND NOT T.tarde)::integer AS "entregadaTiempo",
+               COUNT(*) FILTER (WHERE T.entregada AND T.tarde)::integer AS "entregadaRetraso",
+               COUNT(*) FILTER (WHERE NOT T.entregada AND T.tarde)::integer AS "pendienteConRetraso"
+          FROM tmp_periodos T
+         WHERE parintopcion = 1 OR T.idZona = parcadzonaespecifica
+         GROUP BY CASE WHEN parintopcion = 1 THEN T.idZona ELSE T.idSucursal END, CASE WHEN parintopcion = 2 THEN T.idSucursal ELSE '' END
+         ORDER BY 1, 3;
+    ELSIF parintopcion = 3 THEN
+        OPEN c1 FOR
+        SELECT T.movimiento AS "movimiento",
+               CASE WHEN T.entregada THEN 'ENTREGADA' ELSE 'PENDIENTE' END AS "estado",
+               T.limite AS "fechaEntrega", T.llegada AS "fechaLlegada",
+               T.entregada AS "entregada", NOT T.entregada AS "pendiente",
+               T.entregada AND NOT T.tarde AS "entregadaTiempo", T.entregada AND T.tarde AS "entregadaRetraso",
+               NOT T.entregada AND T.tarde AS "pendienteConRetraso"
+          FROM tmp_periodos T
+         WHERE T.idSucursal = parcadsucursalespecifica
+         ORDER BY T.limite, T.movimiento;
+    ELSE
+        RAISE EXCEPTION 'Opcion % no valida', parintopcion;
+    END IF;
+    RETURN NEXT c1;
+END $$;
+
+-- Seed: one region, two zones, trips on the first of the month (inside the reports' default
+-- period) at MATRIZ and SALTILLO, with invoices of EAGLE and LINCOLN.
+INSERT INTO regrep.Regiones (empresa, idRegion, descripcion) VALUES ('EAGLE', 'NORTE', 'REGION NORTE') ON CONFLICT DO NOTHING;
+INSERT INTO regrep.Zonas (empresa, idZona, idRegion, descripcion) VALUES
+ ('EAGLE', 'Z1', 'NORTE', 'MONTERREY'), ('EAGLE', 'Z2', 'NORTE', 'COAHUILA') ON CONFLICT DO NOTHING;
+INSERT INTO regrep.ZonasSucursales (empresa, idZona, sucursal) VALUES
+ ('EAGLE', 'Z1', 'MATRIZ'), ('EAGLE', 'Z2', 'SALTILLO') ON CONFLICT DO NOTHING;
+INSERT INTO regrep.VehiculoReparto (id_vehiculo, esVehiculoReparto, idDomicilio, rendimiento) VALUES
+ (1, true, 'MATRIZ', 8), (2, true, 'MATRIZ', 6), (3, true, 'SALTILLO', 10) ON CONFLICT DO NOTHING;
+UPDATE regrep.VehiculoReparto SET rendimiento = v.r FROM (VALUES (1, 8), (2, 6), (3, 10)) v(id, r) WHERE id_vehiculo = v.id AND rendimiento = 0;
+UPDATE Nom_Empleados SET Sueldo = v.s FROM (VALUES (801, 450), (802, 420), (804, 400)) v(id, s) WHERE Id_Empleado = v.id;
+INSERT INTO regrep.PeriodosEntrega (id_empresa, id_sucursal, cantidadHoras, usuario) VALUES
+ ('EAGLE', 'MATRIZ', 4, 'ADMIN'), ('EAGLE', 'SALTILLO', 48, 'ADMIN') ON CONFLICT DO NOTHING;
+
+-- Trip invoices, dated the first of the month: RP0101 (EAGLE, 10 units) and RP0102 (LINCOLN, 5)
+-- on trip 9001, RP0103 (6) on 9002 (delivered late: 7 h against 4), RP0104 (4) on 9003 at
+-- SALTILLO; RP0105 waits, late, at MATRIZ.
+INSERT INTO facturas (Movimiento, Id_Empresa, Id_Sucursal, Tipo, TipoDocto, Estatus, Fecha, Id_Cliente, NomFac, Domicilio, SerieFiscal, Folio,
+                      Concepto, Renglones, Articulos, Subtotal, Impuesto, Total, Id_Vendedor, Id_Usuario, Estatus_Reparto, iAlmacen, iReparto,
+                      iCliente, iTipoEntrega, Fecha_Entrega) VALUES
+ ('RP0101', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', date_trunc('month', current_date) + time '07:00', '0001', 'CONSTRUCTORA DEL NORTE', 'Av. Constitucion 100, Monterrey', 'A', 1101,
+  'VENTA DE ELECTRODOS', 1, 10, 1000, 160, 1160, 803, 'ADMIN', 'ENTREGADA', 1, 1, 1, 2, date_trunc('month', current_date) + time '10:00'),
+ ('RP0102', 'LINCOLN', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', date_trunc('month', current_date) + time '07:10', '0002', 'FERRETERIA LA PAZ', 'Calle Hidalgo 22, Guadalupe', 'L', 501,
+  'VENTA DE CABLE', 1, 5, 500, 80, 580, 803, 'ADMIN', 'ENTREGADA', 1, 1, 1, 2, date_trunc('month', current_date) + time '11:00'),
+ ('RP0103', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', date_trunc('month', current_date) + time '06:00', '0003', 'TALLERES UNIDOS', 'Av. Ruiz Cortines 5, San Nicolas', 'A', 1103,
+  'VENTA DE CARETAS', 1, 6, 600, 96, 696, 803, 'ADMIN', 'ENTREGADA', 1, 1, 1, 2, date_trunc('month', current_date) + time '13:00'),
+ ('RP0104', 'EAGLE', 'SALTILLO', 'FACTURA', 'FAC', 'NORMAL', date_trunc('month', current_date) + time '08:00', '0004', 'AGRICOLA EL SOL', 'Blvd. Fundadores 1, Saltillo', 'B', 2101,
+  'VENTA DE SOLDADORA', 1, 4, 4000, 640, 4640, 803, 'ADMIN', 'ENTREGADA', 1, 1, 1, 2, date_trunc('month', current_date) + time '15:00'),
+ ('RP0105', 'EAGLE', 'MATRIZ', 'FACTURA', 'FAC', 'NORMAL', date_trunc('month', current_date) + time '00:00', '0001', 'CONSTRUCTORA DEL NORTE', 'Av. Constitucion 100, Monterrey', 'A', 1105,
+  'VENTA DE GUANTES', 1, 3, 300, 48, 348, 803, 'ADMIN', 'TRANSITO', 1, 1, 0, 2, NULL)
+ON CONFLICT DO NOTHING;
+INSERT INTO facturasdet (Movimiento, Renglon, Id_Empresa, Articulo, Concepto, Cantidad, UnidadVta, PrecioVenta, Importe, Impuesto) VALUES
+ ('RP0101', 1, 'EAGLE', 'ELEC-1', 'ELECTRODO 1/8', 10, 'KG', 100, 1000, 160),
+ ('RP0102', 1, 'LINCOLN', 'CAB-10', 'CABLE 10M', 5, 'PZA', 100, 500, 80),
+ ('RP0103', 1, 'EAGLE', 'CAR-1', 'CARETA', 6, 'PZA', 100, 600, 96),
+ ('RP0104', 1, 'EAGLE', 'SOLD-100', 'SOLDADORA 100A', 4, 'PZA', 1000, 4000, 640),
+ ('RP0105', 1, 'EAGLE', 'GUA-1', 'GUANTES', 3, 'PAR', 100, 300, 48)
+ON CONFLICT DO NOTHING;
+INSERT INTO regrep.Salidas (idSalida, empresa, sucursal, idEmpleado, idVehiculo, fechaSalida, horaSalida, fechaLlegada, horaLlegada,
+                            kmPrevio, kmFinal, estatus, precioLitro, otrosGastos) VALUES
+ (9001, 'EAGLE', 'MATRIZ', 801, 1, date_trunc('month', current_date), '08:00', date_trunc('month', current_date), '14:00', 1000, 1120, 'CERRADA', 24, 150),
+ (9002, 'EAGLE', 'MATRIZ', 802, 2, date_trunc('month', current_date), '09:00', date_trunc('month', current_date), '13:30', 5000, 5060, 'CERRADA', 24, 0),
+ (9003, 'EAGLE', 'SALTILLO', 804, 3, date_trunc('month', current_date), '09:30', date_trunc('month', current_date), '16:00', 200, 300, 'CERRADA', 24, 50)
+ON CONFLICT DO NOTHING;
+INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento, estatus) VALUES
+ (9001, 'RP0101', 'ENTREGADA'), (9001, 'RP0102', 'ENTREGADA'), (9002, 'RP0103', 'ENTREGADA'), (9003, 'RP0104', 'ENTREGADA'), (9002, 'RP0105', 'IMPOSIBLE')
 ON CONFLICT DO NOTHING;

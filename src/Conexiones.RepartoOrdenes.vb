@@ -106,9 +106,9 @@ Partial Module Conexiones
         Cbo.ValueMember = "Id_Vehiculo"
     End Sub
 
-    ''' <summary>Employees of a type (Cat_Tipo_Empleado) into a combo: value s_Empleado, text the name; "TODOS" has value "0".</summary>
-    Private Sub RellenaCboTipoEmpleado(ByVal Cbo As ComboBox, ByVal Tipo As String, ByVal Todos As Boolean, ByVal Sucursal As String)
-        Dim sql = "SELECT N.s_Empleado AS Clave, N.Nombre FROM Cat_Tipo_Empleado C " &
+    ''' <summary>Employees of a type (Cat_Tipo_Empleado) into a combo: value the Clave column (s_Empleado or Id_Empleado), text the name; "TODOS" has value "0".</summary>
+    Private Sub RellenaCboTipoEmpleado(ByVal Cbo As ComboBox, ByVal Tipo As String, ByVal Clave As String, ByVal Todos As Boolean, ByVal Sucursal As String)
+        Dim sql = "SELECT " & Clave & " AS Clave, N.Nombre FROM Cat_Tipo_Empleado C " &
                   "INNER JOIN Nom_Empleados N ON C.Id_Empleado = N.Id_Empleado " &
                   "WHERE C.Id_Empresa = @Id_Empresa AND C.Tipo = @Tipo AND C.Estatus = 'ACTIVO'"
         If Len(Trim(Sucursal)) > 0 Then sql &= " AND N.Id_Sucursal = @Id_Sucursal"
@@ -132,14 +132,14 @@ Partial Module Conexiones
         Cbo.ValueMember = "Clave"
     End Sub
 
-    ''' <summary>Salesmen (Cat_Tipo_Empleado VENDEDOR) of a branch ("" = all).</summary>
+    ''' <summary>Salesmen (Cat_Tipo_Empleado VENDEDOR, value Id_Empleado as facturas.Id_Vendedor) of a branch ("" = all).</summary>
     Public Sub pubRellenarCboVendedores(ByVal Cbo As ComboBox, ByVal Todos As Boolean, ByVal Filtro As String, ByVal Sucursal As String)
-        RellenaCboTipoEmpleado(Cbo, "VENDEDOR", Todos, Sucursal)
+        RellenaCboTipoEmpleado(Cbo, "VENDEDOR", "N.Id_Empleado", Todos, Sucursal)
     End Sub
 
-    ''' <summary>Drivers (Cat_Tipo_Empleado REPARTIDOR) of a branch ("" = all).</summary>
+    ''' <summary>Drivers (Cat_Tipo_Empleado REPARTIDOR, value s_Empleado as Alm_OrdenesReparto.Id_Repartidor) of a branch ("" = all).</summary>
     Public Sub pubRellenarCboRepartidores(ByVal Cbo As ComboBox, ByVal Todos As Boolean, ByVal Sucursal As String)
-        RellenaCboTipoEmpleado(Cbo, "REPARTIDOR", Todos, Sucursal)
+        RellenaCboTipoEmpleado(Cbo, "REPARTIDOR", "N.s_Empleado", Todos, Sucursal)
     End Sub
 
     ''' <summary>Invoices by delivery state for frmFacturasRepartoA ("" = no filter).</summary>
