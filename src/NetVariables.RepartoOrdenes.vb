@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Globals of the delivery orders: the invoice picked in frmSelFacturasPendEntrega, the refresh
-''' flag frmCapturaKm hands back to frmOrdenReparto, the employee picked in frmSelEmpleado and the
+''' flag frmCapturaKm hands back to frmOrdenReparto and the
 ''' pointer-over-Cancel flag of the catalogue forms.
 ''' </summary>
 Partial Module NetVariables
@@ -20,11 +20,6 @@ Partial Module NetVariables
 
     ' 1 when frmCapturaKm saved a reading and the caller must refresh its list.
     Public iActualizaGrid As Integer
-
-    ' Employee picked in frmSelEmpleado.
-    Public iId_EmpleadoSel As Integer
-    Public sNombreEmpleadoSel As String = ""
-    Public sClave_EmpleadoSel As String = ""
 
     ' True while the pointer is over a Cancel or Exit button.
     Public BtnCancelar As Boolean
