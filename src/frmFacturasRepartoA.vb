@@ -327,10 +327,10 @@ Public Class frmFacturasRepartoA
             ' The flags are keyed by column, not by their names. COL_E_FAC_ALM gates the receipt
             ' below, COL_R_FAC_ALM stops a second receipt, and COL_E_ALM_FAC stops a second send.
             ' COL_R_ALM_FAC is read but never tested.
-            iDoctoImpEnviado = Grid.CurrentRow.Cells("COL_E_FAC_ALM").Value
-            iDoctoImpEntregado = Grid.CurrentRow.Cells("COL_R_ALM_FAC").Value
-            sEntregaDocImpreso = Grid.CurrentRow.Cells("COL_R_FAC_ALM").Value
-            sEnvDoctoImpreso = Grid.CurrentRow.Cells("COL_E_ALM_FAC").Value
+            iDoctoImpEnviado = Grid.CurrentRow.Cells("Col_E_Fac_Alm").Value
+            iDoctoImpEntregado = Grid.CurrentRow.Cells("Col_R_Alm_Fac").Value
+            sEntregaDocImpreso = Grid.CurrentRow.Cells("Col_R_Fac_Alm").Value
+            sEnvDoctoImpreso = Grid.CurrentRow.Cells("Col_E_Alm_Fac").Value
 
             ' The grid is EditProgrammatically, so a click does not toggle a checkbox. This
             ' handler decides every change and then reloads the grid from the database.

@@ -15,7 +15,7 @@ Partial Public Class frmOrdenReparto
         GridGral.Columns("ColFecha").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
         GridMO.Columns("ColRenglonesDet").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         GridMO.Columns("ColTotalDet").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        GridGral.Columns("Colestatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+        GridGral.Columns("ColEstatus").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
         GridGral.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub
