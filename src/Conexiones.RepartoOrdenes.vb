@@ -37,7 +37,7 @@ Partial Module Conexiones
     Public Function ALM_SP_GeneraOrdenReparto(ByVal Param() As String) As String()
         Return EjecutaSpReparto("ALM_SP_GeneraOrdenReparto",
                                 P("@Id_Empresa", Param(0)), P("@Id_Sucursal", Param(1)), P("@Fecha", Param(2)),
-                                P("@Tipo", Param(3)), P("@Id_Repartidor", Param(4)), P("@Id_Vehiculo", Param(5)),
+                                P("@Tipo", Param(3)), P("@Id_Repartidor", Param(4)), P("@Id_Vehiculo", CInt(Val(Param(5)))),
                                 P("@Id_Usuario", Glb_Usuario))
     End Function
 
@@ -47,7 +47,7 @@ Partial Module Conexiones
         tvp.TypeName = "dbo.TipoMovimientos"
         tvp.Value = dtMovimientos
         Return EjecutaSpReparto("ALM_SP_ModificaFactura_Reparto",
-                                P("@Id_Empresa", Glb_Id_Empresa), P("@Orden", Orden), P("@Id_Vehiculo", IdVehiculo),
+                                P("@Id_Empresa", Glb_Id_Empresa), P("@Orden", Orden), P("@Id_Vehiculo", CInt(Val(IdVehiculo))),
                                 tvp, P("@Id_Usuario", Glb_Usuario))
     End Function
 
@@ -134,7 +134,7 @@ Partial Module Conexiones
 
     ''' <summary>Salesmen (Cat_Tipo_Empleado VENDEDOR, value Id_Empleado as facturas.Id_Vendedor) of a branch ("" = all).</summary>
     Public Sub pubRellenarCboVendedores(ByVal Cbo As ComboBox, ByVal Todos As Boolean, ByVal Filtro As String, ByVal Sucursal As String)
-        RellenaCboTipoEmpleado(Cbo, "VENDEDOR", "N.Id_Empleado", Todos, Sucursal)
+        RellenaCboTipoEmpleado(Cbo, "VENDEDOR", "CAST(N.Id_Empleado AS varchar(10))", Todos, Sucursal)
     End Sub
 
     ''' <summary>Drivers (Cat_Tipo_Empleado REPARTIDOR, value s_Empleado as Alm_OrdenesReparto.Id_Repartidor) of a branch ("" = all).</summary>
@@ -191,7 +191,7 @@ Partial Module Conexiones
     ''' <summary>Employee types (REPARTIDOR, ...): {id, id_empleado, tipo, email, 1 new|2 modify|3 delete} -> {code, msg}.</summary>
     Public Function GRAL_SP_ABC_Cat_Tipo_Empleado(ByVal Param() As String) As String()
         Return EjecutaSpReparto("GRAL_SP_ABC_Cat_Tipo_Empleado",
-                                P("@Id", Val(Param(0))), P("@Id_Empleado", Val(Param(1))), P("@Tipo", Param(2)), P("@Email", Param(3)),
+                                P("@Id", CInt(Val(Param(0)))), P("@Id_Empleado", CInt(Val(Param(1)))), P("@Tipo", Param(2)), P("@Email", Param(3)),
                                 P("@Opcion", CInt(Param(4))), P("@Id_Empresa", Glb_Id_Empresa), P("@Id_Usuario", Glb_Usuario))
     End Function
 
