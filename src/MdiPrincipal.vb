@@ -78,8 +78,13 @@ Public Class MdiPrincipal
         Agrega(MnuAlmacen, "Movimientos Diarios de Almacen", Sub() AbreForma(frmMovtosDiariosAlmacen))
         Agrega(MnuAlmacen, "Inventarios Fisicos vs Sistema", Sub() AbreForma(frmInvFisicos))
         ' delivery orders
+        Agrega(MnuReparto, "Ordenes de Reparto", Sub() AbreForma(frmOrdenReparto))
+        Agrega(MnuReparto, "Facturas en Reparto", Sub() AbreForma(frmFacturasRepartoA))
+        Agrega(MnuReparto, "Repartidores", Sub() AbreForma(frmAbc_Repartidores))
         ' deliveries, trips, delivery settings
         ' delivery reports
+        Agrega(MnuReparto, "Reporte de Costos de Reparto", Sub() AbreForma(frmReparto))
+        Agrega(MnuReparto, "Reporte de Periodos de Entrega", Sub() AbreForma(frmReportePeriodosEntrega))
         ' Carta Porte
         ' CFDI
         ' stock reports and kardex
