@@ -166,7 +166,7 @@ Partial Public Class CFDI_x4
 
         Dim DoceXML As XDocument
         DoceXML = XDocument.Load(mPath)
-        Errores = SellarXML(KeyFile, Pass, CerFile, DoceXML, RutaUbicacionXSLT)
+        Errores = SellarXML(KeyFile, Pass, CerFile, DoceXML, NoCertificado)
         ' The sealed document overwrites the file only when SellarXML returned an empty error
         ' string.
         If Errores = String.Empty Then cTrue = True : DoceXML.Save(mPath)
@@ -566,13 +566,13 @@ Partial Public Class CFDI_x4
         Dim success As Integer = rsa.UnlockComponent("CHILKAT_UNLOCK_CODE")
         If (success = 0) Then
             MsgBox(rsa.LastErrorText)
-            Return Errores
+            Return rsa.LastErrorText
         End If
 
         success = rsa.ImportPrivateKey(xmlKey)
         If (success = 0) Then
             MsgBox(rsa.LastErrorText)
-            Return Errores
+            Return rsa.LastErrorText
         End If
 
         '' Valores default:
@@ -587,7 +587,7 @@ Partial Public Class CFDI_x4
         success = cert.LoadFromFile(CerFile)
         If success = 0 Then
             MsgBox(cert.LastErrorText)
-            Return Errores
+            Return cert.LastErrorText
         End If
 
         '' Sellar el documento

@@ -126,8 +126,8 @@ Partial Public Class CFDI_x4
             ' The temporary file is deleted only after a successful Load. If Load throws, the
             ' catch skips the deletion and the file stays in the temp folder.
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -154,8 +154,8 @@ Partial Public Class CFDI_x4
             ' guardar el archivo XML. 
             Dim CFDXML As String = SerializarDetallista(Me.cDetallistas)
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -261,8 +261,8 @@ Partial Public Class CFDI_x4
             ' guardar el archivo XML. 
             Dim CFDXML As String = SerializarINE(Me.cINE)
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -285,8 +285,8 @@ Partial Public Class CFDI_x4
             ' guardar el archivo XML. 
             Dim CFDXML As String = SerializarINE(Me.cINE)
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -365,8 +365,8 @@ Partial Public Class CFDI_x4
             ' guardar el archivo XML. 
             Dim CFDXML As String = SerializarLeyenda(Me.cLeyendaFiscal)
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -470,8 +470,8 @@ Partial Public Class CFDI_x4
             ' guardar el archivo XML. 
             Dim CFDXML As String = SerializarComplementoVehiculoUsuado(Me.cVehiculoUsado)
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -534,8 +534,8 @@ Partial Public Class CFDI_x4
             ' guardar el archivo XML. 
             Dim CFDXML As String = SerializarVentaVehiculo(vehiculo)
             xmlDoc.Load(CFDXML)
-            If IO.File.Exists(CFDXML) Then
-                IO.File.Delete(CFDXML)
+            If System.IO.File.Exists(CFDXML) Then
+                System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
 
@@ -590,8 +590,8 @@ Partial Public Class CFDI_x4
         Return ResUUIDRelac
     End Function
     Private Sub CertPEM(ByVal sFileFrom As String, ByVal sFileTo As String)
-        If IO.File.Exists(sFileTo & "pem") Then
-            IO.File.Delete(sFileTo & "pem")
+        If System.IO.File.Exists(sFileTo & "pem") Then
+            System.IO.File.Delete(sFileTo & "pem")
         End If
 
         Dim cert As System.IO.Stream = System.IO.File.OpenRead(sFileFrom) 'archivo cer
@@ -610,8 +610,8 @@ Partial Public Class CFDI_x4
         archivoPem.Close()
     End Sub
     Private Sub KeyPEM(ByVal sFileFrom As String, ByVal sFileTo As String, ByVal passCSDoFiel As String, ByVal pass As String, ByVal passphrase As String)
-        If IO.File.Exists(sFileTo & "key.pem") Then
-            IO.File.Delete(sFileTo & "key.pem")
+        If System.IO.File.Exists(sFileTo & "key.pem") Then
+            System.IO.File.Delete(sFileTo & "key.pem")
         End If
 
         Dim Archivo As String = sFileFrom 'ruta archivo .key
@@ -634,8 +634,8 @@ Partial Public Class CFDI_x4
         archivoPem.Close()
     End Sub
     Private Sub KeyPEMv2(ByVal sFileFrom As String, ByVal sFileTo As String, ByVal passCSDoFiel As String)
-        If IO.File.Exists(sFileTo & "key.pem") Then
-            IO.File.Delete(sFileTo & "key.pem")
+        If System.IO.File.Exists(sFileTo & "key.pem") Then
+            System.IO.File.Delete(sFileTo & "key.pem")
         End If
 
         Dim Archivo As String = sFileFrom 'ruta archivo .key

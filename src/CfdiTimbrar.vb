@@ -41,7 +41,7 @@ Module CfdiTimbrar
             sOpcionalUsuario3 = ""
             sOpcionalUsuario4 = ""
         Else
-            HostWebServices = "https://ws.comercio-digital.mx"
+            HostWebServices = "ws.comercio-digital.mx"
             server_path = String.Format("/timbre/timbrarV5.aspx?rfc={0}&pwd={1}", NetVariables.Glb_Rfc_Empresa, NetVariables.Glb_pwd_PAC)
         End If
 
@@ -98,14 +98,14 @@ Module CfdiTimbrar
             iCodigoError = 200
             sOpcionalUsuario3 = ""
             sOpcionalUsuario4 = ""
-            HostWebServices = "pruebas.comercio-digital.mx"
+            HostWebServices = If(Configuration.ConfigurationManager.AppSettings("PacHostPruebas"), "pruebas.comercio-digital.mx")
             server_path = String.Format("/timbre/timbrarV5.aspx?rfc={0}&pwd={1}", User, Pwd)
         Else
             ' Side effect: Glb_user_PAC is set to the company RFC for every later reader.
             NetVariables.Glb_user_PAC = NetVariables.Glb_Rfc_Empresa
             sUsuario = NetVariables.Glb_user_PAC
             sPassword = NetVariables.Glb_pwd_PAC
-            HostWebServices = "ws.comercio-digital.mx"
+            HostWebServices = If(Configuration.ConfigurationManager.AppSettings("PacHost"), "ws.comercio-digital.mx")
             server_path = String.Format("/timbre4/timbrarV5.aspx?rfc={0}&pwd={1}", sUsuario, sPassword)
         End If
 
@@ -466,7 +466,6 @@ Module CfdiTimbrar
         If SAT_Consulta.ValidacionEFOS = "200" Then
             '   POST ACTUALIZACION
             '---------------------------------------------
-            Glb_cnnServer.Dispose()
 
             sql = ""
             sql = sql & " Update CLI_EdoCta            "
@@ -524,7 +523,7 @@ Module CfdiTimbrar
             Cer_b64 = Convert.ToBase64String(System.IO.File.ReadAllBytes(System.IO.Path.Combine(RutaArchivos, "AAA010101AAA.cer")))
             Key_b64 = Convert.ToBase64String(System.IO.File.ReadAllBytes(System.IO.Path.Combine(RutaArchivos, "AAA010101AAA.key")))
         Else
-            NetVariables.Glb_host_PAC = "https://cancela.comercio-digital.mx"
+            NetVariables.Glb_host_PAC = If(Configuration.ConfigurationManager.AppSettings("PacCancelaHost"), "https://cancela.comercio-digital.mx")
             ' Glb_user_PAC and Glb_Rfc_E_Cfdi are overwritten with the company RFC, and later
             ' readers of those globals see that value.
             NetVariables.Glb_user_PAC = NetVariables.Glb_Rfc_Empresa.Trim

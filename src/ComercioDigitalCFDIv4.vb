@@ -132,7 +132,7 @@ Public Class ComercioDigitalCFDIv4
         Dim link As String = "https://"
         ' Addresses containing 10.1.1. use plain http and are used as given. A short name gets the
         ' domain appended, e.g. "app2" becomes "app2.comercio-digital.mx".
-        If host.Contains("10.1.1.") Then
+        If host.Contains("10.1.1.") OrElse host.StartsWith("127.0.0.1") Then
             link = "http://"
         Else
             If Not host.Contains("comercio-digital.mx") Then host = host & ".comercio-digital.mx"
