@@ -324,3 +324,12 @@ $$ LANGUAGE sql;
 -- Seed: the company's tax regime, document types, a note and a payment to stamp.
 INSERT INTO Cli_TipoDoctos (Tipo, Id_Empresa, c_TipoComprobante) VALUES ('FAC', 'EAGLE', 'I'), ('NCR', 'EAGLE', 'E'), ('NCA', 'EAGLE', 'I')
 ON CONFLICT DO NOTHING;
+
+CREATE OR REPLACE FUNCTION CFDI_SP_Guarda_CartaPorte_Traslado(movimiento text, placavm text, configvehicular text, aniomodelovm integer,
+    permsct text, numpermisosct text, aseguraresp text, polizaresp text, rfcoperador text, nombreoperador text, numlicencia text,
+    distancia numeric) RETURNS void AS $$
+    UPDATE CFDI_Traslados SET PlacaVM = placavm, ConfigVehicular = configvehicular, AnioModeloVM = aniomodelovm, PermSCT = permsct,
+        NumPermisoSCT = numpermisosct, AseguraRespCivil = aseguraresp, PolizaRespCivil = polizaresp, RFCOperador = rfcoperador,
+        NombreOperador = nombreoperador, NumLicencia = numlicencia, DistanciaRecorrida = distancia, ConCartaPorte = true
+    WHERE CFDI_Traslados.Movimiento = CFDI_SP_Guarda_CartaPorte_Traslado.movimiento AND Estatus <> 'CANCELADO';
+$$ LANGUAGE sql;

@@ -133,6 +133,36 @@ Partial Public Module Conexiones
 
     ''' <summary>The Carta Porte 2.0 complement of a traslado: origin and destination branch, goods, truck and driver.</summary>
     Private Sub AgregaCartaPorteTraslado(ByVal cfdi As CFDI_x4, ByVal dt As DataTable)
+        Dim r = dt.Rows(0)
+        Dim salida As Date = r("Fecha")
+        cfdi.AgregaCartaPorteUbicacionDomicilio20("", "", "", "", "", "", "", "", "MEX", r("CPostal").ToString)
+        cfdi.AgregaCartaPorteUbicacion20("Origen", "OR000001", r("Rfc").ToString, "", "", "", "", "", "", salida, "", 0)
+        cfdi.AgregaCartaPorteUbicacionDomicilio20("", "", "", "", "", "", "", "", "MEX", r("CPostalDestino").ToString)
+        cfdi.AgregaCartaPorteUbicacion20("Destino", "DE000001", r("Rfc").ToString, "", "", "", "", "", "", salida.AddDays(1), "", CDbl(r("DistanciaRecorrida")))
+        Dim peso As Double = 0
+        For Each d As DataRow In dt.Rows
+            cfdi.AgregaCartaPorteMercancia20(d("c_ClaveProdServ").ToString, "", d("Descripcion").ToString, CDbl(d("Cantidad")), d("c_ClaveUnidad").ToString,
+                                             d("UnidadVta").ToString, "", "", "", "", "", CDbl(d("PesoEnKg")), "", False, "", "", "")
+            peso += CDbl(d("PesoEnKg"))
+        Next
+        cfdi.AgregaCartaPorteMercanciasAutotransporteIdentificacionVehicular20(r("ConfigVehicular").ToString, r("PlacaVM").ToString, CInt(r("AnioModeloVM")))
+        cfdi.AgregaCartaPorteMercanciasAutotransporteSeguros20(r("AseguraRespCivil").ToString, r("PolizaRespCivil").ToString, "", "", "", "", "")
+        cfdi.AgregaCartaPorteMercanciasAutotransporte20(r("PermSCT").ToString, r("NumPermisoSCT").ToString)
+        cfdi.AgregaCartaPorteMercancias20(peso, "KGM", 0, dt.Rows.Count, 0)
+        cfdi.AgregaCartaPorteTiposFigura20("01", r("RFCOperador").ToString, r("NumLicencia").ToString, r("NombreOperador").ToString, "", "")
+        cfdi.CartaPorte20("No", "", "", "", CDbl(r("DistanciaRecorrida")))
+    End Sub
+
+    ''' <summary>Saves the Carta Porte data of a traslado record (FrmTrasladoCartaPorte).</summary>
+    Public Sub GuardaCartaPorteTraslado(ByVal sMovimiento As String, ByVal Datos As Dictionary(Of String, Object))
+        Using cmd As New SqlCommand("CFDI_SP_Guarda_CartaPorte_Traslado", Glb_cnnServer)
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.Parameters.AddWithValue("@Movimiento", Trim(sMovimiento))
+            For Each kv In Datos
+                cmd.Parameters.AddWithValue("@" & kv.Key, kv.Value)
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
     End Sub
 
 End Module
