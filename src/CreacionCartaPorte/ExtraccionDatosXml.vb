@@ -1,4 +1,4 @@
-Imports calvaTix.CreacionCartaPorte.dsCCartaPorte
+Imports calvaTix.dsCCartaPorte
 
 Namespace CreacionCartaPorte
 
@@ -34,7 +34,7 @@ Namespace CreacionCartaPorte
             Dim regExpCertificadoSAT As String = row("regExpCertificadoSAT").ToString
             Dim regExpUuid As String = row("regExpUuid").ToString
             Dim regExpNoCertificado As String = row("noCertificado").ToString
-            Dim regExpVersionComplemento As String = row("regExpCertificadoSAT").ToString
+            Dim regExpVersionComplemento As String = row("regExpVersionComplemento").ToString
 
             ' Each value takes two matches. The field pattern isolates the attribute in the XML,
             ' then the shared extraction pattern pulls out its value, and double quotes are
