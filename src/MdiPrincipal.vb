@@ -64,6 +64,7 @@ Public Class MdiPrincipal
         ' deliveries, trips, delivery settings
         ' delivery reports
         ' Carta Porte
+        Agrega(MnuCartaPorte, "Carta Porte", Sub() AbreForma(frmAbcCartaPorte))
         ' CFDI
         ' stock reports and kardex
         ' dashboards and purchasing

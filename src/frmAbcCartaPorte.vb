@@ -212,8 +212,8 @@ Public Class frmAbcCartaPorte
 
       'Sellar cfdi
       Dim str_Mensaje As String = String.Empty
-      Dim Cfdi4 As New csmaCfdi.CFDI_x4
-      str_Mensaje = Cfdi4.SellarXML(sFileLlave, sPassLlave, sFileCer, oXMLCartaPorte)
+      Dim Cfdi4 As New CFDI_x4
+      str_Mensaje = Cfdi4.SellarXML(sFileLlave, sPassLlave, sFileCer, oXMLCartaPorte, "")
       If str_Mensaje <> "" Then
         MsgBox(Err.Description, vbOKOnly, str_Mensaje)
         Exit Sub
@@ -239,7 +239,7 @@ Public Class frmAbcCartaPorte
         Dim iconomsg As MsgBoxStyle = MsgBoxStyle.OkOnly
 
         ' The text shown afterwards is whatever strDirPdfCliente holds once this call returns.
-        bTimbrado = _controller.GuardaTimbreFiscal(llaveCp, sTimbre, sTimbre, strDirPdfCliente)
+        bTimbrado = _controller.GuardaTimbreFiscal(llaveCp, xmlContent, sTimbre, strDirPdfCliente)
         iconomsg = IIf(bTimbrado, MsgBoxStyle.Information, MsgBoxStyle.Exclamation)
         sMsg = IIf(bTimbrado, "Éxito (Timbrar)", "Error (Timbrar)")
         MsgBox(strDirPdfCliente, iconomsg, sMsg)

@@ -406,8 +406,8 @@ Namespace CreacionCartaPorte
                 End If
 
                 If vehiculo.TieneRemolque2 Then
-                    vehiculo.SubTipoRem2 = reg("SubTipoRem1").ToString
-                    vehiculo.Placa2 = reg("Placa1").ToString
+                    vehiculo.SubTipoRem2 = reg("SubTipoRem2").ToString
+                    vehiculo.Placa2 = reg("Placa2").ToString
                 Else
                     vehiculo.SubTipoRem2 = String.Empty
                     vehiculo.Placa2 = String.Empty

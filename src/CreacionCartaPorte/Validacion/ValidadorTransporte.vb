@@ -86,7 +86,7 @@ Public Class ValidadorTransporte
         Dim strTipoRem As String = EncuentraParametroPorLlave("INGRESE_TIPOREM")
         Dim strPlacasRem As String = EncuentraParametroPorLlave("INGRESE_PLACASREM")
 
-        If noRemolques > 1 Then
+        If noRemolques >= 1 Then
             VerificaPlaca(placaRemolque1, strPlacasRem, 1, sb)
             VerificaRemolques(propRemolque1, strPropRem, 1, sb)
             VerificaRemolques(subtipoRemolque1, strTipoRem, 1, sb)
