@@ -143,19 +143,20 @@ CREATE OR REPLACE FUNCTION CLI_SP_SetInfo_FiscalBD(iopc integer, scve_documento 
     dfechatimbrado timestamp DEFAULT NULL, suuid text DEFAULT '', sacusecanc text DEFAULT '',
     sat_codigoestatus text DEFAULT '', sat_escancelable text DEFAULT '', sat_estado text DEFAULT '',
     sat_estatuscancelacion text DEFAULT '', OUT ierror integer, OUT msg text) AS $$
+#variable_conflict use_column
 BEGIN
     ierror := 0; msg := '';
     IF iopc = 1 THEN
         INSERT INTO CFDI_Info (Cve_Documento, XML, UUID, FechaTimbrado, Estado, sat_CodigoEstatus, sat_EsCancelable, sat_Estado, sat_EstatusCancelacion)
-        VALUES (scve_documento, coalesce(sxml, ''), coalesce(suuid, ''), dfechatimbrado, 'Vigente', coalesce(sat_codigoestatus, ''),
-                coalesce(sat_escancelable, ''), coalesce(sat_estado, ''), coalesce(sat_estatuscancelacion, ''))
+        VALUES (scve_documento, coalesce(sxml, ''), coalesce(suuid, ''), dfechatimbrado, 'Vigente', coalesce($7, ''),
+                coalesce($8, ''), coalesce($9, ''), coalesce($10, ''))
         ON CONFLICT (Cve_Documento) DO UPDATE SET XML = EXCLUDED.XML, UUID = EXCLUDED.UUID, FechaTimbrado = EXCLUDED.FechaTimbrado,
             Estado = 'Vigente', sat_CodigoEstatus = EXCLUDED.sat_CodigoEstatus, sat_Estado = EXCLUDED.sat_Estado;
         UPDATE CLI_EdoCta SET CFDI_UUID = suuid, CFDI_XML = sxml, sat_Estado = 'Vigente' WHERE Cve_Documento = scve_documento;
     ELSIF iopc = 2 THEN
         UPDATE CFDI_Info SET AcuseCANC = coalesce(sacusecanc, ''), FechaCancelacion = dfechatimbrado, Estado = 'Cancelado',
-            sat_CodigoEstatus = coalesce(sat_codigoestatus, ''), sat_EsCancelable = coalesce(sat_escancelable, ''),
-            sat_Estado = coalesce(sat_estado, ''), sat_EstatusCancelacion = coalesce(sat_estatuscancelacion, '')
+            sat_CodigoEstatus = coalesce($7, ''), sat_EsCancelable = coalesce($8, ''),
+            sat_Estado = coalesce($9, ''), sat_EstatusCancelacion = coalesce($10, '')
         WHERE Cve_Documento = scve_documento;
         IF NOT FOUND THEN ierror := 1; msg := 'No existe el CFDI ' || scve_documento; END IF;
     ELSE
@@ -246,8 +247,20 @@ $$ LANGUAGE sql;
 -- CFDI de traslado of a transfer (FrmTraspasos): one record a movement, with the Carta Porte
 -- data FrmTrasladoCartaPorte captures. movtosinvent is the warehouse part's.
 CREATE TABLE IF NOT EXISTS movtosinvent (Movimiento citext PRIMARY KEY);
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
+ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CFDI_Traslado citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS XML_Traslado citext NOT NULL DEFAULT '';
+CREATE TABLE IF NOT EXISTS movtosinventdet (Movimiento citext NOT NULL, Renglon integer NOT NULL, PRIMARY KEY (Movimiento, Renglon));
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
 CREATE SEQUENCE IF NOT EXISTS CFDI_Traslados_Folio;
 CREATE TABLE IF NOT EXISTS CFDI_Traslados (
     Movimiento_CFDI citext PRIMARY KEY,

@@ -98,14 +98,14 @@ Module CfdiTimbrar
             iCodigoError = 200
             sOpcionalUsuario3 = ""
             sOpcionalUsuario4 = ""
-            HostWebServices = If(Configuration.ConfigurationManager.AppSettings("PacHostPruebas"), "pruebas.comercio-digital.mx")
+            HostWebServices = NetVariables.Glb_Host_TimbradoPruebas
             server_path = String.Format("/timbre/timbrarV5.aspx?rfc={0}&pwd={1}", User, Pwd)
         Else
             ' Side effect: Glb_user_PAC is set to the company RFC for every later reader.
             NetVariables.Glb_user_PAC = NetVariables.Glb_Rfc_Empresa
             sUsuario = NetVariables.Glb_user_PAC
             sPassword = NetVariables.Glb_pwd_PAC
-            HostWebServices = If(Configuration.ConfigurationManager.AppSettings("PacHost"), "ws.comercio-digital.mx")
+            HostWebServices = NetVariables.Glb_Host_Timbrado
             server_path = String.Format("/timbre4/timbrarV5.aspx?rfc={0}&pwd={1}", sUsuario, sPassword)
         End If
 
@@ -523,7 +523,7 @@ Module CfdiTimbrar
             Cer_b64 = Convert.ToBase64String(System.IO.File.ReadAllBytes(System.IO.Path.Combine(RutaArchivos, "AAA010101AAA.cer")))
             Key_b64 = Convert.ToBase64String(System.IO.File.ReadAllBytes(System.IO.Path.Combine(RutaArchivos, "AAA010101AAA.key")))
         Else
-            NetVariables.Glb_host_PAC = If(Configuration.ConfigurationManager.AppSettings("PacCancelaHost"), "https://cancela.comercio-digital.mx")
+            NetVariables.Glb_host_PAC = NetVariables.Glb_Host_Cancelacion
             ' Glb_user_PAC and Glb_Rfc_E_Cfdi are overwritten with the company RFC, and later
             ' readers of those globals see that value.
             NetVariables.Glb_user_PAC = NetVariables.Glb_Rfc_Empresa.Trim

@@ -1,4 +1,3 @@
-Imports System.Configuration
 Imports System.Net
 Imports System.Xml
 
@@ -13,13 +12,13 @@ End Class
 
 ''' <summary>
 ''' Client of the SAT's CFDI status service (SOAP 1.1, operation Consulta of
-''' ConsultaCFDIService). Its address comes from the setting SatConsultaUrl.
+''' ConsultaCFDIService). Its address is Glb_Url_ConsultaSat (setting SatConsultaUrl).
 ''' </summary>
 Public Module SAT_WSDL
 
     ''' <summary>Asks the status of the CFDI given as "id=..&amp;re=..&amp;rr=..&amp;tt=..".</summary>
     Public Function ConsultarEstatusCFDI(ByVal expresion As String) As SAT_ConsultaResult
-        Dim url = If(ConfigurationManager.AppSettings("SatConsultaUrl"), "https://consultaqr.facturaelectronica.sat.gob.mx/ConsultaCFDIService.svc")
+        Dim url = NetVariables.Glb_Url_ConsultaSat
         Dim sobre = "<s:Envelope xmlns:s=""http://schemas.xmlsoap.org/soap/envelope/""><s:Body>" &
             "<Consulta xmlns=""http://tempuri.org/""><expresionImpresa><![CDATA[?" & expresion & "]]></expresionImpresa></Consulta>" &
             "</s:Body></s:Envelope>"
