@@ -142,7 +142,7 @@ Partial Public Module Conexiones
         Dim peso As Double = 0
         For Each d As DataRow In dt.Rows
             cfdi.AgregaCartaPorteMercancia20(d("c_ClaveProdServ").ToString, "", d("Descripcion").ToString, CDbl(d("Cantidad")), d("c_ClaveUnidad").ToString,
-                                             d("UnidadVta").ToString, "", "", "", "", "", CDbl(d("PesoEnKg")), "", False, "", "", "")
+                                             d("UnidadVta").ToString, "", "", "", "", "", CDbl(d("PesoEnKg")), "0", False, "", "", "")
             peso += CDbl(d("PesoEnKg"))
         Next
         cfdi.AgregaCartaPorteMercanciasAutotransporteIdentificacionVehicular20(r("ConfigVehicular").ToString, r("PlacaVM").ToString, CInt(r("AnioModeloVM")))
