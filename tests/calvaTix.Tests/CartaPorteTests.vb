@@ -78,6 +78,66 @@ Public Class CartaPorteTests
         avisos.AddRange(AgregaMercancia(carga, "Refacciones de montacargas", "35"))
         Assert.True(2 = CInt(Programa.Valor("SELECT count(*) FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
         Assert.Equal(2, carga.dgvMercanciasMovimiento.Rows.Count)
+
+        ' Transport: the truck from the vehicle catalogue, its permit, insurance and weight.
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnTransporte.PerformClick()))
+        Dim transporte = Pestana(Of frmTransporte)(editor)
+        transporte.cbVehiculo.SelectedIndex = 0
+        transporte.cbTipoPermiso.SelectedValue = "TPAF01"
+        transporte.txtNumPermiso.Text = "SCT-778899"
+        transporte.cbConfigVehicular.SelectedValue = "C2"
+        transporte.txtPlaca.Text = "NLA1234"
+        transporte.txtAnio.Text = "2020"
+        transporte.txtAseguradora.Text = "Seguros Monterrey"
+        transporte.txtPoliza.Text = "POL-778899"
+        transporte.txtPrima.Text = "1500"
+        transporte.txtPeso.Text = "12"
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        Assert.True("NLA1234" = CStr(Programa.Valor("SELECT PlacaVM FROM ccp.Transporte WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+
+        ' Driver: a Mexican operator with licence and address.
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnOperador.PerformClick()))
+        Dim op = Pestana(Of frmOperador)(editor)
+        op.rbOperadorMexicano.Checked = True
+        op.cbTipoFiguraOperador.SelectedValue = "01;0"
+        op.txtRfcOperador.Text = "PEGJ800101AB1"
+        op.txtNombreOperador.Text = "JUAN"
+        op.txtApPaternoOperador.Text = "PEREZ"
+        op.txtApMaternoOperador.Text = "GARCIA"
+        op.txtNumLicenciaOperador.Text = "LFD0012345"
+        op.cbPaisOperador.SelectedValue = "MEX"
+        op.cbEstadoOperador.SelectedValue = "NLE"
+        op.cbMunicipioOperador.SelectedValue = "039"
+        op.cbLocalidadOperador.SelectedValue = "07"
+        op.cbCP.SelectedValue = "64000"
+        op.cbColoniaOperador.SelectedValue = "0001"
+        op.txtCalleOperador.Text = "Av. Industria"
+        op.txtNoExtOperador.Text = "100"
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        Assert.True("PEGJ800101AB1" = CStr(Programa.Valor("SELECT Rfc FROM ccp.Operador WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+
+        ' Finish, export and stamp.
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnFinalizar.PerformClick()))
+        Assert.True("TERMINADA" = CStr(Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+
+        ' Export: the save dialog gets the JSON's path.
+        Dim json = IO.Path.Combine(IO.Path.GetTempPath(), llave & ".json")
+        If IO.File.Exists(json) Then IO.File.Delete(json)
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnExportar.PerformClick(), json))
+        Assert.True(IO.File.Exists(json), String.Join(" | ", avisos))
+        Dim exportado = Newtonsoft.Json.Linq.JObject.Parse(IO.File.ReadAllText(json))
+        Assert.Equal(llave, exportado("LlaveGeneradaCartaPorte").ToString)
+
+        ' Back on the list, stamping the waybill seals it, which stops at Chilkat's licence check.
+        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+        Ctl(Of Button)(abc, "btnRefrescar").PerformClick()
+        Dim fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
+        fila.Selected = True
+        avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "btnTimbrar").PerformClick())
+        Assert.True(avisos.Any(Function(d) d.Contains("Unlock code is not valid")), String.Join(" | ", avisos))
+        Dim ruta = IO.Path.Combine(NetVariables.Glb_URL_COMPROBANTES, "V4", "EAGLE", "complementos", llave & ".xml")
+        Assert.Contains("cartaporte20:CartaPorte", IO.File.ReadAllText(ruta))
+        Assert.Equal("TERMINADA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
     End Sub
 
 End Class
