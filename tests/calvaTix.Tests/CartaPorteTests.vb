@@ -138,6 +138,58 @@ Public Class CartaPorteTests
         Dim ruta = IO.Path.Combine(NetVariables.Glb_URL_COMPROBANTES, "V4", "EAGLE", "complementos", llave & ".xml")
         Assert.Contains("cartaporte20:CartaPorte", IO.File.ReadAllText(ruta))
         Assert.Equal("TERMINADA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
+
+        ' Sealed by the test, the waybill's XML is stamped, its stamp stored, and its PDF shown.
+        CfdiTests.SellaConCsdDePrueba(ruta)
+        Dim tfd As String = ""
+        CfdiTests.ConDialogos(Sub() tfd = CfdiTimbrar.TimbrarXmlv40(False, ruta))
+        Assert.Contains("TimbreFiscalDigital", tfd)
+        Dim msg As String = ""
+        Assert.True(New CreacionCartaPorte.OperacionesController().GuardaTimbreFiscal(llave, IO.File.ReadAllText(ruta), tfd, msg), msg)
+        Ctl(Of Button)(abc, "btnRefrescar").PerformClick()
+        fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
+        Assert.Matches("^[0-9A-F-]{36}$", CStr(fila.Cells("ColTimbre").Value))
+        fila.Selected = True
+        avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "CmdPdf").PerformClick())
+        Dim reporte = Application.OpenForms.OfType(Of FrmReporte).Last()
+        Dim datos = CType(reporte.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim complemento = CType(datos.Database.Tables("dtDatosComplementoTraslado").DataSource, DataTable)
+        Assert.Equal(CStr(fila.Cells("ColTimbre").Value), complemento.Rows(0)("uuid"))
+        Assert.Equal("2.0", complemento.Rows(0)("versionComplemento"))
+        Assert.Equal(2, CType(datos.Database.Tables("dtMercancia").DataSource, DataTable).Rows.Count)
+        reporte.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnCampoObligatorioFaltanteSeRechazaConElMensajeDelParametro()
+        Dim abc = AbreListado()
+        CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Dim editor = EditorDe(abc)
+        Dim origen = Pestana(Of frmUbicacion)(editor)
+        LlenaUbicacion(origen, "NLE", "64000", "08:00", 0)
+        origen.txtCalle.Text = ""
+        origen.txtRfc.Text = "RFC-MALO"
+        Dim antes = CInt(Programa.Valor("SELECT count(*) FROM ccp.trasladoCartaPorteTab"))
+        Dim avisos = CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick())
+        Dim texto = String.Join(" | ", avisos)
+        Assert.Contains("Ingrese la calle", texto)
+        Assert.Contains("Ingrese un RFC válido", texto)
+        Assert.Equal(antes, CInt(Programa.Valor("SELECT count(*) FROM ccp.trasladoCartaPorteTab")))
+        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub UnaCartaPorteIncompletaNoSeTermina()
+        Dim abc = AbreListado()
+        CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Dim editor = EditorDe(abc)
+        LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "NLE", "64000", "08:00", 0)
+        CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick())
+        Dim llave = CStr(Programa.Valor("SELECT max(LlaveGeneradaCartaPorte) FROM ccp.trasladoCartaPorteTab"))
+        Dim avisos = CfdiTests.ConDialogos(Sub() editor.btnFinalizar.PerformClick())
+        Assert.True(avisos.Any(Function(d) d.Contains("Falta capturar: destino, mercancías, transporte, operador")), String.Join(" | ", avisos))
+        Assert.Equal("CAPTURA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
+        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
     End Sub
 
 End Class
