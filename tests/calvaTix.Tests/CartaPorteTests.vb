@@ -192,4 +192,33 @@ Public Class CartaPorteTests
         CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
     End Sub
 
+    <Fact>
+    Public Sub IncorporaMercanciasDeUnMovimientoDeInventario()
+        CfdiTests.PreparaCfdi()
+        Dim mov = "TX" & DateTime.Now.Ticks.ToString.Substring(8)
+        Programa.Valor("INSERT INTO movtosinvent (Movimiento, Id_Empresa, Id_Sucursal, Id_Sucursal1, Tipo, Folio, Estatus) VALUES (@p0, 'EAGLE', 'MATRIZ', 'SALTILLO', 'TRAENV', '77', 'ACTUALIZAD')", mov)
+        Programa.Valor("INSERT INTO movtosinventdet (Movimiento, Renglon, Id_Empresa, Articulo, Cantidad) VALUES (@p0, 1, 'EAGLE', 'MC-01', 3), (@p0, 2, 'EAGLE', 'MC-02', 1)", mov)
+        Dim llave = CStr(Programa.Valor("SELECT parcadllavecartaporte FROM ccp.UbicacionGuarda(parcadusuario => 'ADMIN', parcadempresaentorno => 'EAGLE', parbitesorigen => true)"))
+        Dim controlador As New CreacionCartaPorte.CartaPorteController(CStr(Programa.Valor("SELECT LlaveGeneradaTraslado FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), llave)
+
+        Dim dlg As New frmIncorporarMercanciasMovimientos(controlador)
+        Dim elegidos As List(Of String) = Nothing
+        AddHandler dlg.FinalizarSeleccion, Sub(ByRef movtos As List(Of String)) elegidos = movtos
+        dlg.Show()
+        dlg.cbTipoMovimiento.SelectedValue = "TRAENV"
+        dlg.txtFolio.Text = "77"
+        Ctl(Of Button)(dlg, "btnBuscar").PerformClick()
+        Dim tabla = CType(dlg.gridMovimientos.DataSource, DataTable)
+        Dim fila = tabla.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("Movimiento")) = mov)
+        fila("Incorporar") = True
+        Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
+        Assert.Equal({mov & ";TRAENV"}, elegidos)
+
+        Dim msg As String = ""
+        Assert.True(controlador.MovimientosRealizarImportacion(elegidos, msg), msg)
+        Dim lineas = controlador.MercanciasMovimiento()
+        Assert.Equal(2, lineas.Rows.Count)
+        Assert.Equal(3D, CDec(lineas.Rows(0)("Cantidad")))
+    End Sub
+
 End Class
