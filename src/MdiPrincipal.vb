@@ -86,6 +86,7 @@ Public Class MdiPrincipal
         Agrega(MnuReparto, "Reporte de Costos de Reparto", Sub() AbreForma(frmReparto))
         Agrega(MnuReparto, "Reporte de Periodos de Entrega", Sub() AbreForma(frmReportePeriodosEntrega))
         ' Carta Porte
+        Agrega(MnuCartaPorte, "Carta Porte", Sub() AbreForma(frmAbcCartaPorte))
         ' CFDI
         ' stock reports and kardex
         ' dashboards and purchasing

@@ -1,0 +1,224 @@
+''' <summary>
+''' Carta Porte: a waybill made through the forms as the program joins them (menu Carta Porte,
+''' Nuevo, the editor's tabs), finished, exported and taken to stamping; and the refusals of a
+''' missing required field and of finishing an incomplete waybill.
+''' </summary>
+Public Class CartaPorteTests
+
+    ''' <summary>A control of a form by its name (the designers declare some of them Private).</summary>
+    Private Shared Function Ctl(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True).Single(), T)
+    End Function
+
+    Private Shared Function AbreListado() As frmAbcCartaPorte
+        CfdiTests.PreparaCfdi()
+        Return CType(Programa.AbreDesdeMenu("Carta Porte", "Carta Porte"), frmAbcCartaPorte)
+    End Function
+
+    Private Shared Function EditorDe(ByVal abc As frmAbcCartaPorte) As frmPrincipalCartaPorte
+        Return abc.TabCreacion.Controls.OfType(Of frmPrincipalCartaPorte).Single()
+    End Function
+
+    Private Shared Function Pestana(Of T As Form)(ByVal editor As frmPrincipalCartaPorte) As T
+        Application.DoEvents()
+        Return editor.pnlForma.Controls.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>Fills a location tab: a company (moral person), the hour and km, the SAT address cascade.</summary>
+    Private Shared Sub LlenaUbicacion(ByVal u As frmUbicacion, ByVal estado As String, ByVal cp As String, ByVal hora As String, ByVal km As Integer)
+        u.rbPersonalizado.Checked = True
+        u.rbPersonaMoral.Checked = True
+        u.txtRfc.Text = "EEQ010101AB1"
+        u.txtNombre.Text = "EAGLE EQUIPOS"
+        u.txtRegimenFiscal.Text = "601"
+        u.txtCPDomicilioFiscal.Text = "64000"
+        u.dtFechaLlegadaSalida.Value = Date.Today
+        u.txtHoraLlegadaSalida.Text = hora
+        If km > 0 Then u.nupKmRecorridos.Value = km
+        u.cbPais.SelectedValue = "MEX"
+        u.cbEstado.SelectedValue = estado
+        u.cbCodigoPostal.SelectedValue = cp
+        u.txtCalle.Text = "Av. Industria"
+        u.txtNoExt.Text = "100"
+    End Sub
+
+    ''' <summary>One goods line typed on the goods tab (not from the catalogue), saved with the tab's button.</summary>
+    Private Shared Function AgregaMercancia(ByVal m As frmMercancia, ByVal descripcion As String, ByVal peso As String) As List(Of String)
+        Return CfdiTests.ConDialogos(Sub()
+                                         Ctl(Of Button)(m, "btnNuevo").PerformClick()
+                                         m.rbArticuloNoEnCatalogo.Checked = True
+                                         m.txtArticulo.Text = descripcion
+                                         m.txtClaveProdServ.Text = "24101500"
+                                         m.txtCantidad.Text = "1"
+                                         m.txtClaveUnidad.Text = "H87"
+                                         m.txtPeso.Text = peso
+                                         m.txtValor.Text = "10000"
+                                         Ctl(Of Button)(m, "btnGuardar").PerformClick()
+                                     End Sub)
+    End Function
+
+    <Fact>
+    Public Sub CreaTerminaYExportaUnaCartaPorteYLlegaAlTimbrado()
+        Dim abc = AbreListado()
+        Dim avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Dim editor = EditorDe(abc)
+        LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "NLE", "64000", "08:00", 0)
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        Dim llave = CStr(Programa.Valor("SELECT max(LlaveGeneradaCartaPorte) FROM ccp.trasladoCartaPorteTab"))
+        Assert.True(CBool(Programa.Valor("SELECT count(*) > 0 FROM ccp.Ubicaciones WHERE LlaveGeneradaCartaPorte = @p0 AND EsOrigen", llave)), String.Join(" | ", avisos))
+
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnDestino.PerformClick()))
+        LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "COA", "25000", "12:00", 85)
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        Assert.True(CBool(Programa.Valor("SELECT count(*) > 0 FROM ccp.Ubicaciones WHERE LlaveGeneradaCartaPorte = @p0 AND EsDestinoFinal", llave)), String.Join(" | ", avisos))
+
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnCarga.PerformClick()))
+        Dim carga = Pestana(Of frmMercancia)(editor)
+        avisos.AddRange(AgregaMercancia(carga, "Montacargas eléctrico", "1500"))
+        avisos.AddRange(AgregaMercancia(carga, "Refacciones de montacargas", "35"))
+        Assert.True(2 = CInt(Programa.Valor("SELECT count(*) FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+        Assert.Equal(2, carga.dgvMercanciasMovimiento.Rows.Count)
+
+        ' Transport: the truck from the vehicle catalogue, its permit, insurance and weight.
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnTransporte.PerformClick()))
+        Dim transporte = Pestana(Of frmTransporte)(editor)
+        transporte.cbVehiculo.SelectedIndex = 0
+        transporte.cbTipoPermiso.SelectedValue = "TPAF01"
+        transporte.txtNumPermiso.Text = "SCT-778899"
+        transporte.cbConfigVehicular.SelectedValue = "C2"
+        transporte.txtPlaca.Text = "NLA1234"
+        transporte.txtAnio.Text = "2020"
+        transporte.txtAseguradora.Text = "Seguros Monterrey"
+        transporte.txtPoliza.Text = "POL-778899"
+        transporte.txtPrima.Text = "1500"
+        transporte.txtPeso.Text = "12"
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        Assert.True("NLA1234" = CStr(Programa.Valor("SELECT PlacaVM FROM ccp.Transporte WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+
+        ' Driver: a Mexican operator with licence and address.
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnOperador.PerformClick()))
+        Dim op = Pestana(Of frmOperador)(editor)
+        op.rbOperadorMexicano.Checked = True
+        op.cbTipoFiguraOperador.SelectedValue = "01;0"
+        op.txtRfcOperador.Text = "PEGJ800101AB1"
+        op.txtNombreOperador.Text = "JUAN"
+        op.txtApPaternoOperador.Text = "PEREZ"
+        op.txtApMaternoOperador.Text = "GARCIA"
+        op.txtNumLicenciaOperador.Text = "LFD0012345"
+        op.cbPaisOperador.SelectedValue = "MEX"
+        op.cbEstadoOperador.SelectedValue = "NLE"
+        op.cbMunicipioOperador.SelectedValue = "039"
+        op.cbLocalidadOperador.SelectedValue = "07"
+        op.cbCP.SelectedValue = "64000"
+        op.cbColoniaOperador.SelectedValue = "0001"
+        op.txtCalleOperador.Text = "Av. Industria"
+        op.txtNoExtOperador.Text = "100"
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        Assert.True("PEGJ800101AB1" = CStr(Programa.Valor("SELECT Rfc FROM ccp.Operador WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+
+        ' Finish, export and stamp.
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnFinalizar.PerformClick()))
+        Assert.True("TERMINADA" = CStr(Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+
+        ' Export: the save dialog gets the JSON's path.
+        Dim json = IO.Path.Combine(IO.Path.GetTempPath(), llave & ".json")
+        If IO.File.Exists(json) Then IO.File.Delete(json)
+        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnExportar.PerformClick(), json))
+        Assert.True(IO.File.Exists(json), String.Join(" | ", avisos))
+        Dim exportado = Newtonsoft.Json.Linq.JObject.Parse(IO.File.ReadAllText(json))
+        Assert.Equal(llave, exportado("LlaveGeneradaCartaPorte").ToString)
+
+        ' Back on the list, stamping the waybill seals it, which stops at Chilkat's licence check.
+        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+        Ctl(Of Button)(abc, "btnRefrescar").PerformClick()
+        Dim fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
+        fila.Selected = True
+        avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "btnTimbrar").PerformClick())
+        Assert.True(avisos.Any(Function(d) d.Contains("Unlock code is not valid")), String.Join(" | ", avisos))
+        Dim ruta = IO.Path.Combine(NetVariables.Glb_URL_COMPROBANTES, "V4", "EAGLE", "complementos", llave & ".xml")
+        Assert.Contains("cartaporte20:CartaPorte", IO.File.ReadAllText(ruta))
+        Assert.Equal("TERMINADA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
+
+        ' Sealed by the test, the waybill's XML is stamped, its stamp stored, and its PDF shown.
+        CfdiTests.SellaConCsdDePrueba(ruta)
+        Dim tfd As String = ""
+        CfdiTests.ConDialogos(Sub() tfd = CfdiTimbrar.TimbrarXmlv40(False, ruta))
+        Assert.Contains("TimbreFiscalDigital", tfd)
+        Dim msg As String = ""
+        Assert.True(New CreacionCartaPorte.OperacionesController().GuardaTimbreFiscal(llave, IO.File.ReadAllText(ruta), tfd, msg), msg)
+        Ctl(Of Button)(abc, "btnRefrescar").PerformClick()
+        fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
+        Assert.Matches("^[0-9A-F-]{36}$", CStr(fila.Cells("ColTimbre").Value))
+        fila.Selected = True
+        avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "CmdPdf").PerformClick())
+        Dim reporte = Application.OpenForms.OfType(Of FrmReporte).Last()
+        Dim datos = CType(reporte.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim complemento = CType(datos.Database.Tables("dtDatosComplementoTraslado").DataSource, DataTable)
+        Assert.Equal(CStr(fila.Cells("ColTimbre").Value), complemento.Rows(0)("uuid"))
+        Assert.Equal("2.0", complemento.Rows(0)("versionComplemento"))
+        Assert.Equal(2, CType(datos.Database.Tables("dtMercancia").DataSource, DataTable).Rows.Count)
+        reporte.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnCampoObligatorioFaltanteSeRechazaConElMensajeDelParametro()
+        Dim abc = AbreListado()
+        CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Dim editor = EditorDe(abc)
+        Dim origen = Pestana(Of frmUbicacion)(editor)
+        LlenaUbicacion(origen, "NLE", "64000", "08:00", 0)
+        origen.txtCalle.Text = ""
+        origen.txtRfc.Text = "RFC-MALO"
+        Dim antes = CInt(Programa.Valor("SELECT count(*) FROM ccp.trasladoCartaPorteTab"))
+        Dim avisos = CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick())
+        Dim texto = String.Join(" | ", avisos)
+        Assert.Contains("Ingrese la calle", texto)
+        Assert.Contains("Ingrese un RFC válido", texto)
+        Assert.Equal(antes, CInt(Programa.Valor("SELECT count(*) FROM ccp.trasladoCartaPorteTab")))
+        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub UnaCartaPorteIncompletaNoSeTermina()
+        Dim abc = AbreListado()
+        CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Dim editor = EditorDe(abc)
+        LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "NLE", "64000", "08:00", 0)
+        CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick())
+        Dim llave = CStr(Programa.Valor("SELECT max(LlaveGeneradaCartaPorte) FROM ccp.trasladoCartaPorteTab"))
+        Dim avisos = CfdiTests.ConDialogos(Sub() editor.btnFinalizar.PerformClick())
+        Assert.True(avisos.Any(Function(d) d.Contains("Falta capturar: destino, mercancías, transporte, operador")), String.Join(" | ", avisos))
+        Assert.Equal("CAPTURA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
+        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+    End Sub
+
+    <Fact>
+    Public Sub IncorporaMercanciasDeUnMovimientoDeInventario()
+        CfdiTests.PreparaCfdi()
+        Dim mov = "TX" & DateTime.Now.Ticks.ToString.Substring(8)
+        Programa.Valor("INSERT INTO movtosinvent (Movimiento, Id_Empresa, Id_Sucursal, Id_Sucursal1, Tipo, Folio, Estatus) VALUES (@p0, 'EAGLE', 'MATRIZ', 'SALTILLO', 'TRAENV', '77', 'ACTUALIZAD')", mov)
+        Programa.Valor("INSERT INTO movtosinventdet (Movimiento, Renglon, Id_Empresa, Articulo, Cantidad) VALUES (@p0, 1, 'EAGLE', 'MC-01', 3), (@p0, 2, 'EAGLE', 'MC-02', 1)", mov)
+        Dim llave = CStr(Programa.Valor("SELECT parcadllavecartaporte FROM ccp.UbicacionGuarda(parcadusuario => 'ADMIN', parcadempresaentorno => 'EAGLE', parbitesorigen => true)"))
+        Dim controlador As New CreacionCartaPorte.CartaPorteController(CStr(Programa.Valor("SELECT LlaveGeneradaTraslado FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), llave)
+
+        Dim dlg As New frmIncorporarMercanciasMovimientos(controlador)
+        Dim elegidos As List(Of String) = Nothing
+        AddHandler dlg.FinalizarSeleccion, Sub(ByRef movtos As List(Of String)) elegidos = movtos
+        dlg.Show()
+        dlg.cbTipoMovimiento.SelectedValue = "TRAENV"
+        dlg.txtFolio.Text = "77"
+        Ctl(Of Button)(dlg, "btnBuscar").PerformClick()
+        Dim tabla = CType(dlg.gridMovimientos.DataSource, DataTable)
+        Dim fila = tabla.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("Movimiento")) = mov)
+        fila("Incorporar") = True
+        Ctl(Of Button)(dlg, "btnAceptar").PerformClick()
+        Assert.Equal({mov & ";TRAENV"}, elegidos)
+
+        Dim msg As String = ""
+        Assert.True(controlador.MovimientosRealizarImportacion(elegidos, msg), msg)
+        Dim lineas = controlador.MercanciasMovimiento()
+        Assert.Equal(2, lineas.Rows.Count)
+        Assert.Equal(3D, CDec(lineas.Rows(0)("Cantidad")))
+    End Sub
+
+End Class
