@@ -218,7 +218,7 @@ L99:
         End If
     End Sub
 
-    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         Dim iRow As Integer = e.RowIndex
 
         ' A header double-click gives a negative row index and is ignored.

@@ -382,7 +382,7 @@ L0:
         End If
     End Sub
 
-    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         Dim n = e.RowIndex
         If n < 0 Then Exit Sub
         If Grid.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLPEDIDA" And Grid.CurrentCell.RowIndex <= Grid.Rows.Count - 1 And Grid.Rows.Count >= 1 Then

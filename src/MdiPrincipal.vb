@@ -66,6 +66,23 @@ Public Class MdiPrincipal
         ' Carta Porte
         ' CFDI
         ' stock reports and kardex
+        Agrega(MnuReportes, "Análisis de inventarios", Sub() AbreForma(FrmAnalisisInventarios))
+        Agrega(MnuReportes, "Artículos en tránsito", Sub() AbreForma(FrmArticulosEnTransito))
+        Agrega(MnuReportes, "Artículos de lento movimiento", Sub() AbreForma(FrmArticulosLentoMvto))
+        Agrega(MnuReportes, "Artículos sin movimiento", Sub() AbreForma(FrmArticulosSinMovto))
+        Agrega(MnuReportes, "Máximos y mínimos", Sub() AbreForma(FrmMaxMin))
+        Agrega(MnuReportes, "Existencias de artículos sin inventario", Sub() AbreForma(frmExistenciasSinInv))
+        Agrega(MnuReportes, "Existencias por pedimento", Sub() AbreForma(frmExistenciasxPedimento))
+        Agrega(MnuReportes, "Existencias por sucursal", Sub() AbreForma(frmExistenciasxSucxPedimento))
+        Agrega(MnuReportes, "Artículos de pedidos rezagados", Sub() AbreForma(frmInvArtPedResagados))
+        Agrega(MnuReportes, "Kardex del artículo", Sub() AbreForma(frmKardex))
+        Agrega(MnuReportes, "Kardex valorizado del artículo", Sub() AbreForma(frmKardexPorArticulo))
+        Agrega(MnuReportes, "Kardex por pedimento", Sub() AbreForma(frmKardexPedimentoArticulo))
+        Agrega(MnuReportes, "Monitor de costos", Sub() AbreForma(frmMonitorCostos))
+        Agrega(MnuReportes, "Bitácora de pipas", Sub() AbreForma(FrmBitacoraPipas))
+        Agrega(MnuReportes, "Recalcular saldos de inventario", Sub() AbreForma(FrmRecalculaSaldosInv))
+        Agrega(MnuReportes, "Traspasar saldos de inventario", Sub() AbreForma(FrmTraspasaSaldos))
+        Agrega(MnuReportes, "Reproceso de existencias", Sub() AbreForma(frmReprocesoExistencias))
         ' dashboards and purchasing
         ' CRM
         ' workshop, gifts, document control

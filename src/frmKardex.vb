@@ -331,7 +331,7 @@ L0:
         txtArticulo_LostFocus(sender, e)
     End Sub
 
-    Private Sub CmbEjercicio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbEjercicio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbEjercicio.LostFocus
         If Not IsNumeric(CmbEjercicio.Text) Then CmbEjercicio.Text = Year(Today())
     End Sub
 

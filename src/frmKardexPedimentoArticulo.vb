@@ -436,11 +436,11 @@ L0:
 
     End Sub
 
-    Private Sub CmbEjercicio_LostFocus(sender As Object, e As EventArgs)
+    Private Sub CmbEjercicio_LostFocus(sender As Object, e As EventArgs) Handles CmbEjercicio.LostFocus
         If Not IsNumeric(CmbEjercicio.Text) Then CmbEjercicio.Text = Year(Date.Today)
     End Sub
 
-    Private Sub ChkMensual_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ChkMensual_CheckedChanged(sender As Object, e As EventArgs) Handles ChkMensual.CheckedChanged
 
     End Sub
 

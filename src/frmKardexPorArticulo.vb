@@ -595,7 +595,7 @@ L0:
         Call txtArticulo_LostFocus(sender, e)
     End Sub
 
-    Private Sub CmbEjercicio_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbEjercicio_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbEjercicio.LostFocus
         If IsNumeric(CmbEjercicio.Text) = False Then
             CmbEjercicio.Text = Year(Date.Today)
         End If

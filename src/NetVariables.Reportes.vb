@@ -1,0 +1,7 @@
+''' <summary>Globals of the stock reports and stock maintenance (part Reportes).</summary>
+Partial Module NetVariables
+
+    ''' <summary>Set by frmReprocesoExistencias when it rebuilt the stock.</summary>
+    Public ActualizoExistencias As Boolean
+
+End Module
