@@ -1,0 +1,668 @@
+-- Part Reportes (issues 13 and 14): stock reports, kardex, stock maintenance, service dashboards,
+-- purchasing management. Tables that other parts also create are made with CREATE TABLE IF NOT
+-- EXISTS and completed with ADD COLUMN IF NOT EXISTS, so the merged db/ applies in name order.
+
+-- ---------------------------------------------------------------------------------------------
+-- Tables shared with the warehouse, invoicing, workshop and article parts (columns this part reads)
+-- ---------------------------------------------------------------------------------------------
+CREATE TABLE IF NOT EXISTS alm.Articulos (
+    Articulo citext,
+    Codigo citext,
+    Nombre citext,
+    Division citext,
+    Depto citext,
+    Familia citext,
+    Marca citext,
+    Estatus citext,
+    Inventariable integer,
+    Arancel citext,
+    CodBarra_A1 citext,
+    UnidadVta citext,
+    Unidad_Empaque citext,
+    Capacidad_Operacion numeric(18,4),
+    Unidad_Operacion citext
+);
+ALTER TABLE alm.Articulos
+    ADD COLUMN IF NOT EXISTS Articulo citext,
+    ADD COLUMN IF NOT EXISTS Codigo citext,
+    ADD COLUMN IF NOT EXISTS Nombre citext,
+    ADD COLUMN IF NOT EXISTS Division citext,
+    ADD COLUMN IF NOT EXISTS Depto citext,
+    ADD COLUMN IF NOT EXISTS Familia citext,
+    ADD COLUMN IF NOT EXISTS Marca citext,
+    ADD COLUMN IF NOT EXISTS Estatus citext,
+    ADD COLUMN IF NOT EXISTS Inventariable integer,
+    ADD COLUMN IF NOT EXISTS Arancel citext,
+    ADD COLUMN IF NOT EXISTS CodBarra_A1 citext,
+    ADD COLUMN IF NOT EXISTS UnidadVta citext,
+    ADD COLUMN IF NOT EXISTS Unidad_Empaque citext,
+    ADD COLUMN IF NOT EXISTS Capacidad_Operacion numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Unidad_Operacion citext;
+CREATE TABLE IF NOT EXISTS alm.Divisiones (
+    Division citext,
+    Nombre citext
+);
+ALTER TABLE alm.Divisiones
+    ADD COLUMN IF NOT EXISTS Division citext,
+    ADD COLUMN IF NOT EXISTS Nombre citext;
+CREATE TABLE IF NOT EXISTS alm.Departamentos (
+    Depto citext,
+    Division citext,
+    Nombre citext
+);
+ALTER TABLE alm.Departamentos
+    ADD COLUMN IF NOT EXISTS Depto citext,
+    ADD COLUMN IF NOT EXISTS Division citext,
+    ADD COLUMN IF NOT EXISTS Nombre citext;
+CREATE TABLE IF NOT EXISTS alm.Familias (
+    Familia citext,
+    Division citext,
+    Depto citext,
+    Nombre citext
+);
+ALTER TABLE alm.Familias
+    ADD COLUMN IF NOT EXISTS Familia citext,
+    ADD COLUMN IF NOT EXISTS Division citext,
+    ADD COLUMN IF NOT EXISTS Depto citext,
+    ADD COLUMN IF NOT EXISTS Nombre citext;
+CREATE TABLE IF NOT EXISTS alm.Marcas (
+    Marca citext,
+    Nombre citext,
+    Tipo citext
+);
+ALTER TABLE alm.Marcas
+    ADD COLUMN IF NOT EXISTS Marca citext,
+    ADD COLUMN IF NOT EXISTS Nombre citext,
+    ADD COLUMN IF NOT EXISTS Tipo citext;
+CREATE TABLE IF NOT EXISTS MovtosInvent (
+    Movimiento citext,
+    Id_Empresa citext,
+    Id_Sucursal citext,
+    Id_Sucursal1 citext,
+    Cve_Sucursal1 citext,
+    Tipo citext,
+    TipoFactura citext,
+    Folio integer,
+    Estatus citext,
+    Fecha timestamp,
+    Movimiento1 citext,
+    Pedido1 citext,
+    Referencia citext,
+    NumeroFactura citext,
+    Autonumsuc citext,
+    Folio_Recosteo citext,
+    Proveedor citext,
+    Coment1 citext,
+    Coment2 citext,
+    TCambio numeric(18,4),
+    Renglones integer,
+    CantArt numeric(18,4),
+    Costo numeric(18,4),
+    IvaCosto numeric(18,4),
+    Fum timestamp,
+    Id_Usuario citext
+);
+ALTER TABLE MovtosInvent
+    ADD COLUMN IF NOT EXISTS Movimiento citext,
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext,
+    ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext,
+    ADD COLUMN IF NOT EXISTS Tipo citext,
+    ADD COLUMN IF NOT EXISTS TipoFactura citext,
+    ADD COLUMN IF NOT EXISTS Folio integer,
+    ADD COLUMN IF NOT EXISTS Estatus citext,
+    ADD COLUMN IF NOT EXISTS Fecha timestamp,
+    ADD COLUMN IF NOT EXISTS Movimiento1 citext,
+    ADD COLUMN IF NOT EXISTS Pedido1 citext,
+    ADD COLUMN IF NOT EXISTS Referencia citext,
+    ADD COLUMN IF NOT EXISTS NumeroFactura citext,
+    ADD COLUMN IF NOT EXISTS Autonumsuc citext,
+    ADD COLUMN IF NOT EXISTS Folio_Recosteo citext,
+    ADD COLUMN IF NOT EXISTS Proveedor citext,
+    ADD COLUMN IF NOT EXISTS Coment1 citext,
+    ADD COLUMN IF NOT EXISTS Coment2 citext,
+    ADD COLUMN IF NOT EXISTS TCambio numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Renglones integer,
+    ADD COLUMN IF NOT EXISTS CantArt numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Costo numeric(18,4),
+    ADD COLUMN IF NOT EXISTS IvaCosto numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Fum timestamp,
+    ADD COLUMN IF NOT EXISTS Id_Usuario citext;
+CREATE TABLE IF NOT EXISTS MovtosInventDet (
+    Movimiento citext,
+    Renglon integer,
+    Id_Empresa citext,
+    Id_Sucursal citext,
+    Cve_Sucursal citext,
+    Id_Sucursal1 citext,
+    Cve_Sucursal1 citext,
+    Articulo citext,
+    Cantidad numeric(18,4),
+    Entrada numeric(18,4),
+    Salida numeric(18,4),
+    CostoNeto numeric(18,4),
+    CostoProm numeric(18,4),
+    Pedida numeric(18,4),
+    Pendiente numeric(18,4),
+    Iva numeric(18,4),
+    Pedido citext,
+    Poliza citext,
+    CPoliza citext,
+    Fum timestamp,
+    Id_Usuario citext
+);
+ALTER TABLE MovtosInventDet
+    ADD COLUMN IF NOT EXISTS Movimiento citext,
+    ADD COLUMN IF NOT EXISTS Renglon integer,
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS Cve_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext,
+    ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext,
+    ADD COLUMN IF NOT EXISTS Articulo citext,
+    ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Entrada numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Salida numeric(18,4),
+    ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4),
+    ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Pedida numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Iva numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Pedido citext,
+    ADD COLUMN IF NOT EXISTS Poliza citext,
+    ADD COLUMN IF NOT EXISTS CPoliza citext,
+    ADD COLUMN IF NOT EXISTS Fum timestamp,
+    ADD COLUMN IF NOT EXISTS Id_Usuario citext;
+CREATE TABLE IF NOT EXISTS Existencias (
+    Id_Empresa citext,
+    Tienda citext,
+    Articulo citext,
+    Existencia numeric(18,4),
+    Disponible numeric(18,4),
+    CostoUltimo numeric(18,4),
+    CostoProm numeric(18,4),
+    Arancel citext
+);
+ALTER TABLE Existencias
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Tienda citext,
+    ADD COLUMN IF NOT EXISTS Articulo citext,
+    ADD COLUMN IF NOT EXISTS Existencia numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Disponible numeric(18,4),
+    ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4),
+    ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Arancel citext;
+CREATE TABLE IF NOT EXISTS Facturas (
+    Movimiento citext,
+    Id_Empresa citext,
+    Id_Sucursal citext,
+    TipoDocto citext,
+    Estatus citext,
+    Id_Cliente citext,
+    Fecha timestamp,
+    Folio integer
+);
+ALTER TABLE Facturas
+    ADD COLUMN IF NOT EXISTS Movimiento citext,
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS TipoDocto citext,
+    ADD COLUMN IF NOT EXISTS Estatus citext,
+    ADD COLUMN IF NOT EXISTS Id_Cliente citext,
+    ADD COLUMN IF NOT EXISTS Fecha timestamp,
+    ADD COLUMN IF NOT EXISTS Folio integer;
+CREATE TABLE IF NOT EXISTS FacturasDet (
+    Movimiento citext,
+    Renglon integer,
+    Articulo citext,
+    Cantidad numeric(18,4)
+);
+ALTER TABLE FacturasDet
+    ADD COLUMN IF NOT EXISTS Movimiento citext,
+    ADD COLUMN IF NOT EXISTS Renglon integer,
+    ADD COLUMN IF NOT EXISTS Articulo citext,
+    ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4);
+CREATE TABLE IF NOT EXISTS PedidosTaller (
+    Pedido citext,
+    Tipo citext,
+    Estatus citext,
+    Id_Empresa citext,
+    Id_Sucursal citext,
+    Fecha timestamp
+);
+ALTER TABLE PedidosTaller
+    ADD COLUMN IF NOT EXISTS Pedido citext,
+    ADD COLUMN IF NOT EXISTS Tipo citext,
+    ADD COLUMN IF NOT EXISTS Estatus citext,
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS Fecha timestamp;
+CREATE TABLE IF NOT EXISTS PedidosTallerDet (
+    Pedido citext,
+    Renglon integer,
+    Articulo citext,
+    Pedida numeric(18,4)
+);
+ALTER TABLE PedidosTallerDet
+    ADD COLUMN IF NOT EXISTS Pedido citext,
+    ADD COLUMN IF NOT EXISTS Renglon integer,
+    ADD COLUMN IF NOT EXISTS Articulo citext,
+    ADD COLUMN IF NOT EXISTS Pedida numeric(18,4);
+CREATE TABLE IF NOT EXISTS Pedidos (
+    Pedido citext,
+    Id_Empresa citext,
+    Id_Sucursal citext,
+    Fecha timestamp,
+    Estatus citext,
+    Observ1 citext,
+    ServicioTaller citext,
+    Proveedor citext
+);
+ALTER TABLE Pedidos
+    ADD COLUMN IF NOT EXISTS Pedido citext,
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS Fecha timestamp,
+    ADD COLUMN IF NOT EXISTS Estatus citext,
+    ADD COLUMN IF NOT EXISTS Observ1 citext,
+    ADD COLUMN IF NOT EXISTS ServicioTaller citext,
+    ADD COLUMN IF NOT EXISTS Proveedor citext;
+CREATE TABLE IF NOT EXISTS PedidosDet (
+    Pedido citext,
+    Renglon integer,
+    Id_Empresa citext,
+    Id_Sucursal citext,
+    Articulo citext,
+    Pedida numeric(18,4),
+    Recibida numeric(18,4),
+    CantPendiente numeric(18,4),
+    Costo numeric(18,4)
+);
+ALTER TABLE PedidosDet
+    ADD COLUMN IF NOT EXISTS Pedido citext,
+    ADD COLUMN IF NOT EXISTS Renglon integer,
+    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
+    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
+    ADD COLUMN IF NOT EXISTS Articulo citext,
+    ADD COLUMN IF NOT EXISTS Pedida numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Recibida numeric(18,4),
+    ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4),
+    ADD COLUMN IF NOT EXISTS Costo numeric(18,4);
+
+-- ---------------------------------------------------------------------------------------------
+-- Tables of this part
+-- ---------------------------------------------------------------------------------------------
+-- Lines of movements that carry a customs entry (pedimento).
+CREATE TABLE IF NOT EXISTS MovtosInventDetPedimento (
+    Movimiento citext NOT NULL,
+    Renglon integer NOT NULL DEFAULT 1,
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL,
+    Pedimento citext NOT NULL,
+    Articulo citext NOT NULL,
+    Entrada numeric(18,4) NOT NULL DEFAULT 0,
+    Salida numeric(18,4) NOT NULL DEFAULT 0,
+    CostoNeto numeric(18,4) NOT NULL DEFAULT 0,
+    CostoProm numeric(18,4) NOT NULL DEFAULT 0
+);
+
+CREATE TABLE IF NOT EXISTS ExistenciasxPedimento (
+    Pedimento citext NOT NULL,
+    Articulo citext NOT NULL,
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL,
+    Existencia numeric(18,4) NOT NULL DEFAULT 0,
+    CostoUltimo numeric(18,4) NOT NULL DEFAULT 0,
+    CostoProm numeric(18,4) NOT NULL DEFAULT 0,
+    Arancel citext NOT NULL DEFAULT ''
+);
+
+-- Articles kept outside the inventory (services, consumables) and their own stock and movements.
+CREATE TABLE IF NOT EXISTS ArticulosSinInv (
+    Articulo citext PRIMARY KEY,
+    Codigo citext NOT NULL DEFAULT '',
+    Nombre citext NOT NULL DEFAULT '',
+    Division citext NOT NULL DEFAULT '',
+    Depto citext NOT NULL DEFAULT '',
+    Familia citext NOT NULL DEFAULT '',
+    Marca citext NOT NULL DEFAULT '',
+    Arancel citext NOT NULL DEFAULT '',
+    Estatus citext NOT NULL DEFAULT 'ACTIVO',
+    UnidadVta citext NOT NULL DEFAULT 'PZA',
+    Unidad_Operacion citext NOT NULL DEFAULT '',
+    Capacidad_Operacion numeric(18,4) NOT NULL DEFAULT 0
+);
+CREATE TABLE IF NOT EXISTS ExistenciasSinInv (
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL,
+    Articulo citext NOT NULL,
+    Existencia numeric(18,4) NOT NULL DEFAULT 0,
+    CostoUltimo numeric(18,4) NOT NULL DEFAULT 0,
+    CostoProm numeric(18,4) NOT NULL DEFAULT 0,
+    Arancel citext NOT NULL DEFAULT ''
+);
+CREATE TABLE IF NOT EXISTS MovtosSinInv (
+    Movimiento citext PRIMARY KEY,
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL,
+    Tipo citext NOT NULL,
+    Folio integer NOT NULL DEFAULT 0,
+    Estatus citext NOT NULL DEFAULT 'Actualizad',
+    Fecha timestamp NOT NULL
+);
+CREATE TABLE IF NOT EXISTS MovtosSinInvDet (
+    Movimiento citext NOT NULL,
+    Renglon integer NOT NULL DEFAULT 1,
+    Articulo citext NOT NULL,
+    Entrada numeric(18,4) NOT NULL DEFAULT 0,
+    Salida numeric(18,4) NOT NULL DEFAULT 0
+);
+
+-- Tanker receipts: weighings, API gravity, litres and a photo.
+CREATE TABLE IF NOT EXISTS BitacoraPipas (
+    Id_Bitacora integer PRIMARY KEY,
+    Id_Empresa citext NOT NULL DEFAULT '',
+    Fecha timestamp,
+    Articulo citext NOT NULL DEFAULT '',
+    Descripcion citext NOT NULL DEFAULT '',
+    LtsFactura numeric(18,4) DEFAULT 0,
+    Pesada1 numeric(18,4) DEFAULT 0,
+    Pesada2 numeric(18,4) DEFAULT 0,
+    PesadoNeto numeric(18,4) DEFAULT 0,
+    GradosApi numeric(18,4) DEFAULT 0,
+    Gravedad numeric(18,4) DEFAULT 0,
+    LtsCalculados numeric(18,4) DEFAULT 0,
+    LtsFisicos numeric(18,4) DEFAULT 0,
+    DifCalvsFac numeric(18,4) DEFAULT 0,
+    DifCalvsFis numeric(18,4) DEFAULT 0,
+    Imagen bytea,
+    RecPed citext NOT NULL DEFAULT '',
+    Transporte citext NOT NULL DEFAULT '',
+    Estatus integer NOT NULL DEFAULT 1,
+    Fum timestamp,
+    Id_Usuario citext NOT NULL DEFAULT ''
+);
+
+-- Names the older forms read without schema, when no other part made them: views over the
+-- catalogues (each company sees every article and catalogue row).
+DO $$
+BEGIN
+    IF to_regclass('public.sucursales') IS NULL THEN
+        CREATE VIEW Sucursales AS SELECT Id_Empresa, Id_Sucursal, Clave, Nombre FROM Gob_Rel_DirEmpSuc;
+    END IF;
+    IF to_regclass('public.articulos') IS NULL THEN
+        CREATE VIEW Articulos AS SELECT A.*, E.Id_Empresa FROM alm.Articulos A CROSS JOIN Gob_Empresas E;
+    END IF;
+    IF to_regclass('public.divisiones') IS NULL THEN
+        CREATE VIEW Divisiones AS SELECT D.Division, D.Nombre, E.Id_Empresa FROM alm.Divisiones D CROSS JOIN Gob_Empresas E;
+    END IF;
+    IF to_regclass('public.deptos') IS NULL THEN
+        CREATE VIEW Deptos AS SELECT D.Depto, D.Division, D.Nombre, E.Id_Empresa FROM alm.Departamentos D CROSS JOIN Gob_Empresas E;
+    END IF;
+    IF to_regclass('public.familias') IS NULL THEN
+        CREATE VIEW Familias AS SELECT F.Familia, F.Division, F.Depto, F.Nombre, E.Id_Empresa FROM alm.Familias F CROSS JOIN Gob_Empresas E;
+    END IF;
+END $$;
+
+-- ---------------------------------------------------------------------------------------------
+-- Stored procedures of the stock reports and kardex (PostgreSQL functions, T-SQL names)
+-- ---------------------------------------------------------------------------------------------
+-- Kardex rows of an article ('0' = all) in a branch ('0' = all) between two dates.
+CREATE OR REPLACE FUNCTION RPT_SP_KARDEX(id_empresa citext, articulo citext, fechaini text, fechafin text, id_sucursal citext DEFAULT '0')
+RETURNS TABLE (Fecha timestamp, Articulo citext, Nombre citext, Division citext, Depto citext, Familia citext, Movimiento citext,
+               UnidadVta citext, Tipo citext, Folio citext, Referencia citext, Movimiento1 citext, Id_Sucursal citext, Autonumsuc citext,
+               Coment1 citext, Coment2 citext, TCambio numeric, NumeroFactura citext, Estatus citext, Fum timestamp,
+               Entrada numeric, Salida numeric, CostoNeto numeric, Debe numeric, Haber numeric, CostoProm numeric, Id_Usuario citext)
+LANGUAGE sql AS $$
+    SELECT MI.Fecha, MID.Articulo, A.Nombre, COALESCE(A.Division, ''), COALESCE(A.Depto, ''), COALESCE(A.Familia, ''), MI.Movimiento,
+           COALESCE(A.UnidadVta, ''), MI.Tipo, COALESCE(MI.Folio::text, '')::citext, COALESCE(MI.Referencia, ''), COALESCE(MI.Movimiento1, ''),
+           MID.Id_Sucursal, COALESCE(MI.Autonumsuc, ''), COALESCE(MI.Coment1, ''), COALESCE(MI.Coment2, ''), COALESCE(MI.TCambio, 1),
+           COALESCE(MI.NumeroFactura, ''), MI.Estatus, COALESCE(MI.Fum, MI.Fecha),
+           COALESCE(MID.Entrada, 0), COALESCE(MID.Salida, 0), COALESCE(MID.CostoNeto, 0),
+           COALESCE(MID.Entrada, 0) * COALESCE(MID.CostoNeto, 0), COALESCE(MID.Salida, 0) * COALESCE(MID.CostoNeto, 0),
+           COALESCE(MID.CostoProm, 0), COALESCE(MI.Id_Usuario, '')
+    FROM MovtosInvent MI
+    INNER JOIN MovtosInventDet MID ON MI.Movimiento = MID.Movimiento AND MI.Id_Empresa = MID.Id_Empresa
+    INNER JOIN alm.Articulos A ON A.Articulo = MID.Articulo
+    WHERE MI.Id_Empresa = $1
+      AND ($2 = '0' OR MID.Articulo = $2)
+      AND ($5 = '0' OR MID.Id_Sucursal = $5)
+      AND MI.Fecha >= $3::timestamp AND MI.Fecha <= $4::timestamp
+    ORDER BY MI.Fecha, MI.Movimiento
+$$;
+
+-- Average cost in Existencias against the kardex's, movement by movement.
+CREATE OR REPLACE FUNCTION RPT_SP_MonitorCostos(id_empresa citext, articulo citext, id_sucursal citext DEFAULT '0')
+RETURNS TABLE (Id_Sucursal citext, Articulo citext, Fecha timestamp, Tipo citext, Movimiento citext, Exist_Inicial numeric,
+               Entrada numeric, Salida numeric, Exist_Final numeric, Exist_Actual numeric, CPExistencia numeric, CPKardex numeric,
+               CostoUltimo numeric, CP_Variacion numeric)
+LANGUAGE sql AS $$
+    SELECT K.Id_Sucursal, K.Articulo, K.Fecha, K.Tipo, K.Movimiento, K.Exist_Final - K.Entrada + K.Salida, K.Entrada, K.Salida, K.Exist_Final,
+           COALESCE(E.Existencia, 0), COALESCE(E.CostoProm, 0), K.CostoProm, COALESCE(E.CostoUltimo, 0), COALESCE(E.CostoProm, 0) - K.CostoProm
+    FROM (SELECT MID.Id_Sucursal, MID.Articulo, MI.Fecha, MI.Tipo, MI.Movimiento, MI.Id_Empresa,
+                 COALESCE(MID.Entrada, 0) AS Entrada, COALESCE(MID.Salida, 0) AS Salida, COALESCE(MID.CostoProm, 0) AS CostoProm,
+                 SUM(COALESCE(MID.Entrada, 0) - COALESCE(MID.Salida, 0)) OVER (PARTITION BY MID.Id_Sucursal, MID.Articulo ORDER BY MI.Fecha, MI.Movimiento) AS Exist_Final
+          FROM MovtosInvent MI INNER JOIN MovtosInventDet MID ON MI.Movimiento = MID.Movimiento AND MI.Id_Empresa = MID.Id_Empresa
+          WHERE MI.Id_Empresa = $1 AND MI.Estatus = 'Actualizad' AND ($2 = '0' OR MID.Articulo = $2) AND ($3 = '0' OR MID.Id_Sucursal = $3)) K
+    LEFT JOIN Gob_Rel_DirEmpSuc S ON S.Id_Empresa = K.Id_Empresa AND S.Id_Sucursal = K.Id_Sucursal
+    LEFT JOIN Existencias E ON E.Id_Empresa = K.Id_Empresa AND E.Tienda = S.Clave AND E.Articulo = K.Articulo
+    ORDER BY K.Id_Sucursal, K.Articulo, K.Fecha, K.Movimiento
+$$;
+
+-- Stock of a branch with the last entry and exit of each article (base of the slow-moving lists).
+CREATE OR REPLACE FUNCTION reportes_existencias_ult_movtos(p_empresa citext, p_sucursal citext, p_sdk citext, p_filtro citext,
+                                                           p_division citext, p_depto citext, p_familia citext)
+RETURNS TABLE (Id_Sucursal citext, Arancel citext, Articulo citext, Nombre citext, Division citext, Depto citext, UnidadVta citext,
+               Familia citext, Existencia numeric, CostoUltimo numeric, CostoProm numeric, FecUltEntrada timestamp, UltEntrada citext,
+               FecUltSalida timestamp, UltSalida citext)
+LANGUAGE sql AS $$
+    SELECT S.Id_Sucursal, COALESCE(E.Arancel, ''), A.Articulo, A.Nombre,
+           COALESCE((SELECT D.Nombre FROM alm.Divisiones D WHERE D.Division = A.Division), ''),
+           COALESCE((SELECT D.Nombre FROM alm.Departamentos D WHERE D.Depto = A.Depto), ''),
+           COALESCE(A.UnidadVta, ''),
+           COALESCE((SELECT F.Nombre FROM alm.Familias F WHERE F.Familia = A.Familia), ''),
+           COALESCE(E.Existencia, 0), COALESCE(E.CostoUltimo, 0), COALESCE(E.CostoProm, 0),
+           UE.Fecha, COALESCE(UE.Movimiento || '-' || UE.Tipo || '-' || UE.Folio, '---------')::citext,
+           US.Fecha, COALESCE(US.Movimiento || '-' || US.Tipo || '-' || US.Folio, '---------')::citext
+    FROM Existencias E
+    INNER JOIN Gob_Rel_DirEmpSuc S ON S.Id_Empresa = E.Id_Empresa AND S.Clave = E.Tienda
+    INNER JOIN alm.Articulos A ON A.Articulo = E.Articulo
+    LEFT JOIN LATERAL (SELECT M.Movimiento, M.Tipo, M.Folio, M.Fecha FROM MovtosInvent M INNER JOIN MovtosInventDet D ON D.Movimiento = M.Movimiento
+                       WHERE M.Id_Empresa = E.Id_Empresa AND D.Id_Sucursal = S.Id_Sucursal AND D.Articulo = E.Articulo
+                         AND D.Entrada > 0 AND M.Estatus = 'Actualizad' ORDER BY M.Fecha DESC LIMIT 1) UE ON true
+    LEFT JOIN LATERAL (SELECT M.Movimiento, M.Tipo, M.Folio, M.Fecha FROM MovtosInvent M INNER JOIN MovtosInventDet D ON D.Movimiento = M.Movimiento
+                       WHERE M.Id_Empresa = E.Id_Empresa AND D.Id_Sucursal = S.Id_Sucursal AND D.Articulo = E.Articulo
+                         AND D.Salida > 0 AND M.Estatus = 'Actualizad' ORDER BY M.Fecha DESC LIMIT 1) US ON true
+    WHERE E.Id_Empresa = p_empresa AND COALESCE(E.Existencia, 0) > 0
+      AND (p_sucursal = '0' OR S.Id_Sucursal = p_sucursal)
+      AND (p_sdk = '0' OR A.Articulo LIKE '%' || p_sdk || '%')
+      AND (COALESCE(p_filtro, '') = '' OR A.Nombre LIKE '%' || p_filtro || '%')
+      AND (p_division = '0' OR A.Division = p_division OR A.Division IN (SELECT D.Division FROM alm.Divisiones D WHERE D.Nombre = p_division))
+      AND (p_depto = '0' OR A.Depto = p_depto OR A.Depto IN (SELECT D.Depto FROM alm.Departamentos D WHERE D.Nombre = p_depto))
+      AND (p_familia = '0' OR A.Familia = p_familia OR A.Familia IN (SELECT F.Familia FROM alm.Familias F WHERE F.Nombre = p_familia))
+$$;
+
+-- Slow-moving articles: stock whose last exit (or, with none, last entry) is at least Dias days
+-- before the pivot date. Dates come back as dd-mm-yyyy text.
+CREATE OR REPLACE FUNCTION ALM_SP_RPT_ART_LENTO_MOVTO(id_empresa citext, id_sucursal citext DEFAULT '0', codigosdk citext DEFAULT '0',
+                                                      filtro citext DEFAULT '', division citext DEFAULT '0', depto citext DEFAULT '0',
+                                                      familia citext DEFAULT '0', dias integer DEFAULT 0, fecha text DEFAULT NULL)
+RETURNS TABLE (Id_Sucursal citext, Arancel citext, Articulo citext, Nombre citext, Division citext, Depto citext, UnidadVta citext,
+               Familia citext, Existencia numeric, CostoUltimo numeric, CostoProm numeric, FecUltEntrada citext, UltEntrada citext,
+               FecUltSalida citext, UltSalida citext, Diasalmacen integer)
+LANGUAGE sql AS $$
+    SELECT R.Id_Sucursal, R.Arancel, R.Articulo, R.Nombre, R.Division, R.Depto, R.UnidadVta, R.Familia, R.Existencia, R.CostoUltimo, R.CostoProm,
+           COALESCE(to_char(R.FecUltEntrada, 'DD-MM-YYYY'), '------')::citext, R.UltEntrada,
+           COALESCE(to_char(R.FecUltSalida, 'DD-MM-YYYY'), '------')::citext, R.UltSalida,
+           (COALESCE($9::timestamp, now())::date - COALESCE(R.FecUltSalida, R.FecUltEntrada, '1900-01-01')::date)
+    FROM reportes_existencias_ult_movtos($1, $2, $3, $4, $5, $6, $7) R
+    WHERE (COALESCE($9::timestamp, now())::date - COALESCE(R.FecUltSalida, R.FecUltEntrada, '1900-01-01')::date) >= COALESCE($8, 0)
+    ORDER BY 16 DESC, R.Articulo
+$$;
+
+-- The stock of today with the last entry and exit (second tab of the slow-moving report).
+CREATE OR REPLACE FUNCTION ALM_SP_RPT_ART_LENTO_MOVTO_RR(id_empresa citext, id_sucursal citext DEFAULT '0', codigosdk citext DEFAULT '0',
+                                                         filtro citext DEFAULT '', division citext DEFAULT '0', depto citext DEFAULT '0',
+                                                         familia citext DEFAULT '0')
+RETURNS TABLE (Id_Sucursal citext, Arancel citext, Articulo citext, Nombre citext, Division citext, Depto citext, UnidadVta citext,
+               Familia citext, Existencia numeric, CostoUltimo numeric, CostoProm numeric, FecUltEntrada citext, UltEntrada citext,
+               FecUltSalida citext, UltSalida citext, Diasalmacen integer)
+LANGUAGE sql AS $$
+    SELECT * FROM ALM_SP_RPT_ART_LENTO_MOVTO($1, $2, $3, $4, $5, $6, $7, 0, NULL)
+$$;
+
+-- Transfers sent (TRAENV) that the receiving branch has not received yet (no Movimiento1).
+CREATE OR REPLACE FUNCTION ALM_SP_ArticulosEnTransito(id_empresa citext DEFAULT '', sucursalorigen citext DEFAULT '0',
+                                                      sucursaldestino citext DEFAULT '0', movimiento citext DEFAULT '')
+RETURNS TABLE (Movimiento citext, Fecha timestamp, SucOrigen citext, SucDestino citext, TipoMovimiento citext, FolioAlmacen citext,
+               Articulo citext, Nombre citext, Cantidad numeric, UnidadVta citext, Costo numeric, Total numeric, Concepto citext,
+               Poliza citext, Fum timestamp, Id_Usuario citext)
+LANGUAGE sql AS $$
+    SELECT MI.Movimiento, MI.Fecha, MI.Id_Sucursal, COALESCE(MI.Id_Sucursal1, ''), MI.Tipo, COALESCE(MI.Folio::text, '')::citext,
+           MID.Articulo, A.Nombre, COALESCE(MID.Salida, MID.Cantidad, 0), COALESCE(A.UnidadVta, ''), COALESCE(MID.CostoNeto, 0),
+           COALESCE(MID.Salida, MID.Cantidad, 0) * COALESCE(MID.CostoNeto, 0), COALESCE(MI.Coment1, ''), COALESCE(MID.Poliza, ''),
+           COALESCE(MI.Fum, MI.Fecha), COALESCE(MI.Id_Usuario, '')
+    FROM MovtosInvent MI
+    INNER JOIN MovtosInventDet MID ON MI.Movimiento = MID.Movimiento AND MI.Id_Empresa = MID.Id_Empresa
+    INNER JOIN alm.Articulos A ON A.Articulo = MID.Articulo
+    WHERE MI.Tipo = 'TRAENV' AND MI.Estatus = 'Actualizad' AND COALESCE(MI.Movimiento1, '') = ''
+      AND ($1 = '' OR MI.Id_Empresa = $1)
+      AND ($2 = '0' OR MI.Id_Sucursal = $2)
+      AND ($3 = '0' OR MI.Id_Sucursal1 = $3)
+      AND (COALESCE($4, '') = '' OR MI.Movimiento LIKE '%' || $4 || '%')
+    ORDER BY MI.Fecha, MI.Movimiento
+$$;
+
+-- Rebuilds Existencias.Existencia/Disponible of a company from its updated movements up to the
+-- end of the year.
+CREATE OR REPLACE FUNCTION SP_ActualizaExistencias(id_empresa citext, ejercicio integer)
+RETURNS void LANGUAGE plpgsql AS $$
+BEGIN
+    UPDATE Existencias E SET Existencia = X.Saldo, Disponible = X.Saldo
+    FROM (SELECT S.Clave, D.Articulo, SUM(COALESCE(D.Entrada, 0) - COALESCE(D.Salida, 0)) AS Saldo
+          FROM MovtosInvent M INNER JOIN MovtosInventDet D ON D.Movimiento = M.Movimiento AND D.Id_Empresa = M.Id_Empresa
+          INNER JOIN Gob_Rel_DirEmpSuc S ON S.Id_Empresa = M.Id_Empresa AND S.Id_Sucursal = D.Id_Sucursal
+          WHERE M.Id_Empresa = SP_ActualizaExistencias.id_empresa AND M.Estatus = 'Actualizad'
+            AND M.Fecha < make_date(SP_ActualizaExistencias.ejercicio + 1, 1, 1)
+          GROUP BY S.Clave, D.Articulo) X
+    WHERE E.Id_Empresa = SP_ActualizaExistencias.id_empresa AND E.Tienda = X.Clave AND E.Articulo = X.Articulo;
+END $$;
+
+-- Recalculates the average cost of each article of a movement, from that movement on: entries
+-- weigh their cost into the average, exits keep it.
+CREATE OR REPLACE FUNCTION ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO(id_sucursal citext, movimiento citext, OUT iError integer, OUT msg text)
+LANGUAGE plpgsql AS $$
+DECLARE
+    art record; r record; v_fecha timestamp; v_emp citext; v_exist numeric; v_cto numeric;
+BEGIN
+    SELECT M.Fecha, M.Id_Empresa INTO v_fecha, v_emp FROM MovtosInvent M WHERE M.Movimiento = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.movimiento;
+    IF v_fecha IS NULL THEN
+        iError := 1; msg := 'No existe el movimiento ' || movimiento; RETURN;
+    END IF;
+    FOR art IN SELECT DISTINCT D.Articulo FROM MovtosInventDet D WHERE D.Movimiento = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.movimiento LOOP
+        v_exist := 0; v_cto := 0;
+        FOR r IN SELECT D.Movimiento, D.Renglon, COALESCE(D.Entrada, 0) AS Entrada, COALESCE(D.Salida, 0) AS Salida, COALESCE(D.CostoNeto, 0) AS CostoNeto, M.Fecha
+                 FROM MovtosInvent M INNER JOIN MovtosInventDet D ON D.Movimiento = M.Movimiento AND D.Id_Empresa = M.Id_Empresa
+                 WHERE M.Id_Empresa = v_emp AND D.Id_Sucursal = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal
+                   AND D.Articulo = art.Articulo AND M.Estatus = 'Actualizad'
+                 ORDER BY M.Fecha, M.Movimiento, D.Renglon LOOP
+            IF r.Entrada > 0 AND v_exist + r.Entrada <> 0 THEN
+                v_cto := (GREATEST(v_exist, 0) * v_cto + r.Entrada * r.CostoNeto) / (GREATEST(v_exist, 0) + r.Entrada);
+            END IF;
+            v_exist := v_exist + r.Entrada - r.Salida;
+            IF r.Fecha >= v_fecha THEN
+                UPDATE MovtosInventDet SET CostoProm = round(v_cto, 4)
+                WHERE MovtosInventDet.Movimiento = r.Movimiento AND MovtosInventDet.Renglon = r.Renglon AND MovtosInventDet.Articulo = art.Articulo;
+            END IF;
+        END LOOP;
+    END LOOP;
+    iError := 0; msg := 'CORRECTO';
+END $$;
+
+-- ---------------------------------------------------------------------------------------------
+-- Seed of the stock reports and kardex. Article 900001 (EAGLE, MATRIZ) has this kardex:
+--   2024-01-10 RECPED  +10 at 100.00 -> stock 10, average cost 100.00
+--   2024-02-05 RECPED  +10 at 120.00 -> stock 20, average cost 110.00
+--   2024-03-01 SALIDA   -5 (invoice)  -> stock 15, average cost 110.00
+--   2024-03-15 TRAENV   -3 to SALTILLO, still in transit -> stock 12
+-- 900002 last left the branch on 2023-06-01 (slow-moving); 900003 never left it (no movement).
+-- ---------------------------------------------------------------------------------------------
+INSERT INTO alm.Divisiones (Division, Nombre) VALUES ('D90', 'LUBRICANTES') ON CONFLICT DO NOTHING;
+INSERT INTO alm.Departamentos (Depto, Division, Nombre) VALUES ('P90', 'D90', 'ACEITES') ON CONFLICT DO NOTHING;
+INSERT INTO alm.Familias (Familia, Division, Depto, Nombre) VALUES ('F90', 'D90', 'P90', 'HIDRAULICOS') ON CONFLICT DO NOTHING;
+INSERT INTO alm.Marcas (Marca, Nombre, Tipo) VALUES ('M90', 'HIDROLUB', 'ARTICULOS') ON CONFLICT DO NOTHING;
+INSERT INTO alm.Articulos (Articulo, Codigo, Nombre, Division, Depto, Familia, Marca, Estatus, Inventariable, Arancel, CodBarra_A1, UnidadVta, Unidad_Empaque, Capacidad_Operacion, Unidad_Operacion) VALUES
+ ('900001', 'AH-19', 'ACEITE HIDRAULICO 19L', 'D90', 'P90', 'F90', 'M90', 'ACTIVO', 1, 'E-01', '7500000900001', 'CUB', 'CAJA', 19, 'LT'),
+ ('900002', 'FA-01', 'FILTRO DE AIRE', 'D90', 'P90', 'F90', 'M90', 'ACTIVO', 1, 'E-02', '7500000900002', 'PZA', 'PZA', 1, 'PZA'),
+ ('900003', 'BV-01', 'BANDA EN V', 'D90', 'P90', 'F90', 'M90', 'ACTIVO', 1, 'A-01', '7500000900003', 'PZA', 'PZA', 1, 'PZA')
+ON CONFLICT DO NOTHING;
+
+INSERT INTO MovtosInvent (Movimiento, Id_Empresa, Id_Sucursal, Id_Sucursal1, Tipo, TipoFactura, Folio, Estatus, Fecha, Movimiento1, Referencia, NumeroFactura, Autonumsuc, Folio_Recosteo, Coment1, Coment2, TCambio, Fum, Id_Usuario) VALUES
+ ('RPK0000001', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 1, 'Actualizad', '2024-01-10 10:00', '', 'OC-1', 'F-100', 'MTY-1', '', 'COMPRA INICIAL', '', 1, '2024-01-10 10:00', 'ADMIN'),
+ ('RPK0000002', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 2, 'Actualizad', '2024-02-05 10:00', '', 'OC-2', 'F-101', 'MTY-2', '', 'COMPRA', '', 1, '2024-02-05 10:00', 'ADMIN'),
+ ('RPK0000003', 'EAGLE', 'MATRIZ', '', 'SALIDA', 'FACTURA', 3, 'Actualizad', '2024-03-01 12:00', 'RPF0000001', 'FAC-1', 'A-1', 'MTY-3', '', 'VENTA', '', 1, '2024-03-01 12:00', 'ADMIN'),
+ ('RPK0000004', 'EAGLE', 'MATRIZ', 'SALTILLO', 'TRAENV', '', 4, 'Actualizad', '2024-03-15 09:00', '', 'TR-1', '', 'MTY-4', '', 'ENVIO A SALTILLO', '', 1, '2024-03-15 09:00', 'ADMIN'),
+ ('RPK0000005', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 5, 'Actualizad', '2023-01-15 10:00', '', 'OC-0', 'F-090', 'MTY-5', '', 'COMPRA', '', 1, '2023-01-15 10:00', 'ADMIN'),
+ ('RPK0000006', 'EAGLE', 'MATRIZ', '', 'SALIDA', 'FACTURA', 6, 'Actualizad', '2023-06-01 12:00', '', 'FAC-0', 'A-0', 'MTY-6', '', 'VENTA', '', 1, '2023-06-01 12:00', 'ADMIN'),
+ ('RPK0000007', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 7, 'Actualizad', '2024-01-20 10:00', '', 'OC-3', 'F-102', 'MTY-7', '', 'COMPRA', '', 1, '2024-01-20 10:00', 'ADMIN')
+ON CONFLICT DO NOTHING;
+INSERT INTO MovtosInventDet (Movimiento, Renglon, Id_Empresa, Id_Sucursal, Cve_Sucursal, Articulo, Cantidad, Entrada, Salida, CostoNeto, CostoProm, Poliza, Fum, Id_Usuario) VALUES
+ ('RPK0000001', 1, 'EAGLE', 'MATRIZ', 'MTY', '900001', 10, 10, 0, 100, 100, 'P-1', '2024-01-10 10:00', 'ADMIN'),
+ ('RPK0000002', 1, 'EAGLE', 'MATRIZ', 'MTY', '900001', 10, 10, 0, 120, 110, 'P-2', '2024-02-05 10:00', 'ADMIN'),
+ ('RPK0000003', 1, 'EAGLE', 'MATRIZ', 'MTY', '900001', 5, 0, 5, 110, 110, 'P-3', '2024-03-01 12:00', 'ADMIN'),
+ ('RPK0000004', 1, 'EAGLE', 'MATRIZ', 'MTY', '900001', 3, 0, 3, 110, 110, 'P-4', '2024-03-15 09:00', 'ADMIN'),
+ ('RPK0000005', 1, 'EAGLE', 'MATRIZ', 'MTY', '900002', 6, 6, 0, 50, 50, 'P-5', '2023-01-15 10:00', 'ADMIN'),
+ ('RPK0000006', 1, 'EAGLE', 'MATRIZ', 'MTY', '900002', 2, 0, 2, 50, 50, 'P-6', '2023-06-01 12:00', 'ADMIN'),
+ ('RPK0000007', 1, 'EAGLE', 'MATRIZ', 'MTY', '900003', 7, 7, 0, 30, 30, 'P-7', '2024-01-20 10:00', 'ADMIN');
+
+INSERT INTO Existencias (Id_Empresa, Tienda, Articulo, Existencia, Disponible, CostoUltimo, CostoProm, Arancel) VALUES
+ ('EAGLE', 'MTY', '900001', 12, 12, 120, 110, 'E-01'),
+ ('EAGLE', 'MTY', '900002', 4, 4, 50, 50, 'E-02'),
+ ('EAGLE', 'MTY', '900003', 7, 7, 30, 30, 'A-01');
+
+-- Invoices of 900001: the sale of March 2024 and a quote that holds 2 units.
+INSERT INTO Facturas (Movimiento, Id_Empresa, Id_Sucursal, TipoDocto, Estatus, Id_Cliente, Fecha, Folio) VALUES
+ ('RPF0000001', 'EAGLE', 'MATRIZ', 'FACTURA', 'ACTUALIZAD', '1', '2024-03-01 12:00', 1),
+ ('RPF0000002', 'EAGLE', 'MATRIZ', 'COTIZACION', 'NORMAL', '1', '2024-03-10 12:00', 2)
+ON CONFLICT DO NOTHING;
+INSERT INTO FacturasDet (Movimiento, Renglon, Articulo, Cantidad) VALUES
+ ('RPF0000001', 1, '900001', 5), ('RPF0000002', 1, '900001', 2);
+
+-- A workshop order in capture that holds one unit of 900001.
+INSERT INTO PedidosTaller (Pedido, Tipo, Estatus, Id_Empresa, Id_Sucursal, Fecha) VALUES ('RPT0000001', 'TALLER', 'Captura', 'EAGLE', 'MATRIZ', '2024-03-20') ON CONFLICT DO NOTHING;
+INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Pedida) VALUES ('RPT0000001', 1, '900001', 1);
+
+-- Purchase order of 900001 (the last one, shown by the held-orders report).
+INSERT INTO Pedidos (Pedido, Id_Empresa, Id_Sucursal, Fecha, Estatus, Observ1) VALUES ('RPO0000001', 'EAGLE', 'MATRIZ', '2024-01-05', 'Actualizad', 'COMPRA DE ACEITE') ON CONFLICT DO NOTHING;
+INSERT INTO PedidosDet (Pedido, Renglon, Id_Empresa, Id_Sucursal, Articulo, Pedida, Recibida, CantPendiente, Costo) VALUES ('RPO0000001', 1, 'EAGLE', 'MATRIZ', '900001', 10, 10, 0, 100);
+
+-- Customs entry 24-47-3001-4000123 of 900001: 10 in, 5 out.
+INSERT INTO MovtosInventDetPedimento (Movimiento, Renglon, Id_Empresa, Id_Sucursal, Pedimento, Articulo, Entrada, Salida, CostoNeto, CostoProm) VALUES
+ ('RPK0000001', 1, 'EAGLE', 'MATRIZ', '24-47-3001-4000123', '900001', 10, 0, 100, 100),
+ ('RPK0000003', 1, 'EAGLE', 'MATRIZ', '24-47-3001-4000123', '900001', 0, 5, 110, 110);
+INSERT INTO ExistenciasxPedimento (Pedimento, Articulo, Id_Empresa, Id_Sucursal, Existencia, CostoUltimo, CostoProm, Arancel) VALUES
+ ('24-47-3001-4000123', '900001', 'EAGLE', 'MATRIZ', 5, 100, 100, 'E-01');
+
+-- Non-inventory article with its stock and an entry.
+INSERT INTO ArticulosSinInv (Articulo, Codigo, Nombre, Division, Depto, Familia, Marca, Arancel, Estatus, UnidadVta, Unidad_Operacion, Capacidad_Operacion) VALUES
+ ('SI0001', 'SI-1', 'GUANTES DE CARNAZA', 'D90', 'P90', 'F90', 'M90', 'C-01', 'ACTIVO', 'PAR', 'PAR', 1) ON CONFLICT DO NOTHING;
+INSERT INTO ExistenciasSinInv (Id_Empresa, Id_Sucursal, Articulo, Existencia, CostoUltimo, CostoProm, Arancel) VALUES ('EAGLE', 'MATRIZ', 'SI0001', 25, 40, 38, 'C-01');
+INSERT INTO MovtosSinInv (Movimiento, Id_Empresa, Id_Sucursal, Tipo, Folio, Estatus, Fecha) VALUES
+ ('RPS0000001', 'EAGLE', 'MATRIZ', 'RECPED', 1, 'Actualizad', '2024-01-15'),
+ ('RPS0000002', 'EAGLE', 'MATRIZ', 'SALIDA', 2, 'Actualizad', '2024-02-15') ON CONFLICT DO NOTHING;
+INSERT INTO MovtosSinInvDet (Movimiento, Renglon, Articulo, Entrada, Salida) VALUES ('RPS0000001', 1, 'SI0001', 30, 0), ('RPS0000002', 1, 'SI0001', 0, 5);
+
+-- One tanker log entry.
+INSERT INTO BitacoraPipas (Id_Bitacora, Id_Empresa, Fecha, Articulo, Descripcion, LtsFactura, Pesada1, Pesada2, PesadoNeto, GradosApi, Gravedad, LtsCalculados, LtsFisicos, DifCalvsFac, DifCalvsFis, RecPed, Transporte, Estatus, Fum, Id_Usuario) VALUES
+ (1, 'EAGLE', '2024-03-05 08:30', '900001', 'ACEITE HIDRAULICO 19L', 30000, 40000, 14000, 26000, 31.1, 0.87, 29885, 29900, -115, 15, 'RPK0000002', 'TRANSPORTES DEL NORTE', 1, '2024-03-05 08:30', 'ADMIN')
+ON CONFLICT DO NOTHING;
+
+-- Permissions of the forms of this part (profile 1) and the supervisor overrides (profiles 1, 2).
+INSERT INTO Gob_PerfilesAcciones (Id_Perfil, Forma, Accion)
+SELECT 1, F, A FROM unnest(ARRAY['FrmBitacoraPipas', 'frmInvArtPedResagados']) F, unnest(ARRAY['NUEVO', 'MODIFICAR', 'CONSULTAR', 'ELIMINAR']) A
+ON CONFLICT DO NOTHING;
+INSERT INTO Gob_PerfilesPermisos (Id_Perfil, Permiso) VALUES
+ (1, 'ACT_CTO_MOV_KDX'), (1, 'MODIFICA_BITACORAPIPAS'), (1, 'ELIMINAR_BITACORAPIPAS'),
+ (2, 'MODIFICA_BITACORAPIPAS'), (2, 'ELIMINAR_BITACORAPIPAS')
+ON CONFLICT DO NOTHING;
