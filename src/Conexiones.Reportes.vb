@@ -259,3 +259,71 @@ Partial Module Conexiones
     End Function
 
 End Module
+
+''' <summary>Company -> region -> zone -> branch lists of the service dashboards (part Reportes).</summary>
+Partial Module Conexiones
+
+    Private Function LeeLista(ByVal Sql As String, ByVal Valores As IEnumerable(Of String)) As List(Of String)
+        Dim r As New List(Of String)
+        Using cmd As New SqlCommand(Sql, Glb_cnnServer)
+            Dim i = 0
+            For Each v In Valores
+                cmd.Parameters.AddWithValue("@p" & i, v)
+                i += 1
+            Next
+            Using dr = cmd.ExecuteReader()
+                While dr.Read()
+                    r.Add(Trim(dr(0).ToString))
+                End While
+            End Using
+        End Using
+        Return r
+    End Function
+
+    Private Function EnLista(ByVal Campo As String, ByVal Cuantos As Integer, Optional ByVal Desde As Integer = 0) As String
+        If Cuantos = 0 Then Return " AND 1 = 0"
+        Return " AND " & Campo & " IN (" & String.Join(", ", Enumerable.Range(Desde, Cuantos).Select(Function(i) "@p" & i)) & ")"
+    End Function
+
+    ''' <summary>Binds the companies to a list: column 0 the name (shown), column 1 Id_Empresa (the value).</summary>
+    Public Sub LlenarEmprsDataList(ByVal Lista As ListBox)
+        Dim dt As New DataTable
+        Using da As New SqlDataAdapter("SELECT Nombre, Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa", Glb_cnnServer)
+            da.Fill(dt)
+        End Using
+        Lista.DataSource = Nothing
+        Lista.DisplayMember = "Nombre"
+        Lista.ValueMember = "Id_Empresa"
+        Lista.DataSource = dt
+        Lista.ClearSelected()
+    End Sub
+
+    ''' <summary>Lists the regions of a company's branches.</summary>
+    Public Sub LlenarGridConRegion(ByVal Lista As ListBox, ByVal IdEmpresa As String)
+        Lista.Items.Clear()
+        For Each r In LeeLista("SELECT DISTINCT Region FROM Gob_Rel_DirEmpSuc WHERE Id_Empresa = @p0 AND COALESCE(Region, '') <> '' ORDER BY Region", {IdEmpresa})
+            Lista.Items.Add(r)
+        Next
+    End Sub
+
+    ''' <summary>Lists the zones of the regions selected in the region list.</summary>
+    Public Sub LlenarGridConZona(ByVal Lista As ListBox, ByVal Regiones As ListBox)
+        Lista.Items.Clear()
+        Dim sel = Regiones.SelectedItems.Cast(Of Object).Select(Function(x) x.ToString).ToList
+        For Each z In LeeLista("SELECT DISTINCT Zona FROM Gob_Rel_DirEmpSuc WHERE COALESCE(Zona, '') <> ''" & EnLista("Region", sel.Count) & " ORDER BY Zona", sel)
+            Lista.Items.Add(z)
+        Next
+    End Sub
+
+    ''' <summary>Lists the branches (Id_Sucursal) of the selected company in the selected zones.</summary>
+    Public Sub LlenarSucDataListEmp(ByVal Lista As ListBox, ByVal Empresas As ListBox, ByVal Zonas As ListBox)
+        Lista.Items.Clear()
+        Dim emp = Empresas.SelectedItems.Cast(Of DataRowView).Select(Function(x) x(1).ToString).ToList
+        Dim zon = Zonas.SelectedItems.Cast(Of Object).Select(Function(x) x.ToString).ToList
+        For Each s In LeeLista("SELECT DISTINCT Id_Sucursal FROM Gob_Rel_DirEmpSuc WHERE 1 = 1" & EnLista("Id_Empresa", emp.Count) &
+                               EnLista("Zona", zon.Count, emp.Count) & " ORDER BY Id_Sucursal", emp.Concat(zon))
+            Lista.Items.Add(s)
+        Next
+    End Sub
+
+End Module

@@ -84,6 +84,15 @@ Public Class MdiPrincipal
         Agrega(MnuReportes, "Traspasar saldos de inventario", Sub() AbreForma(FrmTraspasaSaldos))
         Agrega(MnuReportes, "Reproceso de existencias", Sub() AbreForma(frmReprocesoExistencias))
         ' dashboards and purchasing
+        Agrega(MnuServicio, "Dashboard global", Sub() AbreForma(FrmDashboardGlobal))
+        Agrega(MnuServicio, "Dashboard por sucursal", Sub() AbreForma(FrmDashboardxSucursal))
+        Agrega(MnuServicio, "SLA de logística", Sub() AbreForma(FrmSLAReporte))
+        Agrega(MnuServicio, "Gestión de compras", Sub() AbreForma(FrmGestionCompras))
+        Agrega(MnuServicio, "Días de tránsito (cambio masivo)", Sub() AbreForma(FrmDiasTransitoMod))
+        Agrega(MnuServicio, "Existencias vs objetivo", Sub() AbreForma(FrmExistenciasvsObjetivo))
+        Agrega(MnuServicio, "Kardex de tránsito", Sub() AbreForma(FrmKardexTransito))
+        Agrega(MnuServicio, "Seguimiento de pedidos", Sub() AbreForma(FrmSeguimiento_Pedidos))
+        Agrega(MnuServicio, "Importar parámetros de inventario", Sub() AbreForma(frmImportaProyeccionVta))
         ' CRM
         ' workshop, gifts, document control
         For Each m As ToolStripMenuItem In MenuPrincipal.Items

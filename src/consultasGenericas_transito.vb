@@ -23,6 +23,8 @@ Public Class consultasGenericas_transito
                 cmd.Parameters(param).Value = params(param)
                 ' Only "@iError" and "@msg" are sent as output parameters.
                 cmd.Parameters(param).Direction = If(param = "@iError" Or param = "@msg", ParameterDirection.Output, ParameterDirection.Input)
+                ' SqlClient refuses an output string without a size.
+                If param = "@msg" Then cmd.Parameters(param).Size = 4000
             End If
         Next
 

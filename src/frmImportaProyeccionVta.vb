@@ -32,8 +32,8 @@ Public Class frmImportaProyeccionVta
         PictureBoxLoading.Visible = True
         Try
 
-            ' EPPlus throws on opening a package unless LicenseContext is set first.
-            OfficeOpenXml.ExcelPackage.LicenseContext = LicenseContext.Commercial
+            ' LicenseContext is a setting of EPPlus 5 and newer; EPPlus 4.5.3.3 (LGPL) opens packages without it.
+            ' OfficeOpenXml.ExcelPackage.LicenseContext = LicenseContext.Commercial
             Dim oDialogo As OpenFileDialog = New OpenFileDialog
             Dim comentario As String = ""
 
