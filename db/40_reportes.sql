@@ -805,13 +805,14 @@ CREATE SCHEMA IF NOT EXISTS cli;
 CREATE OR REPLACE FUNCTION cli.LoadItems(tipo integer DEFAULT 0, todo integer DEFAULT 0, ierror integer DEFAULT 0, msg text DEFAULT '')
 RETURNS TABLE (Id citext, Nombre citext) LANGUAGE sql AS $$ SELECT Id_Cliente, Nombre FROM Clientes ORDER BY Nombre $$;
 
--- Fill-rate modal of an invoice: header values in columns 1, 2, 5 and 6, one row a line.
+-- Fill-rate modal of an invoice: header values by position (1 branch, 2 invoice folio, 5 customer
+-- id, 6 customer name), one row a line.
 CREATE OR REPLACE FUNCTION vtas.Reporte_modal(movimiento citext, ierror integer DEFAULT 0, msg text DEFAULT '')
-RETURNS TABLE ("Movimiento" citext, "Folio" integer, "Cliente" citext, "Articulo" citext, "Nombre" citext, "Fecha Pedido" timestamp,
-               "Fecha Entrega" timestamp, "Pedida" numeric, "Surtida" numeric, "Fill Rate" numeric)
+RETURNS TABLE ("Movimiento" citext, "Sucursal" citext, "Factura" integer, "Articulo" citext, "Nombre" citext, "Id_Cliente" citext,
+               "Cliente" citext, "Pedida" numeric, "Surtida" numeric, "Fill Rate" numeric, "Fecha Pedido" timestamp, "Fecha Entrega" timestamp)
 LANGUAGE sql AS $$
-    SELECT F.Movimiento, F.Folio, COALESCE(C.Nombre, F.Id_Cliente), D.Articulo, A.Nombre, F.Fecha, F.FechaEntrega,
-           COALESCE(D.Pedida, D.Cantidad), D.Cantidad, round(100.0 * D.Cantidad / NULLIF(COALESCE(D.Pedida, D.Cantidad), 0), 2)
+    SELECT F.Movimiento, F.Id_Sucursal, F.Folio, D.Articulo, A.Nombre, F.Id_Cliente, COALESCE(C.Nombre, ''),
+           COALESCE(D.Pedida, D.Cantidad), D.Cantidad, round(100.0 * D.Cantidad / NULLIF(COALESCE(D.Pedida, D.Cantidad), 0), 2), F.Fecha, F.FechaEntrega
     FROM Facturas F INNER JOIN FacturasDet D ON D.Movimiento = F.Movimiento
     LEFT JOIN Clientes C ON C.Id_Cliente = F.Id_Cliente LEFT JOIN alm.Articulos A ON A.Articulo = D.Articulo
     WHERE F.Movimiento = $1 ORDER BY D.Renglon
