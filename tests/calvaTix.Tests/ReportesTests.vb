@@ -1,0 +1,157 @@
+Imports System.Reflection
+
+''' <summary>
+''' Stock reports, kardex, stock maintenance, dashboards and purchasing (part Reportes), driven
+''' through the forms as the main menu opens them, on the seed of db/40_reportes.sql.
+''' </summary>
+Public Class ReportesTests
+
+    Private Shared Function Abre(ByVal Menu As String, ByVal Entrada As String) As Form
+        Dim f = Programa.AbreDesdeMenu(Menu, Entrada)
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
+    Private Shared Sub Llama(ByVal Obj As Object, ByVal Metodo As String, ParamArray Args() As Object)
+        Obj.GetType().GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Obj, Args)
+    End Sub
+
+    ''' <summary>Closes every modal window of the given type that opens while Accion runs (a timer does it).</summary>
+    Private Shared Function CierraModales(ByVal Titulo As Func(Of Form, Boolean), ByVal Accion As Action) As List(Of Form)
+        Dim Vistos As New List(Of Form)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If f.Modal AndAlso Titulo(f) Then
+                                           Vistos.Add(f)
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            Accion()
+            t.Stop()
+        End Using
+        Return Vistos
+    End Function
+
+    ''' <summary>Clicks the named button of the form.</summary>
+    Private Shared Sub Clic(ByVal F As Form, ByVal Boton As String)
+        CType(F.Controls.Find(Boton, True).First, Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Celda(ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String) As String
+        Return Convert.ToString(Grid.Rows(Fila).Cells(Columna).Value).Trim
+    End Function
+
+    ' ---------------------------------------------------------------- issue 13
+
+    <Fact>
+    Public Sub KardexValorizadoLlevaExistenciaYCostoPromedio()
+        Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
+        f.txt_Articulo.Text = "900001"
+        f.Cbo_Id_Sucursal.Text = "MATRIZ"
+        f.ChkMensual.Checked = False
+        f.DpFechaIni.Value = New Date(2024, 1, 1)
+        f.DpFechaFin.Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = f.GridKardex
+        Assert.Equal("SALINI", Celda(g, 0, "ColTipoMovto"))
+        Assert.Equal({"RECPED", "RECPED", "SALIDA", "TRAENV"}, Enumerable.Range(1, 4).Select(Function(i) Celda(g, i, "ColTipoMovto")))
+        Assert.Equal({10D, 20D, 15D, 12D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColExistencia"))))
+        Assert.Equal({100D, 110D, 110D, 110D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColCostoProm"))))
+        Assert.Equal(1320D, CDec(Celda(g, 4, "ColCosto_Act")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KardexDelArticuloListaEntradasYSalidas()
+        Dim f = CType(Abre("Reportes", "Kardex del artículo"), frmKardex)
+        f.txt_Articulo.Text = "900001"
+        f.Cbo_Id_Sucursal.Text = "MATRIZ"
+        f.ChkMensual.Checked = False
+        f.DpFechaIni.Value = New Date(2024, 1, 1)
+        f.DpFechaFin.Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = f.GridKardex
+        Dim movs = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "Col_Movimiento")).Where(Function(m) m.StartsWith("RPK")).ToList
+        Assert.Equal({"RPK0000001", "RPK0000002", "RPK0000003", "RPK0000004"}, movs)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LentoMovimientoMuestraLoQueNoSaleDesdeHaceMeses()
+        Dim f = CType(Abre("Reportes", "Artículos de lento movimiento"), FrmArticulosLentoMvto)
+        f.CmbSucursal.Text = "MATRIZ"
+        f.DpFechaUltSal.Value = New Date(2024, 6, 30)
+        f.txtDiasAlm.Text = "180"
+        Clic(f, "CmdRefrescar")
+        Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
+        Assert.Contains("900002", arts)
+        Assert.DoesNotContain("900001", arts)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SinMovimientoMuestraLoQueNuncaSalio()
+        Dim f = CType(Abre("Reportes", "Artículos sin movimiento"), FrmArticulosSinMovto)
+        f.CmbSucursal.Text = "MATRIZ"
+        Clic(f, "CmdRefrescar")
+        Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
+        Assert.Contains("900003", arts)
+        Assert.DoesNotContain("900001", arts)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MaximosYMinimosSumaLasVentasDelAnio()
+        Dim f = CType(Abre("Reportes", "Máximos y mínimos"), FrmMaxMin)
+        f.CmbEjercicio.Value = 2024
+        f.CmbSucursal.Text = "MATRIZ"
+        Clic(f, "CmdRefrescar")
+        Dim fila = Enumerable.Range(0, f.Grid.Rows.Count).First(Function(i) Celda(f.Grid, i, "ColArticulo") = "900001")
+        Assert.Equal(5D, CDec(Celda(f.Grid, fila, "ColVentas")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ArticulosEnTransitoMuestraElEnvioSinRecibir()
+        Dim f = CType(Abre("Reportes", "Artículos en tránsito"), FrmArticulosEnTransito)
+        Clic(f, "cmdRefrescar")
+        Assert.Equal("RPK0000004", Celda(f.Grid, 0, "ColMovimiento"))
+        Assert.Equal("SALTILLO", Celda(f.Grid, 0, "ColSucursalDes"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MonitorDeCostosComparaExistenciasYKardex()
+        Dim f = CType(Abre("Reportes", "Monitor de costos"), frmMonitorCostos)
+        f.txt_Articulo.Text = "900001"
+        Clic(f, "CmdRefrescar")
+        Assert.True(f.GridKardex.Rows.Count >= 4)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RecalcularSaldosRehaceLaExistencia()
+        Programa.Valor("UPDATE Existencias SET Existencia = 99 WHERE Articulo = '900001' AND Tienda = 'MTY'")
+        Dim f = CType(Abre("Reportes", "Recalcular saldos de inventario"), FrmRecalculaSaldosInv)
+        f.Cbo_id_Empresa.Text = "EAGLE"
+        f.Msk_Ejercicio.Text = "2024"
+        CierraModales(Function(m) True, Sub() Clic(f, "Cmd_Recalcular"))
+        Assert.Equal(12D, CDec(Programa.Valor("SELECT Existencia FROM Existencias WHERE Articulo = '900001' AND Tienda = 'MTY'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RecalcularCostoDeUnMovimientoInformaElMovimientoQueNoExiste()
+        Dim r = Conexiones.ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO("MATRIZ", "NOEXISTE")
+        Assert.NotEqual(0, CInt(Val(r(0))))
+        r = Conexiones.ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO("MATRIZ", "RPK0000002")
+        Assert.Equal("0", r(0))
+        Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
+    End Sub
+
+End Class
