@@ -42,6 +42,25 @@ Public Class ReportesTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The named control of the form.</summary>
+    Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
+        Return CType(F.Controls.Find(Nombre, True).First, T)
+    End Function
+
+    ''' <summary>Chooses EAGLE and every region, zone and branch in a dashboard's lists.</summary>
+    Private Shared Sub EligeTodo(ByVal F As Form)
+        Dim lb1 = Ctl(Of ListBox)(F, "lb1")
+        lb1.SelectedIndex = lb1.FindStringExact("Eagle Equipos SA de CV")
+        Application.DoEvents()
+        For Each n In {"lb3", "lb4", "lb2"}
+            Dim lb = Ctl(Of ListBox)(F, n)
+            For i = 0 To lb.Items.Count - 1
+                lb.SetSelected(i, True)
+            Next
+            Application.DoEvents()
+        Next
+    End Sub
+
     Private Shared Function Celda(ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String) As String
         Return Convert.ToString(Grid.Rows(Fila).Cells(Columna).Value).Trim
     End Function
@@ -152,6 +171,113 @@ Public Class ReportesTests
         r = Conexiones.ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO("MATRIZ", "RPK0000002")
         Assert.Equal("0", r(0))
         Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
+    End Sub
+
+    ' ---------------------------------------------------------------- issue 14
+
+    <Fact>
+    Public Sub DashboardGlobalDaNeSeFillRateYOtifDelSeed()
+        Dim f = Abre("Servicio y compras", "Dashboard global")
+        EligeTodo(f)
+        Ctl(Of RadioButton)(f, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(f, "btnBuscar")
+        ' 4 invoices: 3 on time, 3 complete, 2 both.
+        Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_NeSe").Text)
+        Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_FillRate").Text)
+        Assert.Equal((50).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_otif").Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DashboardPorSucursalDaUnRenglonPorSucursal()
+        Dim f = Abre("Servicio y compras", "Dashboard por sucursal")
+        EligeTodo(f)
+        Ctl(Of RadioButton)(f, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
+        Assert.Equal(2, g.Rows.Count)
+        Assert.Equal("SALTILLO", Convert.ToString(g.Rows(1).Cells("Sucursal").Value))
+        Assert.Equal(100D, CDec(g.Rows(1).Cells("NeSe").Value))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SlaPorSucursalYSuDetalle()
+        Dim f = Abre("Servicio y compras", "SLA de logística")
+        EligeTodo(f)
+        Ctl(Of RadioButton)(f, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
+        Assert.Equal(2, g.Rows.Count)
+        Llama(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
+        Dim d = Ctl(Of DataGridView)(f, "Dgv_Detalle")
+        Assert.Equal({"RPF0000004", "RPF0000005"}, Enumerable.Range(0, d.Rows.Count).Select(Function(i) Convert.ToString(d.Rows(i).Cells("Movimiento").Value)))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GestionDeComprasListaLosSkuYGuardaDiasDeTransito()
+        Dim f = Abre("Servicio y compras", "Gestión de compras")
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Info")
+        Dim skus = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Convert.ToString(g.Rows(i).Cells(0).Value)).ToList
+        Assert.Equal({"900001", "900002", "900003"}, skus)
+        Assert.Equal("MTO", Convert.ToString(g.Rows(1).Cells(14).Value))
+        Dim dias As New FrmDiasTransitoMod2 With {.opcMod = 1, .SKU = "900003", .Dias = 5, .Descripcion = "BANDA EN V"}
+        dias.Show()
+        Ctl(Of NumericUpDown)(dias, "NumericUpDown1").Value = 12
+        CierraModales(Function(m) True, Sub() Clic(dias, "CmdAceptar"))
+        Assert.Equal(12, CInt(Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExistenciasVsObjetivoPorSucursal()
+        Dim f = Abre("Servicio y compras", "Existencias vs objetivo")
+        Ctl(Of DateTimePicker)(f, "dtp_Semana").Value = New Date(2024, 12, 28)
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Sucursales")
+        Assert.Equal("MATRIZ", Convert.ToString(g.Rows(0).Cells("Sucursal").Value))
+        Assert.Equal(19D, CDec(g.Rows(0).Cells("Existencias").Value))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KardexDeTransitoYSeguimientoDePedidos()
+        Dim f = Abre("Servicio y compras", "Kardex de tránsito")
+        Ctl(Of DateTimePicker)(f, "DpFechaIni").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(f, "DpFechaFin").Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = Ctl(Of DataGridView)(f, "GridKardex")
+        Assert.Equal(3, g.Rows.Count)
+        f.Close()
+        Dim s = Abre("Servicio y compras", "Seguimiento de pedidos")
+        Ctl(Of DateTimePicker)(s, "dtp_Inicio").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(s, "dtp_Fin").Value = New Date(2024, 12, 31)
+        Clic(s, "CmdRefrescar")
+        Dim p = Ctl(Of DataGridView)(s, "dgv_TPedidos")
+        Assert.Equal({"TRK-001", "TRK-002"}, Enumerable.Range(0, p.Rows.Count).Select(Function(i) Convert.ToString(p.Rows(i).Cells(0).Value)))
+        s.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LaValidacionDeParametrosRechazaLaSucursalQueNoExiste()
+        Dim t As New DataTable
+        For Each c In {"SUCURSAL", "SKU", "NUEVA ASIGNACION", "ESTATUS ASIGNACION", "INV MINIMO", "ESTATUS INV MIN"}
+            t.Columns.Add(c)
+        Next
+        t.Rows.Add("MATRIZ", "900001", "A", "ACTIVO", "5", "ACTIVO")
+        t.Rows.Add("CHIHUAHUA", "900003", "B", "ACTIVO", "2", "ACTIVO")
+        Dim r = New GeneralNivelesInventario().GetConsultaSP(New Dictionary(Of String, Object) From {
+            {"nameProcedure", "alm.ValidarParametrosSKU"}, {"@Table", t}, {"@opc", 1}, {"@iError", 0}, {"@msg", ""}})
+        Assert.Equal(1, r.Rows.Count)
+        Assert.Equal("CHIHUAHUA", Convert.ToString(r.Rows(0)("SUCURSAL")))
     End Sub
 
 End Class
