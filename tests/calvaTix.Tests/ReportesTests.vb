@@ -173,6 +173,27 @@ Public Class ReportesTests
         Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
     End Sub
 
+    <Fact>
+    Public Sub BitacoraDePipasGuardaLaFotoYSeEliminaConSupervisor()
+        Dim f = Abre("Reportes", "Bitácora de pipas")
+        Clic(f, "CmdNuevo")
+        Ctl(Of TextBox)(f, "TxtArticulo").Text = "900001"
+        Ctl(Of TextBox)(f, "txtRecPed").Text = "RPK0000002"
+        Ctl(Of PictureBox)(f, "pictureBox1").Image = New Drawing.Bitmap(8, 8)
+        CierraModales(Function(m) True, Sub() Clic(f, "CmdAceptar"))
+        Dim id = CInt(Programa.Valor("SELECT MAX(Id_Bitacora) FROM BitacoraPipas WHERE RecPed = 'RPK0000002' AND Imagen IS NOT NULL AND Estatus = 1"))
+        Dim g = Ctl(Of DataGridView)(f, "Grid")
+        Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = id)
+        g.CurrentCell = g.Rows(fila).Cells(0)
+        ' The supervisor authorises the deletion (frmSupervisor sets Supervisor = "SI").
+        CierraModales(Function(m)
+                          If TypeOf m Is frmSupervisor Then NetVariables.Supervisor = "SI"
+                          Return True
+                      End Function, Sub() Clic(f, "CmdEliminar"))
+        Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
+        f.Close()
+    End Sub
+
     ' ---------------------------------------------------------------- issue 14
 
     <Fact>
