@@ -185,10 +185,13 @@ Public Class ReportesTests
         Dim g = Ctl(Of DataGridView)(f, "Grid")
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = id)
         g.CurrentCell = g.Rows(fila).Cells(0)
-        ' The supervisor authorises the deletion (frmSupervisor sets Supervisor = "SI").
+        ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
         CierraModales(Function(m)
-                          If TypeOf m Is frmSupervisor Then NetVariables.Supervisor = "SI"
-                          Return True
+                          If TypeOf m IsNot frmSupervisor Then Return True
+                          Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
+                          Ctl(Of TextBox)(m, "txtPassword").Text = "super"
+                          Clic(m, "cmdAceptar")
+                          Return False
                       End Function, Sub() Clic(f, "CmdEliminar"))
         Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
         f.Close()
