@@ -291,6 +291,26 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
+    Public Sub ImportarParametrosRechazaElRenglonMaloYCargaLosBuenos()
+        Dim f = Abre("Servicio y compras", "Importar parámetros de inventario")
+        ' The rows as the form reads them from the workbook (its columns and types).
+        Dim t As New DataTable
+        t.Columns.Add("SUCURSAL", GetType(String)) : t.Columns.Add("SKU", GetType(String))
+        t.Columns.Add("NUEVA ASIGNACION", GetType(Char)) : t.Columns.Add("ESTATUS ASIGNACION", GetType(String))
+        t.Columns.Add("INV MINIMO", GetType(Decimal)) : t.Columns.Add("ESTATUS INV MIN", GetType(String))
+        t.Rows.Add("SALTILLO", "900003", "B"c, "ACTIVO", 3D, "ACTIVO")
+        t.Rows.Add("SALTILLO", "999999", "A"c, "ACTIVO", 1D, "ACTIVO")
+        f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+        Dim Rechazos = CierraModales(Function(m) True, Sub() Llama(f, "ValidarInfo", t))
+        Assert.Contains(Rechazos, Function(m) TypeOf m Is FrmSKUIncorrectos)
+        t.Rows.RemoveAt(1)
+        f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+        CierraModales(Function(m) True, Sub() Llama(f, "ValidarInfo", t))
+        CierraModales(Function(m) True, Sub() Clic(f, "CmdRevisar"))
+        Assert.Equal(3D, CDec(Programa.Valor("SELECT InvMinimo FROM alm.ParametrosSKU WHERE Id_Sucursal = 'SALTILLO' AND SKU = '900003'")))
+    End Sub
+
+    <Fact>
     Public Sub LaValidacionDeParametrosRechazaLaSucursalQueNoExiste()
         Dim t As New DataTable
         For Each c In {"SUCURSAL", "SKU", "NUEVA ASIGNACION", "ESTATUS ASIGNACION", "INV MINIMO", "ESTATUS INV MIN"}
