@@ -1,0 +1,331 @@
+Imports System.Reflection
+
+''' <summary>
+''' Stock reports, kardex, stock maintenance, dashboards and purchasing (part Reportes), driven
+''' through the forms as the main menu opens them, on the seed of db/40_reportes.sql.
+''' </summary>
+Public Class ReportesTests
+
+    Private Shared Function Abre(ByVal Menu As String, ByVal Entrada As String) As Form
+        Dim f = Programa.AbreDesdeMenu(Menu, Entrada)
+        Assert.NotNull(f)
+        Return f
+    End Function
+
+    ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
+    Private Shared Sub Llama(ByVal Obj As Object, ByVal Metodo As String, ParamArray Args() As Object)
+        Obj.GetType().GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Obj, Args)
+    End Sub
+
+    ''' <summary>Closes every modal window of the given type that opens while Accion runs (a timer does it).</summary>
+    Private Shared Function CierraModales(ByVal Titulo As Func(Of Form, Boolean), ByVal Accion As Action) As List(Of Form)
+        Dim Vistos As New List(Of Form)
+        Using t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If f.Modal AndAlso Titulo(f) Then
+                                           Vistos.Add(f)
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+            t.Start()
+            Accion()
+            t.Stop()
+        End Using
+        Return Vistos
+    End Function
+
+    ''' <summary>Clicks the named button of the form.</summary>
+    Private Shared Sub Clic(ByVal F As Form, ByVal Boton As String)
+        CType(F.Controls.Find(Boton, True).First, Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The named control of the form.</summary>
+    Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
+        Return CType(F.Controls.Find(Nombre, True).First, T)
+    End Function
+
+    ''' <summary>Chooses EAGLE and every region, zone and branch in a dashboard's lists.</summary>
+    Private Shared Sub EligeTodo(ByVal F As Form)
+        Dim lb1 = Ctl(Of ListBox)(F, "lb1")
+        lb1.SelectedIndex = lb1.FindStringExact("Eagle Equipos SA de CV")
+        Application.DoEvents()
+        For Each n In {"lb3", "lb4", "lb2"}
+            Dim lb = Ctl(Of ListBox)(F, n)
+            For i = 0 To lb.Items.Count - 1
+                lb.SetSelected(i, True)
+            Next
+            Application.DoEvents()
+        Next
+    End Sub
+
+    Private Shared Function Celda(ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String) As String
+        Return Convert.ToString(Grid.Rows(Fila).Cells(Columna).Value).Trim
+    End Function
+
+    ' ---------------------------------------------------------------- issue 13
+
+    <Fact>
+    Public Sub KardexValorizadoLlevaExistenciaYCostoPromedio()
+        Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
+        f.txt_Articulo.Text = "900001"
+        f.Cbo_Id_Sucursal.Text = "MATRIZ"
+        f.ChkMensual.Checked = False
+        f.DpFechaIni.Value = New Date(2024, 1, 1)
+        f.DpFechaFin.Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = f.GridKardex
+        Assert.Equal("SALINI", Celda(g, 0, "ColTipoMovto"))
+        Assert.Equal({"RECPED", "RECPED", "SALIDA", "TRAENV"}, Enumerable.Range(1, 4).Select(Function(i) Celda(g, i, "ColTipoMovto")))
+        Assert.Equal({10D, 20D, 15D, 12D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColExistencia"))))
+        Assert.Equal({100D, 110D, 110D, 110D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColCostoProm"))))
+        Assert.Equal(1320D, CDec(Celda(g, 4, "ColCosto_Act")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KardexDelArticuloListaEntradasYSalidas()
+        Dim f = CType(Abre("Reportes", "Kardex del artículo"), frmKardex)
+        f.txt_Articulo.Text = "900001"
+        f.Cbo_Id_Sucursal.Text = "MATRIZ"
+        f.ChkMensual.Checked = False
+        f.DpFechaIni.Value = New Date(2024, 1, 1)
+        f.DpFechaFin.Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = f.GridKardex
+        Dim movs = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "Col_Movimiento")).Where(Function(m) m.StartsWith("RPK")).ToList
+        Assert.Equal({"RPK0000001", "RPK0000002", "RPK0000003", "RPK0000004"}, movs)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LentoMovimientoMuestraLoQueNoSaleDesdeHaceMeses()
+        Dim f = CType(Abre("Reportes", "Artículos de lento movimiento"), FrmArticulosLentoMvto)
+        f.CmbSucursal.Text = "MATRIZ"
+        f.DpFechaUltSal.Value = New Date(2024, 6, 30)
+        f.txtDiasAlm.Text = "180"
+        Clic(f, "CmdRefrescar")
+        Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
+        Assert.Contains("900002", arts)
+        Assert.DoesNotContain("900001", arts)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SinMovimientoMuestraLoQueNuncaSalio()
+        Dim f = CType(Abre("Reportes", "Artículos sin movimiento"), FrmArticulosSinMovto)
+        f.CmbSucursal.Text = "MATRIZ"
+        Clic(f, "CmdRefrescar")
+        Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
+        Assert.Contains("900003", arts)
+        Assert.DoesNotContain("900001", arts)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MaximosYMinimosSumaLasVentasDelAnio()
+        Dim f = CType(Abre("Reportes", "Máximos y mínimos"), FrmMaxMin)
+        f.CmbEjercicio.Value = 2024
+        f.CmbSucursal.Text = "MATRIZ"
+        ' The division combo has no TODOS here: the seeded articles are in division D90.
+        Ctl(Of ComboBox)(f, "CboDivisionConsulta").SelectedValue = "D90"
+        Clic(f, "CmdRefrescar")
+        Dim fila = Enumerable.Range(0, f.Grid.Rows.Count).First(Function(i) Celda(f.Grid, i, "ColArticulo") = "900001")
+        Assert.Equal(5D, CDec(Celda(f.Grid, fila, "ColVentas")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ArticulosEnTransitoMuestraElEnvioSinRecibir()
+        Dim f = CType(Abre("Reportes", "Artículos en tránsito"), FrmArticulosEnTransito)
+        Clic(f, "cmdRefrescar")
+        Assert.Equal("RPK0000004", Celda(f.Grid, 0, "ColMovimiento"))
+        Assert.Equal("SALTILLO", Celda(f.Grid, 0, "ColSucursalDes"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub MonitorDeCostosComparaExistenciasYKardex()
+        Dim f = CType(Abre("Reportes", "Monitor de costos"), frmMonitorCostos)
+        f.txt_Articulo.Text = "900001"
+        Clic(f, "CmdRefrescar")
+        Assert.True(f.GridKardex.Rows.Count >= 4)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RecalcularSaldosRehaceLaExistencia()
+        Programa.Valor("UPDATE Existencias SET Existencia = 99 WHERE Articulo = '900001' AND Tienda = 'MTY'")
+        Dim f = CType(Abre("Reportes", "Recalcular saldos de inventario"), FrmRecalculaSaldosInv)
+        f.Cbo_id_Empresa.Text = "EAGLE"
+        f.Msk_Ejercicio.Text = "2024"
+        CierraModales(Function(m) True, Sub() Clic(f, "Cmd_Recalcular"))
+        Assert.Equal(12D, CDec(Programa.Valor("SELECT Existencia FROM Existencias WHERE Articulo = '900001' AND Tienda = 'MTY'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RecalcularCostoDeUnMovimientoInformaElMovimientoQueNoExiste()
+        Dim r = Conexiones.ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO("MATRIZ", "NOEXISTE")
+        Assert.NotEqual(0, CInt(Val(r(0))))
+        r = Conexiones.ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO("MATRIZ", "RPK0000002")
+        Assert.Equal("0", r(0))
+        Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
+    End Sub
+
+    <Fact>
+    Public Sub BitacoraDePipasGuardaLaFotoYSeEliminaConSupervisor()
+        ' The form writes and reads its dates as dd/MM/yyyy, the Mexican format it is used in.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f = Abre("Reportes", "Bitácora de pipas")
+        Clic(f, "CmdNuevo")
+        Ctl(Of TextBox)(f, "TxtArticulo").Text = "900001"
+        Ctl(Of TextBox)(f, "txtRecPed").Text = "RPK0000002"
+        Ctl(Of PictureBox)(f, "pictureBox1").Image = New Drawing.Bitmap(8, 8)
+        CierraModales(Function(m) True, Sub() Clic(f, "CmdAceptar"))
+        Dim id = CInt(Programa.Valor("SELECT MAX(Id_Bitacora) FROM BitacoraPipas WHERE RecPed = 'RPK0000002' AND Imagen IS NOT NULL AND Estatus = 1"))
+        Dim g = Ctl(Of DataGridView)(f, "Grid")
+        Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = id)
+        g.CurrentCell = g.Rows(fila).Cells(0)
+        ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
+        CierraModales(Function(m)
+                          If TypeOf m IsNot frmSupervisor Then Return True
+                          Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
+                          Ctl(Of TextBox)(m, "txtPassword").Text = "super"
+                          Clic(m, "cmdAceptar")
+                          Return False
+                      End Function, Sub() Clic(f, "CmdEliminar"))
+        Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
+        f.Close()
+    End Sub
+
+    ' ---------------------------------------------------------------- issue 14
+
+    <Fact(Skip:="Mono 6.8 System.Windows.Forms.DataVisualization: Chart throws NotImplementedException, so the form cannot be made")>
+    Public Sub DashboardGlobalDaNeSeFillRateYOtifDelSeed()
+        Dim f = Abre("Servicio y compras", "Dashboard global")
+        EligeTodo(f)
+        Ctl(Of RadioButton)(f, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(f, "btnBuscar")
+        ' 4 invoices: 3 on time, 3 complete, 2 both.
+        Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_NeSe").Text)
+        Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_FillRate").Text)
+        Assert.Equal((50).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_otif").Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DashboardPorSucursalDaUnRenglonPorSucursal()
+        Dim f = Abre("Servicio y compras", "Dashboard por sucursal")
+        EligeTodo(f)
+        Ctl(Of RadioButton)(f, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
+        Assert.Equal(2, g.Rows.Count)
+        Assert.Equal("SALTILLO", Convert.ToString(g.Rows(1).Cells("Sucursal").Value))
+        Assert.Equal(100D, CDec(g.Rows(1).Cells("NeSe").Value))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SlaPorSucursalYSuDetalle()
+        Dim f = Abre("Servicio y compras", "SLA de logística")
+        EligeTodo(f)
+        Ctl(Of RadioButton)(f, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
+        Assert.Equal(2, g.Rows.Count)
+        Llama(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
+        Dim d = Ctl(Of DataGridView)(f, "Dgv_Detalle")
+        Assert.Equal({"RPF0000004", "RPF0000005"}, Enumerable.Range(0, d.Rows.Count).Select(Function(i) Convert.ToString(d.Rows(i).Cells("Movimiento").Value)))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GestionDeComprasListaLosSkuYGuardaDiasDeTransito()
+        Dim f = Abre("Servicio y compras", "Gestión de compras")
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Info")
+        Dim skus = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Convert.ToString(g.Rows(i).Cells(0).Value)).ToList
+        Assert.Equal({"900001", "900002", "900003"}, skus)
+        Assert.Equal("MTO", Convert.ToString(g.Rows(1).Cells(14).Value))
+        Dim dias As New FrmDiasTransitoMod2 With {.opcMod = 1, .SKU = "900003", .Dias = 5, .Descripcion = "BANDA EN V"}
+        dias.Show()
+        Ctl(Of NumericUpDown)(dias, "NumericUpDown1").Value = 12
+        CierraModales(Function(m) True, Sub() Clic(dias, "CmdAceptar"))
+        Assert.Equal(12, CInt(Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
+        f.Close()
+    End Sub
+
+    <Fact(Skip:="Mono 6.8 System.Windows.Forms.DataVisualization: Chart throws NotImplementedException, so the form cannot be made")>
+    Public Sub ExistenciasVsObjetivoPorSucursal()
+        Dim f = Abre("Servicio y compras", "Existencias vs objetivo")
+        Ctl(Of DateTimePicker)(f, "dtp_Semana").Value = New Date(2024, 12, 28)
+        Clic(f, "btnBuscar")
+        Dim g = Ctl(Of DataGridView)(f, "dgv_Sucursales")
+        Assert.Equal("MATRIZ", Convert.ToString(g.Rows(0).Cells("Sucursal").Value))
+        Assert.Equal(19D, CDec(g.Rows(0).Cells("Existencias").Value))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KardexDeTransitoYSeguimientoDePedidos()
+        Dim f = Abre("Servicio y compras", "Kardex de tránsito")
+        Ctl(Of DateTimePicker)(f, "DpFechaIni").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(f, "DpFechaFin").Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = Ctl(Of DataGridView)(f, "GridKardex")
+        Assert.Equal(3, g.Rows.Cast(Of DataGridViewRow).Count(Function(r) Convert.ToString(r.Cells("Pedido").Value).StartsWith("RPO")))
+        f.Close()
+        Dim s = Abre("Servicio y compras", "Seguimiento de pedidos")
+        Ctl(Of DateTimePicker)(s, "dtp_Inicio").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(s, "dtp_Fin").Value = New Date(2024, 12, 31)
+        Clic(s, "CmdRefrescar")
+        Dim p = Ctl(Of DataGridView)(s, "dgv_TPedidos")
+        Assert.Equal({"TRK-001", "TRK-002"}, Enumerable.Range(0, p.Rows.Count).Select(Function(i) Convert.ToString(p.Rows(i).Cells(0).Value)))
+        s.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportarParametrosRechazaElRenglonMaloYCargaLosBuenos()
+        Dim f = Abre("Servicio y compras", "Importar parámetros de inventario")
+        ' The rows as the form reads them from the workbook (its columns and types).
+        Dim t As New DataTable
+        t.Columns.Add("SUCURSAL", GetType(String)) : t.Columns.Add("SKU", GetType(String))
+        t.Columns.Add("NUEVA ASIGNACION", GetType(Char)) : t.Columns.Add("ESTATUS ASIGNACION", GetType(String))
+        t.Columns.Add("INV MINIMO", GetType(Decimal)) : t.Columns.Add("ESTATUS INV MIN", GetType(String))
+        t.Rows.Add("SALTILLO", "900003", "B"c, "ACTIVO", 3D, "ACTIVO")
+        t.Rows.Add("SALTILLO", "999999", "A"c, "ACTIVO", 1D, "ACTIVO")
+        f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+        Dim Rechazos = CierraModales(Function(m) True, Sub() Llama(f, "ValidarInfo", t))
+        Assert.Contains(Rechazos, Function(m) TypeOf m Is FrmSKUIncorrectos)
+        t.Rows.RemoveAt(1)
+        f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+        CierraModales(Function(m) True, Sub() Llama(f, "ValidarInfo", t))
+        CierraModales(Function(m) True, Sub() Clic(f, "CmdRevisar"))
+        Assert.Equal(3D, CDec(Programa.Valor("SELECT InvMinimo FROM alm.ParametrosSKU WHERE Id_Sucursal = 'SALTILLO' AND SKU = '900003'")))
+    End Sub
+
+    <Fact>
+    Public Sub LaValidacionDeParametrosRechazaLaSucursalQueNoExiste()
+        Dim t As New DataTable
+        For Each c In {"SUCURSAL", "SKU", "NUEVA ASIGNACION", "ESTATUS ASIGNACION", "INV MINIMO", "ESTATUS INV MIN"}
+            t.Columns.Add(c)
+        Next
+        t.Rows.Add("MATRIZ", "900001", "A", "ACTIVO", "5", "ACTIVO")
+        t.Rows.Add("CHIHUAHUA", "900003", "B", "ACTIVO", "2", "ACTIVO")
+        Dim r = New GeneralNivelesInventario().GetConsultaSP(New Dictionary(Of String, Object) From {
+            {"nameProcedure", "alm.ValidarParametrosSKU"}, {"@Table", t}, {"@opc", 1}, {"@iError", 0}, {"@msg", ""}})
+        Assert.Equal(1, r.Rows.Count)
+        Assert.Equal("CHIHUAHUA", Convert.ToString(r.Rows(0)("SUCURSAL")))
+    End Sub
+
+End Class
