@@ -55,6 +55,29 @@ Public Class MdiPrincipal
         Menu.DropDownItems.Add(Texto, Nothing, Sub() Abre())
     End Sub
 
+    ''' <summary>
+    ''' Opens a dialog that its callers fill before showing it: the user types the key into the
+    ''' dialog's box. A case's dialog also gets the case's customer and creator.
+    ''' </summary>
+    Private Sub AbreConClave(ByVal Forma As Form, ByVal Caja As String, ByVal Titulo As String)
+        Dim Clave = Trim(InputBox(Titulo, Forma.Text))
+        If Clave = "" Then Exit Sub
+        Forma.Controls.Find(Caja, True)(0).Text = Clave
+        If TypeOf Forma Is frmCerrarCasoCRM Then
+            Using cmd As New SqlCommand("SELECT C.id_Cliente, U.Id FROM CrmCasos C LEFT JOIN Gob_Usuarios U ON U.Usuario = C.id_Usuario WHERE C.FolioCaso = @Folio", Glb_cnnServer)
+                cmd.Parameters.AddWithValue("@Folio", Clave)
+                Using dr = cmd.ExecuteReader()
+                    If dr.Read() Then
+                        CType(Forma, frmCerrarCasoCRM).txtIdCliente.Text = dr(0).ToString
+                        CType(Forma, frmCerrarCasoCRM).txtId_Genera.Text = dr(1).ToString
+                        CType(Forma, frmCerrarCasoCRM).txtGeneraCaso.Text = dr(1).ToString
+                    End If
+                End Using
+            End Using
+        End If
+        Forma.ShowDialog()
+    End Sub
+
     ''' <summary>One entry a form, grouped by part.</summary>
     Private Sub AgregaMenus()
         ' articles and catalogues
@@ -68,6 +91,12 @@ Public Class MdiPrincipal
         ' stock reports and kardex
         ' dashboards and purchasing
         ' CRM
+        Agrega(MnuCrm, "Actividades y encargos", Sub() AbreForma(frmActividadesUsuario))
+        Agrega(MnuCrm, "Responder actividad", Sub() AbreConClave(New frmResponderActividadCRM, "txtIdActividad", "Id de la actividad"))
+        Agrega(MnuCrm, "Cerrar actividad", Sub() AbreConClave(New frmCerrarActividadCRM, "txtIdActividad", "Id de la actividad"))
+        Agrega(MnuCrm, "Estatus de un caso", Sub() AbreConClave(New frmCerrarCasoCRM, "txtFolioCaso", "Folio del caso"))
+        Agrega(MnuCrm, "Bitácora de un caso", Sub() AbreConClave(New frmVerBitacora, "TxtFolioCaso", "Folio del caso"))
+        Agrega(MnuCrm, "Artículos pedidos de un caso", Sub() AbreConClave(New frmVerArticulosPedido, "TxtFolioCaso", "Folio del caso"))
         ' workshop, gifts, document control
         For Each m As ToolStripMenuItem In MenuPrincipal.Items
             m.Visible = m Is MnuVentanas OrElse m.DropDownItems.Count > 0

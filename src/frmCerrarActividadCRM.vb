@@ -90,6 +90,15 @@ Public Class frmCerrarActividadCRM
             EstatusNuevoActividad = "FINALIZADO"
         End If
 
+        Glb_cnnServer.Dispose()
+        Transa = Glb_cnnServer.BeginTransaction
+        If CambiaEstatusActividadCRM(txtIdActividad.Text, EstatusNuevoActividad, Transa) Then
+            Transa.Commit()
+            Me.Close()
+        Else
+            Transa.Rollback()
+        End If
+
     End Sub
 
     Private Sub OptCancelado_CheckedChanged(sender As Object, e As EventArgs) Handles OptCancelado.CheckedChanged

@@ -147,8 +147,6 @@ ByVal e As System.EventArgs) Handles cmdAceptar.Click
         If SP_UpdateEstatusCasos(txtFolioCaso.Text, Trim(Estatus), TxtDescripcion.Text) Then
                 MsgBox("El Estatus del Caso Se Modifico Correctamente", vbInformation, "Estatus Modificado")
             Else
-                Transa.Rollback()
-                Transa = Nothing
                 GoTo Salir
             End If
 

@@ -71,6 +71,12 @@ Public Class frmResponderActividadCRM
 
         Glb_cnnServer.Dispose()
         Transa = Glb_cnnServer.BeginTransaction
+        If CambiaEstatusActividadCRM(txtIdActividad.Text, Estatus, Transa) Then
+            Transa.Commit()
+            Me.Close()
+        Else
+            Transa.Rollback()
+        End If
 
     End Sub
 

@@ -1,0 +1,93 @@
+-- CRM: cases, activities and their comments, the workshop log a case shows.
+CREATE TABLE IF NOT EXISTS Clientes (id_Cliente citext PRIMARY KEY);
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS RFC citext NOT NULL DEFAULT '';
+
+CREATE TABLE IF NOT EXISTS NombresUsuarioWeb (Id integer PRIMARY KEY, Nombre citext NOT NULL DEFAULT '', Usuario citext NOT NULL DEFAULT '');
+CREATE TABLE IF NOT EXISTS Empleados (Id_Empleado integer PRIMARY KEY);
+ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
+ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS App citext NOT NULL DEFAULT '';
+ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Apm citext NOT NULL DEFAULT '';
+
+CREATE TABLE IF NOT EXISTS RecepcionMaquinaria (Movimiento citext PRIMARY KEY);
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
+
+CREATE TABLE CrmCasos (
+    FolioCaso citext PRIMARY KEY,
+    id_Cliente citext NOT NULL,
+    FechaCreacion timestamp NOT NULL DEFAULT now(),
+    TipoCaso citext NOT NULL DEFAULT '',
+    TituloCaso citext NOT NULL DEFAULT '',
+    Descripcion citext NOT NULL DEFAULT '',
+    EstatusCaso citext NOT NULL DEFAULT 'ACTIVO',
+    RazonEstatus citext NOT NULL DEFAULT '',
+    id_FolioServicio citext NOT NULL DEFAULT '',
+    Origen citext NOT NULL DEFAULT '',
+    Prioridad citext NOT NULL DEFAULT '',
+    AsignadoA integer,
+    Fum timestamp NOT NULL DEFAULT now(),
+    id_Usuario citext NOT NULL DEFAULT '',
+    ChecaVence citext NOT NULL DEFAULT 'NO',
+    FechaVence timestamp
+);
+
+CREATE TABLE CrmActividades (
+    id_Actividad serial PRIMARY KEY,
+    FolioCaso citext NOT NULL,
+    TipoActividad citext NOT NULL DEFAULT 'TAREA',
+    FechaActividad timestamp NOT NULL DEFAULT now(),
+    TituloActividad citext NOT NULL DEFAULT '',
+    DescripcionActividad citext NOT NULL DEFAULT '',
+    RespuestaActividad citext NOT NULL DEFAULT '',
+    PrioridadActividad citext NOT NULL DEFAULT 'MEDIA',
+    ChecarVence citext NOT NULL DEFAULT 'NO',
+    FechaVenceActividad timestamp,
+    Estatus citext NOT NULL DEFAULT 'ACTIVO',
+    Enterado integer NOT NULL DEFAULT 0,
+    AsignadoA integer,
+    Fum timestamp NOT NULL DEFAULT now(),
+    id_Usuario citext NOT NULL DEFAULT ''
+);
+
+CREATE TABLE CrmActividadesDet (
+    id serial PRIMARY KEY,
+    id_Actividad integer NOT NULL,
+    Fecha timestamp NOT NULL DEFAULT now(),
+    Comentario citext NOT NULL DEFAULT '',
+    Estatus citext NOT NULL DEFAULT 'PENDIENTE',
+    Fum timestamp NOT NULL DEFAULT now(),
+    id_Usuario citext NOT NULL DEFAULT ''
+);
+
+CREATE TABLE Bitacora (
+    Id_Registro serial PRIMARY KEY,
+    Fecha timestamp NOT NULL DEFAULT now(),
+    Id_Empleado integer NOT NULL,
+    HrInicio citext NOT NULL DEFAULT '',
+    HrFin citext NOT NULL DEFAULT '',
+    Descripcion citext NOT NULL DEFAULT '',
+    Fum timestamp NOT NULL DEFAULT now(),
+    Servicio citext NOT NULL DEFAULT '',
+    id_Usuario integer
+);
+
+-- Seed: a customer's case opened by ADMIN, an activity assigned to ADMIN by SUPER and a task
+-- that ADMIN assigned to SUPER, each with comments; the workshop log of the case's service.
+INSERT INTO Clientes (id_Cliente, Nombre, RFC) VALUES ('1001', 'Constructora del Norte SA de CV', 'CNO900101AA1') ON CONFLICT DO NOTHING;
+INSERT INTO NombresUsuarioWeb VALUES (1, 'Administrador', 'ADMIN'), (2, 'Supervisor de almacén', 'SUPER') ON CONFLICT DO NOTHING;
+INSERT INTO Empleados (Id_Empleado, Nombre, App, Apm) VALUES (501, 'Pedro', 'Ramos', 'Luna') ON CONFLICT DO NOTHING;
+INSERT INTO RecepcionMaquinaria (Movimiento, Folio) VALUES ('RM-100', 'SRV-100') ON CONFLICT DO NOTHING;
+INSERT INTO CrmCasos (FolioCaso, id_Cliente, TipoCaso, TituloCaso, Descripcion, EstatusCaso, id_FolioServicio, Origen, Prioridad, AsignadoA, id_Usuario)
+VALUES ('9001', '1001', 'SERVICIO', 'Falla en montacargas', 'El montacargas no levanta carga', 'ACTIVO', 'SRV-100', 'TELEFONO', 'ALTA', 1, 'ADMIN'),
+       ('9002', '1001', 'SERVICIO', 'Cotizar refacciones', 'Cotizar mástil', 'ACTIVO', '', 'CORREO', 'MEDIA', 2, 'SUPER');
+INSERT INTO CrmActividades (FolioCaso, FechaActividad, TituloActividad, DescripcionActividad, RespuestaActividad, Estatus, AsignadoA, id_Usuario)
+VALUES ('9001', current_date, 'Revisar montacargas', 'Revisar el sistema hidráulico', 'Revisado', 'ACTIVO', 1, 'SUPER'),
+       ('9001', current_date, 'Pedir refacción', 'Pedir la bomba hidráulica', 'Pedida', 'ACTIVO', 2, 'ADMIN');
+INSERT INTO CrmActividadesDet (id_Actividad, Comentario, Estatus, id_Usuario) VALUES
+ (1, 'Favor de revisar hoy', 'PENDIENTE', 'SUPER'),
+ (2, 'La bomba llega el lunes', 'PENDIENTE', 'SUPER'),
+ (2, 'Gracias', 'LEIDO', 'ADMIN');
+INSERT INTO Bitacora (Fecha, Id_Empleado, HrInicio, HrFin, Descripcion, Servicio, id_Usuario) VALUES
+ (current_date, 501, '09:00', '11:30', 'Diagnóstico del sistema hidráulico', 'RM-100', 1);
+
+INSERT INTO Gob_PerfilesPermisos VALUES (2, 'MODIFICAR_ESTATUSCASO') ON CONFLICT DO NOTHING;
