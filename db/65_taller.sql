@@ -1,0 +1,185 @@
+-- Workshop: machines received for service, their parts orders, gift items, audit log.
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Direccion citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS EntreCalles citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Colonia citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Ciudad citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Edo citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
+ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS CPostal citext NOT NULL DEFAULT '';
+
+CREATE TABLE TipoMaquinaria (Id_TipoMaquinaria serial PRIMARY KEY, TipoMaquinaria citext NOT NULL DEFAULT '');
+CREATE TABLE ModeloMaquinaria (Id_Modelo serial PRIMARY KEY, Modelo citext NOT NULL DEFAULT '', Id_TipoMaquinaria integer NOT NULL, Id_Marca integer NOT NULL);
+CREATE TABLE IF NOT EXISTS Maquinaria (Id_Maquinaria serial PRIMARY KEY);
+ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
+ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Marca integer NOT NULL DEFAULT 0;
+ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Modelo integer NOT NULL DEFAULT 0;
+ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Serie citext NOT NULL DEFAULT '';
+ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Es_Propia integer NOT NULL DEFAULT 0;
+
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Maquinaria integer NOT NULL DEFAULT 0;
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS FechaRecepcion timestamp NOT NULL DEFAULT now();
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Comentarios citext NOT NULL DEFAULT '';
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Sucursal_Taller integer NOT NULL DEFAULT 0;
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Sucursal_Proveedor integer NOT NULL DEFAULT 0;
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Usuario_Recibio integer NOT NULL DEFAULT 0;
+ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
+
+CREATE TABLE AutorizacionesTaller (Id_Autorizacion citext PRIMARY KEY, Autoriza integer);
+
+CREATE TABLE PedidosTaller (
+    Pedido citext PRIMARY KEY,
+    Movimiento citext NOT NULL,
+    Fecha timestamp NOT NULL DEFAULT now(),
+    Id_Empresa citext NOT NULL,
+    Id_Sucursal citext NOT NULL,
+    Id_Cliente citext NOT NULL DEFAULT '',
+    GrupoGastos citext NOT NULL DEFAULT '',
+    Tipo citext NOT NULL DEFAULT 'TALLER',
+    CodigoAutorizacion citext,
+    Confirmo citext NOT NULL DEFAULT 'NO',
+    Solicita integer,
+    Estatus citext NOT NULL DEFAULT 'CAPTURA',
+    EstatusImpresion citext NOT NULL DEFAULT '',
+    Moneda citext NOT NULL DEFAULT 'MXN',
+    Articulos integer NOT NULL DEFAULT 0,
+    Cantidad numeric(18,4) NOT NULL DEFAULT 0,
+    Renglones integer NOT NULL DEFAULT 0,
+    SubtotalCosto numeric(18,4) NOT NULL DEFAULT 0,
+    SubtotalPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
+    ImpuestosCosto numeric(18,4) NOT NULL DEFAULT 0,
+    ImpuestosVenta numeric(18,4) NOT NULL DEFAULT 0,
+    TotalCosto numeric(18,4) NOT NULL DEFAULT 0,
+    TotalPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
+    Fum timestamp NOT NULL DEFAULT now(),
+    Id_Usuario citext NOT NULL DEFAULT ''
+);
+
+CREATE TABLE PedidosTallerDet (
+    Pedido citext NOT NULL,
+    Renglon integer NOT NULL,
+    Articulo citext NOT NULL,
+    Descripcion citext NOT NULL DEFAULT '',
+    Factura citext,
+    Cotizacion citext,
+    Estatus citext NOT NULL DEFAULT 'CAPTURA',
+    Costo numeric(18,4) NOT NULL DEFAULT 0,
+    PrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
+    Iva numeric(18,4) NOT NULL DEFAULT 16,
+    Pedida numeric(18,4) NOT NULL DEFAULT 0,
+    Recibida numeric(18,4) NOT NULL DEFAULT 0,
+    Pendiente numeric(18,4) NOT NULL DEFAULT 0,
+    Devuelta numeric(18,4) NOT NULL DEFAULT 0,
+    ImporteCosto numeric(18,4) NOT NULL DEFAULT 0,
+    ImportePrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
+    ImpIvaCosto numeric(18,4) NOT NULL DEFAULT 0,
+    ImpIvaPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
+    SubtotalCosto numeric(18,4) NOT NULL DEFAULT 0,
+    SubtotalPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
+    Fum timestamp NOT NULL DEFAULT now(),
+    Id_Usuario citext NOT NULL DEFAULT '',
+    PRIMARY KEY (Pedido, Renglon)
+);
+
+-- Who authorised what with a supervisor's key, and why.
+CREATE TABLE Gob_RegistroPermisos (
+    Id serial PRIMARY KEY,
+    TipoPermiso citext NOT NULL, Tabla citext NOT NULL DEFAULT '', Forma citext NOT NULL DEFAULT '',
+    Registro citext NOT NULL DEFAULT '', Razon citext NOT NULL DEFAULT '', Supervisor citext NOT NULL DEFAULT '',
+    Usuario citext NOT NULL DEFAULT '', Fecha timestamp NOT NULL DEFAULT now()
+);
+
+-- Seed: a customer's forklift received at the MATRIZ workshop, with a confirmed parts order.
+INSERT INTO Clientes (Id_Cliente, Nombre) VALUES ('1001', 'Constructora del Norte SA de CV') ON CONFLICT DO NOTHING;
+UPDATE Clientes SET Direccion = 'Av. Constitución 500', Colonia = 'Centro', Ciudad = 'Monterrey', Edo = 'NL', Pais = 'México', CPostal = '64000' WHERE Id_Cliente = '1001';
+INSERT INTO Marcas (Marca, Ver_Maquinaria) VALUES ('YALE', 1);
+INSERT INTO TipoMaquinaria (TipoMaquinaria) VALUES ('MONTACARGAS'), ('PLATAFORMA');
+INSERT INTO ModeloMaquinaria (Modelo, Id_TipoMaquinaria, Id_Marca) SELECT 'GLP050', 1, Id_Marca FROM Marcas WHERE Marca = 'YALE';
+INSERT INTO Maquinaria (Id_Cliente, Id_Marca, Id_Modelo, Serie, Es_Propia) SELECT '1001', Id_Marca, 1, 'YL-5521', 0 FROM Marcas WHERE Marca = 'YALE';
+INSERT INTO Nom_Empleados (Id_Empleado, Id_Empresa, Id_Sucursal, Nombre) VALUES (501, 'EAGLE', 'MATRIZ', 'Pedro Ramos Luna') ON CONFLICT DO NOTHING;
+UPDATE RecepcionMaquinaria SET Id_Maquinaria = 1, Concepto = 'Servicio correctivo', Id_Empresa = 'EAGLE',
+    Id_Sucursal_Taller = (SELECT Id FROM Gob_Sucursales WHERE Id_Sucursal = 'MATRIZ'),
+    Id_Sucursal_Proveedor = (SELECT Id FROM Gob_Sucursales WHERE Id_Sucursal = 'MATRIZ'), Id_Empleado = 501
+ WHERE Movimiento = 'RM-100';
+INSERT INTO AutorizacionesTaller VALUES ('AUT-1', 2);
+INSERT INTO PedidosTaller (Pedido, Movimiento, Id_Empresa, Id_Sucursal, Id_Cliente, CodigoAutorizacion, Confirmo, Solicita, Estatus)
+VALUES ('PT-1', 'RM-100', 'EAGLE', 'MATRIZ', '1001', 'AUT-1', 'SI', 1, 'CAPTURA');
+INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Costo, PrecioVenta, Pedida, Pendiente)
+SELECT 'PT-1', row_number() OVER (ORDER BY Articulo), Articulo, Nombre, 100, 150, 2, 2 FROM (SELECT Articulo, Nombre FROM alm.Articulos ORDER BY Articulo LIMIT 2) a;
+
+INSERT INTO Gob_PerfilesPermisos VALUES (2, 'DESACTUALIZA_PEDIDOTALLER') ON CONFLICT DO NOTHING;
+
+-- Gift items that come with an invoice: what was given to the customer and what is pending.
+CREATE TABLE alm.ArticulosRegalo (
+    Factura citext NOT NULL,
+    Id_Sucursal citext NOT NULL,
+    Id_Cliente citext NOT NULL,
+    Fecha timestamp NOT NULL DEFAULT now(),
+    Articulo citext NOT NULL,
+    Cantidad integer NOT NULL DEFAULT 0,
+    Entregada integer NOT NULL DEFAULT 0,
+    Pendiente integer NOT NULL DEFAULT 0,
+    Fum timestamp NOT NULL DEFAULT now(),
+    Id_Usuario citext NOT NULL DEFAULT '',
+    PRIMARY KEY (Factura, Articulo)
+);
+
+-- @opc 1: delivered lines, 2: pending lines, 3: the customer's id and name.
+CREATE FUNCTION alm.articulos_regalo_abc(opc integer, factura citext DEFAULT '0', idcliente integer DEFAULT 0, xfecha integer DEFAULT 0,
+    fechainicio timestamp DEFAULT NULL, fechafin timestamp DEFAULT NULL, sucursal citext DEFAULT '', ierror integer DEFAULT 0, msg text DEFAULT '')
+RETURNS SETOF refcursor LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE c refcursor := 'regalo';
+BEGIN
+    IF opc = 3 THEN
+        OPEN c FOR SELECT C.Id_Cliente, C.Nombre FROM Clientes C WHERE C.Id_Cliente = idcliente::text;
+    ELSE
+        OPEN c FOR
+        SELECT R.Id_Sucursal AS Sucursal, R.Factura, R.Fecha, C.Nombre AS Cliente, R.Articulo, A.Nombre,
+               R.Cantidad, R.Entregada, R.Pendiente
+          FROM alm.ArticulosRegalo R
+          JOIN Clientes C ON C.Id_Cliente = R.Id_Cliente
+          JOIN alm.Articulos A ON A.Articulo = R.Articulo
+         WHERE (opc = 1 AND R.Entregada > 0 OR opc = 2 AND R.Pendiente > 0)
+           AND (factura = '0' OR R.Factura = factura)
+           AND (idcliente = 0 OR R.Id_Cliente = idcliente::text)
+           AND (xfecha = 0 OR R.Fecha::date BETWEEN fechainicio::date AND fechafin::date)
+           AND (sucursal = '' OR R.Id_Sucursal = sucursal)
+         ORDER BY R.Fecha, R.Factura, R.Articulo;
+    END IF;
+    RETURN NEXT c;
+END $$;
+
+-- @opc 1: a line's quantity, pending and delivered; 2: record the delivered and pending; 3: the branches.
+CREATE FUNCTION alm.articulos_regalo_abc_cambio(opc integer, factura citext DEFAULT '', articulo citext DEFAULT '', canpendiente integer DEFAULT 0,
+    canentregada integer DEFAULT 0, idusuario citext DEFAULT '', fechafum timestamp DEFAULT now(), ierror integer DEFAULT 0, msg text DEFAULT '')
+RETURNS SETOF refcursor LANGUAGE plpgsql AS $$
+#variable_conflict use_variable
+DECLARE c refcursor := 'regalo';
+BEGIN
+    IF opc = 1 THEN
+        OPEN c FOR SELECT R.Cantidad, R.Pendiente, R.Entregada FROM alm.ArticulosRegalo R WHERE R.Factura = factura AND R.Articulo = articulo;
+    ELSIF opc = 2 THEN
+        UPDATE alm.ArticulosRegalo R SET Pendiente = canpendiente, Entregada = canentregada, Id_Usuario = idusuario, Fum = fechafum
+         WHERE R.Factura = factura AND R.Articulo = articulo;
+        OPEN c FOR SELECT R.Cantidad, R.Pendiente, R.Entregada FROM alm.ArticulosRegalo R WHERE R.Factura = factura AND R.Articulo = articulo;
+    ELSE
+        OPEN c FOR SELECT DISTINCT R.Id_Sucursal FROM alm.ArticulosRegalo R ORDER BY 1;
+    END IF;
+    RETURN NEXT c;
+END $$;
+
+INSERT INTO alm.ArticulosRegalo (Factura, Id_Sucursal, Id_Cliente, Fecha, Articulo, Cantidad, Entregada, Pendiente)
+SELECT 'FAC-500', 'MATRIZ', '1001', current_date, Articulo, 3, 1, 2 FROM (SELECT Articulo FROM alm.Articulos ORDER BY Articulo LIMIT 1) a;
+
+-- The audit log (regLogs): each call records five fields.
+CREATE TABLE logs.Logs (Id serial PRIMARY KEY, Campo1 citext, Campo2 citext, Campo3 citext, Campo4 citext, Campo5 citext, Fecha timestamp NOT NULL DEFAULT now());
+CREATE FUNCTION logs.abclogs(operacion integer, dttdatos jsonb, ierror integer DEFAULT 0, msg text DEFAULT '')
+RETURNS void LANGUAGE plpgsql AS $$
+BEGIN
+    IF operacion = 1 THEN
+        INSERT INTO logs.Logs (Campo1, Campo2, Campo3, Campo4, Campo5)
+        SELECT r->>0, r->>1, r->>2, r->>3, r->>4 FROM jsonb_array_elements(dttdatos) r;
+    END IF;
+END $$;
