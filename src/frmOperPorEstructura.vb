@@ -1,7 +1,7 @@
 Public Class frmOperPorEstructura
     Dim Sql As String
 
-    Private Sub Cmd_Reporte_Click()
+    Private Sub Cmd_Reporte_Click(sender As Object, e As EventArgs) Handles Cmd_Reporte.Click
         Me.Cursor = Cursors.Default
         Dim Parametros As New List(Of SqlClient.SqlParameter)
         ' Crea el select a la consulta 
@@ -16,7 +16,7 @@ Public Class frmOperPorEstructura
                     " A.division,       " &
                     " A.depto,          " &
                     " A.familia,        " &
-                    " D.Nombre As NomDivision,  " &
+                    " Div.Nombre As NomDivision,  " &
                     " D.Nombre As NomDepto,     " &
                     " F.Nombre As NomFamilia,   " &
                     " MI.TCambio        " &
@@ -37,7 +37,7 @@ Public Class frmOperPorEstructura
         Parametros.Add(New SqlClient.SqlParameter("@Empresa", Trim(Cbo_id_Empresa.Text)))
 
         ' Sucursal
-        If Trim(Cbo_Id_Sucursal.Text) <> "Todas" Then
+        If Trim(Cbo_Id_Sucursal.Text) <> "TODAS" Then
             Sql = Sql & " And MI.Id_Sucursal = @Sucursal "
             Parametros.Add(New SqlClient.SqlParameter("@Sucursal", Cbo_Id_Sucursal.Text))
         End If
@@ -50,7 +50,7 @@ Public Class frmOperPorEstructura
                     " And F.familia     = A.Familia     "
 
         ' Verifica si se filtra por tipo de operacion
-        If Cbo_Operacion.Text <> "Todos" Then
+        If Cbo_Operacion.Text <> "TODAS" Then
             Sql = Sql & " And MI.Tipo = @Tipo"
             Parametros.Add(New SqlClient.SqlParameter("@Tipo", Trim(Cbo_Operacion.Text)))
         End If
@@ -106,9 +106,8 @@ Public Class frmOperPorEstructura
         End If
 
         ' Recorre todos los campos obtenidos del Select
-        Do While rec.Read
-
-        Loop
+        Dim dt As New DataTable
+        dt.Load(rec)
 
         rec.Close()
         rec = Nothing
@@ -116,6 +115,9 @@ Public Class frmOperPorEstructura
 
         Me.Cursor = Cursors.Default
         Me.Cursor = Cursors.Default
+        Reporte.SetDataSource(dt)
+        FrmReporte.Visor.ReportSource = Reporte
+        FrmReporte.Show()
     End Sub
 
     Private Sub CmdFiltroEstructura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdFiltroEstructura.Click
