@@ -142,7 +142,7 @@ Partial Public Class FrmPedidosServicioTaller
         TxtSerie1.Enabled = False
     End Sub
 
-    Private Sub FrmPedidosServicioTaller_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmPedidosServicioTaller_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'inicializamos la bandera de registros leidos desde la base de datos
 
         iChange = 0
@@ -170,7 +170,7 @@ Partial Public Class FrmPedidosServicioTaller
 
     End Sub
 
-    Private Sub FrmPedidosServicioTaller_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub FrmPedidosServicioTaller_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' On Error Resume Next lets each failing height assignment be skipped while the others
         ' still run. The order matters, because both grid heights are taken from the SSTab height

@@ -81,7 +81,7 @@ Partial Public Class FrmPedidosServicioTaller
     ''' <summary>
     ''' Stays Nothing until a table instance is assigned; it has no rows before then.
     ''' </summary>
-    Dim dtTempPedidosAlmacen As dsAlmacen.dtPedidosAlmacenDataTable
+    Dim dtTempPedidosAlmacen As New dsAlmacen.dtPedidosAlmacenDataTable
     Dim rowTemp As DataRow
     ''' <summary>
     ''' Shared makes this one counter for every open instance of the form, so a value set in one

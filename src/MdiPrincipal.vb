@@ -98,6 +98,10 @@ Public Class MdiPrincipal
         Agrega(MnuCrm, "Bitácora de un caso", Sub() AbreConClave(New frmVerBitacora, "TxtFolioCaso", "Folio del caso"))
         Agrega(MnuCrm, "Artículos pedidos de un caso", Sub() AbreConClave(New frmVerArticulosPedido, "TxtFolioCaso", "Folio del caso"))
         ' workshop, gifts, document control
+        Agrega(MnuTaller, "Pedidos de servicio de taller", Sub() AbreForma(FrmPedidosServicioTaller))
+        Agrega(MnuTaller, "Artículos de regalo", Sub() AbreForma(FrmEntregaArtRegalo))
+        Agrega(MnuReparto, "Control de documentos", Sub() AbreForma(frmDocumentoControl))
+        Agrega(MnuAlmacen, "Operaciones por estructura", Sub() AbreForma(frmOperPorEstructura))
         For Each m As ToolStripMenuItem In MenuPrincipal.Items
             m.Visible = m Is MnuVentanas OrElse m.DropDownItems.Count > 0
         Next
