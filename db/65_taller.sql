@@ -183,3 +183,11 @@ BEGIN
         SELECT r->>0, r->>1, r->>2, r->>3, r->>4 FROM jsonb_array_elements(dttdatos) r;
     END IF;
 END $$;
+
+-- Document control: the steps of each invoice's paperwork (1 = done).
+CREATE TABLE regrep.FacturaDocumentoControl (
+    movimiento citext PRIMARY KEY,
+    eFactAlm integer NOT NULL DEFAULT 0, rFactAlm integer NOT NULL DEFAULT 0, eAlmReparto integer NOT NULL DEFAULT 0,
+    eRepCliente integer NOT NULL DEFAULT 0, eAlmFact integer NOT NULL DEFAULT 0, rAlmFact integer NOT NULL DEFAULT 0,
+    usuario citext NOT NULL DEFAULT '', fum timestamp NOT NULL DEFAULT now()
+);
