@@ -31,8 +31,8 @@ Namespace RegistroReparto.DocumentoControl
                             ByVal facturaFin As Date, ByVal usarFiltrosMovimiento As Boolean, ByVal idOperador As Integer,
                             ByVal salidaInicio As Date, ByVal salidaFin As Date) As DataTable
             Dim Sql = "SELECT COALESCE(S.estatus, 'SIN SALIDA') AS estado, F.Id_Sucursal AS idSucursal, F.fecha AS fechaFacturacion, F.movimiento, " &
-                      "COALESCE(D.eFactAlm, 0) = 1 AS eFactAlm, COALESCE(D.rFactAlm, 0) = 1 AS rFactAlm, COALESCE(D.eAlmReparto, 0) = 1 AS eAlmReparto, " &
-                      "COALESCE(D.eRepCliente, 0) = 1 AS eRepCliente, COALESCE(D.eAlmFact, 0) = 1 AS eAlmFact, COALESCE(D.rAlmFact, 0) = 1 AS rAlmFact, " &
+                      "CASE WHEN D.eFactAlm = 1 THEN 1 ELSE 0 END AS eFactAlm, CASE WHEN D.rFactAlm = 1 THEN 1 ELSE 0 END AS rFactAlm, CASE WHEN D.eAlmReparto = 1 THEN 1 ELSE 0 END AS eAlmReparto, " &
+                      "CASE WHEN D.eRepCliente = 1 THEN 1 ELSE 0 END AS eRepCliente, CASE WHEN D.eAlmFact = 1 THEN 1 ELSE 0 END AS eAlmFact, CASE WHEN D.rAlmFact = 1 THEN 1 ELSE 0 END AS rAlmFact, " &
                       "F.nomfac AS nombreCliente, COALESCE(V.Nombre, '') AS nombreVendedor " &
                       "FROM facturas F LEFT JOIN regrep.FacturaDocumentoControl D ON D.movimiento = F.movimiento " &
                       "LEFT JOIN regrep.SalidasFacturas SF ON SF.idMovimiento = F.movimiento LEFT JOIN regrep.Salidas S ON S.idSalida = SF.idSalida " &
