@@ -71,8 +71,8 @@ CREATE TABLE Bitacora (
     id_Usuario integer
 );
 
--- Seed: a customer's case opened by ADMIN, an activity assigned to ADMIN by SUPER and a task
--- that ADMIN assigned to SUPER, each with comments; the workshop log of the case's service.
+-- Seed: a customer's case opened by ADMIN, an activity assigned to ADMIN by SUPER and a tasks
+-- that ADMIN assigned to SUPER, with comments; the workshop log of the case's service.
 INSERT INTO Clientes (id_Cliente, Nombre, RFC) VALUES ('1001', 'Constructora del Norte SA de CV', 'CNO900101AA1') ON CONFLICT DO NOTHING;
 INSERT INTO NombresUsuarioWeb VALUES (1, 'Administrador', 'ADMIN'), (2, 'Supervisor de almacén', 'SUPER') ON CONFLICT DO NOTHING;
 INSERT INTO Empleados (Id_Empleado, Nombre, App, Apm) VALUES (501, 'Pedro', 'Ramos', 'Luna') ON CONFLICT DO NOTHING;
@@ -82,7 +82,8 @@ VALUES ('9001', '1001', 'SERVICIO', 'Falla en montacargas', 'El montacargas no l
        ('9002', '1001', 'SERVICIO', 'Cotizar refacciones', 'Cotizar mástil', 'ACTIVO', '', 'CORREO', 'MEDIA', 2, 'SUPER');
 INSERT INTO CrmActividades (FolioCaso, FechaActividad, TituloActividad, DescripcionActividad, RespuestaActividad, Estatus, AsignadoA, id_Usuario)
 VALUES ('9001', current_date, 'Revisar montacargas', 'Revisar el sistema hidráulico', 'Revisado', 'ACTIVO', 1, 'SUPER'),
-       ('9001', current_date, 'Pedir refacción', 'Pedir la bomba hidráulica', 'Pedida', 'ACTIVO', 2, 'ADMIN');
+       ('9001', current_date, 'Pedir refacción', 'Pedir la bomba hidráulica', 'Pedida', 'ACTIVO', 2, 'ADMIN'),
+       ('9002', current_date, 'Enviar cotización', 'Enviar la cotización del mástil', 'Enviada', 'ACTIVO', 2, 'ADMIN');
 INSERT INTO CrmActividadesDet (id_Actividad, Comentario, Estatus, id_Usuario) VALUES
  (1, 'Favor de revisar hoy', 'PENDIENTE', 'SUPER'),
  (2, 'La bomba llega el lunes', 'PENDIENTE', 'SUPER'),
