@@ -71,7 +71,7 @@ CREATE TABLE Bitacora (
     id_Usuario integer
 );
 
--- Seed: a customer's case opened by ADMIN, an activity assigned to ADMIN by SUPER and a tasks
+-- Seed: a customer's case opened by ADMIN, an activity assigned to ADMIN by SUPER and two tasks
 -- that ADMIN assigned to SUPER, with comments; the workshop log of the case's service.
 INSERT INTO Clientes (id_Cliente, Nombre, RFC) VALUES ('1001', 'Constructora del Norte SA de CV', 'CNO900101AA1') ON CONFLICT DO NOTHING;
 INSERT INTO NombresUsuarioWeb VALUES (1, 'Administrador', 'ADMIN'), (2, 'Supervisor de almacén', 'SUPER') ON CONFLICT DO NOTHING;
