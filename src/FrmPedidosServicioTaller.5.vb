@@ -23,7 +23,6 @@ Partial Public Class FrmPedidosServicioTaller
         Dim xsubT1 As Double = 0
         Dim xIvasubt1 As Double = 0
         Dim xIvasubt As Double = 0
-        Dim xSubt1 As Double = 0
         Dim xSubt As Double = 0
 
         Dim xTotal As Double = 0
