@@ -59,17 +59,15 @@ CREATE TABLE CrmActividadesDet (
     id_Usuario citext NOT NULL DEFAULT ''
 );
 
-CREATE TABLE Bitacora (
-    Id_Registro serial PRIMARY KEY,
-    Fecha timestamp NOT NULL DEFAULT now(),
-    Id_Empleado integer NOT NULL,
-    HrInicio citext NOT NULL DEFAULT '',
-    HrFin citext NOT NULL DEFAULT '',
-    Descripcion citext NOT NULL DEFAULT '',
-    Fum timestamp NOT NULL DEFAULT now(),
-    Servicio citext NOT NULL DEFAULT '',
-    id_Usuario integer
-);
+CREATE TABLE IF NOT EXISTS Bitacora (Servicio citext NOT NULL DEFAULT '');
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Id_Registro serial;
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS HrInicio citext NOT NULL DEFAULT '';
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS HrFin citext NOT NULL DEFAULT '';
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
+ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS id_Usuario integer;
 
 -- Seed: a customer's case opened by ADMIN, an activity assigned to ADMIN by SUPER and two tasks
 -- that ADMIN assigned to SUPER, with comments; the workshop log of the case's service.

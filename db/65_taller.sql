@@ -7,8 +7,6 @@ ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Edo citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS CPostal citext NOT NULL DEFAULT '';
 
-CREATE TABLE TipoMaquinaria (Id_TipoMaquinaria serial PRIMARY KEY, TipoMaquinaria citext NOT NULL DEFAULT '');
-CREATE TABLE ModeloMaquinaria (Id_Modelo serial PRIMARY KEY, Modelo citext NOT NULL DEFAULT '', Id_TipoMaquinaria integer NOT NULL, Id_Marca integer NOT NULL);
 CREATE TABLE IF NOT EXISTS Maquinaria (Id_Maquinaria serial PRIMARY KEY);
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Marca integer NOT NULL DEFAULT 0;
@@ -90,13 +88,9 @@ CREATE TABLE Gob_RegistroPermisos (
     Usuario citext NOT NULL DEFAULT '', Fecha timestamp NOT NULL DEFAULT now()
 );
 
--- Seed: a customer's forklift received at the MATRIZ workshop, with a confirmed parts order.
+-- Seed: the customer's welder (machine 1) received at the MATRIZ workshop, with a confirmed parts order.
 INSERT INTO Clientes (Id_Cliente, Nombre) VALUES ('1001', 'Constructora del Norte SA de CV') ON CONFLICT DO NOTHING;
 UPDATE Clientes SET Direccion = 'Av. Constitución 500', Colonia = 'Centro', Ciudad = 'Monterrey', Edo = 'NL', Pais = 'México', CPostal = '64000' WHERE Id_Cliente = '1001';
-INSERT INTO Marcas (Marca, Ver_Maquinaria) VALUES ('YALE', 1);
-INSERT INTO TipoMaquinaria (TipoMaquinaria) VALUES ('MONTACARGAS'), ('PLATAFORMA');
-INSERT INTO ModeloMaquinaria (Modelo, Id_TipoMaquinaria, Id_Marca) SELECT 'GLP050', 1, Id_Marca FROM Marcas WHERE Marca = 'YALE';
-INSERT INTO Maquinaria (Id_Cliente, Id_Marca, Id_Modelo, Serie, Es_Propia) SELECT '1001', Id_Marca, 1, 'YL-5521', 0 FROM Marcas WHERE Marca = 'YALE';
 INSERT INTO Nom_Empleados (Id_Empleado, Id_Empresa, Id_Sucursal, Nombre) VALUES (501, 'EAGLE', 'MATRIZ', 'Pedro Ramos Luna') ON CONFLICT DO NOTHING;
 UPDATE RecepcionMaquinaria SET Id_Maquinaria = 1, Concepto = 'Servicio correctivo', Id_Empresa = 'EAGLE',
     Id_Sucursal_Taller = (SELECT Id FROM Gob_Sucursales WHERE Id_Sucursal = 'MATRIZ'),

@@ -1,19 +1,7 @@
 Imports System.Data.SqlClient
 
-' Workshop orders (PedidosTaller, PedidosTallerDet) and the machinery catalogues.
+' Workshop orders (PedidosTaller, PedidosTallerDet).
 Partial Module Conexiones
-
-    ''' <summary>The machine types (value Id_TipoMaquinaria, 0 = TODOS).</summary>
-    Public Sub CargaTiposMaquinaria(ByVal Cbo As Object, ByVal Todos As Boolean)
-        LlenaCombo(Cbo, TablaCatalogo("SELECT Id_TipoMaquinaria, TipoMaquinaria FROM TipoMaquinaria ORDER BY TipoMaquinaria", Todos), "Nombre", "Valor")
-    End Sub
-
-    ''' <summary>The models of a type and brand ("0" or empty: any), value Id_Modelo, 0 = TODOS.</summary>
-    Public Sub CargaModelosMaquinaria(ByVal Cbo As Object, ByVal Tipo As String, ByVal Marca As String, ByVal Todos As Boolean)
-        LlenaCombo(Cbo, TablaCatalogo("SELECT Id_Modelo, Modelo FROM ModeloMaquinaria WHERE (@Tipo IN ('', '0') OR Id_TipoMaquinaria = @Tipo) " &
-                                      "AND (@Marca IN ('', '0') OR Id_Marca = @Marca) ORDER BY Modelo", Todos,
-                                      New SqlParameter("@Tipo", If(Trim(Tipo), "")), New SqlParameter("@Marca", If(Trim(Marca), ""))), "Nombre", "Valor")
-    End Sub
 
     ''' <summary>The inventory operations (operacionesinv) by their code.</summary>
     Public Sub pubRellenarOperacionesInvOFI(ByVal Cbo As Object, ByVal Todas As Boolean, ByVal Tipo As String, ByVal Filtro As String)
