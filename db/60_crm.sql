@@ -28,7 +28,7 @@ CREATE TABLE CrmCasos (
     Fum timestamp NOT NULL DEFAULT now(),
     id_Usuario citext NOT NULL DEFAULT '',
     ChecaVence citext NOT NULL DEFAULT 'NO',
-    FechaVence timestamp
+    FechaVence timestamp NOT NULL DEFAULT now()
 );
 
 CREATE TABLE CrmActividades (
@@ -41,7 +41,7 @@ CREATE TABLE CrmActividades (
     RespuestaActividad citext NOT NULL DEFAULT '',
     PrioridadActividad citext NOT NULL DEFAULT 'MEDIA',
     ChecarVence citext NOT NULL DEFAULT 'NO',
-    FechaVenceActividad timestamp,
+    FechaVenceActividad timestamp NOT NULL DEFAULT now(),
     Estatus citext NOT NULL DEFAULT 'ACTIVO',
     Enterado integer NOT NULL DEFAULT 0,
     AsignadoA integer,
