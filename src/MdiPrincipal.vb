@@ -75,7 +75,7 @@ Public Class MdiPrincipal
                 End Using
             End Using
         End If
-        Forma.ShowDialog()
+        AbreForma(Forma)
     End Sub
 
     ''' <summary>One entry a form, grouped by part.</summary>
