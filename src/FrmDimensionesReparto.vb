@@ -4,7 +4,7 @@ Imports System.Text.RegularExpressions
 Public Class FrmDimensionesReparto
     Private _controller As New calvaTix.RegistroReparto.Configuracion.ConfiguracionController
     Private _vr As RegistroReparto.Configuracion.VehiculoReparto
-    Private _utils As RegistroReparto.Utils
+    Private _utils As New RegistroReparto.Utils
 
     Sub New(idAct As Integer)
 

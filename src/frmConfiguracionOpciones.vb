@@ -281,7 +281,7 @@ Public Class frmConfiguracionOpciones
     ''' <summary>
     ''' Ata a la lista de negocio la información que se editó en el grid de períodos de entrega
     ''' </summary>
-    Private Sub RegistraEdicion(ByRef e As DataGridViewCellEventArgs)
+    Private Sub RegistraEdicion(ByVal e As DataGridViewCellEventArgs)
 
         ' The row is matched to its period by comparing IdSucursal with the cell text. Every grid
         ' row comes from _periodos, so a match is expected.
