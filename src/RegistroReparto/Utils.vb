@@ -31,10 +31,8 @@ Namespace RegistroReparto
             dgv.RowHeadersVisible = False
             dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             dgv.MultiSelect = False
+            ' The designer's columns stay: the delivery forms map them by name after this call.
             dgv.AutoGenerateColumns = autoGenerate
-            dgv.DataSource = Nothing
-            If dgv.Columns IsNot Nothing Then dgv.Columns.Clear()
-            If dgv.Rows IsNot Nothing Then dgv.Rows.Clear()
         End Sub
 
         Public Sub ConfiguraGrid(ByRef dgv As DataGridView)
@@ -42,7 +40,10 @@ Namespace RegistroReparto
         End Sub
 
         Public Sub ReadOnlyGrid(ByRef dgv As DataGridView, ByVal soloLectura As Boolean)
-            dgv.ReadOnly = soloLectura
+            ' Column by column, so that a caller can reopen one column afterwards.
+            For Each c As DataGridViewColumn In dgv.Columns
+                c.ReadOnly = soloLectura
+            Next
             dgv.AllowUserToAddRows = False
             dgv.AllowUserToDeleteRows = Not soloLectura
         End Sub
