@@ -41,7 +41,7 @@ Namespace RegistroReparto
                     Return dt
                 Case CatalogosRegistroReparto.Proveedores
                     Return RegRepDatos.Consulta(
-                        "SELECT proveedor AS id, nombre AS descripcion, rfc FROM proveedores WHERE nombre LIKE @Sugerencia ORDER BY nombre",
+                        "SELECT proveedor AS id, nombre AS descripcion, rfc FROM proveedores WHERE Id_Empresa = @Empresa AND nombre LIKE @Sugerencia ORDER BY nombre", "@Empresa", Glb_Id_Empresa,
                         "@Sugerencia", sugerencia)
                 Case CatalogosRegistroReparto.VehiculosOptimizacion
                     Return RegRepDatos.Consulta(
@@ -53,7 +53,7 @@ Namespace RegistroReparto
                     Dim dt = RegRepDatos.Consulta(
                         "SELECT F.movimiento, F.SerieFiscal, F.folio, F.fecha, F.Id_Sucursal AS sucursal, F.nomfac AS cliente, F.total FROM facturas F " &
                         "WHERE F.Id_Empresa = @Empresa AND (@Sucursal = '' OR @Sucursal = '-01' OR F.Id_Sucursal = @Sucursal) " &
-                        "AND F.estatus_reparto = 'PROCESO' " &
+                        "AND F.estatus_reparto = 'PROCESO' AND F.iTipoEntrega = 2 AND COALESCE(F.OrdenReparto, '') = '' " &
                         "AND NOT EXISTS (SELECT 1 FROM regrep.SalidasFacturas S WHERE S.idMovimiento = F.movimiento AND S.estatus <> 'IMPOSIBLE') " &
                         "ORDER BY F.fecha, F.movimiento", "@Empresa", filtro1, "@Sucursal", filtro2)
                     ' Column 0 is the selection flag the caller ticks; column 1 the invoice key.
@@ -79,7 +79,7 @@ Namespace RegistroReparto
                     If Not IsNumeric(clave) Then Return String.Empty
                     dt = RegRepDatos.Consulta("SELECT Nombre FROM Nom_empleados WHERE Id_Empleado = @Clave", "@Clave", CInt(clave))
                 Case CatalogosRegistroReparto.Proveedores
-                    dt = RegRepDatos.Consulta("SELECT nombre FROM proveedores WHERE proveedor = @Clave", "@Clave", clave)
+                    dt = RegRepDatos.Consulta("SELECT nombre FROM proveedores WHERE Id_Empresa = @Empresa AND proveedor = @Clave", "@Empresa", Glb_Id_Empresa, "@Clave", clave)
                 Case CatalogosRegistroReparto.VehiculosOptimizacion
                     If Not IsNumeric(clave) Then Return String.Empty
                     dt = RegRepDatos.Consulta("SELECT V.marca + ' ' + V.modelo + ' Placa [' + V.matricula + ']' FROM ActFijos_Vehiculo V " &

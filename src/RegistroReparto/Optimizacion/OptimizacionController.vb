@@ -76,7 +76,7 @@ Namespace RegistroReparto.Optimizacion
                                                            Glb_Usuario, Date.Now, RegRepDatos.Logico(k("activo")), False))
             Next
             For Each a As DataRow In RegRepDatos.Consulta(
-                "SELECT D.renglon, D.articulo, D.concepto, D.unidad, D.cantidad, " &
+                "SELECT D.renglon, D.articulo, D.concepto, D.UnidadVta AS unidad, D.cantidad, " &
                 "COALESCE((SELECT P.cantidadProgramada FROM regrep.SolicitudFacturaArticulos P WHERE P.idSolicitud = @Id AND P.entrega = @Entrega AND P.renglon = D.renglon), D.cantidad) AS programada " &
                 "FROM facturasdet D WHERE D.movimiento = @Mov ORDER BY D.renglon", "@Id", CInt(idSolicitud), "@Entrega", entrega, "@Mov", cf.Movimiento).Rows
                 cf.Articulos.Add(New Factura.EntregaParcial With {

@@ -24,20 +24,20 @@ Namespace RegistroReparto.Salida
             Dim estados As New DataTable("Estados")
             estados.Columns.Add("id")
             estados.Columns.Add("descripcion")
-            For Each e In {"ABIERTA", "EN RUTA", "CERRADA"}
+            For Each e In {"PROGRAMADA", "EN RUTA", "CERRADA"}
                 estados.Rows.Add(e, e)
             Next
             ds.Tables.Add(RegRepDatos.ConNinguno(estados))
             Return ds
         End Function
 
-        ''' <summary>Invoices of the branch that the salesman takes himself (iTipoEntrega = 1), still pending.</summary>
+        ''' <summary>Invoices of the branch that the salesman takes himself (iTipoEntrega = 3), still pending.</summary>
         Public Function EntregaVendedorCarga(ByVal sucursal As String, ByVal fecha As Date) As DataTable
             Dim dt = RegRepDatos.Consulta(
                 "SELECT F.movimiento, F.folio, F.id_vendedor AS idVendedor, " &
                 "COALESCE((SELECT E.Nombre FROM Nom_empleados E WHERE E.Id_Empleado = F.id_vendedor), '') AS vendedor, " &
                 "F.nomfac AS cliente, COALESCE(F.domicilioEntrega, '') AS domicilioEntrega FROM facturas F " &
-                "WHERE F.Id_Empresa = @Empresa AND F.Id_Sucursal = @Sucursal AND F.iTipoEntrega = 1 AND F.estatus_reparto = 'PROCESO' " &
+                "WHERE F.Id_Empresa = @Empresa AND F.Id_Sucursal = @Sucursal AND F.iTipoEntrega = 3 AND F.estatus_reparto = 'PROCESO' " &
                 "AND F.fecha < @Fecha " &
                 "AND NOT EXISTS (SELECT 1 FROM regrep.SalidasFacturas S WHERE S.idMovimiento = F.movimiento AND S.estatus <> 'IMPOSIBLE') " &
                 "ORDER BY F.movimiento", "@Empresa", Glb_Id_Empresa, "@Sucursal", sucursal, "@Fecha", fecha.Date.AddDays(1))
@@ -164,7 +164,7 @@ Namespace RegistroReparto.Salida
         ''' <summary>Items of an invoice of the trip with the quantity scheduled in it.</summary>
         Public Function SalidaFacturaArticulos(ByVal idSalida As String, ByVal movimiento As String) As DataTable
             Return RegRepDatos.Consulta(
-                "SELECT D.renglon, D.articulo, D.concepto, D.unidad, D.cantidad, " &
+                "SELECT D.renglon, D.articulo, D.concepto, D.UnidadVta AS unidad, D.cantidad, " &
                 "COALESCE((SELECT A.cantidadProgramada FROM regrep.SalidasFacturasArticulos A WHERE A.idSalida = @Id AND A.idMovimiento = D.movimiento AND A.renglon = D.renglon), D.cantidad) AS cantidadProgramada " &
                 "FROM facturasdet D WHERE D.movimiento = @Mov ORDER BY D.renglon", "@Id", CInt(idSalida), "@Mov", movimiento)
         End Function
