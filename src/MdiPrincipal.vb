@@ -62,6 +62,17 @@ Public Class MdiPrincipal
         ' receipts, adjustments, returns, counts
         ' delivery orders
         ' deliveries, trips, delivery settings
+        Agrega(MnuReparto, "Entregas del día", Sub() AbreForma(New frmEntregasPrincipal))
+        Agrega(MnuReparto, "Nueva solicitud de optimización", Sub() AbreForma(New frmEntregasNueva))
+        Agrega(MnuReparto, "Autorización de solicitudes", Sub() AbreForma(New frmEntregasParcialAutorizacion))
+        Agrega(MnuReparto, "Salidas", Sub() AbreForma(New frmSalidasPrincipal))
+        Agrega(MnuReparto, "Configuración de reparto", Sub() AbreForma(New frmConfiguracionOpciones))
+        Agrega(MnuReparto, "Vehículos de renta", Sub() AbreForma(New frmVehiculosRenta))
+        Agrega(MnuReparto, "Vehículo de reparto", Sub()
+                                                       Dim id = InputBox("Número del vehículo (activo fijo)", "Vehículo de reparto")
+                                                       If IsNumeric(id) Then AbreForma(New FrmDimensionesReparto(CInt(id)))
+                                                   End Sub)
+        Agrega(MnuReparto, "Domicilio de almacén", Sub() AbreForma(New frmModificaDomicilioAlmacen))
         ' delivery reports
         ' Carta Porte
         ' CFDI
