@@ -20,6 +20,11 @@ Namespace RegistroReparto
 
         ''' <summary>Runs a parameterised SELECT and returns its rows.</summary>
         Public Shared Function Consulta(ByVal sql As String, ParamArray pars() As Object) As DataTable
+            Return ConsultaLista(sql, pars)
+        End Function
+
+        ''' <summary>Consulta with the pairs already in an array (a ParamArray handed on).</summary>
+        Public Shared Function ConsultaLista(ByVal sql As String, ByVal pars() As Object) As DataTable
             Dim dt As New DataTable
             Using cmd = Comando(sql, CommandType.Text, pars)
                 Using da As New SqlDataAdapter(cmd)
@@ -31,6 +36,10 @@ Namespace RegistroReparto
 
         ''' <summary>Runs a stored procedure that returns one result set.</summary>
         Public Shared Function TablaSp(ByVal sp As String, ParamArray pars() As Object) As DataTable
+            Return TablaSpLista(sp, pars)
+        End Function
+
+        Private Shared Function TablaSpLista(ByVal sp As String, ByVal pars() As Object) As DataTable
             Dim dt As New DataTable
             Using cmd = Comando(sp, CommandType.StoredProcedure, pars)
                 Using da As New SqlDataAdapter(cmd)
@@ -44,8 +53,12 @@ Namespace RegistroReparto
         ''' Runs a stored procedure that writes and answers (exito, mensaje, id): mensaje and id come
         ''' back by reference.
         ''' </summary>
-        Public Shared Function Ejecuta(ByVal sp As String, ByRef mensaje As String, ByRef id As String, ParamArray pars() As Object) As Boolean
-            Dim dt As DataTable = TablaSp(sp, pars)
+        Public Shared Function EjecutaId(ByVal sp As String, ByRef mensaje As String, ByRef id As String, ParamArray pars() As Object) As Boolean
+            Return EjecutaLista(sp, mensaje, id, pars)
+        End Function
+
+        Private Shared Function EjecutaLista(ByVal sp As String, ByRef mensaje As String, ByRef id As String, ByVal pars() As Object) As Boolean
+            Dim dt As DataTable = TablaSpLista(sp, pars)
             If dt.Rows.Count = 0 Then
                 mensaje = "Sin respuesta de " & sp
                 Return False
@@ -58,7 +71,7 @@ Namespace RegistroReparto
         ''' <summary>Ejecuta without the id.</summary>
         Public Shared Function Ejecuta(ByVal sp As String, ByRef mensaje As String, ParamArray pars() As Object) As Boolean
             Dim id As String = String.Empty
-            Return Ejecuta(sp, mensaje, id, pars)
+            Return EjecutaLista(sp, mensaje, id, pars)
         End Function
 
         ''' <summary>Puts the "-01" (none) row first in an id/descripcion table.</summary>

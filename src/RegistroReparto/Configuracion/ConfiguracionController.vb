@@ -201,7 +201,7 @@ Namespace RegistroReparto.Configuracion
 
         Public Function VehiculoRentaInsertaActualiza(ByVal v As VehiculoRenta, ByRef idVehiculo As Integer, ByRef mensaje As String) As Boolean
             Dim id As String = String.Empty
-            Dim ok = RegRepDatos.Ejecuta("regrep.VehiculoRentaInsertaActualiza", mensaje, id, "@ParIntId", v.Id, "@ParCadEmpresa", v.Empresa,
+            Dim ok = RegRepDatos.EjecutaId("regrep.VehiculoRentaInsertaActualiza", mensaje, id, "@ParIntId", v.Id, "@ParCadEmpresa", v.Empresa,
                                          "@ParCadSucursal", v.Sucursal, "@ParCadPlacas", v.Placas, "@ParIntIdProveedor", v.IdProveedor,
                                          "@ParIntIdEmpleado", CInt(Val(v.IdEmpleado)), "@ParCadSkills", SkillsTexto(v.Skills),
                                          "@ParCadMedidas", MedidasTexto(v.Medidas), "@ParCadUsuario", Glb_Usuario)

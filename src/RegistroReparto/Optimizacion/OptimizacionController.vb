@@ -119,7 +119,7 @@ Namespace RegistroReparto.Optimizacion
         ''' <summary>Turns one route of the request into a trip driven by the given employee.</summary>
         Public Function RutaCreaSalida(ByVal idSolicitud As String, ByVal ruta As Integer, ByVal idEmpleado As Integer,
                                        ByRef idSalida As String, ByRef mensaje As String) As Boolean
-            Return RegRepDatos.Ejecuta("regrep.SolicitudRutaCreaSalida", mensaje, idSalida, "@ParIntIdSolicitud", CInt(idSolicitud),
+            Return RegRepDatos.EjecutaId("regrep.SolicitudRutaCreaSalida", mensaje, idSalida, "@ParIntIdSolicitud", CInt(idSolicitud),
                                        "@ParIntRuta", ruta, "@ParIntEmpleado", idEmpleado, "@ParCadUsuario", Glb_Usuario)
         End Function
     End Class

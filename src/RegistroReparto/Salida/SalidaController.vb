@@ -96,7 +96,7 @@ Namespace RegistroReparto.Salida
                                          ByVal usuario As String, ByRef idSalida As String, ByRef mensaje As String) As Boolean
             If Not IsNumeric(empleado) OrElse CInt(empleado) <= 0 Then mensaje = "Seleccione el operador" : Return False
             If Not IsNumeric(vehiculo) Then mensaje = "Capture el vehículo" : Return False
-            Return RegRepDatos.Ejecuta("regrep.SalidaCreaManual", mensaje, idSalida,
+            Return RegRepDatos.EjecutaId("regrep.SalidaCreaManual", mensaje, idSalida,
                                        "@ParCadEmpresa", empresa, "@ParCadSucursal", sucursal, "@ParIntEmpleado", CInt(empleado),
                                        "@ParIntVehiculo", CInt(vehiculo), "@ParCadHoraSalida", horaSalida,
                                        "@ParDatFechaSalida", fechaSalida.Date, "@ParDatFechaLlegada", fechaLlegada.Date,
@@ -108,7 +108,7 @@ Namespace RegistroReparto.Salida
                                            ByVal horaSalida As String, ByVal movimientos As List(Of String), ByVal usuario As String,
                                            ByRef idSalida As String, ByRef mensaje As String) As Boolean
             If Not IsNumeric(vendedor) Then mensaje = "Seleccione el renglón del vendedor" : Return False
-            Return RegRepDatos.Ejecuta("regrep.SalidaCreaManual", mensaje, idSalida,
+            Return RegRepDatos.EjecutaId("regrep.SalidaCreaManual", mensaje, idSalida,
                                        "@ParCadEmpresa", empresa, "@ParCadSucursal", sucursal, "@ParIntEmpleado", CInt(vendedor),
                                        "@ParIntVehiculo", If(IsNumeric(vehiculo), CInt(vehiculo), 0), "@ParCadHoraSalida", horaSalida,
                                        "@ParDatFechaSalida", Date.Today, "@ParDatFechaLlegada", Date.Today,

@@ -54,7 +54,7 @@ Namespace RegistroReparto.Configuracion.Direccion
 
         Public Function GuardaDomicilio(ByVal d As Domicilio, ByRef mensaje As String) As Boolean
             Dim id As String = String.Empty
-            Dim ok = RegRepDatos.Ejecuta("regrep.DomicilioGuarda", mensaje, id,
+            Dim ok = RegRepDatos.EjecutaId("regrep.DomicilioGuarda", mensaje, id,
                 "@ParNumIdDomicilio", d.IdDomicilio, "@ParCadEmpresa", d.IdEmpresa, "@ParCadSucursal", d.Sucursal, "@ParCadUsuario", d.Usuario,
                 "@ParBitEsCliente", d.EsCliente, "@ParBitEsPersonalizado", d.EsPersonalizado, "@ParCadVersionSat", d.VersionSat,
                 "@ParCadEstado", d.Estado, "@ParCadMunicipio", d.Municipio, "@ParCadCodigoPostal", d.CodigoPostal,
