@@ -8,6 +8,9 @@ Public Class RepartoEntregasTests
     Private ReadOnly Mensajes As New List(Of String)
     Private WithEvents _reloj As New Timer With {.Interval = 50}
     Private _respuestaSi As Boolean = True
+    ''' <summary>What to do with the next modal form (not a message box) that opens.</summary>
+    Private ReadOnly _dialogos As New Queue(Of Action(Of Form))
+    Private ReadOnly _atendidos As New HashSet(Of Form)
 
     Public Sub New()
         Programa.Principal()
@@ -26,7 +29,12 @@ Public Class RepartoEntregasTests
     ''' <summary>Closes each message box shown (Yes/OK), keeping its text.</summary>
     Private Sub _reloj_Tick(sender As Object, e As EventArgs) Handles _reloj.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If f.GetType.Name.Contains("MessageBox") Then
+            If f.Modal AndAlso Not f.GetType.Name.Contains("MessageBox") AndAlso Not _atendidos.Contains(f) AndAlso _dialogos.Count > 0 Then
+                _atendidos.Add(f)
+                ' Run from the dialog's own message loop, so that this tick ends first.
+                Dim accion = _dialogos.Dequeue()
+                f.BeginInvoke(New MethodInvoker(Sub() accion(f)))
+            ElseIf f.GetType.Name.Contains("MessageBox") Then
                 ' Mono's message box draws its text itself: it is read from the form's string fields.
                 Dim textos = f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
                     Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
@@ -64,6 +72,119 @@ Public Class RepartoEntregasTests
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Next
+    End Sub
+
+    ''' <summary>The seed's invoices RE0001-RE0004 back to waiting, on no trip or request.</summary>
+    Private Shared Sub Reinicia()
+        Programa.Valor("DELETE FROM regrep.SolicitudRutas")
+        Programa.Valor("DELETE FROM regrep.SolicitudFacturas")
+        Programa.Valor("DELETE FROM regrep.SolicitudesOptimizacion")
+        Programa.Valor("DELETE FROM regrep.SalidasFacturas WHERE idMovimiento LIKE 'RE%'")
+        Programa.Valor("UPDATE facturas SET Estatus_Reparto = 'PROCESO' WHERE Movimiento LIKE 'RE%'")
+    End Sub
+
+    ''' <summary>Opens the trips window on a new manual trip and saves its header.</summary>
+    Private Function NuevaSalida(ByVal principal As frmSalidasPrincipal) As Integer
+        principal.btnNuevaSalida.PerformClick()
+        Espera()
+        Dim nueva = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
+        nueva.cbSucursal.SelectedValue = "MATRIZ"
+        nueva.cbOperador.SelectedValue = "901"
+        nueva.txtIdVehiculo.Text = "12"
+        nueva.txtHoraInicio.Text = "09:00"
+        nueva.btnGuardarModificaciones.PerformClick()
+        Espera()
+        Return CInt(Programa.Valor("SELECT COALESCE(MAX(idSalida), 0) FROM regrep.Salidas WHERE idSalida < 9000"))
+    End Function
+
+    ''' <summary>Shows the trip in the detail tab through the index.</summary>
+    Private Function VerDetalle(ByVal principal As frmSalidasPrincipal, ByVal idSalida As Integer) As frmSalidasDetalle
+        principal.TabControl1.SelectedTab = principal.TabIndice
+        principal.btnRefrescar.PerformClick()
+        Dim indice = principal.TabIndice.Controls.OfType(Of frmSalidasIndice).Single
+        Selecciona(indice.dgvSalidas, "idSalida", idSalida)
+        principal.btnVerDetalle.PerformClick()
+        Espera()
+        Return principal.TabDetalle.Controls.OfType(Of frmSalidasDetalle).Single
+    End Function
+
+    Private Shared Function EstatusSalida(ByVal id As Integer) As String
+        Return Programa.Valor("SELECT estatus FROM regrep.Salidas WHERE idSalida = @p0", id).ToString
+    End Function
+
+    <Fact>
+    Public Sub SalidaManualConDosFacturasSaleYRegresa()
+        Reinicia()
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
+        Espera()
+        Dim id = NuevaSalida(principal)
+        Assert.True(id > 0, String.Join(" | ", Mensajes))
+        Assert.Equal(12, CInt(Programa.Valor("SELECT idVehiculo FROM regrep.Salidas WHERE idSalida = @p0", id)))
+
+        _dialogos.Enqueue(Sub(f)
+                              Dim b = CType(f, frmBusquedaRegRep)
+                              b.cbFiltro1.SelectedValue = "EAGLE"
+                              b.cbFiltro2.SelectedValue = "MATRIZ"
+                              b.btnBuscar.PerformClick()
+                              For Each r As DataGridViewRow In b.Grid.Rows
+                                  If {"RE0001", "RE0002"}.Contains(r.Cells(1).Value.ToString) Then r.Cells(0).Value = True
+                              Next
+                              b.btnAceptar.PerformClick()
+                          End Sub)
+        Dim nueva = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
+        nueva.btnAnadirFactura.PerformClick()
+        Espera()
+        Assert.Equal(2, CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.SalidasFacturas WHERE idSalida = @p0", id)))
+        Assert.Equal(2, nueva.dgvFacturas.Rows.Count)
+
+        Dim detalle = VerDetalle(principal, id)
+        detalle.txtHoraSalida.Text = "09:15"
+        detalle.txtKmSalida.Text = "1000"
+        principal.btnMarcarSalidaOcurre.PerformClick()
+        Espera()
+        Assert.Equal("EN RUTA", EstatusSalida(id))
+        Assert.Equal("TRANSITO", Programa.Valor("SELECT Estatus_Reparto FROM facturas WHERE Movimiento = 'RE0001'").ToString)
+
+        detalle.txtHoraRegreso.Text = "15:00"
+        detalle.txtKmRegreso.Text = "1085"
+        principal.btnMarcarSalidaRegreso.PerformClick()
+        Espera()
+        Assert.Equal("CERRADA", EstatusSalida(id))
+        Assert.Equal(1085D, CDec(Programa.Valor("SELECT kmFinal FROM regrep.Salidas WHERE idSalida = @p0", id)))
+        Assert.Equal("ENTREGADA", Programa.Valor("SELECT Estatus_Reparto FROM facturas WHERE Movimiento = 'RE0002'").ToString)
+        Assert.Equal(2, detalle.dgvFacturas.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells("estatus").Value.ToString = "ENTREGADA"))
+    End Sub
+
+    <Fact>
+    Public Sub EnConfiguracionSeAgregaUnaHabilidadYUnPeriodoDeEntrega()
+        Programa.Valor("DELETE FROM regrep.Skills WHERE nombre = 'GRUA'")
+        Programa.Valor("DELETE FROM regrep.PeriodosEntrega WHERE id_empresa = 'EAGLE' AND id_sucursal = 'SALTILLO'")
+        Dim opciones = CType(Programa.AbreDesdeMenu("Reparto", "Configuración de reparto"), frmConfiguracionOpciones)
+        Espera()
+        opciones.TabMedidasSkill.SelectedTab = opciones.TabSkill
+        _dialogos.Enqueue(Sub(f)
+                              Dim k = CType(f, frmConfiguracionSkills)
+                              k.txtNombre.Text = "GRUA"
+                              k.txtDescripcion.Text = "Camión con grúa"
+                              k.btnGuardar.PerformClick()
+                          End Sub)
+        opciones.btnNuevo.PerformClick()
+        Espera()
+        opciones.btnRefrescar.PerformClick()
+        Assert.Contains(opciones.dgvSkills.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("DgvSkillsNombre").Value.ToString = "GRUA")
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.Skills WHERE nombre = 'GRUA' AND activo")))
+
+        opciones.TabMedidasSkill.SelectedTab = opciones.TabPeriodosEntrega
+        Espera()
+        Dim dgv = opciones.dgvEmpresaSucursalHorario
+        Dim fila = dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("DgvESHSucursal").Value.ToString = "SALTILLO")
+        dgv.CurrentCell = fila.Cells("DgvESHPeriodo")
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = "24"
+        dgv.EndEdit()
+        opciones.btnGuardar.PerformClick()
+        Espera()
+        Assert.Equal(24, CInt(Programa.Valor("SELECT cantidadHoras FROM regrep.PeriodosEntrega WHERE id_empresa = 'EAGLE' AND id_sucursal = 'SALTILLO'")))
     End Sub
 
     <Fact>
