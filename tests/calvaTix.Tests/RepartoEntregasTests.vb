@@ -188,6 +188,99 @@ Public Class RepartoEntregasTests
     End Sub
 
     <Fact>
+    Public Sub UnaSalidaSinFacturasNoSale()
+        Reinicia()
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
+        Espera()
+        Dim id = NuevaSalida(principal)
+        Dim detalle = VerDetalle(principal, id)
+        detalle.txtKmSalida.Text = "500"
+        principal.btnMarcarSalidaOcurre.PerformClick()
+        Espera()
+        Assert.Equal("PROGRAMADA", EstatusSalida(id))
+        Assert.Contains(Mensajes, Function(m) m.Contains("no tiene facturas"))
+    End Sub
+
+    <Fact>
+    Public Sub ElRetornoConMenosKilometrosQueLaSalidaSeRechaza()
+        Reinicia()
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
+        Espera()
+        Dim id = NuevaSalida(principal)
+        Programa.Valor("INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento) VALUES (@p0, 'RE0003')", id)
+        Dim detalle = VerDetalle(principal, id)
+        detalle.txtKmSalida.Text = "2000"
+        principal.btnMarcarSalidaOcurre.PerformClick()
+        Espera()
+        detalle.txtKmRegreso.Text = "1990"
+        principal.btnMarcarSalidaRegreso.PerformClick()
+        Espera()
+        Assert.Equal("EN RUTA", EstatusSalida(id))
+        Assert.Equal("TRANSITO", Programa.Valor("SELECT Estatus_Reparto FROM facturas WHERE Movimiento = 'RE0003'").ToString)
+        Assert.Contains(Mensajes, Function(m) m.Contains("es menor al de salida"))
+    End Sub
+
+    <Fact>
+    Public Sub UnaFacturaQueYaVaEnOtraSalidaNoSeAgrega()
+        Reinicia()
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
+        Espera()
+        Dim otra = NuevaSalida(principal)
+        Programa.Valor("INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento) VALUES (@p0, 'RE0004')", otra)
+        Dim id = NuevaSalida(principal)
+        Dim nueva = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
+        Dim listadas As New List(Of String)
+        _dialogos.Enqueue(Sub(f)
+                              Dim b = CType(f, frmBusquedaRegRep)
+                              b.cbFiltro1.SelectedValue = "EAGLE"
+                              b.cbFiltro2.SelectedValue = "MATRIZ"
+                              b.btnBuscar.PerformClick()
+                              listadas.AddRange(b.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
+                              b.btnCancelar.PerformClick()
+                          End Sub)
+        nueva.btnAnadirFactura.PerformClick()
+        Espera()
+        Assert.DoesNotContain("RE0004", listadas)
+        Assert.Contains("RE0001", listadas)
+        ' Chosen anyway (as from a list loaded before the other trip took it), it is refused.
+        Dim msg As String = String.Empty
+        Dim controller As New RegistroReparto.Salida.SalidaController
+        Dim salida = controller.SalidaCarga(CStr(id))
+        Assert.False(controller.SalidaModificaManual(salida, New List(Of String) From {"RE0004"}, True, msg))
+        Assert.Contains("ya está en la salida " & otra, msg)
+        Assert.Equal(0, CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.SalidasFacturas WHERE idSalida = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub UnaSegundaSolicitudDelMismoDiaSeRechazaYUnaRechazadaNoSeAutoriza()
+        Reinicia()
+        Dim nueva = CType(Programa.AbreDesdeMenu("Reparto", "Nueva solicitud de optimización"), frmEntregasNueva)
+        nueva.txtHoraSalida.Text = "07:00"
+        nueva.btnNuevaSalida.PerformClick()
+        Espera()
+        nueva = CType(Programa.AbreDesdeMenu("Reparto", "Nueva solicitud de optimización"), frmEntregasNueva)
+        nueva.txtHoraSalida.Text = "11:00"
+        nueva.btnNuevaSalida.PerformClick()
+        Espera()
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.SolicitudesOptimizacion")))
+        Assert.Contains(Mensajes, Function(m) m.Contains("Ya existe una solicitud de MATRIZ"))
+        Assert.True(nueva.Visible)
+
+        Dim id = CInt(Programa.Valor("SELECT MAX(idSolicitud) FROM regrep.SolicitudesOptimizacion"))
+        Dim aut = CType(Programa.AbreDesdeMenu("Reparto", "Autorización de solicitudes"), frmEntregasParcialAutorizacion)
+        aut.cbxSoloPendientesAutorizar.Checked = False
+        aut.btnRefrescar.PerformClick()
+        Selecciona(aut.dgvListadoOptimizaciones, "DgvSolicitudesId", id)
+        aut.btnRechazar.PerformClick()
+        Espera()
+        Selecciona(aut.dgvListadoOptimizaciones, "DgvSolicitudesId", id)
+        aut.btnAutorizar.PerformClick()
+        Espera()
+        Assert.Equal("RECHAZADA", Programa.Valor("SELECT estatus FROM regrep.SolicitudesOptimizacion WHERE idSolicitud = @p0", id).ToString)
+        Assert.Contains(Mensajes, Function(m) m.Contains("ya está RECHAZADA"))
+    End Sub
+
+    <Fact>
     Public Sub ElMenuDeRepartoAbreCadaForma()
         For Each entrada In {"Entregas del día", "Nueva solicitud de optimización", "Autorización de solicitudes", "Salidas",
                              "Configuración de reparto", "Vehículos de renta", "Domicilio de almacén"}
