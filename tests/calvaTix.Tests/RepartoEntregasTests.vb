@@ -281,6 +281,74 @@ Public Class RepartoEntregasTests
     End Sub
 
     <Fact>
+    Public Sub ElVehiculoDeRepartoGuardaHabilidadYHorario()
+        Programa.Valor("DELETE FROM regrep.VehiculoSkills WHERE tipo = 'P' AND id_vehiculo = 12")
+        Programa.Valor("DELETE FROM regrep.VehiculoHorarios WHERE id_vehiculo = 12")
+        Dim forma As New FrmDimensionesReparto(12)
+        Programa.Principal().AbreForma(forma)
+        Espera()
+        Assert.Equal("MATRIZ", forma.cbSucursal.SelectedValue.ToString)
+        Selecciona(forma.dgvGridSkills, "DgvSkillsNombre", "RAMPA")
+        forma.btnActivar.PerformClick()
+        forma.txtHoraInicio.Text = "08:00"
+        forma.txtHoraFin.Text = "14:00"
+        forma.btnAnadeHorario.PerformClick()
+        forma.btnGuardar.PerformClick()
+        Espera()
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.VehiculoSkills V JOIN regrep.Skills K ON K.renglon = V.renglon " &
+                                            "WHERE V.tipo = 'P' AND V.id_vehiculo = 12 AND K.nombre = 'RAMPA' AND V.activo")))
+        Assert.Equal("14:00", Programa.Valor("SELECT horaFin FROM regrep.VehiculoHorarios WHERE id_vehiculo = 12 AND horaInicio = '08:00'").ToString)
+        Assert.False(forma.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub UnVehiculoDeRentaSeGuardaYSeIniciaSuRenta()
+        Programa.Valor("DELETE FROM regrep.VehiculosRenta WHERE placas = 'RNT-777'")
+        Dim renta = CType(Programa.AbreDesdeMenu("Reparto", "Vehículos de renta"), frmVehiculosRenta)
+        Espera()
+        Dim detalle = renta.pnlDetalle.Controls.OfType(Of frmVehiculosRentaDetalle).Single
+        detalle.cbSucursal.SelectedValue = "MATRIZ"
+        detalle.txtIdProveedor.Text = "100"
+        detalle.txtPlacas.Text = "RNT-777"
+        detalle.txtIdEmpleado.Text = "901"
+        renta.btnGuardar.PerformClick()
+        Espera()
+        Dim id = CInt(Programa.Valor("SELECT COALESCE(MAX(id), 0) FROM regrep.VehiculosRenta WHERE placas = 'RNT-777'"))
+        Assert.True(id > 0, String.Join(" | ", Mensajes))
+        Assert.Equal(100, CInt(Programa.Valor("SELECT idProveedor FROM regrep.VehiculosRenta WHERE id = @p0", id)))
+        _dialogos.Enqueue(Sub(f) CType(f, frmVehiculosRentaCapturaOC).btnAceptar.PerformClick())
+        renta.btnIniciarRenta.PerformClick()
+        Espera()
+        Assert.Equal(True, Programa.Valor("SELECT activo FROM regrep.VehiculosRenta WHERE id = @p0", id))
+        Assert.Equal(1, detalle.dgvHistorial.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ElDomicilioDelAlmacenSeRegistra()
+        Programa.Valor("DELETE FROM regrep.Domicilios WHERE nombre = 'ALMACEN CENTRO'")
+        Dim dom = CType(Programa.AbreDesdeMenu("Reparto", "Domicilio de almacén"), frmModificaDomicilioAlmacen)
+        Espera()
+        dom.cbEmpresa.SelectedValue = "EAGLE"
+        dom.cbSucursal.SelectedValue = "MATRIZ"
+        dom.cbTipo.SelectedValue = "PERSONALIZADO"
+        dom.txtRfc.Text = "EEQ010101AB1"
+        dom.txtNombre.Text = "ALMACEN CENTRO"
+        dom.cbEstado.SelectedValue = "NLE"
+        dom.cbMunicipio.SelectedValue = "039"
+        dom.cbCodigoPostal.SelectedValue = "64000"
+        dom.cbColonia.SelectedValue = "0001"
+        dom.txtCalle.Text = "Av. Juárez"
+        dom.cbxSinNumeroInterior.Checked = True
+        dom.txtNumExt.Text = "100"
+        dom.txtLatitud.Text = "25.67"
+        dom.txtLongitud.Text = "-100.31"
+        dom.btnGuardar.PerformClick()
+        Espera()
+        Assert.Equal("64000", Programa.Valor("SELECT codigoPostal FROM regrep.Domicilios WHERE nombre = 'ALMACEN CENTRO'")?.ToString)
+        Assert.Equal("0001", Programa.Valor("SELECT idColonia FROM regrep.Domicilios WHERE nombre = 'ALMACEN CENTRO'").ToString)
+    End Sub
+
+    <Fact>
     Public Sub ElMenuDeRepartoAbreCadaForma()
         For Each entrada In {"Entregas del día", "Nueva solicitud de optimización", "Autorización de solicitudes", "Salidas",
                              "Configuración de reparto", "Vehículos de renta", "Domicilio de almacén"}
