@@ -349,6 +349,54 @@ Public Class RepartoEntregasTests
     End Sub
 
     <Fact>
+    Public Sub UnaNecesidadEspecialLlevaLaFacturaAlVehiculoQueLaTiene()
+        Reinicia()
+        Dim nueva = CType(Programa.AbreDesdeMenu("Reparto", "Nueva solicitud de optimización"), frmEntregasNueva)
+        nueva.txtHoraSalida.Text = "08:00"
+        nueva.btnNuevaSalida.PerformClick()
+        Espera()
+        Dim id = CInt(Programa.Valor("SELECT MAX(idSolicitud) FROM regrep.SolicitudesOptimizacion"))
+        Programa.Valor("UPDATE regrep.SolicitudesOptimizacion SET estatus = 'AUTORIZADA' WHERE idSolicitud = @p0", id)
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Entregas del día"), frmEntregasPrincipal)
+        Espera()
+        Dim dia = principal.TabEntregas.Controls.OfType(Of frmEntregasDia).Single
+        Selecciona(dia.dgvEntregas, "idMovimiento", "RE0003")
+        _dialogos.Enqueue(Sub(f)
+                              Dim c = CType(f, frmConfiguracionEntregas)
+                              Selecciona(c.dgvSkillsFactura, "DgvSkillNombre", "MONTACARGAS")
+                              c.btnActivarSkill.PerformClick()
+                              c.txtService.Text = "25"
+                              c.btnGuardar.PerformClick()
+                          End Sub)
+        principal.btnNecesidadesEspeciales.PerformClick()
+        Espera()
+        Assert.Equal(25, CInt(Programa.Valor("SELECT service FROM regrep.SolicitudFacturas WHERE idSolicitud = @p0 AND idMovimiento = 'RE0003'", id)))
+        principal.btnCalcularRutas.PerformClick()
+        Espera()
+        Assert.Equal(11, CInt(Programa.Valor("SELECT R.idVehiculo FROM regrep.SolicitudRutas R JOIN regrep.SolicitudFacturas Q ON Q.idSolicitud = R.idSolicitud " &
+                                             "AND Q.entrega = R.entrega WHERE R.idSolicitud = @p0 AND Q.idMovimiento = 'RE0003'", id)))
+        Assert.Equal(2, CInt(Programa.Valor("SELECT COUNT(DISTINCT idVehiculo) FROM regrep.SolicitudRutas WHERE idSolicitud = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub ElVendedorSeLlevaSusFacturasEnUnaSalida()
+        Reinicia()
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Entregas del día"), frmEntregasPrincipal)
+        Espera()
+        principal.TabControl.SelectedTab = principal.TabEntregasVendedor
+        Espera()
+        Dim vendedor = principal.TabEntregasVendedor.Controls.OfType(Of frmEntregasVendedor).Single
+        Selecciona(vendedor.dgvEntregaVendedor, "DgvVendedorMovimiento", "RE0005")
+        vendedor.dgvEntregaVendedor.SelectedRows(0).Cells("DgvVendedorRecoge").Value = True
+        _dialogos.Enqueue(Sub(f) CType(f, frmEntregasVendedorSalida).btnCrear.PerformClick())
+        principal.btnCrearSalida.PerformClick()
+        Espera()
+        Dim id = Programa.Valor("SELECT MAX(idSalida) FROM regrep.SalidasFacturas WHERE idMovimiento = 'RE0005'")
+        Assert.NotEqual(DBNull.Value, id)
+        Assert.Equal(902, CInt(Programa.Valor("SELECT idEmpleado FROM regrep.Salidas WHERE idSalida = @p0 AND esVendedor", id)))
+    End Sub
+
+    <Fact>
     Public Sub ElMenuDeRepartoAbreCadaForma()
         For Each entrada In {"Entregas del día", "Nueva solicitud de optimización", "Autorización de solicitudes", "Salidas",
                              "Configuración de reparto", "Vehículos de renta", "Domicilio de almacén"}
