@@ -105,6 +105,17 @@ Public Class MdiPrincipal
         Agrega(MnuReparto, "Facturas en Reparto", Sub() AbreForma(frmFacturasRepartoA))
         Agrega(MnuReparto, "Repartidores", Sub() AbreForma(frmAbc_Repartidores))
         ' deliveries, trips, delivery settings
+        Agrega(MnuReparto, "Entregas del día", Sub() AbreForma(New frmEntregasPrincipal))
+        Agrega(MnuReparto, "Nueva solicitud de optimización", Sub() AbreForma(New frmEntregasNueva))
+        Agrega(MnuReparto, "Autorización de solicitudes", Sub() AbreForma(New frmEntregasParcialAutorizacion))
+        Agrega(MnuReparto, "Salidas", Sub() AbreForma(New frmSalidasPrincipal))
+        Agrega(MnuReparto, "Configuración de reparto", Sub() AbreForma(New frmConfiguracionOpciones))
+        Agrega(MnuReparto, "Vehículos de renta", Sub() AbreForma(New frmVehiculosRenta))
+        Agrega(MnuReparto, "Vehículo de reparto", Sub()
+                                                       Dim id = InputBox("Número del vehículo (activo fijo)", "Vehículo de reparto")
+                                                       If IsNumeric(id) Then AbreForma(New FrmDimensionesReparto(CInt(id)))
+                                                   End Sub)
+        Agrega(MnuReparto, "Domicilio de almacén", Sub() AbreForma(New frmModificaDomicilioAlmacen))
         ' delivery reports
         Agrega(MnuReparto, "Reporte de Costos de Reparto", Sub() AbreForma(frmReparto))
         Agrega(MnuReparto, "Reporte de Periodos de Entrega", Sub() AbreForma(frmReportePeriodosEntrega))
