@@ -232,25 +232,6 @@ Partial Module Conexiones
         Return CDec(Dato)
     End Function
 
-    ''' <summary>An image as PNG bytes; Nothing gives Nothing.</summary>
-    Public Function ImageToByteArray(ByVal Imagen As Image) As Byte()
-        If Imagen Is Nothing Then Return Nothing
-        Using ms As New MemoryStream
-            Imagen.Save(ms, Imaging.ImageFormat.Png)
-            Return ms.ToArray()
-        End Using
-    End Function
-
-    ''' <summary>The image held in the bytes; Nothing or no bytes give Nothing.</summary>
-    Public Function ByteArrayToImage(ByVal Bytes As Object) As Image
-        If Bytes Is Nothing OrElse IsDBNull(Bytes) Then Return Nothing
-        Dim b = CType(Bytes, Byte())
-        If b.Length = 0 Then Return Nothing
-        Using ms As New MemoryStream(b)
-            Return New Bitmap(Image.FromStream(ms))
-        End Using
-    End Function
-
     ''' <summary>The next tanker-log id (Id_Bitacora).</summary>
     Public Function SiguienteBitacoraPipas(ByVal Tx As SqlTransaction) As Integer
         Using cmd As New SqlCommand("SELECT COALESCE(MAX(Id_Bitacora), 0) + 1 FROM BitacoraPipas", If(Tx IsNot Nothing, Tx.Connection, Glb_cnnServer), Tx)

@@ -21,7 +21,4 @@ Partial Module NetVariables
     ' 1 when frmCapturaKm saved a reading and the caller must refresh its list.
     Public iActualizaGrid As Integer
 
-    ' True while the pointer is over a Cancel or Exit button.
-    Public BtnCancelar As Boolean
-
 End Module
