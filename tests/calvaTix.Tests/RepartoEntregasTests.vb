@@ -1,59 +1,24 @@
 ''' <summary>
 ''' Deliveries, trips and delivery settings (issue 9): each job through the forms as the menu opens
-''' them. Message boxes are answered by a timer and their texts kept in Mensajes.
+''' them. Message boxes and dialogs are answered by Programa's timer.
 ''' </summary>
 Public Class RepartoEntregasTests
     Implements IDisposable
-
-    Private ReadOnly Mensajes As New List(Of String)
-    Private WithEvents _reloj As New Timer With {.Interval = 50}
-    Private _respuestaSi As Boolean = True
-    ''' <summary>What to do with the next modal form (not a message box) that opens.</summary>
-    Private ReadOnly _dialogos As New Queue(Of Action(Of Form))
-    Private ReadOnly _atendidos As New HashSet(Of Form)
 
     Public Sub New()
         Programa.Principal()
         NetVariables.Glb_Id_Empresa = "EAGLE"
         NetVariables.Glb_Id_Sucursal = "MATRIZ"
-        _reloj.Start()
+        ' Message boxes get their default button (Yes / OK); their texts are kept in Mensajes.
+        Programa.Responde()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _reloj.Stop()
+        Programa.AlMostrar = Nothing
         For Each f In Programa.Principal().MdiChildren
             f.Close()
         Next
     End Sub
-
-    ''' <summary>Closes each message box shown (Yes/OK), keeping its text.</summary>
-    Private Sub _reloj_Tick(sender As Object, e As EventArgs) Handles _reloj.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-            If f.Modal AndAlso Not f.GetType.Name.Contains("MessageBox") AndAlso Not _atendidos.Contains(f) AndAlso _dialogos.Count > 0 Then
-                _atendidos.Add(f)
-                ' Run from the dialog's own message loop, so that this tick ends first.
-                Dim accion = _dialogos.Dequeue()
-                f.BeginInvoke(New MethodInvoker(Sub() accion(f)))
-            ElseIf f.GetType.Name.Contains("MessageBox") Then
-                ' Mono's message box draws its text itself: it is read from the form's string fields.
-                Dim textos = f.GetType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-                    Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))
-                Mensajes.Add(f.Text & ": " & String.Join(" ", textos))
-                Dim botones = Todos(f).OfType(Of Button).ToList
-                Dim b = botones.FirstOrDefault(Function(x) x.DialogResult = If(_respuestaSi, DialogResult.Yes, DialogResult.No))
-                If b Is Nothing Then b = botones.FirstOrDefault(Function(x) x.DialogResult = DialogResult.OK)
-                If b IsNot Nothing Then b.PerformClick() Else f.Close()
-            End If
-        Next
-    End Sub
-
-    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
-    End Function
-
-    Private Shared Function Boton(ByVal f As Control, ByVal nombre As String) As Button
-        Return Todos(f).OfType(Of Button).First(Function(b) b.Name = nombre OrElse b.Text = nombre)
-    End Function
 
     Private Shared Sub Selecciona(ByVal dgv As DataGridView, ByVal columna As String, ByVal valor As Object)
         For Each r As DataGridViewRow In dgv.Rows
@@ -121,7 +86,7 @@ Public Class RepartoEntregasTests
         Assert.True(id > 0, String.Join(" | ", Mensajes))
         Assert.Equal(12, CInt(Programa.Valor("SELECT idVehiculo FROM regrep.Salidas WHERE idSalida = @p0", id)))
 
-        _dialogos.Enqueue(Sub(f)
+        Programa.AlMostrar = Sub(f)
                               Dim b = CType(f, frmBusquedaRegRep)
                               b.cbFiltro1.SelectedValue = "EAGLE"
                               b.cbFiltro2.SelectedValue = "MATRIZ"
@@ -130,7 +95,7 @@ Public Class RepartoEntregasTests
                                   If {"RE0001", "RE0002"}.Contains(r.Cells(1).Value.ToString) Then r.Cells(0).Value = True
                               Next
                               b.btnAceptar.PerformClick()
-                          End Sub)
+                          End Sub
         Dim nueva = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
         nueva.btnAnadirFactura.PerformClick()
         Espera()
@@ -162,12 +127,12 @@ Public Class RepartoEntregasTests
         Dim opciones = CType(Programa.AbreDesdeMenu("Reparto", "Configuración de reparto"), frmConfiguracionOpciones)
         Espera()
         opciones.TabMedidasSkill.SelectedTab = opciones.TabSkill
-        _dialogos.Enqueue(Sub(f)
+        Programa.AlMostrar = Sub(f)
                               Dim k = CType(f, frmConfiguracionSkills)
                               k.txtNombre.Text = "GRUA"
                               k.txtDescripcion.Text = "Camión con grúa"
                               k.btnGuardar.PerformClick()
-                          End Sub)
+                          End Sub
         opciones.btnNuevo.PerformClick()
         Espera()
         opciones.btnRefrescar.PerformClick()
@@ -230,14 +195,14 @@ Public Class RepartoEntregasTests
         Dim id = NuevaSalida(principal)
         Dim nueva = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
         Dim listadas As New List(Of String)
-        _dialogos.Enqueue(Sub(f)
+        Programa.AlMostrar = Sub(f)
                               Dim b = CType(f, frmBusquedaRegRep)
                               b.cbFiltro1.SelectedValue = "EAGLE"
                               b.cbFiltro2.SelectedValue = "MATRIZ"
                               b.btnBuscar.PerformClick()
                               listadas.AddRange(b.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
                               b.btnCancelar.PerformClick()
-                          End Sub)
+                          End Sub
         nueva.btnAnadirFactura.PerformClick()
         Espera()
         Assert.DoesNotContain("RE0004", listadas)
@@ -316,7 +281,7 @@ Public Class RepartoEntregasTests
         Dim id = CInt(Programa.Valor("SELECT COALESCE(MAX(id), 0) FROM regrep.VehiculosRenta WHERE placas = 'RNT-777'"))
         Assert.True(id > 0, String.Join(" | ", Mensajes))
         Assert.Equal(100, CInt(Programa.Valor("SELECT idProveedor FROM regrep.VehiculosRenta WHERE id = @p0", id)))
-        _dialogos.Enqueue(Sub(f) CType(f, frmVehiculosRentaCapturaOC).btnAceptar.PerformClick())
+        Programa.AlMostrar = Sub(f) CType(f, frmVehiculosRentaCapturaOC).btnAceptar.PerformClick()
         renta.btnIniciarRenta.PerformClick()
         Espera()
         Assert.Equal(True, Programa.Valor("SELECT activo FROM regrep.VehiculosRenta WHERE id = @p0", id))
@@ -361,13 +326,13 @@ Public Class RepartoEntregasTests
         Espera()
         Dim dia = principal.TabEntregas.Controls.OfType(Of frmEntregasDia).Single
         Selecciona(dia.dgvEntregas, "idMovimiento", "RE0003")
-        _dialogos.Enqueue(Sub(f)
+        Programa.AlMostrar = Sub(f)
                               Dim c = CType(f, frmConfiguracionEntregas)
                               Selecciona(c.dgvSkillsFactura, "DgvSkillNombre", "MONTACARGAS")
                               c.btnActivarSkill.PerformClick()
                               c.txtService.Text = "25"
                               c.btnGuardar.PerformClick()
-                          End Sub)
+                          End Sub
         principal.btnNecesidadesEspeciales.PerformClick()
         Espera()
         Assert.Equal(25, CInt(Programa.Valor("SELECT service FROM regrep.SolicitudFacturas WHERE idSolicitud = @p0 AND idMovimiento = 'RE0003'", id)))
@@ -375,7 +340,11 @@ Public Class RepartoEntregasTests
         Espera()
         Assert.Equal(11, CInt(Programa.Valor("SELECT R.idVehiculo FROM regrep.SolicitudRutas R JOIN regrep.SolicitudFacturas Q ON Q.idSolicitud = R.idSolicitud " &
                                              "AND Q.entrega = R.entrega WHERE R.idSolicitud = @p0 AND Q.idMovimiento = 'RE0003'", id)))
-        Assert.Equal(2, CInt(Programa.Valor("SELECT COUNT(DISTINCT idVehiculo) FROM regrep.SolicitudRutas WHERE idSolicitud = @p0", id)))
+        ' The rest are spread one a vehicle over the branch's delivery vehicles (other parts seed some too).
+        Dim vehiculos = CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.VehiculoReparto R JOIN ActFijos_Vehiculo V ON V.Id_Vehiculo = R.id_vehiculo " &
+                                            "WHERE R.esVehiculoReparto AND R.idDomicilio = 'MATRIZ'"))
+        Dim facturas = CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.SolicitudFacturas WHERE idSolicitud = @p0", id))
+        Assert.Equal(Math.Min(vehiculos, facturas), CInt(Programa.Valor("SELECT COUNT(DISTINCT idVehiculo) FROM regrep.SolicitudRutas WHERE idSolicitud = @p0", id)))
     End Sub
 
     <Fact>
@@ -388,7 +357,7 @@ Public Class RepartoEntregasTests
         Dim vendedor = principal.TabEntregasVendedor.Controls.OfType(Of frmEntregasVendedor).Single
         Selecciona(vendedor.dgvEntregaVendedor, "DgvVendedorMovimiento", "RE0005")
         vendedor.dgvEntregaVendedor.SelectedRows(0).Cells("DgvVendedorRecoge").Value = True
-        _dialogos.Enqueue(Sub(f) CType(f, frmEntregasVendedorSalida).btnCrear.PerformClick())
+        Programa.AlMostrar = Sub(f) CType(f, frmEntregasVendedorSalida).btnCrear.PerformClick()
         principal.btnCrearSalida.PerformClick()
         Espera()
         Dim id = Programa.Valor("SELECT MAX(idSalida) FROM regrep.SalidasFacturas WHERE idMovimiento = 'RE0005'")
@@ -448,6 +417,29 @@ Public Class RepartoEntregasTests
         Assert.Equal(901, CInt(Programa.Valor("SELECT idEmpleado FROM regrep.Salidas WHERE idSalida = @p0", salida)))
         Assert.True(CInt(Programa.Valor("SELECT COUNT(*) FROM regrep.SalidasFacturas WHERE idSalida = @p0", salida)) >= 1)
         Assert.Contains(Mensajes, Function(m) m.Contains("Se creó la salida"))
+    End Sub
+
+    <Fact>
+    Public Sub EnControlDeDocumentosSeMarcaQueLaFacturaLlegoAlAlmacen()
+        Reinicia()
+        Programa.Valor("DELETE FROM regrep.FacturaDocumentoControl WHERE movimiento = 'RE0001'")
+        Programa.Valor("INSERT INTO regrep.Salidas (empresa, sucursal, fechaSalida, estatus, usuario) VALUES ('EAGLE', 'MATRIZ', @p0, 'PROGRAMADA', 'DOCTOS')", Date.Today)
+        Programa.Valor("INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento) SELECT MAX(idSalida), 'RE0001' FROM regrep.Salidas WHERE usuario = 'DOCTOS'")
+        Dim f = CType(Programa.AbreDesdeMenu("Reparto", "Control de documentos"), frmDocumentoControl)
+        Espera()
+        f.cbEstado.SelectedValue = "0"
+        Assert.Equal("PROGRAMADA", f.cbEstado.Text)
+        f.btnRefrescar.PerformClick()
+        Dim dgv = f.dgvDoctosControl
+        Dim movs = dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("DgvDoctosMovimiento").Value)).ToList
+        Assert.Contains("RE0001", movs)
+        Assert.DoesNotContain("RE0002", movs)
+        Dim celda = dgv.Rows(movs.IndexOf("RE0001")).Cells("DgvDoctosEFactRAlm")
+        celda.Value = True
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(dgv, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
+        Assert.Equal(1, CInt(Programa.Valor("SELECT eFactAlm FROM regrep.FacturaDocumentoControl WHERE movimiento = 'RE0001'")))
+        Assert.Empty(Mensajes)
     End Sub
 
 End Class

@@ -20,7 +20,7 @@ Namespace RegistroReparto.DocumentoControl
     Public Class FacturaDocumentoControlController
 
         Private Shared ReadOnly Columnas As String() = {"eFactAlm", "rFactAlm", "eAlmReparto", "eRepCliente", "eAlmFact", "rAlmFact"}
-        Private Shared ReadOnly EstadosSalida As String() = {"ABIERTA", "EN RUTA", "CERRADA"}
+        Private Shared ReadOnly EstadosSalida As String() = Salida.SalidaController.EstadosSalida
 
         ''' <summary>
         ''' The company's invoices of a branch ("-01": all), by invoice (folio and dates) or by trip

@@ -10,6 +10,9 @@ Namespace RegistroReparto.Salida
         Public ReadOnly INDICE_OPERADORES As Integer = 1
         Public ReadOnly INDICE_ESTADOS As Integer = 2
 
+        ''' <summary>The trip states, by the 0-based id that Filtros gives them.</summary>
+        Public Shared ReadOnly EstadosSalida As String() = {"PROGRAMADA", "EN RUTA", "CERRADA"}
+
         ''' <summary>Branches, drivers and trip states, each an id/descripcion table with "-01" first.</summary>
         Public Function Filtros(ByVal empresa As String, ByVal usuario As String) As DataSet
             Dim ds As New DataSet
@@ -24,8 +27,8 @@ Namespace RegistroReparto.Salida
             Dim estados As New DataTable("Estados")
             estados.Columns.Add("id")
             estados.Columns.Add("descripcion")
-            For Each e In {"PROGRAMADA", "EN RUTA", "CERRADA"}
-                estados.Rows.Add(e, e)
+            For i = 0 To EstadosSalida.Length - 1
+                estados.Rows.Add(CStr(i), EstadosSalida(i))
             Next
             ds.Tables.Add(RegRepDatos.ConNinguno(estados))
             Return ds
@@ -48,8 +51,10 @@ Namespace RegistroReparto.Salida
             Return dt
         End Function
 
-        ''' <summary>Trips of a branch and period; estatus "-01" lists all.</summary>
+        ''' <summary>Trips of a branch and period; estatus (the id from Filtros) "-01" lists all.</summary>
         Public Function SalidasBusca(ByVal empresa As String, ByVal sucursal As String, ByVal fechaInicio As Date, ByVal fechaFin As Date, ByVal estatus As String) As DataTable
+            Dim indice As Integer
+            If Integer.TryParse(estatus, indice) AndAlso indice >= 0 AndAlso indice < EstadosSalida.Length Then estatus = EstadosSalida(indice)
             Return RegRepDatos.Consulta(
                 "SELECT S.idSalida, S.sucursal, S.fechaSalida, S.horaSalida, S.fechaLlegada, S.horaLlegada, S.estatus, " &
                 "COALESCE((SELECT E.Nombre FROM Nom_empleados E WHERE E.Id_Empleado = S.idEmpleado), '') AS operador, " &
