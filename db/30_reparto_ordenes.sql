@@ -51,7 +51,7 @@ CREATE TABLE IF NOT EXISTS ActFijos_Vehiculo (
 );
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Vehiculo integer;
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Marca citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Modelo citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Matricula citext NOT NULL DEFAULT '';
@@ -552,7 +552,7 @@ INSERT INTO Cat_Tipo_Empleado (Id_Empresa, Id_Empleado, Id_Ca_T_E, Tipo, Email, 
  ('EAGLE', 803, 803, 'VENDEDOR', 'alopez@eagle.example', 'ACTIVO', 'ADMIN', 'ADMIN', now()),
  ('EAGLE', 804, 804, 'REPARTIDOR', 'pruiz@eagle.example', 'ACTIVO', 'ADMIN', 'ADMIN', now());
 
-INSERT INTO ActFijos_Vehiculo (Id_Vehiculo, Id_Empresa, Id_Sucursal, Marca, Modelo, Matricula, Estatus) VALUES
+INSERT INTO ActFijos_Vehiculo (Id_Vehiculo, Id_Empresa, Sucursal, Marca, Modelo, Matricula, Estatus) VALUES
  (1, 'EAGLE', 'MATRIZ', 'NISSAN', 'NP300', 'RST-123-A', 'ACTIVO'),
  (2, 'EAGLE', 'MATRIZ', 'FORD', 'F-350', 'RST-456-B', 'ACTIVO'),
  (3, 'EAGLE', 'SALTILLO', 'ISUZU', 'ELF 400', 'SAL-789-C', 'ACTIVO')

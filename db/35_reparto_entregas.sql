@@ -39,7 +39,7 @@ ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS UnidadVta citext NOT NULL DEFAU
 CREATE TABLE IF NOT EXISTS ActFijos_Vehiculo (Id_Vehiculo integer PRIMARY KEY);
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Vehiculo integer;
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
+ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Marca citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Modelo citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Matricula citext NOT NULL DEFAULT '';
@@ -960,7 +960,7 @@ INSERT INTO Nom_Empleados (Id_Empleado, Id_Empresa, Id_Sucursal, s_Empleado, Nom
 INSERT INTO Cat_Tipo_Empleado (Id_Empresa, Id_Empleado, Tipo, Estatus)
 SELECT 'EAGLE', 901, 'REPARTIDOR', 'ACTIVO' WHERE NOT EXISTS (SELECT 1 FROM Cat_Tipo_Empleado C WHERE C.Id_Empleado = 901 AND C.Id_Empresa = 'EAGLE');
 
-INSERT INTO ActFijos_Vehiculo (Id_Vehiculo, Id_Empresa, Id_Sucursal, Marca, Modelo, Matricula) VALUES
+INSERT INTO ActFijos_Vehiculo (Id_Vehiculo, Id_Empresa, Sucursal, Marca, Modelo, Matricula) VALUES
  (11, 'EAGLE', 'MATRIZ', 'ISUZU', 'ELF 400', 'RE-011'), (12, 'EAGLE', 'MATRIZ', 'NISSAN', 'NP300', 'RE-012') ON CONFLICT DO NOTHING;
 INSERT INTO regrep.VehiculoReparto (id_vehiculo, esVehiculoReparto, idDomicilio, rendimiento) VALUES
  (11, true, 'MATRIZ', 7), (12, true, 'MATRIZ', 10) ON CONFLICT DO NOTHING;

@@ -89,7 +89,7 @@ Partial Module Conexiones
     Public Sub CargaVehiculoxSucursal(ByVal Cbo As ComboBox, ByVal Sucursal As String, ByVal Todos As Boolean)
         Dim dt As New DataTable
         Using cmd As New SqlCommand("SELECT Id_Vehiculo, marca + ' ' + modelo + ' Placa [' + matricula + ']' AS Vehiculo FROM ActFijos_Vehiculo " &
-                                    "WHERE Id_Empresa = @Id_Empresa AND Id_Sucursal = @Id_Sucursal AND Estatus = 'ACTIVO' ORDER BY Id_Vehiculo", Glb_cnnServer)
+                                    "WHERE Id_Empresa = @Id_Empresa AND Sucursal = @Id_Sucursal AND Estatus = 'ACTIVO' ORDER BY Id_Vehiculo", Glb_cnnServer)
             cmd.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa)
             cmd.Parameters.AddWithValue("@Id_Sucursal", Trim(Sucursal))
             Using da As New SqlDataAdapter(cmd)

@@ -71,6 +71,8 @@ Public Module Programa
                 ' Run outside the timer's tick, so that the message boxes the dialog opens are
                 ' answered too.
                 Atendida = f
+                ' A dialog closed from ShowDialog is only hidden: shown again (a default instance), it is answered again.
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible AndAlso Atendida Is f Then Atendida = Nothing
                 Dim Accion = AlMostrar
                 f.BeginInvoke(Sub()
                                   Try
