@@ -299,9 +299,9 @@ Public Class Session
     ''' <summary>Runs a batch's statements; tokens go to w. In an RPC the DONE tokens are DONEINPROC.</summary>
     Private Sub RunStatements(w As TdsWriter, text As String, args As List(Of RpcParam), inRpc As Boolean)
         _lastFailed = False
-        Dim stmts As List(Of PgStatement)
+        Dim stmts As List(Of List(Of Tok))
         Try
-            stmts = _rw.Rewrite(text)
+            stmts = TSqlRewriter.Split(TSqlRewriter.Tokenize(text))
         Catch ex As Exception
             WriteError(w, ex)
             w.Done(DONE_ERROR, 0, 0, If(inRpc, TOK_DONEINPROC, TOK_DONE))
@@ -310,10 +310,15 @@ Public Class Session
         End Try
         Dim doneTok = If(inRpc, TOK_DONEINPROC, TOK_DONE)
         Dim wroteDone = False
+        Dim lastIgnored = False
         For si = 0 To stmts.Count - 1
-            Dim st = stmts(si)
             Dim more = If(inRpc OrElse si < stmts.Count - 1, DONE_MORE, DONE_FINAL)
+            Dim st As PgStatement = Nothing
             Try
+                ' rewritten only now: @@IDENTITY and @@ROWCOUNT take the previous statements' values
+                st = _rw.RewriteStatement(stmts(si))
+                If Settings.Verbose Then Console.Error.WriteLine("sql: " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName))
+                If st.Kind = StmtKind.Ignore AndAlso si = stmts.Count - 1 Then lastIgnored = True
                 Select Case st.Kind
                     Case StmtKind.Ignore
                         Continue For
@@ -343,7 +348,7 @@ Public Class Session
                 Return
             End Try
         Next
-        If Not inRpc AndAlso (Not wroteDone OrElse stmts.Count = 0 OrElse stmts(stmts.Count - 1).Kind = StmtKind.Ignore) Then
+        If Not inRpc AndAlso (Not wroteDone OrElse stmts.Count = 0 OrElse lastIgnored) Then
             w.Done(DONE_FINAL, 0, 0)
         End If
     End Sub
