@@ -48,7 +48,7 @@ Public Module Program
         Settings.PgPassword = Env("PGPASSWORD", Settings.PgPassword)
         Settings.Verbose = Env("VERBOSE", "") <> ""
         Dim here = AppContext.BaseDirectory
-        Settings.DbDir = Env("DB_DIR", Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "..", "db")))
+        Settings.DbDir = Env("DB_DIR", Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "db")))
         For Each a In args
             Dim kv = a.TrimStart("-"c).Split("="c, 2)
             If kv.Length <> 2 Then Continue For

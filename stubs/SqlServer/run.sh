@@ -32,13 +32,17 @@ pgsu "psql -qAtc \"DO \\\$\\\$BEGIN IF NOT EXISTS (SELECT 1 FROM pg_roles WHERE 
 if [ -f "$HERE/SqlServerStandIn.dll" ]; then
   DLL="$HERE/SqlServerStandIn.dll"
 else
-  OUT="$HERE/bin/run"
+  # one build per version of the sources, never overwritten while an instance may run it
+  STAMP="$(cat "$HERE"/*.vb "$HERE"/*.vbproj "$HERE"/compat.sql | sha1sum | cut -c1-12)"
+  OUT="$HERE/bin/run-$STAMP"
   DLL="$OUT/SqlServerStandIn.dll"
-  if [ ! -f "$DLL" ] || [ -n "$(find "$HERE" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' -o -name 'compat.sql' \) -newer "$DLL" 2>/dev/null)" ]; then
-    exec 9>"$HERE/.build.lock"
+  if [ ! -f "$DLL" ]; then
+    mkdir -p "$HERE/bin"
+    exec 9>"$HERE/bin/.build.lock"
     flock 9
-    if [ ! -f "$DLL" ] || [ -n "$(find "$HERE" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' -o -name 'compat.sql' \) -newer "$DLL" 2>/dev/null)" ]; then
-      dotnet build "$HERE/SqlServerStandIn.vbproj" -c Release -o "$OUT" -nologo -v q >&2
+    if [ ! -f "$DLL" ]; then
+      dotnet build "$HERE/SqlServerStandIn.vbproj" -c Release -o "$OUT.tmp" -nologo -v q > "$HERE/bin/build.log" 2>&1 || { cat "$HERE/bin/build.log" >&2; exit 1; }
+      mv "$OUT.tmp" "$OUT"
     fi
     flock -u 9
   fi
