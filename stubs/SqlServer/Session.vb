@@ -58,9 +58,9 @@ Public Class Session
         Try
             _client.NoDelay = True
             _io = New PacketIO(_client.GetStream())
-            Do
-                Dim m = _io.ReadMessage()
-                If m Is Nothing Then Exit Do
+            Dim reader As New Threading.Thread(AddressOf ReadLoop) With {.IsBackground = True}
+            reader.Start()
+            For Each m In _queue.GetConsumingEnumerable()
                 If (m.Status And &H18) <> 0 Then ResetConnection()
                 Select Case m.Type
                     Case PKT_PRELOGIN : Prelogin()
@@ -69,6 +69,7 @@ Public Class Session
                     Case PKT_RPC : Rpc(m.Data)
                     Case PKT_TRANSACTION : TransactionManager(m.Data)
                     Case PKT_ATTENTION
+                        _attention = False
                         Dim w As New TdsWriter()
                         w.Done(DONE_ATTN, 0, 0)
                         _io.WriteMessage(PKT_REPLY, w.ToArray())
@@ -78,7 +79,7 @@ Public Class Session
                         w.Done(DONE_ERROR, 0, 0)
                         _io.WriteMessage(PKT_REPLY, w.ToArray())
                 End Select
-            Loop
+            Next
         Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is SocketException OrElse TypeOf ex Is ObjectDisposedException
         Catch ex As Exception
             Console.Error.WriteLine("session ended: " & ex.ToString())
@@ -89,6 +90,42 @@ Public Class Session
             End Try
             _client.Close()
         End Try
+    End Sub
+
+    ' ---------------- attention (cancel) ----------------
+    Private ReadOnly _queue As New System.Collections.Concurrent.BlockingCollection(Of TdsMessage)
+    Private _current As NpgsqlCommand
+    Private _attention As Boolean
+    Private ReadOnly _lock As New Object()
+
+    ' Reads the client's messages while the main loop works, so that an ATTENTION cancels the running statement.
+    Private Sub ReadLoop()
+        Try
+            Do
+                Dim m = _io.ReadMessage()
+                If m Is Nothing Then Exit Do
+                If m.Type = PKT_ATTENTION Then
+                    _attention = True
+                    SyncLock _lock
+                        Try
+                            _current?.Cancel()
+                        Catch
+                        End Try
+                    End SyncLock
+                End If
+                _queue.Add(m)
+            Loop
+        Catch
+        Finally
+            _queue.CompleteAdding()
+        End Try
+    End Sub
+
+    Private Sub Track(c As NpgsqlCommand)
+        SyncLock _lock
+            _current = c
+        End SyncLock
+        If c IsNot Nothing AndAlso _attention Then Throw New StatementError(3617, "The statement was cancelled.")
     End Sub
 
     Private Sub ResetConnection()
@@ -316,6 +353,12 @@ Public Class Session
             Dim st As PgStatement = Nothing
             Try
                 ' rewritten only now: @@IDENTITY and @@ROWCOUNT take the previous statements' values
+                _rw.TextParams.Clear()
+                If args IsNot Nothing Then
+                    For Each a In args
+                        If a.Type.IsText OrElse TypeOf a.Value Is String Then _rw.TextParams.Add(a.Key)
+                    Next
+                End If
                 st = _rw.RewriteStatement(stmts(si))
                 If Settings.Verbose Then Console.Error.WriteLine("sql: " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName))
                 If st.Kind = StmtKind.Ignore AndAlso si = stmts.Count - 1 Then lastIgnored = True
@@ -382,12 +425,17 @@ Public Class Session
                                 If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
                                 c.Parameters.Add(ToNpgsql(a, False))
                             Next
-                            Using rd = c.ExecuteReader()
-                                Do
-                                    If rd.FieldCount > 0 Then sets.Add(ReadSet(rd, st.Names, st.PlainIdents))
-                                Loop While rd.NextResult()
-                                affected = rd.RecordsAffected
-                            End Using
+                            Track(c)
+                            Try
+                                Using rd = c.ExecuteReader()
+                                    Do
+                                        If rd.FieldCount > 0 Then sets.Add(ReadSet(rd, st.Names, st.PlainIdents))
+                                    Loop While rd.NextResult()
+                                    affected = rd.RecordsAffected
+                                End Using
+                            Finally
+                                Track(Nothing)
+                            End Try
                         End Using
                         If st.IsInsert AndAlso affected > 0 Then
                             Using c As New NpgsqlCommand("SELECT tsql_lastval()", _pg)
@@ -447,6 +495,18 @@ Public Class Session
         End If
         If TypeOf v Is DBNull OrElse v Is Nothing Then
             p.NpgsqlDbType = NpgsqlDbType.Unknown
+            If Not untyped Then
+                Select Case t.Code
+                    Case TdsType.INTN, TdsType.INT4 : p.NpgsqlDbType = If(t.MaxLen = 8, NpgsqlDbType.Bigint, If(t.MaxLen = 2, NpgsqlDbType.Smallint, NpgsqlDbType.Integer))
+                    Case TdsType.INT8 : p.NpgsqlDbType = NpgsqlDbType.Bigint
+                    Case TdsType.BITN, TdsType.BIT : p.NpgsqlDbType = NpgsqlDbType.Boolean
+                    Case TdsType.DECIMALN, TdsType.NUMERICN, TdsType.MONEYN : p.NpgsqlDbType = NpgsqlDbType.Numeric
+                    Case TdsType.FLTN : p.NpgsqlDbType = NpgsqlDbType.Double
+                    Case TdsType.DATETIMN, TdsType.DATETIME2N : p.NpgsqlDbType = NpgsqlDbType.Timestamp
+                    Case TdsType.DATEN : p.NpgsqlDbType = NpgsqlDbType.Date
+                    Case TdsType.GUIDTYPE : p.NpgsqlDbType = NpgsqlDbType.Uuid
+                End Select
+            End If
             p.Value = DBNull.Value
             Return p
         End If
@@ -766,10 +826,15 @@ Public Class Session
             Using c As New NpgsqlCommand(sql, _pg)
                 c.CommandTimeout = 0
                 c.Parameters.AddRange(values.ToArray())
-                Using rd = c.ExecuteReader()
-                    For i = 0 To rd.FieldCount - 1 : types.Add(rd.GetDataTypeName(i)) : Next
-                    main = ReadSet(rd, Nothing, Nothing)
-                End Using
+                Track(c)
+                Try
+                    Using rd = c.ExecuteReader()
+                        For i = 0 To rd.FieldCount - 1 : types.Add(rd.GetDataTypeName(i)) : Next
+                        main = ReadSet(rd, Nothing, Nothing)
+                    End Using
+                Finally
+                    Track(Nothing)
+                End Try
             End Using
             Dim regular As New ResultSet()
             Dim keep As New List(Of Integer)

@@ -70,6 +70,7 @@ Public Class TSqlRewriter
     Public Identity As Object = DBNull.Value
     Public RowCount As Long = 0
     Public TranCount As Integer = 0
+    Public TextParams As New HashSet(Of String)   ' sent untyped: "$n IS NULL" needs a type
 
     Private Shared ReadOnly PgReserved As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
         "all", "analyse", "analyze", "and", "any", "array", "as", "asc", "asymmetric", "both", "case", "cast", "check",
@@ -199,11 +200,12 @@ Public Class TSqlRewriter
                 Dim w = t.Text.ToUpperInvariant()
                 Dim doSplit = True
                 If kind = "CREATE" OrElse kind = "ALTER" OrElse kind = "DECLARE" OrElse kind = "GRANT" Then doSplit = False
-                If prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "FOR", "ON", "AFTER", "BEFORE", "OF", "INSTEAD") OrElse prev.Kind = TokKind.LParen Then doSplit = False
+                If prev.IsWord("UNION", "ALL", "EXCEPT", "INTERSECT", "FOR", "AFTER", "BEFORE", "OF", "INSTEAD") OrElse prev.Kind = TokKind.LParen Then doSplit = False
+                If prev.IsWord("ON") AndAlso (w = "UPDATE" OrElse w = "DELETE") AndAlso kind <> "SET" Then doSplit = False
                 If kind = "WITH" AndAlso Not sawBody AndAlso (w = "SELECT" OrElse w = "INSERT" OrElse w = "UPDATE" OrElse w = "DELETE") Then doSplit = False : sawBody = True
                 If w = "SELECT" AndAlso kind = "INSERT" AndAlso Not sawValues AndAlso Not sawBody Then doSplit = False : sawBody = True
                 If w = "SET" AndAlso kind = "UPDATE" Then doSplit = False
-                If w = "SET" AndAlso prev.IsWord("ON", "UPDATE", "DELETE") Then doSplit = False
+                If w = "SET" AndAlso prev.IsWord("ON", "UPDATE", "DELETE") AndAlso kind <> "SET" Then doSplit = False
                 If (kind = "BEGIN" OrElse kind = "COMMIT" OrElse kind = "ROLLBACK" OrElse kind = "SAVE") AndAlso (w = "TRAN" OrElse w = "TRANSACTION") Then doSplit = False
                 If w = "WITH" Then doSplit = (kind <> "")
                 If doSplit Then
@@ -265,7 +267,7 @@ Public Class TSqlRewriter
         RewriteTop(t)
         RewriteDml(t)
         RewriteMisc(t)
-        BindParams(t, ps)
+        BindParams(t, ps, TextParams)
         ps.Kind = StmtKind.Query
         ps.Sql = Emit(t)
         Return ps
@@ -792,13 +794,16 @@ Public Class TSqlRewriter
     End Sub
 
     ' @name -> $n
-    Private Shared Sub BindParams(t As List(Of Tok), ps As PgStatement)
+    Private Shared Sub BindParams(t As List(Of Tok), ps As PgStatement, Optional textParams As HashSet(Of String) = Nothing)
         For i = 0 To t.Count - 1
             If t(i).Kind = TokKind.Var Then
                 Dim nm = t(i).Text.ToLowerInvariant()
                 Dim idx = ps.ParamNames.IndexOf(nm)
                 If idx < 0 Then ps.ParamNames.Add(nm) : idx = ps.ParamNames.Count - 1
-                t(i) = New Tok(TokKind.Ident, "$" & (idx + 1).ToString(CultureInfo.InvariantCulture), t(i).Space) With {.Raw = True}
+                Dim txt = "$" & (idx + 1).ToString(CultureInfo.InvariantCulture)
+                ' an untyped parameter only tested for NULL has no type PostgreSQL can infer
+                If textParams IsNot Nothing AndAlso textParams.Contains(nm) AndAlso i + 2 < t.Count AndAlso t(i + 1).IsWord("IS") AndAlso (t(i + 2).IsWord("NULL") OrElse t(i + 2).IsWord("NOT")) Then txt &= "::citext"
+                t(i) = New Tok(TokKind.Ident, txt, t(i).Space) With {.Raw = True}
             End If
         Next
     End Sub
