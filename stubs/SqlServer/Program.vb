@@ -16,7 +16,7 @@ Public Module Settings
     Public PgPassword As String = "calvatix"
     Public Verbose As Boolean = False
     Public DbNames As New Dictionary(Of String, String)(StringComparer.Ordinal)
-    Public ReadOnly Schemas As String() = {"alm", "prov", "regrep", "ccp", "srv", "vtas", "logs", "sat"}
+    Public ReadOnly Schemas As String() = {"alm", "prov", "regrep", "ccp", "srv", "vtas", "logs", "sat", "cli"}
 
     Public ReadOnly Property PgDatabase As String
         Get
@@ -40,6 +40,14 @@ Public Module Program
     End Function
 
     Public Function Main(args As String()) As Integer
+        If args.Length > 0 AndAlso args(0) = "--rewrite" Then
+            ' prints the PostgreSQL form of the T-SQL batch read from standard input
+            Dim rw As New TSqlRewriter()
+            For Each st In rw.Rewrite(Console.In.ReadToEnd())
+                Console.WriteLine(If(st.Sql, st.Kind.ToString() & " " & st.ProcName) & ";")
+            Next
+            Return 0
+        End If
         Settings.Port = CInt(Env("PORT", "1433"))
         Settings.DbName = Env("DBNAME", "calvaTix")
         Settings.PgHost = Env("PGHOST", Settings.PgHost)
@@ -107,7 +115,8 @@ Public Module Program
         End Using
         Using c As New NpgsqlConnection(Settings.PgConnectionString(db))
             c.Open()
-            Dim init = "CREATE EXTENSION IF NOT EXISTS citext;" & String.Join("", Settings.Schemas.Select(Function(s) "CREATE SCHEMA IF NOT EXISTS " & s & ";"))
+            ' a function may name tables that a later file creates
+            Dim init = "SET check_function_bodies = off; CREATE EXTENSION IF NOT EXISTS citext;" & String.Join("", Settings.Schemas.Select(Function(s) "CREATE SCHEMA IF NOT EXISTS " & s & ";"))
             Using cmd As New NpgsqlCommand(init, c)
                 cmd.ExecuteNonQuery()
             End Using
@@ -128,25 +137,76 @@ Public Module Program
 
     Private Sub ApplyFile(c As NpgsqlConnection, f As String)
         Dim text = File.ReadAllText(f)
-        Try
-            Using cmd As New NpgsqlCommand(text, c)
-                cmd.CommandTimeout = 0
-                cmd.ExecuteNonQuery()
-            End Using
-        Catch ex As PostgresException
-            Dim stmt = If(ex.BatchCommand IsNot Nothing, ex.BatchCommand.CommandText, "")
-            Dim where = ""
-            If ex.Position > 0 AndAlso stmt <> "" Then
-                Dim startAt = text.IndexOf(stmt.Trim(), StringComparison.Ordinal)
-                If startAt >= 0 Then
-                    Dim lineNo = text.Substring(0, Math.Min(text.Length, startAt + ex.Position)).Count(Function(ch) ch = vbLf(0)) + 1
-                    where = " (line " & lineNo & ")"
+        For Each st In SplitPgScript(text)
+            Try
+                Using cmd As New NpgsqlCommand(st.Item2, c)
+                    cmd.CommandTimeout = 0
+                    cmd.ExecuteNonQuery()
+                End Using
+            Catch ex As PostgresException
+                Dim lineNo = text.Substring(0, st.Item1).Count(Function(ch) ch = vbLf(0)) + 1
+                If ex.Position > 0 Then lineNo += st.Item2.Substring(0, Math.Min(st.Item2.Length, ex.Position - 1)).Count(Function(ch) ch = vbLf(0))
+                Throw New DbFileError("error in " & f & " (line " & lineNo & "): " & ex.MessageText & If(ex.Detail IsNot Nothing, " " & ex.Detail, "") & vbLf &
+                                      "statement: " & st.Item2.Trim())
+            End Try
+        Next
+    End Sub
+
+    ' Splits a PostgreSQL script at top-level semicolons (quotes, dollar quotes and comments respected).
+    ' Returns (start offset, statement text).
+    Private Function SplitPgScript(s As String) As List(Of Tuple(Of Integer, String))
+        Dim res As New List(Of Tuple(Of Integer, String))
+        Dim start = 0
+        Dim i = 0
+        Dim n = s.Length
+        While i < n
+            Dim ch = s(i)
+            If ch = "-"c AndAlso i + 1 < n AndAlso s(i + 1) = "-"c Then
+                Dim e = s.IndexOf(vbLf(0), i)
+                i = If(e < 0, n, e + 1) : Continue While
+            End If
+            If ch = "/"c AndAlso i + 1 < n AndAlso s(i + 1) = "*"c Then
+                Dim e = s.IndexOf("*/", i + 2, StringComparison.Ordinal)
+                i = If(e < 0, n, e + 2) : Continue While
+            End If
+            If ch = "'"c OrElse ch = """"c Then
+                Dim e = i + 1
+                While e < n
+                    If s(e) = ch Then
+                        If e + 1 < n AndAlso s(e + 1) = ch Then e += 2 : Continue While
+                        Exit While
+                    End If
+                    e += 1
+                End While
+                i = e + 1 : Continue While
+            End If
+            If ch = "$"c Then
+                Dim m = System.Text.RegularExpressions.Regex.Match(s.Substring(i, Math.Min(64, n - i)), "^\$[A-Za-z_]*\$")
+                If m.Success AndAlso Not (i > 0 AndAlso (Char.IsLetterOrDigit(s(i - 1)) OrElse s(i - 1) = "_"c)) Then
+                    Dim tag = m.Value
+                    Dim e = s.IndexOf(tag, i + tag.Length, StringComparison.Ordinal)
+                    i = If(e < 0, n, e + tag.Length) : Continue While
                 End If
             End If
-            Throw New DbFileError("error in " & f & where & ": " & ex.MessageText & If(ex.Detail IsNot Nothing, " " & ex.Detail, "") & vbLf &
-                                  "statement: " & stmt.Trim())
-        End Try
-    End Sub
+            If ch = ";"c Then
+                Dim st = s.Substring(start, i - start)
+                If st.Trim().Length > 0 AndAlso Not OnlyComments(st) Then res.Add(Tuple.Create(start, st))
+                start = i + 1
+            End If
+            i += 1
+        End While
+        Dim last = s.Substring(start)
+        If last.Trim().Length > 0 AndAlso Not OnlyComments(last) Then res.Add(Tuple.Create(start, last))
+        Return res
+    End Function
+
+    Private Function OnlyComments(st As String) As Boolean
+        For Each line In st.Split(vbLf(0))
+            Dim t = line.Trim()
+            If t.Length > 0 AndAlso Not t.StartsWith("--") Then Return False
+        Next
+        Return True
+    End Function
 
     ' identifiers as the db files write them, for result column names
     Private Sub CollectNames(text As String)
