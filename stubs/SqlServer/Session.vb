@@ -628,7 +628,12 @@ Public Class Session
         Select Case t
             Case "integer" : Return TdsType.Simple(TdsType.INTN, 4)
             Case "smallint" : Return TdsType.Simple(TdsType.INTN, 2)
-            Case "bigint" : Return TdsType.Simple(TdsType.INTN, 8)
+            Case "bigint"
+                ' COUNT(*) and SUM(int) are bigint in PostgreSQL but int in SQL Server: int when every value fits
+                For Each r In rows
+                    If TypeOf r(i) Is Long AndAlso (DirectCast(r(i), Long) > Integer.MaxValue OrElse DirectCast(r(i), Long) < Integer.MinValue) Then Return TdsType.Simple(TdsType.INTN, 8)
+                Next
+                Return TdsType.Simple(TdsType.INTN, 4)
             Case "boolean" : Return TdsType.Simple(TdsType.BITN, 1)
             Case "real" : Return TdsType.Simple(TdsType.FLTN, 4)
             Case "double precision" : Return TdsType.Simple(TdsType.FLTN, 8)

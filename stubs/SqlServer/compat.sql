@@ -155,3 +155,13 @@ BEGIN
   EXECUTE 'SELECT last_value FROM ' || s INTO v;
   RETURN v;
 END $$;
+
+-- a text column compared with a number: SQL Server converts the text to the number
+CREATE FUNCTION tsql_txteqnum(citext, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT trim($1::text)::numeric = $2 $$;
+CREATE FUNCTION tsql_txtnenum(citext, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT trim($1::text)::numeric <> $2 $$;
+CREATE FUNCTION tsql_numeqtxt(numeric, citext) RETURNS boolean LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT $1 = trim($2::text)::numeric $$;
+CREATE FUNCTION tsql_numnetxt(numeric, citext) RETURNS boolean LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT $1 <> trim($2::text)::numeric $$;
+CREATE OPERATOR = (LEFTARG = citext, RIGHTARG = numeric, FUNCTION = tsql_txteqnum);
+CREATE OPERATOR <> (LEFTARG = citext, RIGHTARG = numeric, FUNCTION = tsql_txtnenum);
+CREATE OPERATOR = (LEFTARG = numeric, RIGHTARG = citext, FUNCTION = tsql_numeqtxt);
+CREATE OPERATOR <> (LEFTARG = numeric, RIGHTARG = citext, FUNCTION = tsql_numnetxt);
