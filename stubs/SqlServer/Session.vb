@@ -417,13 +417,13 @@ Public Class Session
     Private Sub RunQuery(w As TdsWriter, st As PgStatement, args As List(Of RpcParam), more As Integer, doneTok As Byte)
         Dim sets As New List(Of ResultSet)
         Dim affected As Long = -1
-        InSavepoint(Function()
+        Dim ovr As New Dictionary(Of String, String)
+        Dim run As Func(Of Boolean) = Function()
+                        sets.Clear()
                         Using c As New NpgsqlCommand(st.Sql, _pg)
                             c.CommandTimeout = 0
-                            For Each n In st.ParamNames
-                                Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
-                                If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
-                                c.Parameters.Add(ToNpgsql(a, False))
+                            For Each prm In ParamsFor(st, args, ovr)
+                                c.Parameters.Add(prm)
                             Next
                             Track(c)
                             Try
@@ -443,7 +443,13 @@ Public Class Session
                             End Using
                         End If
                         Return True
-                    End Function)
+                    End Function
+        Try
+            InSavepoint(run)
+        Catch ex As PostgresException When ex.SqlState = "22P02" AndAlso ex.MessageText.EndsWith(": """"") AndAlso EmptyToZero(st, args, ovr)
+            ' SQL Server takes '' as 0 for a number (1900-01-01 for a date): once more with those values
+            InSavepoint(run)
+        End Try
         If sets.Count > 0 Then
             For Each rs In sets
                 WriteSet(w, rs)
@@ -464,6 +470,66 @@ Public Class Session
             End If
         End If
     End Sub
+
+    Private Function ParamsFor(st As PgStatement, args As List(Of RpcParam), ovr As Dictionary(Of String, String)) As List(Of NpgsqlParameter)
+        Dim res As New List(Of NpgsqlParameter)
+        For Each n In st.ParamNames
+            Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
+            If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
+            If ovr IsNot Nothing AndAlso ovr.ContainsKey(n) Then
+                res.Add(New NpgsqlParameter With {.NpgsqlDbType = NpgsqlDbType.Unknown, .Value = ovr(n)})
+            Else
+                res.Add(ToNpgsql(a, False))
+            End If
+        Next
+        Return res
+    End Function
+
+    ' Empty strings sent for parameters that PostgreSQL takes as numbers or dates: the values SQL Server converts them to.
+    Private Function EmptyToZero(st As PgStatement, args As List(Of RpcParam), ovr As Dictionary(Of String, String)) As Boolean
+        If ovr.Count > 0 Then Return False
+        Dim prms = ParamsFor(st, args, Nothing)
+        If Not prms.Any(Function(x) x.NpgsqlDbType = NpgsqlDbType.Unknown AndAlso TypeOf x.Value Is String AndAlso CStr(x.Value).Trim() = "") Then Return False
+        Dim decl = prms.Select(Function(x) PgTypeName(x.NpgsqlDbType)).ToList()
+        Dim types As String() = Nothing
+        Try
+            PgExec("PREPARE __probe" & If(decl.Count > 0, "(" & String.Join(",", decl) & ")", "") & " AS " & st.Sql)
+            Using c As New NpgsqlCommand("SELECT parameter_types::text[] FROM pg_prepared_statements WHERE name = '__probe'", _pg)
+                types = CType(c.ExecuteScalar(), String())
+            End Using
+            PgExec("DEALLOCATE __probe")
+        Catch
+            Return False
+        End Try
+        For k = 0 To prms.Count - 1
+            Dim p = prms(k)
+            If p.NpgsqlDbType <> NpgsqlDbType.Unknown OrElse Not TypeOf p.Value Is String OrElse CStr(p.Value).Trim() <> "" Then Continue For
+            Select Case types(k)
+                Case "integer", "smallint", "bigint", "double precision", "real", "boolean" : ovr(st.ParamNames(k)) = "0"
+                Case "timestamp without time zone", "date" : ovr(st.ParamNames(k)) = "1900-01-01"
+            End Select
+        Next
+        Return ovr.Count > 0
+    End Function
+
+    Private Shared Function PgTypeName(t As NpgsqlDbType) As String
+        Select Case t
+            Case NpgsqlDbType.Integer : Return "integer"
+            Case NpgsqlDbType.Bigint : Return "bigint"
+            Case NpgsqlDbType.Smallint : Return "smallint"
+            Case NpgsqlDbType.Boolean : Return "boolean"
+            Case NpgsqlDbType.Numeric : Return "numeric"
+            Case NpgsqlDbType.Double : Return "double precision"
+            Case NpgsqlDbType.Uuid : Return "uuid"
+            Case NpgsqlDbType.Time : Return "time"
+            Case NpgsqlDbType.TimestampTz : Return "timestamptz"
+            Case NpgsqlDbType.Timestamp : Return "timestamp"
+            Case NpgsqlDbType.Date : Return "date"
+            Case NpgsqlDbType.Bytea : Return "bytea"
+            Case NpgsqlDbType.Jsonb : Return "jsonb"
+        End Select
+        Return "unknown"
+    End Function
 
     Private Shared Function ToNpgsql(a As RpcParam, untyped As Boolean) As NpgsqlParameter
         Dim p As New NpgsqlParameter()
