@@ -446,9 +446,30 @@ Public Class Session
                     End Function
         Try
             InSavepoint(run)
-        Catch ex As PostgresException When ex.SqlState = "22P02" AndAlso ex.MessageText.EndsWith(": """"") AndAlso EmptyToZero(st, args, ovr)
-            ' SQL Server takes '' as 0 for a number (1900-01-01 for a date): once more with those values
-            InSavepoint(run)
+        Catch ex As PostgresException When ex.SqlState = "22P02" AndAlso ex.MessageText.EndsWith(": """"")
+            ' SQL Server takes '' as 0 for a number (1900-01-01 for a date): once more with those values,
+            ' first for the parameters, else for the '' literals of the text made parameters
+            Dim retried = False
+            If EmptyToZero(st, args, ovr) Then
+                InSavepoint(run) : retried = True
+            ElseIf st.Tokens IsNot Nothing AndAlso st.Tokens.Any(Function(x) x.Kind = TokKind.Str AndAlso x.Text = "") Then
+                _rw.EmptyLiteralsAsParams = True
+                Dim st2 As PgStatement
+                Try
+                    st2 = _rw.RewriteStatement(st.Tokens)
+                Finally
+                    _rw.EmptyLiteralsAsParams = False
+                End Try
+                Dim args2 = New List(Of RpcParam)(If(args, New List(Of RpcParam)))
+                For Each n In st2.ParamNames.Where(Function(x) x.StartsWith("__e"))
+                    args2.Add(New RpcParam With {.Name = "@" & n, .Type = TdsType.Simple(TdsType.NVARCHAR, 8000), .Value = ""})
+                Next
+                If EmptyToZero(st2, args2, ovr) Then
+                    st = st2 : args = args2
+                    InSavepoint(run) : retried = True
+                End If
+            End If
+            If Not retried Then Throw
         End Try
         If sets.Count > 0 Then
             For Each rs In sets

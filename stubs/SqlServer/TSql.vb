@@ -63,6 +63,7 @@ Public Class PgStatement
     Public ProcName As String
     Public ExecArgs As New List(Of KeyValuePair(Of String, List(Of Tok))) ' name ('' = positional) -> expression
     Public Original As String
+    Public Tokens As List(Of Tok)
 End Class
 
 Public Class TSqlRewriter
@@ -70,6 +71,7 @@ Public Class TSqlRewriter
     Public Identity As Object = DBNull.Value
     Public RowCount As Long = 0
     Public TranCount As Integer = 0
+    Public EmptyLiteralsAsParams As Boolean
     Public TextParams As New HashSet(Of String)   ' sent untyped: "$n IS NULL" needs a type
 
     Private Shared ReadOnly PgReserved As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
@@ -234,7 +236,7 @@ Public Class TSqlRewriter
     End Function
 
     Public Function RewriteStatement(toks As List(Of Tok)) As PgStatement
-        Dim ps As New PgStatement With {.Original = Emit(toks)}
+        Dim ps As New PgStatement With {.Original = Emit(toks), .Tokens = toks}
         CollectNames(toks, ps)
         Dim first = toks(0)
         ' transaction and session statements
@@ -259,7 +261,13 @@ Public Class TSqlRewriter
             Return ps
         End If
 
-        Dim t = New List(Of Tok)(toks)
+        Dim t = Clone(toks)
+        If EmptyLiteralsAsParams Then
+            Dim k = 0
+            For i = 0 To t.Count - 1
+                If t(i).Kind = TokKind.Str AndAlso t(i).Text = "" AndAlso Not (i > 0 AndAlso t(i - 1).IsWord("AS")) Then k += 1 : t(i) = New Tok(TokKind.Var, "__e" & k, t(i).Space)
+            Next
+        End If
         ps.IsInsert = first.IsWord("INSERT")
         RewriteNames(t)
         RemoveHints(t)
