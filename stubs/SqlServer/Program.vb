@@ -18,6 +18,20 @@ Public Module Settings
     Public DbNames As New Dictionary(Of String, String)(StringComparer.Ordinal)
     Public ReadOnly Schemas As String() = {"alm", "prov", "regrep", "ccp", "srv", "vtas", "logs", "sat", "cli"}
 
+    Public ErrorLog As String
+    Private ReadOnly _logLock As New Object()
+
+    ' Every failing statement (T-SQL, its rewriting, the error) goes to ERROR_LOG, so gaps in the rewriting show.
+    Public Sub LogError(text As String)
+        If String.IsNullOrEmpty(ErrorLog) Then Return
+        Try
+            SyncLock _logLock
+                IO.File.AppendAllText(ErrorLog, DateTime.Now.ToString("HH:mm:ss") & " " & text & vbLf)
+            End SyncLock
+        Catch
+        End Try
+    End Sub
+
     Public ReadOnly Property PgDatabase As String
         Get
             Return DbName.ToLowerInvariant()
@@ -55,6 +69,7 @@ Public Module Program
         Settings.PgUser = Env("PGUSER", Settings.PgUser)
         Settings.PgPassword = Env("PGPASSWORD", Settings.PgPassword)
         Settings.Verbose = Env("VERBOSE", "") <> ""
+        Settings.ErrorLog = Env("ERROR_LOG", Path.Combine(Path.GetTempPath(), "sqlserver-standin-" & Env("DBNAME", "calvaTix").ToLowerInvariant() & ".log"))
         Dim here = AppContext.BaseDirectory
         Settings.DbDir = Env("DB_DIR", Path.GetFullPath(Path.Combine(here, "..", "..", "..", "..", "db")))
         For Each a In args
@@ -85,7 +100,7 @@ Public Module Program
             Console.Error.WriteLine("cannot listen on 127.0.0.1:" & Settings.Port & ": " & ex.Message)
             Return 1
         End Try
-        Console.WriteLine("listening on 127.0.0.1:" & Settings.Port & " (database " & Settings.PgDatabase & ")")
+        Console.WriteLine("listening on 127.0.0.1:" & Settings.Port & " (database " & Settings.PgDatabase & ", failing statements in " & Settings.ErrorLog & ")")
         Console.Out.Flush()
         Do
             Dim c = listener.AcceptTcpClient()

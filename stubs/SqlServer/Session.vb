@@ -332,6 +332,7 @@ Public Class Session
 
     ' ---------------- statements ----------------
     Private _lastFailed As Boolean
+    Private _lastSql As String
 
     ''' <summary>Runs a batch's statements; tokens go to w. In an RPC the DONE tokens are DONEINPROC.</summary>
     Private Sub RunStatements(w As TdsWriter, text As String, args As List(Of RpcParam), inRpc As Boolean)
@@ -360,6 +361,7 @@ Public Class Session
                     Next
                 End If
                 st = _rw.RewriteStatement(stmts(si))
+                _lastSql = st.Original & vbLf & "  -> " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName)
                 If Settings.Verbose Then Console.Error.WriteLine("sql: " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName))
                 If st.Kind = StmtKind.Ignore AndAlso si = stmts.Count - 1 Then lastIgnored = True
                 Select Case st.Kind
@@ -791,6 +793,8 @@ Public Class Session
             msg = ex.InnerException.Message
         End If
         If Settings.Verbose Then Console.Error.WriteLine("error " & number & ": " & msg)
+        Settings.LogError(number & ": " & msg & vbLf & "  " & If(_lastSql, ""))
+        _lastSql = Nothing
         w.Message(True, number, 1, 16, msg)
     End Sub
 
@@ -837,6 +841,7 @@ Public Class Session
     End Function
 
     Private Sub ExecProcRpc(w As TdsWriter, procName As String, ps As List(Of RpcParam))
+        _lastSql = "RPC " & procName & " " & String.Join(", ", ps.Select(Function(x) x.Name & If(x.IsOutput, " OUTPUT", "")))
         Dim outs As New Dictionary(Of String, Object)
         Try
             Dim argSql As New List(Of String)
