@@ -247,6 +247,7 @@ Public Class TSqlRewriter
                 ps.Kind = StmtKind.Ignore : Return ps
             End If
         End If
+        If first.IsWord("PRINT") Then ps.Kind = StmtKind.Ignore : Return ps
         If first.IsWord("BEGIN") AndAlso (toks.Count = 1 OrElse toks(1).IsWord("TRAN", "TRANSACTION")) Then ps.Kind = StmtKind.BeginTran : Return ps
         If first.IsWord("COMMIT") Then ps.Kind = StmtKind.CommitTran : Return ps
         If first.IsWord("ROLLBACK") Then
