@@ -804,6 +804,18 @@ Public Class Session
         Public Name As String
         Public ArgNames As String()
         Public ArgModes As String()
+        Public NumDefaults As Integer
+
+        ' IN parameters without a default that the call leaves out (SQL Server's error 201)
+        Public Function Missing(sent As IEnumerable(Of String)) As List(Of String)
+            Dim ins As New List(Of String)
+            For i = 0 To ArgNames.Length - 1
+                Dim m = If(ArgModes Is Nothing, "i", ArgModes(i))
+                If m = "i" OrElse m = "b" OrElse m = "v" Then ins.Add(ArgNames(i))
+            Next
+            Dim required = ins.Take(Math.Max(0, ins.Count - NumDefaults))
+            Return required.Where(Function(a) Not sent.Contains(a, StringComparer.OrdinalIgnoreCase)).ToList()
+        End Function
     End Class
 
     Private Function FindProc(fullName As String) As ProcInfo
@@ -811,7 +823,7 @@ Public Class Session
         If parts.Count > 1 AndAlso parts(parts.Count - 2) = "dbo" Then parts(parts.Count - 2) = ""
         Dim name = parts(parts.Count - 1)
         Dim schema = If(parts.Count > 1, parts(parts.Count - 2), "")
-        Dim sql = "SELECT n.nspname::text, p.proname::text, p.proargnames, p.proargmodes::text[] FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace " &
+        Dim sql = "SELECT n.nspname::text, p.proname::text, p.proargnames, p.proargmodes::text[], p.pronargdefaults::int FROM pg_proc p JOIN pg_namespace n ON n.oid = p.pronamespace " &
                   "WHERE lower(p.proname) = $1 AND ($2 = '' OR n.nspname = $2) AND p.prokind IN ('f','p') " &
                   "ORDER BY array_position(current_schemas(false), n.nspname::name) NULLS LAST, p.pronargs DESC LIMIT 1"
         Using c As New NpgsqlCommand(sql, _pg)
@@ -822,6 +834,7 @@ Public Class Session
                 Dim pi As New ProcInfo With {.Schema = rd.GetString(0), .Name = rd.GetString(1)}
                 pi.ArgNames = If(rd.IsDBNull(2), New String() {}, rd.GetFieldValue(Of String())(2))
                 pi.ArgModes = If(rd.IsDBNull(3), Nothing, rd.GetFieldValue(Of String())(3))
+                pi.NumDefaults = rd.GetInt32(4)
                 Return pi
             End Using
         End Using
@@ -854,6 +867,8 @@ Public Class Session
                 values.Add(ToNpgsql(p, True))
                 argSql.Add(Q(p.Key.ToLowerInvariant()) & " => $" & values.Count)
             Next
+            Dim missing = pi.Missing(ps.Select(Function(x) x.Key))
+            If missing.Count > 0 Then Throw New StatementError(201, "Procedure or function '" & procName & "' expects parameter '@" & missing(0) & "', which was not supplied.")
             Dim sets = CallProc(pi, argSql, values, ps.Where(Function(x) x.IsOutput).Select(Function(x) x.Key), outs)
             For Each rs In sets
                 WriteSet(w, rs)
