@@ -31,6 +31,8 @@ CREATE FUNCTION ltrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE STRICT AS $$
 CREATE FUNCTION "left"(citext, integer) RETURNS citext LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT left($1::text, $2)::citext $$;
 CREATE FUNCTION "right"(citext, integer) RETURNS citext LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT right($1::text, $2)::citext $$;
 CREATE FUNCTION "substring"(citext, integer, integer) RETURNS citext LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT substr($1::text, greatest($2, 1), greatest($3 + least($2, 1) - 1, 0))::citext $$;
+CREATE FUNCTION replace(citext, text, text) RETURNS citext LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT replace($1::text, $2, $3)::citext $$;
+CREATE FUNCTION substr(citext, integer, integer) RETURNS citext LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT substr($1::text, $2, $3)::citext $$;
 CREATE FUNCTION rtrim(numeric) RETURNS text LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT $1::text $$;
 CREATE FUNCTION ltrim(numeric) RETURNS text LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT $1::text $$;
 
