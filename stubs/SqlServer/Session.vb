@@ -61,6 +61,7 @@ Public Class Session
             Dim reader As New Threading.Thread(AddressOf ReadLoop) With {.IsBackground = True}
             reader.Start()
             For Each m In _queue.GetConsumingEnumerable()
+                _io.CurrentSid = m.Sid
                 If (m.Status And &H18) <> 0 Then ResetConnection()
                 Select Case m.Type
                     Case PKT_PRELOGIN : Prelogin()
@@ -104,6 +105,9 @@ Public Class Session
             Do
                 Dim m = _io.ReadMessage()
                 If m Is Nothing Then Exit Do
+                If m.Type = PKT_PRELOGIN AndAlso Not _io.Mars Then _marsAsked = PreloginMars(m.Data)
+                ' with MARS, the frames after the login's answer are SMP frames
+                If m.Type = PKT_LOGIN7 AndAlso _marsAsked Then _io.Mars = True
                 If m.Type = PKT_ATTENTION Then
                     _attention = True
                     SyncLock _lock
@@ -120,6 +124,20 @@ Public Class Session
             _queue.CompleteAdding()
         End Try
     End Sub
+
+    Private _marsAsked As Boolean
+
+    Private Shared Function PreloginMars(d As Byte()) As Boolean
+        Dim p = 0
+        While p + 5 <= d.Length AndAlso d(p) <> &HFF
+            Dim opt = d(p)
+            Dim off = (CInt(d(p + 1)) << 8) Or d(p + 2)
+            Dim len = (CInt(d(p + 3)) << 8) Or d(p + 4)
+            If opt = 4 AndAlso len >= 1 AndAlso off < d.Length Then Return d(off) = 1
+            p += 5
+        End While
+        Return False
+    End Function
 
     Private Sub Track(c As NpgsqlCommand)
         SyncLock _lock
@@ -153,7 +171,7 @@ Public Class Session
         w.Raw({12, 0, 7, &HD0, 0, 0})   ' version 12.0.2000
         w.U8(2)                          ' ENCRYPT_NOT_SUP
         w.U8(0)                          ' instance ok
-        w.U8(0)                          ' MARS off
+        w.U8(If(_marsAsked, 1, 0))       ' MARS as the client asked
         _io.WriteMessage(PKT_REPLY, w.ToArray())
     End Sub
 

@@ -26,17 +26,35 @@ Public Module TdsConst
     Public ReadOnly Latin1 As Encoding = Encoding.Latin1
 End Module
 
-''' <summary>A whole client message (one or more packets up to the one with end of message).</summary>
 Public Class TdsMessage
     Public Type As Byte
     Public Status As Byte
     Public Data As Byte()
+    Public Sid As Integer = -1      ' MARS session, -1 without MARS
 End Class
 
+''' <summary>TDS packets on the socket; with MARS (MultipleActiveResultSets) they travel inside SMP frames,
+''' one session per active command.</summary>
 Public Class PacketIO
     Private ReadOnly _s As Stream
     Public PacketSize As Integer = 4096
     Private _packetId As Byte = 1
+    Public Mars As Boolean            ' set after PRELOGIN when the client asked for MARS
+    Public CurrentSid As Integer = -1 ' session the answers go to
+    Private ReadOnly _writeLock As New Object()
+
+    Private Class SmpSession
+        Public SendSeq As UInteger
+        Public Received As UInteger
+        Public Buf As New MemoryStream()
+        Public Type As Byte
+        Public Status As Byte
+        Public Started As Boolean
+    End Class
+    Private ReadOnly _sessions As New Dictionary(Of Integer, SmpSession)
+    Private ReadOnly _plain As New SmpSession()
+    Private Const SMP_SYN As Byte = 1, SMP_ACK As Byte = 2, SMP_FIN As Byte = 4, SMP_DATA As Byte = 8
+    Private Const WINDOW As UInteger = 4
 
     Public Sub New(s As Stream)
         _s = s
@@ -54,26 +72,94 @@ Public Class PacketIO
 
     ''' <summary>Reads a whole message; Nothing when the client has gone.</summary>
     Public Function ReadMessage() As TdsMessage
-        Dim ms As New MemoryStream()
-        Dim msg As New TdsMessage()
-        Dim first = True
-        Dim hdr(7) As Byte
         Do
-            If Not ReadExact(hdr, 8) Then Return Nothing
-            Dim len = (CInt(hdr(2)) << 8) Or hdr(3)
-            Dim body(len - 9) As Byte
-            If len > 8 AndAlso Not ReadExact(body, len - 8) Then Return Nothing
-            If first Then msg.Type = hdr(0) : msg.Status = hdr(1) : first = False
-            ms.Write(body, 0, len - 8)
-            If (hdr(1) And 1) <> 0 Then Exit Do
+            If Not Mars Then
+                Dim hdr(7) As Byte
+                If Not ReadExact(hdr, 8) Then Return Nothing
+                Dim len = (CInt(hdr(2)) << 8) Or hdr(3)
+                Dim body(Math.Max(0, len - 8) - 1) As Byte
+                If len > 8 AndAlso Not ReadExact(body, len - 8) Then Return Nothing
+                Dim m = Feed(_plain, hdr, body)
+                If m IsNot Nothing Then Return m
+                Continue Do
+            End If
+            ' SMP frame: SMID, flags, SID(2), length(4), seqnum(4), window(4)
+            Dim sh(15) As Byte
+            If Not ReadExact(sh, 16) Then Return Nothing
+            Dim flags = sh(1)
+            Dim sid = BitConverter.ToUInt16(sh, 2)
+            Dim flen = CInt(BitConverter.ToUInt32(sh, 4))
+            Dim payload(Math.Max(0, flen - 16) - 1) As Byte
+            If flen > 16 AndAlso Not ReadExact(payload, flen - 16) Then Return Nothing
+            Dim ss As SmpSession = Nothing
+            SyncLock _sessions
+                If Not _sessions.TryGetValue(sid, ss) Then ss = New SmpSession() : _sessions(sid) = ss
+            End SyncLock
+            If (flags And SMP_FIN) <> 0 Then
+                SyncLock _sessions
+                    _sessions.Remove(sid)
+                End SyncLock
+                Continue Do
+            End If
+            If (flags And SMP_DATA) = 0 Then Continue Do ' SYN, ACK
+            ss.Received += 1UI
+            SendSmp(SMP_ACK, sid, ss, Nothing) ' keep the client's send window open
+            Dim p = 0
+            Dim result As TdsMessage = Nothing
+            While p + 8 <= payload.Length
+                Dim len = (CInt(payload(p + 2)) << 8) Or payload(p + 3)
+                If len < 8 OrElse p + len > payload.Length Then len = payload.Length - p
+                Dim hdr(7) As Byte
+                Buffer.BlockCopy(payload, p, hdr, 0, 8)
+                Dim body(len - 9) As Byte
+                Buffer.BlockCopy(payload, p + 8, body, 0, len - 8)
+                Dim m = Feed(ss, hdr, body)
+                If m IsNot Nothing Then m.Sid = sid : result = m
+                p += len
+            End While
+            If result IsNot Nothing Then Return result
         Loop
-        msg.Data = ms.ToArray()
-        Return msg
     End Function
+
+    Private Shared Function Feed(ss As SmpSession, hdr As Byte(), body As Byte()) As TdsMessage
+        If Not ss.Started Then ss.Type = hdr(0) : ss.Status = hdr(1) : ss.Started = True
+        ss.Buf.Write(body, 0, body.Length)
+        If (hdr(1) And 1) = 0 Then Return Nothing
+        Dim m As New TdsMessage With {.Type = ss.Type, .Status = ss.Status, .Data = ss.Buf.ToArray()}
+        ss.Buf = New MemoryStream() : ss.Started = False
+        Return m
+    End Function
+
+    Private Sub SendSmp(flags As Byte, sid As Integer, ss As SmpSession, data As Byte())
+        Dim n = If(data Is Nothing, 0, data.Length)
+        Dim f(15 + n) As Byte
+        f(0) = &H53 : f(1) = flags
+        BitConverter.GetBytes(CUShort(sid)).CopyTo(f, 2)
+        BitConverter.GetBytes(CUInt(16 + n)).CopyTo(f, 4)
+        Dim seq As UInteger
+        SyncLock _writeLock
+            If flags = SMP_DATA Then
+                seq = ss.SendSeq : ss.SendSeq += 1UI
+            Else
+                seq = If(ss.SendSeq = 0UI, 0UI, ss.SendSeq - 1UI)
+            End If
+            BitConverter.GetBytes(seq).CopyTo(f, 8)
+            BitConverter.GetBytes(ss.Received + WINDOW).CopyTo(f, 12)
+            If n > 0 Then Buffer.BlockCopy(data, 0, f, 16, n)
+            _s.Write(f, 0, f.Length)
+            _s.Flush()
+        End SyncLock
+    End Sub
 
     Public Sub WriteMessage(type As Byte, data As Byte())
         Dim max = PacketSize - 8
         Dim off = 0
+        Dim ss As SmpSession = Nothing
+        If Mars AndAlso CurrentSid >= 0 Then
+            SyncLock _sessions
+                If Not _sessions.TryGetValue(CurrentSid, ss) Then ss = New SmpSession() : _sessions(CurrentSid) = ss
+            End SyncLock
+        End If
         Do
             Dim n = Math.Min(max, data.Length - off)
             Dim last = (off + n >= data.Length)
@@ -86,11 +172,21 @@ Public Class PacketIO
             pkt(6) = _packetId : pkt(7) = 0
             _packetId = CByte((_packetId + 1) And &HFF)
             Buffer.BlockCopy(data, off, pkt, 8, n)
-            _s.Write(pkt, 0, pkt.Length)
+            If ss IsNot Nothing Then
+                SendSmp(SMP_DATA, CurrentSid, ss, pkt)
+            Else
+                SyncLock _writeLock
+                    _s.Write(pkt, 0, pkt.Length)
+                End SyncLock
+            End If
             off += n
             If last Then Exit Do
         Loop
-        _s.Flush()
+        If ss Is Nothing Then
+            SyncLock _writeLock
+                _s.Flush()
+            End SyncLock
+        End If
     End Sub
 End Class
 
