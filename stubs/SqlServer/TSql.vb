@@ -446,7 +446,8 @@ Public Class TSqlRewriter
             Case "float" : Return "double precision"
             Case "real" : Return "real"
             Case "uniqueidentifier" : Return "uuid"
-            Case "varbinary", "binary", "image", "timestamp", "rowversion" : Return "bytea"
+            Case "varbinary", "binary", "image", "rowversion" : Return "bytea"
+            Case "timestamp" : Return "timestamp" ' SQL Server's rowversion, but written here it means a date and time
             Case "xml" : Return "xml"
         End Select
         Return String.Join("", tt.Select(Function(x) If(x.Space, " ", "") & x.Text)).Trim()
