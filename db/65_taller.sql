@@ -87,8 +87,8 @@ CREATE TABLE IF NOT EXISTS PedidosTallerDet (
     Renglon integer NOT NULL,
     Articulo citext NOT NULL,
     Descripcion citext NOT NULL DEFAULT '',
-    Factura citext,
-    Cotizacion citext,
+    Factura citext NOT NULL DEFAULT '',
+    Cotizacion citext NOT NULL DEFAULT '',
     Estatus citext NOT NULL DEFAULT 'CAPTURA',
     Costo numeric(18,4) NOT NULL DEFAULT 0,
     PrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
@@ -111,8 +111,8 @@ ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pedido citext;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Renglon integer;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Articulo citext;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Factura citext;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Cotizacion citext;
+ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Factura citext NOT NULL DEFAULT '';
+ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Cotizacion citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS PrecioVenta numeric(18,4) NOT NULL DEFAULT 0;
@@ -155,11 +155,11 @@ UPDATE RecepcionMaquinaria SET Id_Maquinaria = 1, Concepto = 'Servicio correctiv
     Id_Sucursal_Taller = (SELECT Id FROM Gob_Sucursales WHERE Id_Sucursal = 'MATRIZ'),
     Id_Sucursal_Proveedor = (SELECT Id FROM Gob_Sucursales WHERE Id_Sucursal = 'MATRIZ'), Id_Empleado = 501
  WHERE Movimiento = 'RM-100';
-INSERT INTO AutorizacionesTaller VALUES ('AUT-1', 2);
-INSERT INTO PedidosTaller (Pedido, Movimiento, Id_Empresa, Id_Sucursal, Id_Cliente, CodigoAutorizacion, Confirmo, Solicita, Estatus)
-VALUES ('PT-1', 'RM-100', 'EAGLE', 'MATRIZ', '1001', 'AUT-1', 'SI', 1, 'CAPTURA');
-INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Costo, PrecioVenta, Pedida, Pendiente)
-SELECT 'PT-1', row_number() OVER (ORDER BY Articulo), Articulo, Nombre, 100, 150, 2, 2 FROM (SELECT Articulo, Nombre FROM alm.Articulos ORDER BY Articulo LIMIT 2) a;
+INSERT INTO AutorizacionesTaller VALUES ('7001', 2);
+INSERT INTO PedidosTaller (Pedido, Movimiento, Fecha, Id_Empresa, Id_Sucursal, Id_Cliente, Tipo, CodigoAutorizacion, Confirmo, Solicita, Estatus)
+VALUES ('PT-1', 'RM-100', now(), 'EAGLE', 'MATRIZ', '1001', 'TALLER', '7001', 'SI', 1, 'CAPTURA');
+INSERT INTO PedidosTallerDet (Pedido, Renglon, Articulo, Descripcion, Estatus, Costo, PrecioVenta, Iva, Pedida, Recibida, Pendiente, Devuelta)
+SELECT 'PT-1', row_number() OVER (ORDER BY Articulo), Articulo, Nombre, 'CAPTURA', 100, 150, 16, 2, 0, 2, 0 FROM (SELECT Articulo, Nombre FROM alm.Articulos ORDER BY Articulo LIMIT 2) a;
 
 INSERT INTO Gob_PerfilesPermisos VALUES (2, 'DESACTUALIZA_PEDIDOTALLER') ON CONFLICT DO NOTHING;
 
@@ -270,3 +270,7 @@ ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS eAlmFact int
 ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS rAlmFact integer NOT NULL DEFAULT 0;
 ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
+
+-- Movements by structure read the article's reference code.
+ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS CodigoRef citext NOT NULL DEFAULT '';
+CREATE OR REPLACE VIEW articulos AS SELECT * FROM alm.Articulos;

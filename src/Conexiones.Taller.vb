@@ -3,9 +3,9 @@ Imports System.Data.SqlClient
 ' Workshop orders (PedidosTaller, PedidosTallerDet).
 Partial Module Conexiones
 
-    ''' <summary>The inventory operations (operacionesinv) by their code.</summary>
+    ''' <summary>The inventory operations (operacionesinv) by their type.</summary>
     Public Sub pubRellenarOperacionesInvOFI(ByVal Cbo As Object, ByVal Todas As Boolean, ByVal Tipo As String, ByVal Filtro As String)
-        Dim Dt = TablaCatalogo("SELECT Operacion, Operacion FROM operacionesinv ORDER BY Operacion", False)
+        Dim Dt = TablaCatalogo("SELECT DISTINCT Tipo, Tipo AS Nombre FROM operacionesinv ORDER BY Tipo", False)
         If Todas Then
             Dim r = Dt.NewRow() : r(0) = "TODAS" : r(1) = "TODAS" : Dt.Rows.InsertAt(r, 0)
         End If

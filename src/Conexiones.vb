@@ -13,30 +13,20 @@ Public Module Conexiones
 
     Private Function LeeCadenaConexion() As String
         Dim cs = ConfigurationManager.ConnectionStrings("calvaTix")
-        If cs Is Nothing Then Return "Data Source=127.0.0.1,1433;Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False"
+        If cs Is Nothing Then Return "Data Source=127.0.0.1,1433;Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False;MultipleActiveResultSets=True"
         Return cs.ConnectionString
     End Function
 
     ''' <summary>
     ''' The shared open connection. A new one is opened when the last was closed or disposed,
-    ''' so that a command and the transaction begun on it share one connection. While a reader
-    ''' of the program is still open on it (the forms read one query while they run another, and
-    ''' this SqlClient has no MARS), the next caller gets a new connection, which becomes the
-    ''' shared one.
+    ''' so that a command and the transaction begun on it share one connection.
     ''' </summary>
     Public Function Glb_cnnServer() As SqlConnection
-        If _cnnServer Is Nothing OrElse _cnnServer.State <> ConnectionState.Open OrElse TieneLectorAbierto(_cnnServer) Then
+        If _cnnServer Is Nothing OrElse _cnnServer.State <> ConnectionState.Open Then
             _cnnServer = New SqlConnection(CadenaConexion)
             _cnnServer.Open()
         End If
         Return _cnnServer
-    End Function
-
-    Private Function TieneLectorAbierto(ByVal Conexion As SqlConnection) As Boolean
-        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim Interna = GetType(SqlConnection).GetProperty("InnerConnection", Flags)?.GetValue(Conexion)
-        Dim Busca = Interna?.GetType().GetMethod("FindLiveReader", Flags)
-        Return Busca IsNot Nothing AndAlso Busca.Invoke(Interna, {Nothing}) IsNot Nothing
     End Function
 
     ''' <summary>True when the user's profile holds the named permission.</summary>

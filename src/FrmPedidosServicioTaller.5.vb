@@ -346,7 +346,7 @@ L0:
     ''' the last cell touched.
     ''' </summary>
     Private Sub GridArti_RowsAdded(sender As Object, e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles GridArti.RowsAdded
-        If GridArti.Rows(e.RowIndex).Cells("ColRecibida").Value.ToString.Trim.Length > 0 Then
+        If (GridArti.Rows(e.RowIndex).Cells("ColRecibida").Value & "").Trim.Length > 0 Then
             Dim iRecibida As Double = 0
             Dim iCanti As Double = 0
             Dim iDevuelta As Double = 0

@@ -12,7 +12,7 @@ Public Module Programa
     Public Function Principal() As MdiPrincipal
         If _principal Is Nothing Then
             Dim puerto = If(Environment.GetEnvironmentVariable("CALVATIX_SQL_PORT"), "1433")
-            Conexiones.CadenaConexion = "Data Source=127.0.0.1," & puerto & ";Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False"
+            Conexiones.CadenaConexion = "Data Source=127.0.0.1," & puerto & ";Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False;MultipleActiveResultSets=True"
             IniciaReloj()
             _principal = Global.calvaTix.My.MyProject.Forms.MdiPrincipal
             _principal.Show()
@@ -25,9 +25,10 @@ Public Module Programa
     Public Function AbreDesdeMenu(ByVal Menu As String, ByVal Entrada As String) As Form
         Dim p = Principal()
         Dim m = p.MenuPrincipal.Items.Cast(Of ToolStripMenuItem).First(Function(x) x.Text.Replace("&", "") = Menu)
+        Dim Antes = p.MdiChildren.ToList()
         m.DropDownItems.Cast(Of ToolStripItem).First(Function(x) x.Text = Entrada).PerformClick()
         Application.DoEvents()
-        Return p.ActiveMdiChild
+        Return If(p.MdiChildren.FirstOrDefault(Function(c) Not Antes.Contains(c)), p.ActiveMdiChild)
     End Function
 
     Private WithEvents Reloj As Timer

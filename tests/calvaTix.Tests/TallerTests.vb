@@ -1,0 +1,109 @@
+Imports System.Reflection
+
+Public Class TallerTests
+
+    Private Shared Function Pedidos() As FrmPedidosServicioTaller
+        Dim f = CType(Programa.AbreDesdeMenu("Taller", "Pedidos de servicio de taller"), FrmPedidosServicioTaller)
+        Programa.Clic(f, "CmdRefrescar")
+        Dim fila = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Index
+        f.GridPedidos.CurrentCell = f.GridPedidos.Rows(fila).Cells("ColPedido")
+        Return f
+    End Function
+
+    Private Shared Function Estatus() As String
+        Return CStr(Programa.Valor("SELECT Estatus FROM PedidosTaller WHERE Pedido = 'PT-1'"))
+    End Function
+
+    <Fact>
+    Public Sub UnPedidoDeTallerSeConsultaSeEntregaSeActualizaSeDesactualizaYSeImprime()
+        Dim f = Pedidos()
+        Programa.Clic(f, "CmdConsultar")
+        ' The delivered quantities are typed in the lines' grid, as a user edits the cells.
+        Dim FinEdicion = f.GetType.GetMethod("GridArti_CellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each r In f.GridArti.Rows.Cast(Of DataGridViewRow).Where(Function(x) CStr(x.Cells("ColArticulo").Value) <> "").ToList
+            r.Cells("ColRecibida").Value = 2
+            FinEdicion.Invoke(f, {f.GridArti, New DataGridViewCellEventArgs(f.GridArti.Columns("ColRecibida").Index, r.Index)})
+        Next
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Equal(0, CInt(Programa.Valor("SELECT COUNT(*) FROM PedidosTallerDet WHERE Pedido = 'PT-1' AND (Recibida <> 2 OR Pendiente <> 0)")))
+
+        ' Post: asked and confirmed.
+        Programa.Clic(f, "CmdRefrescar")
+        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        Programa.Responde("Yes", "OK")
+        Programa.Clic(f, "CmdActualizar")
+        Assert.Equal("ACTUALIZAD", Estatus())
+
+        ' Unpost: the supervisor grants it and a reason is given.
+        f.CboEstatusConsulta.Text = "ACTUALIZAD"
+        Programa.Clic(f, "CmdRefrescar")
+        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        Programa.Responde("OK", "Yes", "OK")
+        Programa.AlMostrar = Sub(d)
+                                 If TypeOf d Is frmSupervisor Then
+                                     Dim s = CType(d, frmSupervisor)
+                                     s.txtUsuario.Text = "SUPER"
+                                     s.txtPassword.Text = "super"
+                                     s.AcceptButton.PerformClick()
+                                 Else
+                                     d.Controls.OfType(Of TextBox).First().Text = "Faltó cotizar una pieza"
+                                     d.AcceptButton.PerformClick()
+                                 End If
+                             End Sub
+        Programa.Clic(f, "CmdDesActualizar")
+        Assert.Equal("CAPTURA", Estatus())
+        Assert.Equal("SUPER", Programa.Valor("SELECT Supervisor FROM Gob_RegistroPermisos WHERE Registro = 'PT-1' AND TipoPermiso = 'DESACTUALIZA_PEDIDOTALLER'"))
+
+        ' Print: the report shows the order's lines and the order is marked printed.
+        f.CboEstatusConsulta.Text = "CAPTURA"
+        Programa.Clic(f, "CmdRefrescar")
+        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        Programa.Responde("Yes")
+        Programa.Clic(f, "CmdReporte")
+        Dim Visor = Application.OpenForms.OfType(Of FrmReporte).Last().Visor
+        Dim Renglones = CType(Visor.Tabs.TabPages(0).Controls(0), DataGridView)
+        Assert.Equal(2, Renglones.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells("Pedido").Value) = "PT-1"))
+        Assert.Equal("IMPRESO", Programa.Valor("SELECT EstatusImpresion FROM PedidosTaller WHERE Pedido = 'PT-1'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LaCantidadEntregadaDeUnArticuloDeRegaloSeCambia()
+        Dim f = CType(Programa.AbreDesdeMenu("Taller", "Artículos de regalo"), FrmEntregaArtRegalo)
+        Programa.Clic(f, "CmdConsultar")
+        Dim fila = f.dgv_Detalle.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "FAC-500").Index
+        Programa.Responde("OK")
+        Programa.AlMostrar = Sub(d)
+                                 Dim m = CType(d, Frm_ModArtRegalo)
+                                 m.NupEntregado.Value = 3
+                                 Programa.Clic(m, "CmdAceptar")
+                             End Sub
+        f.GetType.GetMethod("dgv_Detalle_CellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.dgv_Detalle, New DataGridViewCellEventArgs(1, fila)})
+        Assert.Equal(3, CInt(Programa.Valor("SELECT Entregada FROM alm.ArticulosRegalo WHERE Factura = 'FAC-500'")))
+        Assert.Equal(0, CInt(Programa.Valor("SELECT Pendiente FROM alm.ArticulosRegalo WHERE Factura = 'FAC-500'")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ElReporteDeOperacionesPorEstructuraMuestraLosMovimientos()
+        Dim f = CType(Programa.AbreDesdeMenu("Almacén", "Operaciones por estructura"), frmOperPorEstructura)
+        f.DpFechaIni.Value = New Date(2000, 1, 1)
+        f.DpFechaFin.Value = Date.Today.AddYears(1)
+        f.Cbo_Id_Sucursal.Text = "TODAS"
+        f.Cbo_Operacion.Text = "TODAS"
+        f.Cbo_Estatus.Text = "TODOS"
+        Programa.Responde()
+        Programa.Clic(f, "Cmd_Reporte")
+        Assert.Empty(Programa.Mensajes)
+        Dim Renglones = CType(Application.OpenForms.OfType(Of FrmReporte).Last().Visor.Tabs.TabPages(0).Controls(0), DataGridView)
+        Dim Esperados = CInt(Programa.Valor("SELECT COUNT(*) FROM MovtosInvent MI, MovtosInventDet MID, Articulos A, Divisiones Div, Deptos D, Familias F " &
+                                           "WHERE MI.movimiento = MID.movimiento AND MI.id_empresa = 'EAGLE' AND A.articulo = MID.Articulo " &
+                                           "AND Div.division = A.Division AND D.depto = A.Depto AND F.familia = A.Familia"))
+        Assert.True(Esperados > 0)
+        Assert.Equal(Esperados, Renglones.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        f.Close()
+    End Sub
+
+End Class
+
