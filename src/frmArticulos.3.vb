@@ -89,7 +89,7 @@ Partial Public Class frmArticulos
                 TxtNombreArticulo.Text = Trim(UCase(Rs!Nombre))
                 CmbDivision.SelectedValue = Trim(Rs!Division)
                 CmbDepartamento.SelectedValue = Trim(Rs!Depto)
-                CmbMarca.SelectedValue = Trim(Rs!Marca)
+                CmbMarca.SelectedValue = CInt(Rs!Marca)
                 chkEsInventariable.Checked = IIf(Rs!Inventariable = 1, True, False)
                 chkEsObjetoImpuesto.Checked = Rs!Es_ObjetoImpuesto
                 txtCodigoProveedor.Text = Trim(UCase(Rs!CodigoProveedor))

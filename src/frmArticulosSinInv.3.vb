@@ -207,7 +207,7 @@ Err_RellenaGrid:
                 TxtNombreArticulo.Text = Trim(UCase(Dr("Nombre")))
                 CmbDivision.SelectedValue = Trim(Dr("Division"))
                 CmbDepartamento.SelectedValue = Trim(Dr("Depto"))
-                CmbMarca.SelectedValue = Trim(Dr("Marca"))
+                CmbMarca.SelectedValue = CInt(Dr("Marca"))
                 ' The family list depends on both division and department, so it is reloaded only
                 ' after both are set. The family is selected only once the list is filled.
                 CargaFamilias(CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)

@@ -6,134 +6,104 @@ Imports System.Reflection
 ''' </summary>
 Public Class ArticulosTests
 
-    ''' <summary>Message boxes (and the supervisor's question) shown while Accion runs, answered Yes/OK.</summary>
-    Private Shared Function ConMensajes(ByVal Accion As Action) As List(Of String)
-        Dim Textos As New List(Of String)
-        Dim T As New Timer With {.Interval = 100}
-        AddHandler T.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.GetType.Name.Contains("MessageBox") Then
-                                       Textos.Add(f.Text & ": " & String.Join(" ", f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
-                                                  Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
-                                       Dim b = Todos(f).OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK OrElse
-                                                                                       {"YES", "OK", "SÍ", "SI", "ACEPTAR"}.Contains(x.Text.Replace("&", "").ToUpper))
-                                       If b IsNot Nothing Then b.PerformClick() Else f.Close()
-                                   End If
-                               Next
-                           End Sub
-        T.Start()
-        Try
-            Accion()
-        Finally
-            T.Stop()
-        End Try
-        Return Textos
-    End Function
-
-    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal Nombre As String) As T
-        Return CType(f.Controls.Find(Nombre, True).First, T)
-    End Function
-
-    Private Shared Sub Clic(ByVal f As Form, ByVal Boton As String)
-        Dim b = Ctl(Of Button)(f, Boton)
-        Assert.True(b.Enabled, Boton & " is disabled")
-        b.PerformClick()
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Runs the form's LostFocus handler of the control, as leaving it does.</summary>
     Private Shared Sub Pierde(ByVal f As Form, ByVal Control As String)
-        f.GetType.GetMethod(Control & "_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {Ctl(Of Control)(f, Control), EventArgs.Empty})
+        f.GetType.GetMethod(Control & "_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.Controls.Find(Control, True)(0), EventArgs.Empty})
     End Sub
 
-    Private Shared Function Campo(ByVal f As Form, ByVal Nombre As String) As Object
-        Return f.GetType.GetField(Nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(f)
+    Private Shared Function Articulos() As frmArticulos
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Articulos"), frmArticulos)
+        Programa.Responde()
+        Programa.Clic(f, "CmdRefrescar")
+        Return f
     End Function
+
+    Private Shared Sub Elige(ByVal Grid As DataGridView, ByVal Codigo As String)
+        Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo).Cells("ColArticulo")
+    End Sub
 
     <Fact>
     Public Sub UnaMarcaNuevaSeGuardaYSeLista()
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Marcas")
-        Clic(f, "cmdNuevo")
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Marcas"), FrmMarcas)
+        Programa.Clic(f, "cmdNuevo")
         Dim Marca = "ACME " & Now.Ticks
-        Ctl(Of TextBox)(f, "TxtTipoMaquinaria").Text = Marca
-        Ctl(Of CheckBox)(f, "chkArticulos").Checked = True
-        Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
-        Assert.Contains(m, Function(x) x.Contains("Inserto Correctamente"))
+        f.TxtTipoMaquinaria.Text = Marca
+        f.chkArticulos.Checked = True
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Contains(Programa.Mensajes, Function(x) x.Contains("Inserto Correctamente"))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM Marcas WHERE Marca = @p0 AND Ver_Articulos = 1 AND Id_Usuario = 1", Marca)))
-        Dim Grid = Ctl(Of DataGridView)(f, "Grid")
-        Assert.Contains(Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = Marca)
+        Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(1).Value) = Marca)
         f.Close()
     End Sub
 
     <Fact>
     Public Sub UnaFamiliaNuevaTomaLaClaveDivisionDeptoCodigo()
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Familias")
-        Clic(f, "cmdNuevo")
-        Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "02"
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Familias"), frmAbcFamilias)
+        Programa.Clic(f, "cmdNuevo")
+        f.CmbDivision.SelectedValue = "02"
         Pierde(f, "CmbDivision")
-        Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "02"
+        f.CmbDepartamento.SelectedValue = "02"
         Dim Codigo = CStr(Now.Ticks Mod 100000)
-        Ctl(Of TextBox)(f, "TxtFamilia").Text = Codigo
-        Ctl(Of TextBox)(f, "TxtDescripcion").Text = "ALAMBRES"
-        Ctl(Of TextBox)(f, "Txtc_ClaveProdServ").Text = "23271700"
-        Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
-        Assert.Contains(m, Function(x) x.Contains("Inserto Correctamente"))
+        f.TxtFamilia.Text = Codigo
+        f.TxtDescripcion.Text = "ALAMBRES"
+        f.Txtc_ClaveProdServ.Text = "23271700"
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Contains(Programa.Mensajes, Function(x) x.Contains("Inserto Correctamente"))
         Assert.Equal("ALAMBRES", CStr(Programa.Valor("SELECT Nombre FROM alm.Familias WHERE Familia = @p0", "02-02-" & Codigo)))
         f.Close()
     End Sub
 
     <Fact>
     Public Sub UnArticuloSeDaDeAltaEnUnaFamilia()
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
-        Clic(f, "cmdNuevo")
-        Dim Codigo = Ctl(Of TextBox)(f, "TxtArticulo").Text
-        Ctl(Of TextBox)(f, "TxtNombreArticulo").Text = "FILTRO HIDRAULICO PRUEBA"
-        Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "01"
-        Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "01"
-        CargaFamilias(Ctl(Of ComboBox)(f, "CmbFamilia"), "01", "01", False)
-        Ctl(Of ComboBox)(f, "CmbFamilia").SelectedValue = "01-01-01"
-        Ctl(Of ComboBox)(f, "CmbMarca").SelectedIndex = 0
-        Ctl(Of ComboBox)(f, "CmbUnidadVta").SelectedValue = "H87"
-        Ctl(Of ComboBox)(f, "CmbUnidadCompra").Text = "PIEZA"
-        Ctl(Of ComboBox)(f, "CmbUnidadBase").Text = "PIEZA"
-        Ctl(Of TextBox)(f, "txtPesoUVta").Text = "1.5"
-        Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
-        Assert.Contains(m, Function(x) x.Contains("Se Registro Correctamente"))
+        Dim f = Articulos()
+        Programa.Clic(f, "cmdNuevo")
+        Dim Codigo = f.TxtArticulo.Text
+        f.TxtNombreArticulo.Text = "FILTRO HIDRAULICO PRUEBA"
+        f.CmbDivision.SelectedValue = "01"
+        f.CmbDepartamento.SelectedValue = "01"
+        CargaFamilias(f.CmbFamilia, "01", "01", False)
+        f.CmbFamilia.SelectedValue = "01-01-01"
+        f.CmbMarca.SelectedIndex = 0
+        f.CmbUnidadVta.SelectedValue = "H87"
+        f.CmbUnidadCompra.Text = "PIEZA"
+        f.CmbUnidadBase.Text = "PIEZA"
+        f.txtPesoUVta.Text = "1.5"
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Contains(Programa.Mensajes, Function(x) x.Contains("Se Registro Correctamente"))
         ' The SAT key comes from the family; the rates from the VAT boxes (16 and 8).
         Assert.Equal("40161500", CStr(Programa.Valor("SELECT c_ClaveProdServ FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal(0.16D, CDec(Programa.Valor("SELECT c_TasaoCuota FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
-        Dim Grid = Ctl(Of DataGridView)(f, "Grid")
-        Assert.Contains(Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo)
+        Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo)
         f.Close()
     End Sub
 
     <Fact>
     Public Sub UnArticuloSeModificaYSeDaDeBaja()
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
-        Clic(f, "CmdRefrescar")
+        Dim f = Articulos()
         Dim Codigo = "000001"
-        Dim Grid = Ctl(Of DataGridView)(f, "Grid")
-        Dim Fila = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo)
 
         ' Modify: the frontier VAT is saved from its own box, the user id is the user's.
-        Grid.CurrentCell = Fila.Cells("ColArticulo")
-        Clic(f, "cmdModificar")
-        Ctl(Of NumericUpDown)(f, "cmbIvaFron").Value = 0
-        Dim m = ConMensajes(Sub() Clic(f, "CmdAceptar"))
-        Assert.Contains(m, Function(x) x.Contains("Se Modifico Correctamente"))
+        Elige(f.Grid, Codigo)
+        Programa.Clic(f, "cmdModificar")
+        f.cmbIvaFron.Value = 0
+        ' The seeded article has no purchase or base unit yet: the form asks for them.
+        f.CmbUnidadCompra.Text = "PIEZA"
+        f.CmbUnidadBase.Text = "PIEZA"
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Contains(Programa.Mensajes, Function(x) x.Contains("Se Modifico Correctamente"))
         Assert.Equal(16D, CDec(Programa.Valor("SELECT Iva FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal(0D, CDec(Programa.Valor("SELECT IvaFron FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
 
         ' Delete: soft, the status turns INACTIVO.
-        Fila = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColArticulo").Value) = Codigo)
-        Grid.CurrentCell = Fila.Cells("ColArticulo")
-        Clic(f, "cmdEliminar")
-        ConMensajes(Sub() Clic(f, "CmdAceptar"))
+        Elige(f.Grid, Codigo)
+        Programa.Clic(f, "cmdEliminar")
+        Programa.Responde("Yes", "OK")
+        Programa.Clic(f, "CmdAceptar")
         Assert.Equal("INACTIVO", CStr(Programa.Valor("SELECT Estatus FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         f.Close()
     End Sub
@@ -141,22 +111,22 @@ Public Class ArticulosTests
     <Fact>
     Public Sub UnArticuloConVentasNoSeDaDeBaja()
         Programa.Valor("INSERT INTO FacturasDet (Movimiento, Articulo, Cantidad) VALUES ('F-1', @p0, 1)", "000002")
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
-        Clic(f, "CmdRefrescar")
-        Dim Grid = Ctl(Of DataGridView)(f, "Grid")
-        Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColArticulo").Value) = "000002").Cells("ColArticulo")
-        Dim m = ConMensajes(Sub() Clic(f, "cmdEliminar"))
-        Assert.Contains(m, Function(x) x.Contains("Movimientos de Ventas"))
+        Dim f = Articulos()
+        Elige(f.Grid, "000002")
+        Programa.Responde("OK")
+        Programa.Clic(f, "cmdEliminar")
+        Assert.Contains(Programa.Mensajes, Function(x) x.Contains("Movimientos de Ventas"))
         Assert.Equal("ACTIVO", CStr(Programa.Valor("SELECT Estatus FROM alm.Articulos WHERE Articulo = @p0", "000002")))
         f.Close()
     End Sub
 
     <Fact>
     Public Sub ElReporteDeArticulosLlevaLasFilasDelFiltro()
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos")
-        Ctl(Of TextBox)(f, "txtFiltro").Text = "ELECTRODO"
-        ConMensajes(Sub() Clic(f, "CmdReporte"))
-        Dim Dt = CType(Campo(f, "DtArticulos"), DataTable)
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Articulos"), frmArticulos)
+        f.txtFiltro.Text = "ELECTRODO"
+        Programa.Responde("Yes")
+        Programa.Clic(f, "CmdReporte")
+        Dim Dt = CType(GetType(frmArticulos).GetField("DtArticulos", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DataTable)
         Assert.Equal(1, Dt.Rows.Count)
         Assert.Equal("000002", Dt.Rows(0)("Articulo"))
         For Each r As FrmReporte In Application.OpenForms.OfType(Of FrmReporte).ToList : r.Close() : Next
@@ -165,20 +135,21 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub UnArticuloSinInventarioTomaElCodigoTAC()
-        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos sin Inventario")
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Articulos sin Inventario"), frmArticulosSinInv)
         Dim Siguiente = CInt(Programa.Valor("SELECT COALESCE(MAX(Codigo), 0) + 1 FROM ArticulosSinInv WHERE Id_Empresa = 'EAGLE'"))
-        Clic(f, "cmdNuevo")
-        Dim Codigo = Ctl(Of TextBox)(f, "TxtArticulo").Text
+        Programa.Responde()
+        Programa.Clic(f, "cmdNuevo")
+        Dim Codigo = f.TxtArticulo.Text
         Assert.Equal("TAC" & Siguiente.ToString("000000"), Codigo)
-        Ctl(Of TextBox)(f, "TxtNombreArticulo").Text = "ESCOBILLA PRUEBA"
-        Ctl(Of ComboBox)(f, "CmbDivision").SelectedValue = "01"
-        Ctl(Of ComboBox)(f, "CmbDepartamento").SelectedValue = "01"
-        CargaFamilias(Ctl(Of ComboBox)(f, "CmbFamilia"), "01", "01", False)
-        Ctl(Of ComboBox)(f, "CmbFamilia").SelectedValue = "01-01-01"
-        Ctl(Of ComboBox)(f, "CmbUnidadUso").SelectedValue = "H87"
-        Ctl(Of ComboBox)(f, "CmbMarca").SelectedIndex = 0
-        Ctl(Of TextBox)(f, "TxtId_Maquinaria_R").Text = "1"
-        ConMensajes(Sub() Clic(f, "CmdAceptar"))
+        f.TxtNombreArticulo.Text = "ESCOBILLA PRUEBA"
+        f.CmbDivision.SelectedValue = "01"
+        f.CmbDepartamento.SelectedValue = "01"
+        CargaFamilias(f.CmbFamilia, "01", "01", False)
+        f.CmbFamilia.SelectedValue = "01-01-01"
+        f.CmbUnidadUso.SelectedValue = "H87"
+        f.CmbMarca.SelectedIndex = 0
+        f.TxtId_Maquinaria_R.Text = "1"
+        Programa.Clic(f, "CmdAceptar")
         Assert.Equal("ESCOBILLA PRUEBA", CStr(Programa.Valor("SELECT Nombre FROM ArticulosSinInv WHERE Articulo = @p0 AND Id_Empresa = 'EAGLE'", Codigo)))
         f.Close()
     End Sub
@@ -188,11 +159,10 @@ Public Class ArticulosTests
         Programa.Principal()
         Dim f As New frmSelArticulo
         f.Show()
-        Ctl(Of TextBox)(f, "txtFiltro").Text = "ELECTRODO"
-        Clic(f, "cmdRefrescar")
-        Dim Grid = Ctl(Of DataGridView)(f, "Grid")
-        Grid.CurrentCell = Grid.Rows(0).Cells("ColArticulo")
-        Grid.GetType.GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Grid, {New DataGridViewCellEventArgs(Grid.CurrentCell.ColumnIndex, 0)})
+        f.txtFiltro.Text = "ELECTRODO"
+        Programa.Clic(f, "cmdRefrescar")
+        f.Grid.CurrentCell = f.Grid.Rows(0).Cells("ColArticulo")
+        f.Grid.GetType.GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Grid, {New DataGridViewCellEventArgs(f.Grid.CurrentCell.ColumnIndex, 0)})
         Assert.Equal("000002", NetVariables.Glb_Articulo)
         f.Close()
     End Sub
