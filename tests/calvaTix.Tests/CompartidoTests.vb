@@ -1,8 +1,8 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' The shared pieces (issue 4) as their callers use them: the forms that open them are not in
-''' the build yet, so each test does what those forms do.
+''' The shared pieces (issue 4) as their callers use them: each test does what a caller form
+''' does, on the rows the shared seed (db/01_shared.sql) puts in.
 ''' </summary>
 Public Class CompartidoTests
 
@@ -11,15 +11,15 @@ Public Class CompartidoTests
         Programa.Principal()
         ' As frmRececpionPedidos.6 BtnBuscarProveedor_Click: the picker, then TraeProveedor.
         Dim f = Global.calvaTix.My.MyProject.Forms.frmSelProveedor
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               t.Stop()
-                               f.txtFiltro.Text = "Aceros"
-                               f.Grid.CurrentCell = f.Grid.Rows(0).Cells(0)
-                               f.cmdAceptar.PerformClick()
-                           End Sub
-        t.Start()
+        Programa.Responde()
+        Programa.AlMostrar = Sub(d)
+                                 Programa.AlMostrar = Nothing
+                                 f.txtFiltro.Text = "Aceros"
+                                 f.Grid.CurrentCell = f.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Proveedor").Value) = "100").Cells(0)
+                                 Programa.Clic(f, "cmdAceptar")
+                             End Sub
         f.ShowDialog()
+        Assert.Empty(Programa.Mensajes)
         Assert.Equal("100", Glb_Proveedor)
         Assert.Equal("Aceros del Norte SA de CV", TraeProveedor(Glb_Proveedor, "", "PROVEEDOR"))
         Assert.Equal("NORMAL", Glb_EstatusProveedor)
@@ -35,7 +35,7 @@ Public Class CompartidoTests
         Reporte.DataDefinition.FormulaFields("NomEmpresa").Text = "'" & GLb_NombreEmpresa & "'"
         Dim Dt As New DataTable("RptMovtosAlmacen")
         Using cmd As New SqlCommand("SELECT D.Pedido AS Movimiento, D.Articulo, A.Nombre AS Descripcion, D.Pedida, D.CostoNeto AS Costo " &
-                                    "FROM PedidosDet D INNER JOIN alm.Articulos A ON A.Articulo = D.Articulo", Conexiones.Glb_cnnServer)
+                                    "FROM PedidosDet D INNER JOIN alm.Articulos A ON A.Articulo = D.Articulo WHERE D.Pedido = 'OC-1'", Conexiones.Glb_cnnServer)
             Using dr = cmd.ExecuteReader()
                 Dt.Load(dr)
             End Using
@@ -57,7 +57,7 @@ Public Class CompartidoTests
     Public Sub ExportaAExcelEscribeLosValoresDelGrid()
         Programa.Principal()
         Dim Dt As New DataTable
-        Using cmd As New SqlCommand("SELECT Proveedor, Nombre, Estatus FROM Proveedores ORDER BY Proveedor", Conexiones.Glb_cnnServer)
+        Using cmd As New SqlCommand("SELECT Proveedor, Nombre, Estatus FROM Proveedores WHERE Proveedor IN ('100', '200') ORDER BY Proveedor", Conexiones.Glb_cnnServer)
             Using dr = cmd.ExecuteReader()
                 Dt.Load(dr)
             End Using
