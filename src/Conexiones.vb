@@ -49,17 +49,25 @@ Public Module Conexiones
         End Using
     End Function
 
-    ''' <summary>Fills a combo with the companies; Todas adds "TODAS" first.</summary>
-    Public Sub pubRellenarCboEmpresas(ByVal Cbo As Object, ByVal Todas As Boolean)
-        Cbo.Items.Clear()
-        If Todas Then Cbo.Items.Add("TODAS")
-        Using cmd As New SqlCommand("SELECT Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa", Glb_cnnServer)
-            Using dr = cmd.ExecuteReader()
-                While dr.Read()
-                    Cbo.Items.Add(Trim(dr("Id_Empresa").ToString))
-                End While
-            End Using
-        End Using
+    ''' <summary>
+    ''' Fills a combo with the companies (value and text the company id); Todas adds "TODAS"
+    ''' first. A ComboBox gets a bound list, so SelectedValue works; a ToolStripComboBox its Items.
+    ''' </summary>
+    Public Sub pubRellenarCboEmpresas(ByVal Cbo As Object, Optional ByVal Todas As Boolean = False)
+        Dim Dt As New DataTable
+        Dt.Columns.Add("Id_Empresa", GetType(String))
+        If Todas Then Dt.Rows.Add("TODAS")
+        For Each r As DataRow In LeeTabla("SELECT Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa").Rows
+            Dt.Rows.Add(Trim(r(0).ToString))
+        Next
+        If TypeOf Cbo Is ComboBox Then
+            LlenaCombo(Cbo, Dt, "Id_Empresa", "Id_Empresa")
+        Else
+            Cbo.Items.Clear()
+            For Each r As DataRow In Dt.Rows
+                Cbo.Items.Add(r(0))
+            Next
+        End If
     End Sub
 
     ''' <summary>Reads the company's name, address, city, RFC and phone into the globals.</summary>

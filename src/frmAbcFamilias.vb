@@ -37,7 +37,7 @@ L0:
         CargaDivisiones(CmbDivision)
         CargaDivisiones(CboDivisionConsulta, True)
         CargaDepartamentos(CmbDepartamento)
-        pubRellenarCboEmpresas(CboEmpresaConsulta, False)
+        pubRellenarCboEmpresas(CboEmpresaConsulta)
         ' The current company is preselected only when the company list is not empty.
         If CboEmpresaConsulta.Items.Count >= 1 Then
             CboEmpresaConsulta.Text = Glb_Id_Empresa
