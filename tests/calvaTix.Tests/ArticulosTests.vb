@@ -63,7 +63,7 @@ Public Class ArticulosTests
         f.TxtNombreArticulo.Text = "FILTRO HIDRAULICO PRUEBA"
         f.CmbDivision.SelectedValue = "01"
         f.CmbDepartamento.SelectedValue = "01"
-        CargaFamilias(f.CmbFamilia, "01", "01", False)
+        Pierde(f, "CmbDepartamento")
         f.CmbFamilia.SelectedValue = "01-01-01"
         f.CmbMarca.SelectedIndex = 0
         f.CmbUnidadVta.SelectedValue = "H87"
@@ -144,7 +144,7 @@ Public Class ArticulosTests
         f.TxtNombreArticulo.Text = "ESCOBILLA PRUEBA"
         f.CmbDivision.SelectedValue = "01"
         f.CmbDepartamento.SelectedValue = "01"
-        CargaFamilias(f.CmbFamilia, "01", "01", False)
+        Pierde(f, "CmbDepartamento")
         f.CmbFamilia.SelectedValue = "01-01-01"
         f.CmbUnidadUso.SelectedValue = "H87"
         f.CmbMarca.SelectedIndex = 0
