@@ -102,8 +102,9 @@ Public Class ArticulosTests
         ' Delete: soft, the status turns INACTIVO.
         Elige(f.Grid, Codigo)
         Programa.Clic(f, "cmdEliminar")
-        Programa.Responde("Yes", "OK")
+        Programa.Responde("Yes")
         Programa.Clic(f, "CmdAceptar")
+        Assert.Equal({"Deseas Eliminar El Articulo ?"}, Programa.Mensajes)
         Assert.Equal("INACTIVO", CStr(Programa.Valor("SELECT Estatus FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         f.Close()
     End Sub
