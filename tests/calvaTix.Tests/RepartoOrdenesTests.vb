@@ -192,7 +192,7 @@ Public Class RepartoOrdenesTests
 
     ' ---- delivery reports ----------------------------------------------------------------------
 
-    <Fact(Skip:="Mono's System.Windows.Forms.DataVisualization Chart throws NotImplementedException: the form cannot be built until a Chart stand-in exists")>
+    <Fact>
     Public Sub ReporteDeCostosDeZonaASucursalSalidaFacturaYArticulos()
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Reporte de Costos de Reparto"), frmReparto)
         f.ChkRegiones.Checked = True
@@ -218,7 +218,7 @@ Public Class RepartoOrdenesTests
         Assert.Same(f.TabDetalleFacturaSalida, f.SSTab.SelectedTab)
     End Sub
 
-    <Fact(Skip:="Mono's System.Windows.Forms.DataVisualization Chart throws NotImplementedException: the form cannot be built until a Chart stand-in exists")>
+    <Fact>
     Public Sub ReporteDePeriodosDeEntregaMarcaLasFacturasTarde()
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Reporte de Periodos de Entrega"), frmReportePeriodosEntrega)
         f.ChkRegiones.Checked = True

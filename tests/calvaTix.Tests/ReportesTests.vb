@@ -203,7 +203,7 @@ Public Class ReportesTests
 
     ' ---------------------------------------------------------------- issue 14
 
-    <Fact(Skip:="Mono 6.8 System.Windows.Forms.DataVisualization: Chart throws NotImplementedException, so the form cannot be made")>
+    <Fact>
     Public Sub DashboardGlobalDaNeSeFillRateYOtifDelSeed()
         Dim f = Abre("Servicio y compras", "Dashboard global")
         EligeTodo(f)
@@ -265,7 +265,7 @@ Public Class ReportesTests
         f.Close()
     End Sub
 
-    <Fact(Skip:="Mono 6.8 System.Windows.Forms.DataVisualization: Chart throws NotImplementedException, so the form cannot be made")>
+    <Fact>
     Public Sub ExistenciasVsObjetivoPorSucursal()
         Dim f = Abre("Servicio y compras", "Existencias vs objetivo")
         Ctl(Of DateTimePicker)(f, "dtp_Semana").Value = New Date(2024, 12, 28)
