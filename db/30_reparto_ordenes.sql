@@ -853,7 +853,7 @@ END $$;
 -- selected zones, dated in the period. An invoice is late when it was delivered, or is still
 -- pending now, after its date plus the branch's hours (regrep.PeriodosEntrega).
 -- ParIntOpcion 1: by zone; 2: the branches of ParCadZonaEspecifica; 3: the invoices of
--- ParCadSucursalEspecifica.
+-- ParCadSucursalEspecifica, each flag 0 or 1 (the form adds them up).
 CREATE OR REPLACE FUNCTION regrep.reporteperiodosrepartocorregido(
     parintopcion integer, pardatfechainicio timestamp DEFAULT NULL, pardatfechafin timestamp DEFAULT NULL,
     partabzonas jsonb DEFAULT '[]', partabsucursales jsonb DEFAULT '[]',
@@ -897,9 +897,9 @@ BEGIN
         SELECT T.movimiento AS "movimiento",
                CASE WHEN T.entregada THEN 'ENTREGADA' ELSE 'PENDIENTE' END AS "estado",
                T.limite AS "fechaEntrega", T.llegada AS "fechaLlegada",
-               T.entregada AS "entregada", NOT T.entregada AS "pendiente",
-               T.entregada AND NOT T.tarde AS "entregadaTiempo", T.entregada AND T.tarde AS "entregadaRetraso",
-               NOT T.entregada AND T.tarde AS "pendienteConRetraso"
+               T.entregada::integer AS "entregada", (NOT T.entregada)::integer AS "pendiente",
+               (T.entregada AND NOT T.tarde)::integer AS "entregadaTiempo", (T.entregada AND T.tarde)::integer AS "entregadaRetraso",
+               (NOT T.entregada AND T.tarde)::integer AS "pendienteConRetraso"
           FROM tmp_periodos T
          WHERE T.idSucursal = parcadsucursalespecifica
          ORDER BY T.limite, T.movimiento;

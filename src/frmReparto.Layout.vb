@@ -332,8 +332,13 @@ Partial Public Class frmReparto
         Marcador(Me.Panel3, Me.Label15, "Facturas", Me.PanelSelectedSalida, 3)
         Marcador(Me.Panel5, Me.Label12, "Articulos", Me.PanelSelectedFactura, 4)
 
-        ' Levels.
+        ' Levels. The form tells them apart by their pages' names.
         Me.SSTab.Dock = DockStyle.Fill
+        Me.TabZonas.Name = "TabZonas"
+        Me.TabSucursales.Name = "TabSucursales"
+        Me.TabHistoricoSucursales.Name = "TabHistoricoSucursales"
+        Me.TabDetalleSalida.Name = "TabDetalleSalida"
+        Me.TabDetalleFacturaSalida.Name = "TabDetalleFacturaSalida"
         Nivel(Me.TabZonas, "Zonas", Me.dgvZonas, Me.TabZonasIndicadoresGrafica, Me.TabZonaIndicadores, Me.TabZonaGraficos,
               Me.TabZonasIndicadores, Me.GraficaZonas)
         Nivel(Me.TabSucursales, "Sucursales", Me.dgvSucursales, Me.TabSucursalesIndicadoresGrafica, Me.TabSucursalIndicadores, Me.TabSucursalGraficos,

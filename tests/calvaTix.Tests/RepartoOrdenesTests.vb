@@ -216,6 +216,7 @@ Public Class RepartoOrdenesTests
         Assert.Equal("RP0101", f.lblDetalleMovimiento.Text.Trim)
         Assert.Equal(10D, CDec(f.dgvArticulos.Rows(0).Cells("DgvArticulosCantidadProgramada").Value))
         Assert.Same(f.TabDetalleFacturaSalida, f.SSTab.SelectedTab)
+        f.Close()
     End Sub
 
     <Fact>
@@ -235,6 +236,7 @@ Public Class RepartoOrdenesTests
         Dim tarde = f.dgvHistoricoSucursal.Rows(Fila(f.dgvHistoricoSucursal, "DgvDetalleSucMovimiento", "RP0105"))
         Assert.True(CBool(tarde.Cells("DgvDetalleSucPendienteConRetraso").Value))
         Assert.True(CBool(f.dgvHistoricoSucursal.Rows(Fila(f.dgvHistoricoSucursal, "DgvDetalleSucMovimiento", "RP0103")).Cells("DgvDetalleSucRetraso").Value))
+        f.Close()
     End Sub
 
 End Class

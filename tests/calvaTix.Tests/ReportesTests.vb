@@ -269,6 +269,8 @@ Public Class ReportesTests
     Public Sub ExistenciasVsObjetivoPorSucursal()
         Dim f = Abre("Servicio y compras", "Existencias vs objetivo")
         Ctl(Of DateTimePicker)(f, "dtp_Semana").Value = New Date(2024, 12, 28)
+        ' Classes A and B: MATRIZ holds 12 of 900001 (A) and 7 of 900003 (B).
+        Ctl(Of CheckBox)(f, "chk_B").Checked = True
         Clic(f, "btnBuscar")
         Dim g = Ctl(Of DataGridView)(f, "dgv_Sucursales")
         Assert.Equal("MATRIZ", Convert.ToString(g.Rows(0).Cells("Sucursal").Value))
