@@ -17,31 +17,6 @@ Public Class ReportesTests
         Obj.GetType().GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Obj, Args)
     End Sub
 
-    ''' <summary>Closes every modal window of the given type that opens while Accion runs (a timer does it).</summary>
-    Private Shared Function CierraModales(ByVal Titulo As Func(Of Form, Boolean), ByVal Accion As Action) As List(Of Form)
-        Dim Vistos As New List(Of Form)
-        Using t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If f.Modal AndAlso Titulo(f) Then
-                                           Vistos.Add(f)
-                                           f.Close()
-                                       End If
-                                   Next
-                               End Sub
-            t.Start()
-            Accion()
-            t.Stop()
-        End Using
-        Return Vistos
-    End Function
-
-    ''' <summary>Clicks the named button of the form.</summary>
-    Private Shared Sub Clic(ByVal F As Form, ByVal Boton As String)
-        CType(F.Controls.Find(Boton, True).First, Button).PerformClick()
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>The named control of the form.</summary>
     Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
         Return CType(F.Controls.Find(Nombre, True).First, T)
@@ -161,7 +136,8 @@ Public Class ReportesTests
         Dim f = CType(Abre("Reportes", "Recalcular saldos de inventario"), FrmRecalculaSaldosInv)
         f.Cbo_id_Empresa.Text = "EAGLE"
         f.Msk_Ejercicio.Text = "2024"
-        CierraModales(Function(m) True, Sub() Clic(f, "Cmd_Recalcular"))
+        Programa.Responde()
+        Clic(f, "Cmd_Recalcular")
         Assert.Equal(12D, CDec(Programa.Valor("SELECT Existencia FROM Existencias WHERE Articulo = '900001' AND Tienda = 'MTY'")))
         f.Close()
     End Sub
@@ -184,19 +160,21 @@ Public Class ReportesTests
         Ctl(Of TextBox)(f, "TxtArticulo").Text = "900001"
         Ctl(Of TextBox)(f, "txtRecPed").Text = "RPK0000002"
         Ctl(Of PictureBox)(f, "pictureBox1").Image = New Drawing.Bitmap(8, 8)
-        CierraModales(Function(m) True, Sub() Clic(f, "CmdAceptar"))
+        Programa.Responde()
+        Clic(f, "CmdAceptar")
         Dim id = CInt(Programa.Valor("SELECT MAX(Id_Bitacora) FROM BitacoraPipas WHERE RecPed = 'RPK0000002' AND Imagen IS NOT NULL AND Estatus = 1"))
         Dim g = Ctl(Of DataGridView)(f, "Grid")
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = id)
         g.CurrentCell = g.Rows(fila).Cells(0)
         ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
-        CierraModales(Function(m)
-                          If TypeOf m IsNot frmSupervisor Then Return True
-                          Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
-                          Ctl(Of TextBox)(m, "txtPassword").Text = "super"
-                          Clic(m, "cmdAceptar")
-                          Return False
-                      End Function, Sub() Clic(f, "CmdEliminar"))
+        Programa.Responde("Yes")
+        Programa.AlMostrar = Sub(m)
+                                 Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
+                                 Ctl(Of TextBox)(m, "txtPassword").Text = "super"
+                                 Clic(m, "cmdAceptar")
+                             End Sub
+        Clic(f, "CmdEliminar")
+        Programa.AlMostrar = Nothing
         Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
         f.Close()
     End Sub
@@ -260,7 +238,8 @@ Public Class ReportesTests
         Dim dias As New FrmDiasTransitoMod2 With {.opcMod = 1, .SKU = "900003", .Dias = 5, .Descripcion = "BANDA EN V"}
         dias.Show()
         Ctl(Of NumericUpDown)(dias, "NumericUpDown1").Value = 12
-        CierraModales(Function(m) True, Sub() Clic(dias, "CmdAceptar"))
+        Programa.Responde()
+        Clic(dias, "CmdAceptar")
         Assert.Equal(12, CInt(Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
         f.Close()
     End Sub
@@ -307,13 +286,23 @@ Public Class ReportesTests
         t.Rows.Add("SALTILLO", "900003", "B"c, "ACTIVO", 3D, "ACTIVO")
         t.Rows.Add("SALTILLO", "999999", "A"c, "ACTIVO", 1D, "ACTIVO")
         f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
-        Dim Rechazos = CierraModales(Function(m) True, Sub() Llama(f, "ValidarInfo", t))
+        Dim Rechazos As New List(Of Form)
+        Programa.Responde()
+        Programa.AlMostrar = Sub(m)
+                                 Rechazos.Add(m)
+                                 m.Close()
+                             End Sub
+        Llama(f, "ValidarInfo", t)
+        Programa.AlMostrar = Nothing
         Assert.Contains(Rechazos, Function(m) TypeOf m Is FrmSKUIncorrectos)
         t.Rows.RemoveAt(1)
         f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
-        CierraModales(Function(m) True, Sub() Llama(f, "ValidarInfo", t))
-        CierraModales(Function(m) True, Sub() Clic(f, "CmdRevisar"))
+        Programa.Responde()
+        Llama(f, "ValidarInfo", t)
+        Clic(f, "CmdRevisar")
+        Assert.Contains("Se realizo la carga correctamente.", Programa.Mensajes)
         Assert.Equal(3D, CDec(Programa.Valor("SELECT InvMinimo FROM alm.ParametrosSKU WHERE Id_Sucursal = 'SALTILLO' AND SKU = '900003'")))
+        f.Close()
     End Sub
 
     <Fact>
