@@ -74,7 +74,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 TextRenderer.DrawText(g, area.AxisX.Title, Font, New Rectangle(0, Height - abajo, Width, alto), ForeColor, TextFormatFlags.HorizontalCenter)
             End If
             abajo += alto + 6
-            Dim arriba = 8 + If(area.AxisY.Title <> "", alto, 0)
+            Dim arriba = 8 + alto + If(area.AxisY.Title <> "", alto, 0)
             If area.AxisY.Title <> "" Then TextRenderer.DrawText(g, area.AxisY.Title, Font, New Point(4, 4), ForeColor)
             Dim plot As New Rectangle(70, arriba, Math.Max(10, Width - 80), Math.Max(10, Height - arriba - abajo))
 
