@@ -192,7 +192,7 @@ Public Class RepartoOrdenesTests
 
     ' ---- delivery reports ----------------------------------------------------------------------
 
-    <Fact(Skip:="Mono's System.Windows.Forms.DataVisualization Chart throws NotImplementedException: the form cannot be built until a Chart stand-in exists")>
+    <Fact>
     Public Sub ReporteDeCostosDeZonaASucursalSalidaFacturaYArticulos()
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Reporte de Costos de Reparto"), frmReparto)
         f.ChkRegiones.Checked = True
@@ -216,9 +216,10 @@ Public Class RepartoOrdenesTests
         Assert.Equal("RP0101", f.lblDetalleMovimiento.Text.Trim)
         Assert.Equal(10D, CDec(f.dgvArticulos.Rows(0).Cells("DgvArticulosCantidadProgramada").Value))
         Assert.Same(f.TabDetalleFacturaSalida, f.SSTab.SelectedTab)
+        f.Close()
     End Sub
 
-    <Fact(Skip:="Mono's System.Windows.Forms.DataVisualization Chart throws NotImplementedException: the form cannot be built until a Chart stand-in exists")>
+    <Fact>
     Public Sub ReporteDePeriodosDeEntregaMarcaLasFacturasTarde()
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Reporte de Periodos de Entrega"), frmReportePeriodosEntrega)
         f.ChkRegiones.Checked = True
@@ -235,6 +236,7 @@ Public Class RepartoOrdenesTests
         Dim tarde = f.dgvHistoricoSucursal.Rows(Fila(f.dgvHistoricoSucursal, "DgvDetalleSucMovimiento", "RP0105"))
         Assert.True(CBool(tarde.Cells("DgvDetalleSucPendienteConRetraso").Value))
         Assert.True(CBool(f.dgvHistoricoSucursal.Rows(Fila(f.dgvHistoricoSucursal, "DgvDetalleSucMovimiento", "RP0103")).Cells("DgvDetalleSucRetraso").Value))
+        f.Close()
     End Sub
 
 End Class
