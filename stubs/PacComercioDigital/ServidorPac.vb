@@ -1,4 +1,5 @@
-' Stand-in for the outside servers the CFDI code calls, as a small HTTP server on 127.0.0.1:
+' Stand-in for the outside servers the CFDI code calls, as a small HTTP server on 127.0.0.1
+' (run: mono PacComercioDigital.exe [port] [xslt] [id of the process it ends with]):
 ' - the PAC Comercio Digital: POST /timbre4/timbrarV5 (headers usrws, pwdws, tipo, email; body the
 '   sealed CFDI 4.0). It checks the seal against the certificate in the XML over the cadena
 '   original (the SAT XSLT the program ships), and answers a TimbreFiscalDigital 1.1 with a new
@@ -191,6 +192,16 @@ Public Module Programa
         Dim s As New ServidorPac(puerto, xslt)
         s.Inicia()
         Console.WriteLine("PAC and SAT stand-in listening on 127.0.0.1:" & puerto)
-        Threading.Thread.Sleep(Threading.Timeout.Infinite)
+        ' With the id of the process that started it (the tests), it ends when that process ends.
+        Do
+            Threading.Thread.Sleep(1000)
+            If args.Length > 2 Then
+                Try
+                    If Process.GetProcessById(CInt(args(2))).HasExited Then Exit Do
+                Catch ex As ArgumentException
+                    Exit Do
+                End Try
+            End If
+        Loop
     End Sub
 End Module

@@ -24,62 +24,6 @@ Public Class AlmacenTests
         Throw New MissingMemberException(Obj.GetType().Name, Nombre)
     End Function
 
-    ''' <summary>Clicks a button of the form; a message box it shows is answered Yes.</summary>
-    Private Shared Sub Clic(ByVal Obj As Object, ByVal Boton As String)
-        Dim b = CType(C(Obj, Boton), Button)
-        Conduce(Sub() b.PerformClick())
-    End Sub
-
-    ''' <summary>Every message box answered so far (for the failure messages).</summary>
-    Private Shared ReadOnly Mensajes As New List(Of String)
-
-    Private Shared Function TextoDe(ByVal f As Form) As String
-        Dim partes As New List(Of String)
-        For Each fi In f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-            If fi.FieldType Is GetType(String) Then partes.Add(CStr(fi.GetValue(f)))
-        Next
-        Return String.Join(" | ", partes.Where(Function(x) Not String.IsNullOrEmpty(x)))
-    End Function
-
-    ''' <summary>
-    ''' Runs Accion while a timer answers the modal dialogs it opens: a form that Manejador takes
-    ''' (it returns True) is left to it; a message box is answered Yes. Gives the message boxes seen
-    ''' (caption: text).
-    ''' </summary>
-    Private Shared Function Conduce(ByVal Accion As Action, Optional ByVal Manejador As Func(Of Form, Boolean) = Nothing,
-                                    Optional ByVal Respuesta As DialogResult = DialogResult.Yes) As List(Of String)
-        Dim vistos As New List(Of String)
-        Dim atendidos As New HashSet(Of Form)
-        Dim t As New Timer With {.Interval = 40}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If Not f.Visible OrElse atendidos.Contains(f) Then Continue For
-                                   If f.GetType().Name.IndexOf("MessageBox", StringComparison.OrdinalIgnoreCase) >= 0 Then
-                                       atendidos.Add(f)
-                                       vistos.Add(f.Text & ": " & TextoDe(f))
-                                       Mensajes.Add(f.Text & ": " & TextoDe(f))
-                                       Dim dialogo = f
-                                       dialogo.BeginInvoke(Sub() dialogo.DialogResult = Respuesta)
-                                   ElseIf f.Modal AndAlso Manejador IsNot Nothing Then
-                                       Dim forma = f
-                                       atendidos.Add(forma)
-                                       forma.BeginInvoke(Sub()
-                                                             If Not Manejador(forma) Then forma.Close()
-                                                         End Sub)
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Accion()
-            Application.DoEvents()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return vistos
-    End Function
-
     Private Shared Function Existencia(ByVal Sucursal As String, ByVal Articulo As String) As Decimal
         Return CDec(If(Programa.Valor("SELECT COALESCE(SUM(Existencia), 0) FROM Existencias WHERE Id_Empresa = 'EAGLE' AND Tienda = @p0 AND Articulo = @p1", Sucursal, Articulo), 0))
     End Function
@@ -133,18 +77,18 @@ Public Class AlmacenTests
 
         ' New request in the detail dialog.
         Dim mov = ""
-        Conduce(Sub() Clic(f, "cmdNuevo"), Function(d)
-                                                Dim det = TryCast(d, FrmTraspasosDet)
-                                                If det Is Nothing Then Return False
-                                                det.txtSucOrigen.Text = "MATRIZ"
-                                                det.txtSucDestino.Text = "SALTILLO"
-                                                det.txtConcepto.Text = "PRUEBA TRASPASO"
-                                                det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "5" : det.BtnAgregar.PerformClick()
-                                                det.TxtArticulo.Text = "ALM-002" : det.TxtCantidad.Text = "3" : det.BtnAgregar.PerformClick()
-                                                det.CmdAceptar.PerformClick()
-                                                mov = det.txtMovimiento.Text
-                                                Return True
-                                            End Function)
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim det = CType(d, FrmTraspasosDet)
+                        det.txtSucOrigen.Text = "MATRIZ"
+                        det.txtSucDestino.Text = "SALTILLO"
+                        det.txtConcepto.Text = "PRUEBA TRASPASO"
+                        det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "5" : det.BtnAgregar.PerformClick()
+                        det.TxtArticulo.Text = "ALM-002" : det.TxtCantidad.Text = "3" : det.BtnAgregar.PerformClick()
+                        det.CmdAceptar.PerformClick()
+                        mov = det.txtMovimiento.Text
+                    End Sub
+        Clic(f, "cmdNuevo")
         Assert.NotEqual("", mov)
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
@@ -152,7 +96,7 @@ Public Class AlmacenTests
         Clic(f, "cmdRefrescar")
         Dim grid = CType(C(f, "Grid"), DataGridView)
         Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(f, "BtnSolicitar"))
+        Responde() : Clic(f, "BtnSolicitar")
         Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
         ' Accept it on the sent tab (receiving branch SALTILLO), sending 5 and 3.
@@ -161,17 +105,14 @@ Public Class AlmacenTests
         Clic(f, "cmdRefrescar")
         Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
         Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(f, "btnAceptarSol"), Function(d)
-                                                     Dim det = TryCast(d, FrmTraspasosDet)
-                                                     If det Is Nothing Then Return False
-                                                     det.CmdAceptar.PerformClick()
-                                                     Return True
-                                                 End Function)
+        Responde()
+        AlMostrar = Sub(d) CType(d, FrmTraspasosDet).CmdAceptar.PerformClick()
+        Clic(f, "btnAceptarSol")
         Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
         ' Send it: the TRAENV is posted and the stock leaves MATRIZ.
         Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(f, "btnEnviar"))
+        Responde() : Clic(f, "btnEnviar")
         Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
         Assert.Equal(m1 - 5, Existencia("MATRIZ", "ALM-001"))
@@ -183,7 +124,9 @@ Public Class AlmacenTests
         Clic(f, "cmdRefrescar")
         Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
         Assert.True(Selecciona(gridR, "ColRMovimiento", env), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(f, "btnRecibir"), Function(d) False)
+        Responde()
+        AlMostrar = Sub(d) d.Close()
+        Clic(f, "btnRecibir")
         Dim rec = NetVariables.glb_sMovimientoTraRec
         Assert.Equal("SALTILLO", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC'", rec))))
 
@@ -191,14 +134,13 @@ Public Class AlmacenTests
         ' on the receipt opens.
         Clic(f, "cmdRefrescar")
         Assert.True(Selecciona(gridR, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
-        Conduce(Sub() Invoca(f, "GridRecibidos_CellDoubleClick", gridR, New DataGridViewCellEventArgs(gridR.CurrentCell.ColumnIndex, gridR.CurrentCell.RowIndex)),
-                Function(d)
-                    Dim det = TryCast(d, FrmTraspasosDet)
-                    If det Is Nothing Then Return False
-                    det.dtDetalle.Select("Articulo = 'ALM-002'").Single()("recibida") = 2D
-                    det.CmdAceptar.PerformClick()
-                    Return True
-                End Function)
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim det = CType(d, FrmTraspasosDet)
+                        det.dtDetalle.Select("Articulo = 'ALM-002'").Single()("recibida") = 2D
+                        det.CmdAceptar.PerformClick()
+                    End Sub
+        Invoca(f, "GridRecibidos_CellDoubleClick", gridR, New DataGridViewCellEventArgs(gridR.CurrentCell.ColumnIndex, gridR.CurrentCell.RowIndex))
         Assert.Equal(2D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0 AND articulo = 'ALM-002'", rec)))
 
         ' Posted from FrmTraspasosRecibidos: the stock enters SALTILLO.
@@ -208,7 +150,7 @@ Public Class AlmacenTests
         Dim gridRec = CType(C(r, "GridRecibidos"), DataGridView)
         Clic(r, "cmdRefrescar")
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(r, "BtnActualizar"))
+        Responde() : Clic(r, "BtnActualizar")
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1 + 5, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2 + 2, Existencia("SALTILLO", "ALM-002"))
@@ -216,12 +158,12 @@ Public Class AlmacenTests
         ' A posted receipt is not deleted.
         Clic(r, "cmdRefrescar")
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(r, "cmdEliminar"))
+        Responde() : Clic(r, "cmdEliminar")
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
 
         ' Unposting moves the stock back.
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(r, "btnDesactualizar"))
+        Responde() : Clic(r, "btnDesactualizar")
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2, Existencia("SALTILLO", "ALM-002"))
@@ -237,13 +179,12 @@ Public Class AlmacenTests
         Dim res = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "MATRIZ", "", Pub_FechayHora_Str(Now, 0), "300", "EAJ", "AJUSTE PRUEBA", "", "", "", "", "", ""}, dt)
         Assert.Equal("0", res(2))
         Dim antes = Existencia("MATRIZ", "ALM-003")
-        Dim mensajes = Conduce(Sub()
-                                   Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", res(0)))
-                                   Assert.False(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", res(0)))
-                                   Assert.False(Conexiones.SP_EliminarMovtoInvent("EAGLE", "MATRIZ", res(0)))
-                               End Sub)
+        Responde()
+        Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", res(0)))
+        Assert.False(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", res(0)))
+        Assert.False(Conexiones.SP_EliminarMovtoInvent("EAGLE", "MATRIZ", res(0)))
         Assert.Equal(antes + 4, Existencia("MATRIZ", "ALM-003"))
-        Assert.Equal(2, mensajes.Count)
+        Assert.Equal(2, Mensajes.Count)
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
     End Sub
 
@@ -269,14 +210,14 @@ Public Class AlmacenTests
         ' the picker itself fails under Mono while filling its grid (its CellEnter reads the row being
         ' added) and leaves its reader open on the shared connection.
         Dim frm = CType(f, frmRececpionPedidos)
-        Conduce(Sub() frm.RellenaGridDetallePedidos("OC-ALM-0001"))
+        Responde() : frm.RellenaGridDetallePedidos("OC-ALM-0001")
         CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
         CType(C(f, "TxtConcepto"), TextBox).Text = "ORDEN DE COMPRA DE TORNILLERIA"
         Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
         Assert.True(dt.Select("Articulo = 'ALM-001'").Length = 1, String.Join(" / ", Mensajes) & " err=" & If(ErrorDeForma Is Nothing, "", ErrorDeForma.ToString()))
         Dim linea = dt.Select("Articulo = 'ALM-001'").Single()
         linea("recibida") = 20D
-        Dim vistos = Conduce(Sub() Clic(f, "CmdAceptar"))
+        Responde() : Clic(f, "CmdAceptar")
         Dim rec = CType(C(f, "txtMovimiento"), TextBox).Text
         Assert.NotEqual("", rec)
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
@@ -289,29 +230,25 @@ Public Class AlmacenTests
         Assert.IsType(Of frmDevolucion_Proveedor)(d2)
         Clic(d2, "cmdNuevo")
         CType(C(d2, "TxtProovedor"), TextBox).Text = "300"
-        Conduce(Sub() Clic(d2, "btnSelRecPed"), Function(d)
-                                                     If Not TypeOf d Is frmSelRecPed Then Return False
-                                                     Dim g = CType(C(d, "Grid"), DataGridView)
-                                                     For Each r As DataGridViewRow In g.Rows
-                                                         If Trim(CStr(r.Cells("ColMovimiento").Value)) = rec Then
-                                                             g.CurrentCell = r.Cells("ColMovimiento")
-                                                             Invoca(d, "Grid_CellClick", g, New DataGridViewCellEventArgs(r.Cells("ColMovimiento").ColumnIndex, r.Index))
-                                                         End If
-                                                     Next
-                                                     Clic(d, "cmdAceptar")
-                                                     Return True
-                                                 End Function)
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim g = CType(C(CType(d, frmSelRecPed), "Grid"), DataGridView)
+                        For Each r As DataGridViewRow In g.Rows
+                            If Trim(CStr(r.Cells("ColMovimiento").Value)) = rec Then
+                                g.CurrentCell = r.Cells("ColMovimiento")
+                                Invoca(d, "Grid_CellClick", g, New DataGridViewCellEventArgs(r.Cells("ColMovimiento").ColumnIndex, r.Index))
+                            End If
+                        Next
+                        Clic(d, "cmdAceptar")
+                    End Sub
+        Clic(d2, "btnSelRecPed")
         Assert.Equal(rec, CType(C(d2, "txtMovimientoRecPed"), TextBox).Text)
-        ' CargaRecPed fills the lines while its own reader is still open, which needs MARS on the
-        ' connection; the same call is made once that reader is closed.
-        Dim dfrm = CType(d2, frmDevolucion_Proveedor)
-        If CType(C(d2, "dtDetalleDevolucion"), DataTable).Rows.Count = 0 Then Conduce(Sub() dfrm.RellenaGridDetalle("", rec, 2))
         Dim dev = CType(C(d2, "dtDetalleDevolucion"), DataTable)
         For Each r As DataRow In dev.Rows
             r("CantDevPro") = If(Trim(CStr(r("articulo"))) = "ALM-001", -5.0, 0.0)
         Next
         CType(C(d2, "TxtConcepto"), TextBox).Text = "DEVOLUCION PRUEBA"
-        Conduce(Sub() Clic(d2, "CmdAceptar"))
+        Responde() : Clic(d2, "CmdAceptar")
         Assert.True(CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinvent WHERE Tipo = 'DEVPRO' AND movimiento1 = @p0", rec)) = 1, String.Join(" / ", Mensajes) & " err=" & If(ErrorDeForma Is Nothing, "", ErrorDeForma.ToString()))
         Dim devpro = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'DEVPRO' AND movimiento1 = @p0", rec)))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinventdet WHERE movimiento = @p0", devpro)))
@@ -319,7 +256,7 @@ Public Class AlmacenTests
         CType(C(d2, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
         Clic(d2, "cmdRefrescar")
         Assert.True(Selecciona(CType(C(d2, "Grid"), DataGridView), "ColMovimiento", devpro), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(d2, "BtnActualizar"))
+        Responde() : Clic(d2, "BtnActualizar")
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", devpro))))
         Assert.Equal(e1 + 15, Existencia("TIENDA", "ALM-001"))
     End Sub
@@ -337,13 +274,15 @@ Public Class AlmacenTests
         CType(C(f, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
         Clic(f, "cmdRefrescar")
         Assert.True(Selecciona(grid, "ColMovimiento", res(0)), String.Join(" / ", Mensajes))
-        Conduce(Sub() Clic(f, "cmdEliminar"))
+        Responde() : Clic(f, "cmdEliminar")
         Assert.Equal("CANCELADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
 
         NetVariables.Supervisor = "NO"
         Assert.True(Selecciona(grid, "ColMovimiento", res(0)), String.Join(" / ", Mensajes))
-        Dim vistos = Conduce(Sub() Clic(f, "cmdEliminar"), Function(d) False)
-        Assert.Contains(vistos, Function(m) m.StartsWith("Permiso Denegado"))
+        Responde()
+        AlMostrar = Sub(d) d.Close()
+        Clic(f, "cmdEliminar")
+        Assert.Contains(Mensajes, Function(m) m.StartsWith("No Tienes Permiso"))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinvent WHERE Movimiento = @p0", res(0))))
     End Sub
 
@@ -360,7 +299,7 @@ Public Class AlmacenTests
         CType(C(f, "CboMes"), ComboBox).Text = "01"
         Dim resp = CType(C(f, "CboResponsable"), ComboBox)
         If resp.Items.Count > 0 Then resp.SelectedIndex = 0
-        Conduce(Sub() Clic(f, "CmdAceptar"))
+        Responde() : Clic(f, "CmdAceptar")
         Dim mov = Trim(CStr(Programa.Valor("SELECT Movimiento FROM invfisicos WHERE Id_Sucursal = 'SALTILLO' AND Ejercicio = 2026 AND Periodo = 1")))
         Assert.NotEqual("", mov)
         Assert.Equal(CInt(Programa.Valor("SELECT COUNT(*) FROM Existencias WHERE Id_Empresa = 'EAGLE' AND Tienda = 'SALTILLO'")),
@@ -369,7 +308,7 @@ Public Class AlmacenTests
         ' The count stays open on its lines: the physical quantity is captured and saved.
         Dim det = CType(C(f, "dtDetalleInvFisico"), DataTable)
         det.Select("Articulo = 'ALM-001'").Single()("ExistenciaFisica") = 7D
-        Conduce(Sub() Clic(f, "CmdAceptar"))
+        Responde() : Clic(f, "CmdAceptar")
         Assert.Equal(7D, CDec(Programa.Valor("SELECT ExistenciaFisica FROM invfisicosdet WHERE Movimiento = @p0 AND Articulo = 'ALM-001'", mov)))
 
         CType(C(f, "CboSucursalConsulta"), ComboBox).Text = "SALTILLO"
@@ -379,7 +318,7 @@ Public Class AlmacenTests
         Dim grid = CType(C(f, "Grid"), DataGridView)
         Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
         Dim col = grid.Columns("ColAccion").Index
-        Conduce(Sub() Invoca(f, "Grid_CellContentClick", grid, New DataGridViewCellEventArgs(col, grid.CurrentCell.RowIndex)))
+        Responde() : Invoca(f, "Grid_CellContentClick", grid, New DataGridViewCellEventArgs(col, grid.CurrentCell.RowIndex))
         Assert.Equal(1, CInt(Programa.Valor("SELECT Estatus FROM invfisicos WHERE Movimiento = @p0", mov)))
         ' A closed count takes no more quantities.
         Assert.Equal("1", Conexiones.SP_UpdateInventFisicosDetXArticulo({mov, "ALM-002", "1", "0", "3"})(0))
@@ -412,7 +351,7 @@ Public Class AlmacenTests
         CType(C(f, "TxtProovedor"), TextBox).Text = "300"
         ' What btnBuscaOC does with the order its picker hands back.
         Dim frm = CType(f, frmEntradaPorAjuste)
-        Conduce(Sub() frm.RellenaGridDetallePedidos("OC-ALM-0001"))
+        Responde() : frm.RellenaGridDetallePedidos("OC-ALM-0001")
         CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
         CType(C(f, "TxtConcepto"), TextBox).Text = "AJUSTE DE ENTRADA"
         Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
@@ -420,7 +359,7 @@ Public Class AlmacenTests
         For Each r As DataRow In dt.Rows
             r("recibida") = If(Trim(CStr(r("Articulo"))) = "ALM-001", 3D, 0D)
         Next
-        Conduce(Sub() Clic(f, "CmdAceptar"))
+        Responde() : Clic(f, "CmdAceptar")
         Dim mov = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'EAJ' AND Id_Sucursal = 'TIENDA'")))
         Assert.True(Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))) = "ACTUALIZAD", String.Join(" / ", Mensajes))
         Assert.Equal(antes + 3, Existencia("TIENDA", "ALM-001"))

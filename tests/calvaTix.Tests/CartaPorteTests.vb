@@ -10,6 +10,10 @@ Public Class CartaPorteTests
         Return CType(f.Controls.Find(nombre, True).Single(), T)
     End Function
 
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
     Private Shared Function AbreListado() As frmAbcCartaPorte
         CfdiTests.PreparaCfdi()
         Return CType(Programa.AbreDesdeMenu("Carta Porte", "Carta Porte"), frmAbcCartaPorte)
@@ -43,44 +47,43 @@ Public Class CartaPorteTests
     End Sub
 
     ''' <summary>One goods line typed on the goods tab (not from the catalogue), saved with the tab's button.</summary>
-    Private Shared Function AgregaMercancia(ByVal m As frmMercancia, ByVal descripcion As String, ByVal peso As String) As List(Of String)
-        Return CfdiTests.ConDialogos(Sub()
-                                         Ctl(Of Button)(m, "btnNuevo").PerformClick()
-                                         m.rbArticuloNoEnCatalogo.Checked = True
-                                         m.txtArticulo.Text = descripcion
-                                         m.txtClaveProdServ.Text = "24101500"
-                                         m.txtCantidad.Text = "1"
-                                         m.txtClaveUnidad.Text = "H87"
-                                         m.txtPeso.Text = peso
-                                         m.txtValor.Text = "10000"
-                                         Ctl(Of Button)(m, "btnGuardar").PerformClick()
-                                     End Sub)
-    End Function
+    Private Shared Sub AgregaMercancia(ByVal m As frmMercancia, ByVal descripcion As String, ByVal peso As String)
+        Ctl(Of Button)(m, "btnNuevo").PerformClick()
+        m.rbArticuloNoEnCatalogo.Checked = True
+        m.txtArticulo.Text = descripcion
+        m.txtClaveProdServ.Text = "24101500"
+        m.txtCantidad.Text = "1"
+        m.txtClaveUnidad.Text = "H87"
+        m.txtPeso.Text = peso
+        m.txtValor.Text = "10000"
+        Ctl(Of Button)(m, "btnGuardar").PerformClick()
+    End Sub
 
     <Fact>
     Public Sub CreaTerminaYExportaUnaCartaPorteYLlegaAlTimbrado()
         Dim abc = AbreListado()
-        Dim avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Responde()
+        Ctl(Of Button)(abc, "cmdNuevo").PerformClick()
         Dim editor = EditorDe(abc)
         LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "NLE", "64000", "08:00", 0)
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
+        editor.btnGuardar.PerformClick()
         Dim llave = CStr(Programa.Valor("SELECT max(LlaveGeneradaCartaPorte) FROM ccp.trasladoCartaPorteTab"))
-        Assert.True(CBool(Programa.Valor("SELECT count(*) > 0 FROM ccp.Ubicaciones WHERE LlaveGeneradaCartaPorte = @p0 AND EsOrigen", llave)), String.Join(" | ", avisos))
+        Assert.True(CBool(Programa.Valor("SELECT count(*) > 0 FROM ccp.Ubicaciones WHERE LlaveGeneradaCartaPorte = @p0 AND EsOrigen", llave)), String.Join(" | ", Mensajes))
 
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnDestino.PerformClick()))
+        editor.btnDestino.PerformClick()
         LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "COA", "25000", "12:00", 85)
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
-        Assert.True(CBool(Programa.Valor("SELECT count(*) > 0 FROM ccp.Ubicaciones WHERE LlaveGeneradaCartaPorte = @p0 AND EsDestinoFinal", llave)), String.Join(" | ", avisos))
+        editor.btnGuardar.PerformClick()
+        Assert.True(CBool(Programa.Valor("SELECT count(*) > 0 FROM ccp.Ubicaciones WHERE LlaveGeneradaCartaPorte = @p0 AND EsDestinoFinal", llave)), String.Join(" | ", Mensajes))
 
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnCarga.PerformClick()))
+        editor.btnCarga.PerformClick()
         Dim carga = Pestana(Of frmMercancia)(editor)
-        avisos.AddRange(AgregaMercancia(carga, "Montacargas eléctrico", "1500"))
-        avisos.AddRange(AgregaMercancia(carga, "Refacciones de montacargas", "35"))
-        Assert.True(2 = CInt(Programa.Valor("SELECT count(*) FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+        AgregaMercancia(carga, "Montacargas eléctrico", "1500")
+        AgregaMercancia(carga, "Refacciones de montacargas", "35")
+        Assert.True(2 = CInt(Programa.Valor("SELECT count(*) FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
         Assert.Equal(2, carga.dgvMercanciasMovimiento.Rows.Count)
 
         ' Transport: the truck from the vehicle catalogue, its permit, insurance and weight.
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnTransporte.PerformClick()))
+        editor.btnTransporte.PerformClick()
         Dim transporte = Pestana(Of frmTransporte)(editor)
         transporte.cbVehiculo.SelectedIndex = 0
         transporte.cbTipoPermiso.SelectedValue = "TPAF01"
@@ -92,11 +95,11 @@ Public Class CartaPorteTests
         transporte.txtPoliza.Text = "POL-778899"
         transporte.txtPrima.Text = "1500"
         transporte.txtPeso.Text = "12"
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
-        Assert.True("NLA1234" = CStr(Programa.Valor("SELECT PlacaVM FROM ccp.Transporte WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+        editor.btnGuardar.PerformClick()
+        Assert.True("NLA1234" = CStr(Programa.Valor("SELECT PlacaVM FROM ccp.Transporte WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
 
         ' Driver: a Mexican operator with licence and address.
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnOperador.PerformClick()))
+        editor.btnOperador.PerformClick()
         Dim op = Pestana(Of frmOperador)(editor)
         op.rbOperadorMexicano.Checked = True
         op.cbTipoFiguraOperador.SelectedValue = "01;0"
@@ -113,28 +116,34 @@ Public Class CartaPorteTests
         op.cbColoniaOperador.SelectedValue = "0001"
         op.txtCalleOperador.Text = "Av. Industria"
         op.txtNoExtOperador.Text = "100"
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick()))
-        Assert.True("PEGJ800101AB1" = CStr(Programa.Valor("SELECT Rfc FROM ccp.Operador WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+        editor.btnGuardar.PerformClick()
+        Assert.True("PEGJ800101AB1" = CStr(Programa.Valor("SELECT Rfc FROM ccp.Operador WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
 
         ' Finish, export and stamp.
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnFinalizar.PerformClick()))
-        Assert.True("TERMINADA" = CStr(Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", avisos))
+        editor.btnFinalizar.PerformClick()
+        Assert.True("TERMINADA" = CStr(Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
 
         ' Export: the save dialog gets the JSON's path.
         Dim json = IO.Path.Combine(IO.Path.GetTempPath(), llave & ".json")
         If IO.File.Exists(json) Then IO.File.Delete(json)
-        avisos.AddRange(CfdiTests.ConDialogos(Sub() editor.btnExportar.PerformClick(), json))
-        Assert.True(IO.File.Exists(json), String.Join(" | ", avisos))
+        AlMostrar = Sub(d)
+                        Todos(d).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = json
+                        CType(d.AcceptButton, Button).PerformClick()
+                    End Sub
+        editor.btnExportar.PerformClick()
+        AlMostrar = Nothing
+        Assert.True(IO.File.Exists(json), String.Join(" | ", Mensajes))
         Dim exportado = Newtonsoft.Json.Linq.JObject.Parse(IO.File.ReadAllText(json))
         Assert.Equal(llave, exportado("LlaveGeneradaCartaPorte").ToString)
 
         ' Back on the list, stamping the waybill seals it, which stops at Chilkat's licence check.
-        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+        editor.btnSalir.PerformClick()
         Ctl(Of Button)(abc, "btnRefrescar").PerformClick()
         Dim fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
         fila.Selected = True
-        avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "btnTimbrar").PerformClick())
-        Assert.True(avisos.Any(Function(d) d.Contains("Unlock code is not valid")), String.Join(" | ", avisos))
+        Responde()
+        Ctl(Of Button)(abc, "btnTimbrar").PerformClick()
+        Assert.True(Mensajes.Any(Function(d) d.Contains("Unlock code is not valid")), String.Join(" | ", Mensajes))
         Dim ruta = IO.Path.Combine(NetVariables.Glb_URL_COMPROBANTES, "V4", "EAGLE", "complementos", llave & ".xml")
         Assert.Contains("cartaporte20:CartaPorte", IO.File.ReadAllText(ruta))
         Assert.Equal("TERMINADA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
@@ -142,7 +151,7 @@ Public Class CartaPorteTests
         ' Sealed by the test, the waybill's XML is stamped, its stamp stored, and its PDF shown.
         CfdiTests.SellaConCsdDePrueba(ruta)
         Dim tfd As String = ""
-        CfdiTests.ConDialogos(Sub() tfd = CfdiTimbrar.TimbrarXmlv40(False, ruta))
+        tfd = CfdiTimbrar.TimbrarXmlv40(False, ruta)
         Assert.Contains("TimbreFiscalDigital", tfd)
         Dim msg As String = ""
         Assert.True(New CreacionCartaPorte.OperacionesController().GuardaTimbreFiscal(llave, IO.File.ReadAllText(ruta), tfd, msg), msg)
@@ -150,7 +159,7 @@ Public Class CartaPorteTests
         fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
         Assert.Matches("^[0-9A-F-]{36}$", CStr(fila.Cells("ColTimbre").Value))
         fila.Selected = True
-        avisos = CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "CmdPdf").PerformClick())
+        Ctl(Of Button)(abc, "CmdPdf").PerformClick()
         Dim reporte = Application.OpenForms.OfType(Of FrmReporte).Last()
         Dim datos = CType(reporte.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
         Dim complemento = CType(datos.Database.Tables("dtDatosComplementoTraslado").DataSource, DataTable)
@@ -158,38 +167,43 @@ Public Class CartaPorteTests
         Assert.Equal("2.0", complemento.Rows(0)("versionComplemento"))
         Assert.Equal(2, CType(datos.Database.Tables("dtMercancia").DataSource, DataTable).Rows.Count)
         reporte.Close()
+        abc.Close()
     End Sub
 
     <Fact>
     Public Sub UnCampoObligatorioFaltanteSeRechazaConElMensajeDelParametro()
         Dim abc = AbreListado()
-        CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Ctl(Of Button)(abc, "cmdNuevo").PerformClick()
         Dim editor = EditorDe(abc)
         Dim origen = Pestana(Of frmUbicacion)(editor)
         LlenaUbicacion(origen, "NLE", "64000", "08:00", 0)
         origen.txtCalle.Text = ""
         origen.txtRfc.Text = "RFC-MALO"
         Dim antes = CInt(Programa.Valor("SELECT count(*) FROM ccp.trasladoCartaPorteTab"))
-        Dim avisos = CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick())
-        Dim texto = String.Join(" | ", avisos)
+        Responde()
+        editor.btnGuardar.PerformClick()
+        Dim texto = String.Join(" | ", Mensajes)
         Assert.Contains("Ingrese la calle", texto)
         Assert.Contains("Ingrese un RFC válido", texto)
         Assert.Equal(antes, CInt(Programa.Valor("SELECT count(*) FROM ccp.trasladoCartaPorteTab")))
-        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+        editor.btnSalir.PerformClick()
+        abc.Close()
     End Sub
 
     <Fact>
     Public Sub UnaCartaPorteIncompletaNoSeTermina()
         Dim abc = AbreListado()
-        CfdiTests.ConDialogos(Sub() Ctl(Of Button)(abc, "cmdNuevo").PerformClick())
+        Ctl(Of Button)(abc, "cmdNuevo").PerformClick()
         Dim editor = EditorDe(abc)
         LlenaUbicacion(Pestana(Of frmUbicacion)(editor), "NLE", "64000", "08:00", 0)
-        CfdiTests.ConDialogos(Sub() editor.btnGuardar.PerformClick())
+        editor.btnGuardar.PerformClick()
         Dim llave = CStr(Programa.Valor("SELECT max(LlaveGeneradaCartaPorte) FROM ccp.trasladoCartaPorteTab"))
-        Dim avisos = CfdiTests.ConDialogos(Sub() editor.btnFinalizar.PerformClick())
-        Assert.True(avisos.Any(Function(d) d.Contains("Falta capturar: destino, mercancías, transporte, operador")), String.Join(" | ", avisos))
+        Responde()
+        editor.btnFinalizar.PerformClick()
+        Assert.True(Mensajes.Any(Function(d) d.Contains("Falta capturar: destino, mercancías, transporte, operador")), String.Join(" | ", Mensajes))
         Assert.Equal("CAPTURA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
-        CfdiTests.ConDialogos(Sub() editor.btnSalir.PerformClick())
+        editor.btnSalir.PerformClick()
+        abc.Close()
     End Sub
 
     <Fact>
