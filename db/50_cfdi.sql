@@ -298,7 +298,7 @@ CREATE OR REPLACE FUNCTION CFDI_SP_ReporteCFDI_PAGOS(cve_documento text) RETURNS
         1::numeric, 'ACT', 'ACTIVIDAD', 'Pago', '84111506', 0::numeric, '000000', 'FALSE', 0::numeric, 'FALSE', 0::numeric, 'X', 0::numeric, 'X', 'X', 0::numeric, 'X'
     FROM CFDI_Pagos P JOIN Gob_Empresas E ON E.Id_Empresa = P.Id_Empresa
     JOIN Gob_Rel_DirEmpSuc S ON S.Id_Empresa = P.Id_Empresa AND S.Id_Sucursal = P.Id_Sucursal
-    WHERE P.Movimiento = cve_documento;
+    WHERE P.Movimiento = $1;
 $$ LANGUAGE sql;
 
 CREATE OR REPLACE FUNCTION CFDI_SP_ReporteCFDI_PAGOS_DR(cve_documento text) RETURNS TABLE (
@@ -306,7 +306,7 @@ CREATE OR REPLACE FUNCTION CFDI_SP_ReporteCFDI_PAGOS_DR(cve_documento text) RETU
     parcialidad integer, saldoant_Fact numeric, abono_Fact numeric, saldoact_Fact numeric, ObjImpDR text) AS $$
     SELECT D.tCambioP, D.Cve_Documento::text, D.metodoDePago_Fact::text, D.c_MonedaFac::text, D.CFDI_UUID::text, D.SerieFac::text, D.FolioFac::text,
         D.parcialidad, D.saldoant_Fact, D.abono_Fact, D.saldoact_Fact, D.ObjImpDR::text
-    FROM CFDI_PagosDR D WHERE D.Movimiento = cve_documento ORDER BY D.Cve_Documento;
+    FROM CFDI_PagosDR D WHERE D.Movimiento = $1 ORDER BY D.Cve_Documento;
 $$ LANGUAGE sql;
 
 CREATE OR REPLACE FUNCTION CFDI_SP_ReporteCFDI_PAGOS_IMP_DRxDoc(cve_documento text, cve_documentodr text) RETURNS TABLE (
