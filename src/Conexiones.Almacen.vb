@@ -58,9 +58,9 @@ Partial Module Conexiones
         Return Now
     End Function
 
-    ''' <summary>Next folio of the type at the branch, and the movement key built from them.</summary>
+    ''' <summary>Next folio of the type at the branch (by number: seeded folios need not be zero-padded), and the movement key built from them.</summary>
     Private Function AlmNuevoMovimiento(ByVal Empresa As String, ByVal Sucursal As String, ByVal Tipo As String, ByVal Tr As SqlTransaction, ByRef Folio As Integer) As String
-        Folio = CInt(If(AlmValor("SELECT MAX(Folio) FROM movtosinvent WHERE Id_Empresa = @E AND id_sucursal = @S AND Tipo = @T", Tr,
+        Folio = CInt(If(AlmValor("SELECT MAX(CAST(Folio AS int)) FROM movtosinvent WHERE Id_Empresa = @E AND id_sucursal = @S AND Tipo = @T AND ISNUMERIC(Folio) = 1", Tr,
                                  "@E", Empresa, "@S", Sucursal, "@T", Tipo), 0)) + 1
         Return Trim(Sucursal) & "-" & Trim(Tipo) & "-" & Folio.ToString("000000")
     End Function

@@ -167,6 +167,7 @@ Public Class AlmacenTests
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2, Existencia("SALTILLO", "ALM-002"))
+        r.Close() : f.Close()
     End Sub
 
     ''' <summary>The wrappers refuse what the statuses don't allow.</summary>
@@ -208,7 +209,7 @@ Public Class AlmacenTests
         CType(C(f, "TxtProovedor"), TextBox).Text = "300"
         ' What btnBuscaOC does once its picker (frmSelOrdenCompra, articles part) hands back the order:
         ' the picker itself fails under Mono while filling its grid (its CellEnter reads the row being
-        ' added) and leaves its reader open on the shared connection.
+        ' added).
         Dim frm = CType(f, frmRececpionPedidos)
         Responde() : frm.RellenaGridDetallePedidos("OC-ALM-0001")
         CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
@@ -259,6 +260,7 @@ Public Class AlmacenTests
         Responde() : Clic(d2, "BtnActualizar")
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", devpro))))
         Assert.Equal(e1 + 15, Existencia("TIENDA", "ALM-001"))
+        d2.Close() : f.Close()
     End Sub
 
     ''' <summary>A cancelled receipt is deleted only with the supervisor's authorisation; without it, it stays.</summary>
@@ -282,8 +284,10 @@ Public Class AlmacenTests
         Responde()
         AlMostrar = Sub(d) d.Close()
         Clic(f, "cmdEliminar")
+        AlMostrar = Nothing
         Assert.Contains(Mensajes, Function(m) m.StartsWith("No Tienes Permiso"))
         Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM movtosinvent WHERE Movimiento = @p0", res(0))))
+        f.Close()
     End Sub
 
     ''' <summary>A count of SALTILLO is opened with the branch's stock, an article's physical quantity is captured, and the count is closed.</summary>
@@ -322,6 +326,7 @@ Public Class AlmacenTests
         Assert.Equal(1, CInt(Programa.Valor("SELECT Estatus FROM invfisicos WHERE Movimiento = @p0", mov)))
         ' A closed count takes no more quantities.
         Assert.Equal("1", Conexiones.SP_UpdateInventFisicosDetXArticulo({mov, "ALM-002", "1", "0", "3"})(0))
+        f.Close()
     End Sub
 
     ''' <summary>The exits list and the daily line-level list show the seeded posted exit.</summary>
@@ -336,6 +341,7 @@ Public Class AlmacenTests
         Assert.IsType(Of frmMovtosDiariosAlmacen)(d)
         Clic(d, "cmdRefrescar")
         Assert.True(Selecciona(CType(C(d, "Grid"), DataGridView), "ColMovimiento", "MATRIZ-SALIDA-000001"), String.Join(" / ", Mensajes))
+        d.Close() : f.Close()
     End Sub
 
     ''' <summary>An adjustment entry tied to the seeded order, saved and posted from its form: the stock rises.</summary>
@@ -363,6 +369,7 @@ Public Class AlmacenTests
         Dim mov = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'EAJ' AND Id_Sucursal = 'TIENDA'")))
         Assert.True(Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))) = "ACTUALIZAD", String.Join(" / ", Mensajes))
         Assert.Equal(antes + 3, Existencia("TIENDA", "ALM-001"))
+        f.Close()
     End Sub
 
 End Class
