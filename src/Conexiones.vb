@@ -13,30 +13,20 @@ Public Module Conexiones
 
     Private Function LeeCadenaConexion() As String
         Dim cs = ConfigurationManager.ConnectionStrings("calvaTix")
-        If cs Is Nothing Then Return "Data Source=127.0.0.1,1433;Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False"
+        If cs Is Nothing Then Return "Data Source=127.0.0.1,1433;Initial Catalog=calvaTix;User ID=calvatix;Password=calvatix;Encrypt=False;MultipleActiveResultSets=True"
         Return cs.ConnectionString
     End Function
 
     ''' <summary>
     ''' The shared open connection. A new one is opened when the last was closed or disposed,
-    ''' so that a command and the transaction begun on it share one connection. While a reader
-    ''' of the program is still open on it (the forms read one query while they run another, and
-    ''' this SqlClient has no MARS), the next caller gets a new connection, which becomes the
-    ''' shared one.
+    ''' so that a command and the transaction begun on it share one connection.
     ''' </summary>
     Public Function Glb_cnnServer() As SqlConnection
-        If _cnnServer Is Nothing OrElse _cnnServer.State <> ConnectionState.Open OrElse TieneLectorAbierto(_cnnServer) Then
+        If _cnnServer Is Nothing OrElse _cnnServer.State <> ConnectionState.Open Then
             _cnnServer = New SqlConnection(CadenaConexion)
             _cnnServer.Open()
         End If
         Return _cnnServer
-    End Function
-
-    Private Function TieneLectorAbierto(ByVal Conexion As SqlConnection) As Boolean
-        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim Interna = GetType(SqlConnection).GetProperty("InnerConnection", Flags)?.GetValue(Conexion)
-        Dim Busca = Interna?.GetType().GetMethod("FindLiveReader", Flags)
-        Return Busca IsNot Nothing AndAlso Busca.Invoke(Interna, {Nothing}) IsNot Nothing
     End Function
 
     ''' <summary>True when the user's profile holds the named permission.</summary>
@@ -49,17 +39,25 @@ Public Module Conexiones
         End Using
     End Function
 
-    ''' <summary>Fills a combo with the companies; Todas adds "TODAS" first.</summary>
-    Public Sub pubRellenarCboEmpresas(ByVal Cbo As Object, ByVal Todas As Boolean)
-        Cbo.Items.Clear()
-        If Todas Then Cbo.Items.Add("TODAS")
-        Using cmd As New SqlCommand("SELECT Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa", Glb_cnnServer)
-            Using dr = cmd.ExecuteReader()
-                While dr.Read()
-                    Cbo.Items.Add(Trim(dr("Id_Empresa").ToString))
-                End While
-            End Using
-        End Using
+    ''' <summary>
+    ''' Fills a combo with the companies (value and text the company id); Todas adds "TODAS"
+    ''' first. A ComboBox gets a bound list, so SelectedValue works; a ToolStripComboBox its Items.
+    ''' </summary>
+    Public Sub pubRellenarCboEmpresas(ByVal Cbo As Object, Optional ByVal Todas As Boolean = False)
+        Dim Dt As New DataTable
+        Dt.Columns.Add("Id_Empresa", GetType(String))
+        If Todas Then Dt.Rows.Add("TODAS")
+        For Each r As DataRow In LeeTabla("SELECT Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa").Rows
+            Dt.Rows.Add(Trim(r(0).ToString))
+        Next
+        If TypeOf Cbo Is ComboBox Then
+            LlenaCombo(Cbo, Dt, "Id_Empresa", "Id_Empresa")
+        Else
+            Cbo.Items.Clear()
+            For Each r As DataRow In Dt.Rows
+                Cbo.Items.Add(r(0))
+            Next
+        End If
     End Sub
 
     ''' <summary>Reads the company's name, address, city, RFC and phone into the globals.</summary>
