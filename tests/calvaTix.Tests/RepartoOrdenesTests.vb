@@ -184,7 +184,9 @@ Public Class RepartoOrdenesTests
         f.ChkRegiones.Checked = True
         f.ChkZonas.Checked = True
         f.ChkSucursales.Checked = True
-        Programa.Clic(f, "btnBuscar")
+        ' The form's buttons have no names: Buscar is found by its caption.
+        CType(f.FrameAcciones.Controls.Cast(Of Control).First(Function(c) c.Text = "&Buscar"), IButtonControl).PerformClick()
+        Application.DoEvents()
         Dim z1 = Fila(f.dgvZonas, "DgvZonasRepartoIdZona", "Z1")
         ' Trips 9001 (120 km, 15 units: 360 fuel + 450 wage + 150 other) and 9002 (60 km, 6 units: 240 + 420).
         Assert.Equal(1620D, CDec(f.dgvZonas.Rows(z1).Cells("DgvZonasRepartoCosto").Value))
