@@ -184,6 +184,9 @@ Public Class RepartoOrdenesTests
         f.ChkRegiones.Checked = True
         f.ChkZonas.Checked = True
         f.ChkSucursales.Checked = True
+        ' The seeded trips' day only: the other tests' trips of today stay out of the sums.
+        f.dtFechaInicio.Value = New Date(Date.Today.Year, Date.Today.Month, 1)
+        f.dtFechaFin.Value = f.dtFechaInicio.Value
         ' The form's buttons have no names: Buscar is found by its caption.
         CType(f.FrameAcciones.Controls.Cast(Of Control).First(Function(c) c.Text = "&Buscar"), IButtonControl).PerformClick()
         Application.DoEvents()
