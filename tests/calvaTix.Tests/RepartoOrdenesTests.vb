@@ -135,6 +135,7 @@ Public Class RepartoOrdenesTests
 
     <Fact>
     Public Sub FacturaEntregadaAlClienteYRelacionDeDocumentos()
+        Programa.Valor("UPDATE facturas SET iCliente = 0, iR_Fac_Alm = 0, Estatus_Reparto = 'PROCESO' WHERE Movimiento = 'RP0005'")
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Facturas en Reparto"), frmFacturasRepartoA)
         Programa.Clic(f, "cmdRefrescar")
         ' The printed document of RP0005 reaches the warehouse, then the goods the customer.
