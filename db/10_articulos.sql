@@ -16,14 +16,11 @@ CREATE TABLE IF NOT EXISTS alm.UnidadesMedida (
     c_ClaveUnidad citext PRIMARY KEY,
     Unidad citext NOT NULL DEFAULT ''
 );
-ALTER TABLE alm.UnidadesMedida ADD COLUMN IF NOT EXISTS c_ClaveUnidad citext;
-ALTER TABLE alm.UnidadesMedida ADD COLUMN IF NOT EXISTS Unidad citext NOT NULL DEFAULT '';
 
 -- Warehouse locations (CargaUbicacionesAlmacen; an article keeps its location in Arancel).
 CREATE TABLE IF NOT EXISTS alm.UbicacionesAlmacen (
     Ubicacion citext PRIMARY KEY
 );
-ALTER TABLE alm.UbicacionesAlmacen ADD COLUMN IF NOT EXISTS Ubicacion citext;
 
 -- Delivery dimensions of an article (frmArticulosDimensiones).
 CREATE TABLE IF NOT EXISTS alm.ArticulosDimensiones (
@@ -37,14 +34,6 @@ CREATE TABLE IF NOT EXISTS alm.ArticulosDimensiones (
     Id_Usuario citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Articulo)
 );
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Largo numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Ancho numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Alto numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Peso numeric(18,3) NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Fum timestamp DEFAULT now();
-ALTER TABLE alm.ArticulosDimensiones ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- SAT product/service keys (FrmSelc_ClaveProdServ, frmAbcFamilias).
 CREATE TABLE IF NOT EXISTS sat.c_ClaveProdServ (
@@ -56,13 +45,6 @@ CREATE TABLE IF NOT EXISTS sat.c_ClaveProdServ (
     Incluir_IEPS citext NOT NULL DEFAULT '',
     Version citext NOT NULL DEFAULT ''
 );
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS c_ClaveProdServ citext;
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS FecIniVigencia timestamp;
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS FecFinVigencia timestamp;
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS Incluir_IVA citext NOT NULL DEFAULT '';
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS Incluir_IEPS citext NOT NULL DEFAULT '';
-ALTER TABLE sat.c_ClaveProdServ ADD COLUMN IF NOT EXISTS Version citext NOT NULL DEFAULT '';
 
 -- Chart of accounts (TraeNomCuentaCtb, families report).
 CREATE TABLE IF NOT EXISTS CtbCuentas (
@@ -71,29 +53,21 @@ CREATE TABLE IF NOT EXISTS CtbCuentas (
     Nombre citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Id_CuentaCtb)
 );
-ALTER TABLE CtbCuentas ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE CtbCuentas ADD COLUMN IF NOT EXISTS Id_CuentaCtb citext;
-ALTER TABLE CtbCuentas ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
 
 -- Machinery (frmSelMaquinaria, FrmSelArtSinInv, frmAplicacionArtMaq, frmSelServicioTaller).
 CREATE TABLE IF NOT EXISTS TipoMaquinaria (
     Id_TipoMaquinaria serial PRIMARY KEY,
     TipoMaquinaria citext NOT NULL DEFAULT ''
 );
-ALTER TABLE TipoMaquinaria ADD COLUMN IF NOT EXISTS Id_TipoMaquinaria serial;
-ALTER TABLE TipoMaquinaria ADD COLUMN IF NOT EXISTS TipoMaquinaria citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS ModeloMaquinaria (
     Id_Modelo serial PRIMARY KEY,
     Modelo citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ModeloMaquinaria ADD COLUMN IF NOT EXISTS Id_Modelo serial;
-ALTER TABLE ModeloMaquinaria ADD COLUMN IF NOT EXISTS Modelo citext NOT NULL DEFAULT '';
 ALTER TABLE ModeloMaquinaria ADD COLUMN IF NOT EXISTS Id_TipoMaquinaria integer NOT NULL DEFAULT 0;
 ALTER TABLE ModeloMaquinaria ADD COLUMN IF NOT EXISTS Id_Marca integer NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS Maquinaria (
     Id_Maquinaria serial PRIMARY KEY
 );
-ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Maquinaria serial;
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Serie citext NOT NULL DEFAULT '';
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Marca integer NOT NULL DEFAULT 0;
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Modelo integer NOT NULL DEFAULT 0;
@@ -101,13 +75,11 @@ ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAU
 CREATE TABLE IF NOT EXISTS RecepcionMaquinaria (
     Movimiento citext PRIMARY KEY
 );
-ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Maquinaria integer NOT NULL DEFAULT 0;
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS MovtosTallerDet (
     Movimiento citext NOT NULL DEFAULT ''
 );
-ALTER TABLE MovtosTallerDet ADD COLUMN IF NOT EXISTS Movimiento citext NOT NULL DEFAULT '';
 ALTER TABLE MovtosTallerDet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
 ALTER TABLE MovtosTallerDet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
 ALTER TABLE MovtosTallerDet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
@@ -115,7 +87,6 @@ ALTER TABLE MovtosTallerDet ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DE
 CREATE TABLE IF NOT EXISTS Bitacora (
     Servicio citext NOT NULL DEFAULT ''
 );
-ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Servicio citext NOT NULL DEFAULT '';
 
 -- Applications of an article to machine models (frmAplicacionArtMaq; counted by the grids).
 CREATE TABLE IF NOT EXISTS Aplicaciones_Art_Maq (
@@ -127,13 +98,6 @@ CREATE TABLE IF NOT EXISTS Aplicaciones_Art_Maq (
     Fum timestamp DEFAULT now(),
     Id_Usuario integer NOT NULL DEFAULT 0
 );
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Id_Aplicacion serial;
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Id_Modelo integer NOT NULL DEFAULT 0;
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DEFAULT 1;
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Fum timestamp DEFAULT now();
-ALTER TABLE Aplicaciones_Art_Maq ADD COLUMN IF NOT EXISTS Id_Usuario integer NOT NULL DEFAULT 0;
 
 -- Non-stock articles and parts (frmArticulosSinInv, FrmSelArtSinInv).
 CREATE TABLE IF NOT EXISTS ArticulosSinInv (
@@ -156,24 +120,6 @@ CREATE TABLE IF NOT EXISTS ArticulosSinInv (
     Fum timestamp DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Codigo integer NOT NULL DEFAULT 0;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS CodigoBarra citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Division citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Depto citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Familia citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Marca integer NOT NULL DEFAULT 0;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Clasificacion citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Unidad_Operacion citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Capacidad_Operacion numeric(18,4) NOT NULL DEFAULT 1;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Comentarios citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Imagen bytea;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Id_Maquinaria integer NOT NULL DEFAULT 0;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Fum timestamp DEFAULT now();
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- Bills of materials (frmArticulosProd).
 CREATE TABLE IF NOT EXISTS Articulos_Prod (
@@ -182,10 +128,6 @@ CREATE TABLE IF NOT EXISTS Articulos_Prod (
     Id_Usuario citext NOT NULL DEFAULT '',
     Fum timestamp DEFAULT now()
 );
-ALTER TABLE Articulos_Prod ADD COLUMN IF NOT EXISTS Id_ArtProd serial;
-ALTER TABLE Articulos_Prod ADD COLUMN IF NOT EXISTS Articulo_Final citext NOT NULL DEFAULT '';
-ALTER TABLE Articulos_Prod ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE Articulos_Prod ADD COLUMN IF NOT EXISTS Fum timestamp DEFAULT now();
 CREATE TABLE IF NOT EXISTS Articulos_Prod_Det (
     Id_ArtProd integer NOT NULL,
     Articulo citext NOT NULL DEFAULT '',
@@ -193,17 +135,11 @@ CREATE TABLE IF NOT EXISTS Articulos_Prod_Det (
     Id_Usuario citext NOT NULL DEFAULT '',
     Fum timestamp DEFAULT now()
 );
-ALTER TABLE Articulos_Prod_Det ADD COLUMN IF NOT EXISTS Id_ArtProd integer;
-ALTER TABLE Articulos_Prod_Det ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
-ALTER TABLE Articulos_Prod_Det ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Articulos_Prod_Det ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE Articulos_Prod_Det ADD COLUMN IF NOT EXISTS Fum timestamp DEFAULT now();
 
 -- Sales lines (NumMovtosArticulo counts an article's).
 CREATE TABLE IF NOT EXISTS FacturasDet (
     Movimiento citext NOT NULL DEFAULT ''
 );
-ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Movimiento citext NOT NULL DEFAULT '';
 ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
 ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
 
@@ -211,29 +147,15 @@ ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL
 CREATE TABLE IF NOT EXISTS Pedidos (
     Pedido citext NOT NULL
 );
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fecha timestamp DEFAULT now();
 ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Observ1 citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS PedidosDet (
     Pedido citext NOT NULL
 );
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Recibida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4) NOT NULL DEFAULT 0;
 
 -- Inventory movements' detail and the operation types (frmSelOrdenCompra, frmSelRecPed, frmSelTraEnv).
 CREATE TABLE IF NOT EXISTS MovtosInventDet (
     Movimiento citext NOT NULL
 );
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
 ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
@@ -245,16 +167,12 @@ CREATE TABLE IF NOT EXISTS OperacionesInv (
     Tipo citext NOT NULL,
     PRIMARY KEY (Id_Empresa, Id_Sucursal, Tipo)
 );
-ALTER TABLE OperacionesInv ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE OperacionesInv ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE OperacionesInv ADD COLUMN IF NOT EXISTS Tipo citext;
 ALTER TABLE OperacionesInv ADD COLUMN IF NOT EXISTS Entrada_Salida citext NOT NULL DEFAULT '';
 
 -- Stock by customs entry (frmSelPedimento).
 CREATE TABLE IF NOT EXISTS ExistenciasxPedimento (
     Id_Empresa citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
@@ -266,8 +184,6 @@ CREATE TABLE IF NOT EXISTS NomEmpleados (
     Id_Empresa citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empleado, Id_Empresa)
 );
-ALTER TABLE NomEmpleados ADD COLUMN IF NOT EXISTS Id_Empleado integer;
-ALTER TABLE NomEmpleados ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE NomEmpleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
 ALTER TABLE NomEmpleados ADD COLUMN IF NOT EXISTS Cve_Depto citext NOT NULL DEFAULT '';
 ALTER TABLE NomEmpleados ADD COLUMN IF NOT EXISTS Id_Puesto integer NOT NULL DEFAULT 0;
@@ -277,22 +193,15 @@ CREATE TABLE IF NOT EXISTS NomDepartamentos (
     Descripcion citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Cve_Depto)
 );
-ALTER TABLE NomDepartamentos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE NomDepartamentos ADD COLUMN IF NOT EXISTS Cve_Depto citext;
-ALTER TABLE NomDepartamentos ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS NomPuestos (
     Id_Empresa citext NOT NULL,
     Id_Puesto integer NOT NULL,
     Puesto citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Id_Puesto)
 );
-ALTER TABLE NomPuestos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE NomPuestos ADD COLUMN IF NOT EXISTS Id_Puesto integer;
-ALTER TABLE NomPuestos ADD COLUMN IF NOT EXISTS Puesto citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS Cat_Tipo_Empleado (
     Id serial PRIMARY KEY
 );
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id serial;
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_ca_t_e citext NOT NULL DEFAULT '';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';

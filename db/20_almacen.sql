@@ -12,16 +12,7 @@ CREATE TABLE IF NOT EXISTS alm.Articulos (
     Nombre citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Articulo)
 );
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS UnidadVta citext NOT NULL DEFAULT 'PZA';
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Division citext NOT NULL DEFAULT '';
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Depto citext NOT NULL DEFAULT '';
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Familia citext NOT NULL DEFAULT '';
 ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 16;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'NORMAL';
 
 -- FrmTraspasosRecibidos reads the articles unqualified (`articulos`).
 DO $$ BEGIN
@@ -37,11 +28,6 @@ CREATE TABLE IF NOT EXISTS Proveedores (
     Nombre citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Proveedor)
 );
-ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Proveedor citext;
-ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Domicilio citext NOT NULL DEFAULT '';
-ALTER TABLE Proveedores ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'NORMAL';
 
 -- Movement types of each company and branch: E entry, S exit, TE transfer in, TS transfer out,
 -- N a request (no stock: the transfer it leads to moves it).
@@ -54,17 +40,7 @@ CREATE TABLE IF NOT EXISTS operacionesinv (
     Visible citext NOT NULL DEFAULT 'SI',
     PRIMARY KEY (Id_Empresa, Id_Sucursal, Tipo)
 );
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Tipo citext;
 ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Entrada_Salida citext NOT NULL DEFAULT 'E';
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Visible citext NOT NULL DEFAULT 'SI';
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Tipo citext;
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Entrada_Salida citext NOT NULL DEFAULT 'E';
 ALTER TABLE operacionesinv ADD COLUMN IF NOT EXISTS Visible citext NOT NULL DEFAULT 'SI';
 
 CREATE TABLE IF NOT EXISTS movtosinvent (
@@ -98,64 +74,14 @@ CREATE TABLE IF NOT EXISTS movtosinvent (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Tipo citext;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Movimiento1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Pedido1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TipoFactura citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS NumeroFactura citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TipoDocto citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TCambio numeric(18,4) NOT NULL DEFAULT 1;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Coment1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Coment2 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CantArt numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS IvaCosto numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CFDI_Traslado citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS XML_Traslado citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 -- The shared part creates MovtosInvent too: the columns the warehouse SQL names are added here.
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Movimiento1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Pedido1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TipoFactura citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS NumeroFactura citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TipoDocto citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TCambio numeric(18,4) NOT NULL DEFAULT 1;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Coment1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Coment2 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CantArt numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS IvaCosto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CFDI_Traslado citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS XML_Traslado citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 -- Folio is text, zero-padded ('000001'): the program reads it as COALESCE(M.Folio, '').
 DO $$ BEGIN
   IF (SELECT data_type FROM information_schema.columns WHERE table_schema = 'public' AND table_name = 'movtosinvent' AND column_name = 'folio') <> 'USER-DEFINED' THEN
@@ -191,45 +117,17 @@ CREATE TABLE IF NOT EXISTS movtosinventdet (
     Id_Usuario citext NOT NULL DEFAULT '',
     PRIMARY KEY (Movimiento, Renglon)
 );
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Articulo citext;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Entrada numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Salida numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Poliza citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CPoliza citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Entrada numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Salida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS Poliza citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinventdet ADD COLUMN IF NOT EXISTS CPoliza citext NOT NULL DEFAULT '';
@@ -252,30 +150,6 @@ CREATE TABLE IF NOT EXISTS Existencias (
     Pedimento citext NOT NULL DEFAULT '',
     PRIMARY KEY (Id_Empresa, Tienda, Articulo)
 );
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Tienda citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Existencia numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Faltante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Dañado numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Obsoleto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Sobrante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Transito numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Tienda citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Existencia numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Faltante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Dañado numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Obsoleto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Sobrante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Transito numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
 
 -- Purchase orders and their lines (CantPendiente falls as receipts are posted). Other parts create
 -- some of these tables too: each gets the columns the warehouse SQL names.
@@ -291,23 +165,6 @@ CREATE TABLE IF NOT EXISTS Pedidos (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'NORMAL';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Observ1 citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS ServicioTaller citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'NORMAL';
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Observ1 citext NOT NULL DEFAULT '';
 ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS ServicioTaller citext NOT NULL DEFAULT '';
 ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
 ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
@@ -332,40 +189,13 @@ CREATE TABLE IF NOT EXISTS PedidosDet (
     CantPendiente numeric(18,4) NOT NULL DEFAULT 0,
     PRIMARY KEY (Pedido, Renglon)
 );
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Articulo citext;
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Descto1 numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Recibida numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Devuelta numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Descto1 numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Recibida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Devuelta numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4) NOT NULL DEFAULT 0;
 
 -- Physical counts: one per branch, year and month; Estatus 0 open, 1 closed.
 CREATE TABLE IF NOT EXISTS invfisicos (
@@ -381,28 +211,6 @@ CREATE TABLE IF NOT EXISTS invfisicos (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Ejercicio integer;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Periodo integer;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DEFAULT 0;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS FechaApertura timestamp NOT NULL DEFAULT now();
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS FechaCierre timestamp;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Responsable citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Ejercicio integer;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Periodo integer;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DEFAULT 0;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS FechaApertura timestamp NOT NULL DEFAULT now();
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS FechaCierre timestamp;
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Responsable citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE invfisicos ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS invfisicosdet (
     Movimiento citext NOT NULL,
@@ -424,40 +232,6 @@ CREATE TABLE IF NOT EXISTS invfisicosdet (
     Sobrante numeric(18,4) NOT NULL DEFAULT 0,
     PRIMARY KEY (Movimiento, Articulo)
 );
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS ExistenciaSistema numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS ExistenciaFisica numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoPromedio numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoTotalSistema numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoTotalExistenciaFisica numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS AjusteEntradas numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS AjusteSalidas numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Faltante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Dañado numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Obsoleto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Sobrante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS ExistenciaSistema numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS ExistenciaFisica numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoPromedio numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoTotalSistema numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS CostoTotalExistenciaFisica numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS AjusteEntradas numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS AjusteSalidas numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Faltante numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Dañado numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Obsoleto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE invfisicosdet ADD COLUMN IF NOT EXISTS Sobrante numeric(18,4) NOT NULL DEFAULT 0;
 
 -- Supplier XML documents waiting to become warehouse movements (frmGenerarMovimientoAlmacen).
 CREATE TABLE IF NOT EXISTS XmlProveedores (
@@ -466,14 +240,6 @@ CREATE TABLE IF NOT EXISTS XmlProveedores (
     Estatus citext NOT NULL DEFAULT 'ACTIVO',
     Plazo integer NOT NULL DEFAULT 0
 );
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Proveedor citext;
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Plazo integer NOT NULL DEFAULT 0;
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Proveedor citext;
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE XmlProveedores ADD COLUMN IF NOT EXISTS Plazo integer NOT NULL DEFAULT 0;
 
 CREATE TABLE IF NOT EXISTS XmlMovtosAlmacen (
     Cve_Movimiento citext PRIMARY KEY,
@@ -498,48 +264,6 @@ CREATE TABLE IF NOT EXISTS XmlMovtosAlmacen (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Cve_Movimiento citext;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Referencia citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS TipoMovto citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Factura citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Remision citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Subtotal numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Descuento numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Importe numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Cve_Movimiento citext;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Proveedor citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Referencia citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS TipoMovto citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Factura citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Remision citext NOT NULL DEFAULT '';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Subtotal numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Descuento numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Importe numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE XmlMovtosAlmacen ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- ---------------------------------------------------------------- seed
 -- A branch of the customer-facing type (Glb_TipoSucursales_Clientes): the receipt, adjustment and

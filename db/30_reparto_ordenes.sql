@@ -11,12 +11,6 @@
 CREATE TABLE IF NOT EXISTS Nom_Empleados (
     Id_Empleado integer PRIMARY KEY
 );
-ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Id_Empleado integer;
-ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS s_Empleado citext NOT NULL DEFAULT '';
-ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
 -- Daily wage (the delivery cost report charges one day a trip).
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Sueldo numeric(18,2) NOT NULL DEFAULT 0;
 
@@ -27,21 +21,12 @@ CREATE TABLE IF NOT EXISTS Nom_Rel_Emp_Emp (
     Estatus integer NOT NULL DEFAULT 1,
     PRIMARY KEY (Id_Empleado, Id_Empresa)
 );
-ALTER TABLE Nom_Rel_Emp_Emp ADD COLUMN IF NOT EXISTS Id_Empleado integer;
-ALTER TABLE Nom_Rel_Emp_Emp ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Nom_Rel_Emp_Emp ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DEFAULT 1;
 
 -- Employee roles (REPARTIDOR, VENDEDOR, ...) per company.
 CREATE TABLE IF NOT EXISTS Cat_Tipo_Empleado (
     Id serial PRIMARY KEY
 );
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id serial;
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Ca_T_E integer NOT NULL DEFAULT 0;
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL DEFAULT '';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Email citext NOT NULL DEFAULT '';
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Usuario_Fum citext NOT NULL DEFAULT '';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
@@ -49,7 +34,6 @@ ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DE
 CREATE TABLE IF NOT EXISTS ActFijos_Vehiculo (
     Id_Vehiculo integer PRIMARY KEY
 );
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Vehiculo integer;
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Marca citext NOT NULL DEFAULT '';
@@ -63,7 +47,6 @@ ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL D
 CREATE TABLE IF NOT EXISTS facturas (
     Movimiento citext PRIMARY KEY
 );
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL DEFAULT '';
@@ -125,15 +108,12 @@ CREATE TABLE IF NOT EXISTS facturasdet (
     Renglon integer NOT NULL,
     PRIMARY KEY (Movimiento, Renglon)
 );
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Renglon integer;
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Division citext NOT NULL DEFAULT '';
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Depto citext NOT NULL DEFAULT '';
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS UnidadVta citext NOT NULL DEFAULT '';
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS PrecioVenta numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Importe numeric(18,4) NOT NULL DEFAULT 0;
@@ -154,7 +134,6 @@ ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS c_ImpuestoR citext;
 CREATE TABLE IF NOT EXISTS Cli_edocta (
     Cve_Documento citext PRIMARY KEY
 );
-ALTER TABLE Cli_edocta ADD COLUMN IF NOT EXISTS Cve_Documento citext;
 ALTER TABLE Cli_edocta ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE Cli_edocta ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
 ALTER TABLE Cli_edocta ADD COLUMN IF NOT EXISTS Movimiento citext NOT NULL DEFAULT '';
@@ -184,22 +163,6 @@ CREATE TABLE IF NOT EXISTS Alm_OrdenesReparto (
     Fum timestamp NOT NULL DEFAULT now(),
     PRIMARY KEY (Id_Empresa, Orden)
 );
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Orden citext;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL DEFAULT 'PROGRAMADO';
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Id_Repartidor citext NOT NULL DEFAULT '';
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Id_Vehiculo integer;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Km_Salida numeric(18,2);
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Km_Regreso numeric(18,2);
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS tempAccion citext;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Renglones integer NOT NULL DEFAULT 0;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Articulos numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Movimientos integer NOT NULL DEFAULT 0;
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE Alm_OrdenesReparto ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
 
 CREATE TABLE IF NOT EXISTS Alm_OrdenesRepartoDet (
     Id_Empresa citext NOT NULL,
@@ -210,12 +173,6 @@ CREATE TABLE IF NOT EXISTS Alm_OrdenesRepartoDet (
     Fum timestamp NOT NULL DEFAULT now(),
     PRIMARY KEY (Id_Empresa, Orden, Movimiento)
 );
-ALTER TABLE Alm_OrdenesRepartoDet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Alm_OrdenesRepartoDet ADD COLUMN IF NOT EXISTS Orden citext;
-ALTER TABLE Alm_OrdenesRepartoDet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE Alm_OrdenesRepartoDet ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
-ALTER TABLE Alm_OrdenesRepartoDet ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE Alm_OrdenesRepartoDet ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
 
 -- ---------------------------------------------------------------------------------------------
 -- Procedures
@@ -620,9 +577,6 @@ CREATE TABLE IF NOT EXISTS regrep.Regiones (
     descripcion citext NOT NULL DEFAULT '',
     PRIMARY KEY (empresa, idRegion)
 );
-ALTER TABLE regrep.Regiones ADD COLUMN IF NOT EXISTS empresa citext;
-ALTER TABLE regrep.Regiones ADD COLUMN IF NOT EXISTS idRegion citext;
-ALTER TABLE regrep.Regiones ADD COLUMN IF NOT EXISTS descripcion citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS regrep.Zonas (
     empresa citext NOT NULL,
     idZona citext NOT NULL,
@@ -630,24 +584,16 @@ CREATE TABLE IF NOT EXISTS regrep.Zonas (
     descripcion citext NOT NULL DEFAULT '',
     PRIMARY KEY (empresa, idZona)
 );
-ALTER TABLE regrep.Zonas ADD COLUMN IF NOT EXISTS empresa citext;
-ALTER TABLE regrep.Zonas ADD COLUMN IF NOT EXISTS idZona citext;
-ALTER TABLE regrep.Zonas ADD COLUMN IF NOT EXISTS idRegion citext;
-ALTER TABLE regrep.Zonas ADD COLUMN IF NOT EXISTS descripcion citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS regrep.ZonasSucursales (
     empresa citext NOT NULL,
     idZona citext NOT NULL,
     sucursal citext NOT NULL,
     PRIMARY KEY (empresa, sucursal)
 );
-ALTER TABLE regrep.ZonasSucursales ADD COLUMN IF NOT EXISTS empresa citext;
-ALTER TABLE regrep.ZonasSucursales ADD COLUMN IF NOT EXISTS idZona citext;
-ALTER TABLE regrep.ZonasSucursales ADD COLUMN IF NOT EXISTS sucursal citext;
 
 CREATE TABLE IF NOT EXISTS regrep.Salidas (
     idSalida serial PRIMARY KEY
 );
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idSalida serial;
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS empresa citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idEmpleado integer NOT NULL DEFAULT 0;
@@ -668,8 +614,6 @@ CREATE TABLE IF NOT EXISTS regrep.SalidasFacturas (
     idMovimiento citext NOT NULL,
     PRIMARY KEY (idSalida, idMovimiento)
 );
-ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS idSalida integer;
-ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS idMovimiento citext;
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS motivo citext;
 -- The row's number, the key the cost report drills into the items with.
@@ -681,15 +625,11 @@ CREATE TABLE IF NOT EXISTS regrep.SalidasFacturasArticulos (
     renglon integer NOT NULL,
     PRIMARY KEY (idSalida, idMovimiento, renglon)
 );
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS idSalida integer;
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS idMovimiento citext;
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS renglon integer;
 ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS cantidadProgramada numeric(18,4) NOT NULL DEFAULT 0;
 
 CREATE TABLE IF NOT EXISTS regrep.VehiculoReparto (
     id_vehiculo integer PRIMARY KEY
 );
-ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS id_vehiculo integer;
 ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS esVehiculoReparto boolean NOT NULL DEFAULT true;
 ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS idDomicilio citext NOT NULL DEFAULT '';
 -- Kilometres a litre.
@@ -701,8 +641,6 @@ CREATE TABLE IF NOT EXISTS regrep.PeriodosEntrega (
     id_sucursal citext NOT NULL,
     PRIMARY KEY (id_empresa, id_sucursal)
 );
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS id_empresa citext;
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS id_sucursal citext;
 ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS cantidadHoras integer NOT NULL DEFAULT 0;
 ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();

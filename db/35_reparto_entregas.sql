@@ -9,63 +9,20 @@
 -- Shared tables: the columns this part reads
 -- ---------------------------------------------------------------------------------------------
 CREATE TABLE IF NOT EXISTS facturas (Movimiento citext PRIMARY KEY);
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS NomFac citext NOT NULL DEFAULT '';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS SerieFiscal citext NOT NULL DEFAULT '';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Folio integer NOT NULL DEFAULT 0;
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Total numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Id_Vendedor integer NOT NULL DEFAULT 0;
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS DomicilioEntrega citext;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Estatus_Reparto citext NOT NULL DEFAULT 'PROCESO';
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS OrdenReparto citext;
 -- 1 = the customer picks it up, 2 = delivered by the company, 3 = the salesman takes it.
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iTipoEntrega integer NOT NULL DEFAULT 2;
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Fecha_Entrega timestamp;
 
 CREATE TABLE IF NOT EXISTS facturasdet (Movimiento citext NOT NULL, Renglon integer NOT NULL, PRIMARY KEY (Movimiento, Renglon));
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS UnidadVta citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS ActFijos_Vehiculo (Id_Vehiculo integer PRIMARY KEY);
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Vehiculo integer;
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Marca citext NOT NULL DEFAULT '';
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Modelo citext NOT NULL DEFAULT '';
-ALTER TABLE ActFijos_Vehiculo ADD COLUMN IF NOT EXISTS Matricula citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS Cat_Tipo_Empleado (Id serial PRIMARY KEY);
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id serial;
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL DEFAULT '';
-ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
 
 -- ---------------------------------------------------------------------------------------------
 -- Trips (salidas) and their invoices
 -- ---------------------------------------------------------------------------------------------
 CREATE TABLE IF NOT EXISTS regrep.Salidas (idSalida serial PRIMARY KEY);
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idSalida serial;
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS empresa citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idEmpleado integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idVehiculo integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaSalida date;
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS horaSalida citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaLlegada date;
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS horaLlegada citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS kmPrevio numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS kmFinal numeric(18,2) NOT NULL DEFAULT 0;
 -- PROGRAMADA -> EN RUTA (departure) -> CERRADA (return); a closed trip can be reopened.
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaHoraSalidaReal timestamp;
@@ -76,21 +33,14 @@ ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFA
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
 CREATE TABLE IF NOT EXISTS regrep.SalidasFacturas (idSalida integer NOT NULL, idMovimiento citext NOT NULL, PRIMARY KEY (idSalida, idMovimiento));
-ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS idSalida integer;
-ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS idMovimiento citext;
 -- PROGRAMADA -> ENTREGADA at the return, or IMPOSIBLE (with motivo).
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
-ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS motivo citext;
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS idMotivoRetraso integer;
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
 CREATE TABLE IF NOT EXISTS regrep.SalidasFacturasArticulos (idSalida integer NOT NULL, idMovimiento citext NOT NULL, renglon integer NOT NULL,
     PRIMARY KEY (idSalida, idMovimiento, renglon));
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS idSalida integer;
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS idMovimiento citext;
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS renglon integer;
-ALTER TABLE regrep.SalidasFacturasArticulos ADD COLUMN IF NOT EXISTS cantidadProgramada numeric(18,4) NOT NULL DEFAULT 0;
 
 -- ---------------------------------------------------------------------------------------------
 -- Settings: measures, skills, delivery periods, urgent-delivery reasons
@@ -107,16 +57,6 @@ CREATE TABLE IF NOT EXISTS regrep.Medidas (
     usuario citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS renglon serial;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS nombre citext;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS activo boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS eliminado boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS incluirSiempre boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS modificable boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS puedeConversion boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Medidas ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 CREATE TABLE IF NOT EXISTS regrep.Skills (
     renglon serial PRIMARY KEY,
     nombre citext NOT NULL,
@@ -126,19 +66,7 @@ CREATE TABLE IF NOT EXISTS regrep.Skills (
     usuario citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS renglon serial;
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS nombre citext;
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS activo boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS eliminado boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Skills ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 CREATE TABLE IF NOT EXISTS regrep.PeriodosEntrega (id_empresa citext NOT NULL, id_sucursal citext NOT NULL, PRIMARY KEY (id_empresa, id_sucursal));
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS id_empresa citext;
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS id_sucursal citext;
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS cantidadHoras integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.PeriodosEntrega ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 CREATE TABLE IF NOT EXISTS regrep.MotivosEntregaUrgente (
     id serial PRIMARY KEY,
     descripcion citext NOT NULL,
@@ -146,49 +74,26 @@ CREATE TABLE IF NOT EXISTS regrep.MotivosEntregaUrgente (
     usuario citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.MotivosEntregaUrgente ADD COLUMN IF NOT EXISTS id serial;
-ALTER TABLE regrep.MotivosEntregaUrgente ADD COLUMN IF NOT EXISTS descripcion citext;
-ALTER TABLE regrep.MotivosEntregaUrgente ADD COLUMN IF NOT EXISTS activo boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.MotivosEntregaUrgente ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.MotivosEntregaUrgente ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
 -- ---------------------------------------------------------------------------------------------
 -- Vehicles: delivery settings of owned vehicles (tipo 'P') and rented vehicles (tipo 'R')
 -- ---------------------------------------------------------------------------------------------
 CREATE TABLE IF NOT EXISTS regrep.VehiculoReparto (id_vehiculo integer PRIMARY KEY);
-ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS id_vehiculo integer;
-ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS esVehiculoReparto boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS idDomicilio citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS rendimiento numeric(18,2) NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS regrep.VehiculoSkills (
     tipo citext NOT NULL, id_vehiculo integer NOT NULL, renglon integer NOT NULL,
     activo boolean NOT NULL DEFAULT true, usuario citext NOT NULL DEFAULT '', fum timestamp NOT NULL DEFAULT now(),
     PRIMARY KEY (tipo, id_vehiculo, renglon)
 );
-ALTER TABLE regrep.VehiculoSkills ADD COLUMN IF NOT EXISTS tipo citext;
-ALTER TABLE regrep.VehiculoSkills ADD COLUMN IF NOT EXISTS id_vehiculo integer;
-ALTER TABLE regrep.VehiculoSkills ADD COLUMN IF NOT EXISTS renglon integer;
-ALTER TABLE regrep.VehiculoSkills ADD COLUMN IF NOT EXISTS activo boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.VehiculoSkills ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculoSkills ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 CREATE TABLE IF NOT EXISTS regrep.VehiculoMedidas (
     tipo citext NOT NULL, id_vehiculo integer NOT NULL, renglon integer NOT NULL,
     valorMaximo numeric(18,4) NOT NULL DEFAULT 0, usuario citext NOT NULL DEFAULT '', fum timestamp NOT NULL DEFAULT now(),
     PRIMARY KEY (tipo, id_vehiculo, renglon)
 );
-ALTER TABLE regrep.VehiculoMedidas ADD COLUMN IF NOT EXISTS tipo citext;
-ALTER TABLE regrep.VehiculoMedidas ADD COLUMN IF NOT EXISTS id_vehiculo integer;
-ALTER TABLE regrep.VehiculoMedidas ADD COLUMN IF NOT EXISTS renglon integer;
-ALTER TABLE regrep.VehiculoMedidas ADD COLUMN IF NOT EXISTS valorMaximo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE regrep.VehiculoMedidas ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculoMedidas ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 CREATE TABLE IF NOT EXISTS regrep.VehiculoHorarios (
     id_vehiculo integer NOT NULL, horaInicio citext NOT NULL, horaFin citext NOT NULL,
     PRIMARY KEY (id_vehiculo, horaInicio, horaFin)
 );
-ALTER TABLE regrep.VehiculoHorarios ADD COLUMN IF NOT EXISTS id_vehiculo integer;
-ALTER TABLE regrep.VehiculoHorarios ADD COLUMN IF NOT EXISTS horaInicio citext;
-ALTER TABLE regrep.VehiculoHorarios ADD COLUMN IF NOT EXISTS horaFin citext;
 CREATE TABLE IF NOT EXISTS regrep.VehiculosRenta (
     id serial PRIMARY KEY,
     empresa citext NOT NULL DEFAULT '',
@@ -200,15 +105,6 @@ CREATE TABLE IF NOT EXISTS regrep.VehiculosRenta (
     usuario citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS id serial;
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS empresa citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS placas citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS activo boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS idProveedor integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS idEmpleado integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculosRenta ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 CREATE TABLE IF NOT EXISTS regrep.VehiculosRentaPeriodos (
     idRenta serial PRIMARY KEY,
     idVehiculo integer NOT NULL,
@@ -218,13 +114,6 @@ CREATE TABLE IF NOT EXISTS regrep.VehiculosRentaPeriodos (
     usuario citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS idRenta serial;
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS idVehiculo integer;
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS fechaInicioRenta date;
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS fechaFinRenta date;
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS ordenCompra citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.VehiculosRentaPeriodos ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
 -- ---------------------------------------------------------------------------------------------
 -- Optimisation requests (solicitudes), their invoices (entregas) and the computed routes
@@ -245,18 +134,6 @@ CREATE TABLE IF NOT EXISTS regrep.SolicitudesOptimizacion (
     usuarioAutoriza citext,
     fumAutoriza timestamp
 );
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS idSolicitud serial;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS empresa citext;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS sucursal citext;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS fechaSalida date;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS horaSalida citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PENDIENTE';
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS optimizada boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS aceptada boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS usuarioAutoriza citext;
-ALTER TABLE regrep.SolicitudesOptimizacion ADD COLUMN IF NOT EXISTS fumAutoriza timestamp;
 CREATE TABLE IF NOT EXISTS regrep.SolicitudFacturas (
     idSolicitud integer NOT NULL,
     entrega integer NOT NULL,
@@ -266,39 +143,19 @@ CREATE TABLE IF NOT EXISTS regrep.SolicitudFacturas (
     esEntregaParcial boolean NOT NULL DEFAULT false,
     PRIMARY KEY (idSolicitud, entrega)
 );
-ALTER TABLE regrep.SolicitudFacturas ADD COLUMN IF NOT EXISTS idSolicitud integer;
-ALTER TABLE regrep.SolicitudFacturas ADD COLUMN IF NOT EXISTS entrega integer;
-ALTER TABLE regrep.SolicitudFacturas ADD COLUMN IF NOT EXISTS idMovimiento citext;
-ALTER TABLE regrep.SolicitudFacturas ADD COLUMN IF NOT EXISTS service integer NOT NULL DEFAULT 15;
-ALTER TABLE regrep.SolicitudFacturas ADD COLUMN IF NOT EXISTS setup integer NOT NULL DEFAULT 10;
-ALTER TABLE regrep.SolicitudFacturas ADD COLUMN IF NOT EXISTS esEntregaParcial boolean NOT NULL DEFAULT false;
 CREATE TABLE IF NOT EXISTS regrep.SolicitudFacturaSkills (
     idSolicitud integer NOT NULL, entrega integer NOT NULL, renglon integer NOT NULL, activo boolean NOT NULL DEFAULT true,
     PRIMARY KEY (idSolicitud, entrega, renglon)
 );
-ALTER TABLE regrep.SolicitudFacturaSkills ADD COLUMN IF NOT EXISTS idSolicitud integer;
-ALTER TABLE regrep.SolicitudFacturaSkills ADD COLUMN IF NOT EXISTS entrega integer;
-ALTER TABLE regrep.SolicitudFacturaSkills ADD COLUMN IF NOT EXISTS renglon integer;
-ALTER TABLE regrep.SolicitudFacturaSkills ADD COLUMN IF NOT EXISTS activo boolean NOT NULL DEFAULT true;
 CREATE TABLE IF NOT EXISTS regrep.SolicitudFacturaArticulos (
     idSolicitud integer NOT NULL, entrega integer NOT NULL, renglon integer NOT NULL, cantidadProgramada numeric(18,4) NOT NULL DEFAULT 0,
     PRIMARY KEY (idSolicitud, entrega, renglon)
 );
-ALTER TABLE regrep.SolicitudFacturaArticulos ADD COLUMN IF NOT EXISTS idSolicitud integer;
-ALTER TABLE regrep.SolicitudFacturaArticulos ADD COLUMN IF NOT EXISTS entrega integer;
-ALTER TABLE regrep.SolicitudFacturaArticulos ADD COLUMN IF NOT EXISTS renglon integer;
-ALTER TABLE regrep.SolicitudFacturaArticulos ADD COLUMN IF NOT EXISTS cantidadProgramada numeric(18,4) NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS regrep.SolicitudRutas (
     idSolicitud integer NOT NULL, entrega integer NOT NULL, ruta integer NOT NULL, orden integer NOT NULL,
     idVehiculo integer NOT NULL, idSalida integer,
     PRIMARY KEY (idSolicitud, entrega)
 );
-ALTER TABLE regrep.SolicitudRutas ADD COLUMN IF NOT EXISTS idSolicitud integer;
-ALTER TABLE regrep.SolicitudRutas ADD COLUMN IF NOT EXISTS entrega integer;
-ALTER TABLE regrep.SolicitudRutas ADD COLUMN IF NOT EXISTS ruta integer;
-ALTER TABLE regrep.SolicitudRutas ADD COLUMN IF NOT EXISTS orden integer;
-ALTER TABLE regrep.SolicitudRutas ADD COLUMN IF NOT EXISTS idVehiculo integer;
-ALTER TABLE regrep.SolicitudRutas ADD COLUMN IF NOT EXISTS idSalida integer;
 
 -- ---------------------------------------------------------------------------------------------
 -- Addresses: SAT places and the warehouse delivery addresses
@@ -309,13 +166,6 @@ CREATE TABLE IF NOT EXISTS regrep.SatLugares (
     c_CodigoPostal citext NOT NULL, c_Colonia citext NOT NULL, nombreColonia citext NOT NULL,
     PRIMARY KEY (c_CodigoPostal, c_Colonia)
 );
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS c_Estado citext;
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS nombreEstado citext;
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS c_Municipio citext;
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS nombreMunicipio citext;
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS c_CodigoPostal citext;
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS c_Colonia citext;
-ALTER TABLE regrep.SatLugares ADD COLUMN IF NOT EXISTS nombreColonia citext;
 CREATE TABLE IF NOT EXISTS regrep.Domicilios (
     idDomicilio bigserial PRIMARY KEY,
     idEmpresa citext NOT NULL, sucursal citext NOT NULL, usuario citext NOT NULL DEFAULT '',
@@ -331,35 +181,6 @@ CREATE TABLE IF NOT EXISTS regrep.Domicilios (
     latitud citext NOT NULL DEFAULT '', longitud citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS idDomicilio bigserial;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS idEmpresa citext;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS sucursal citext;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS esCliente boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS esPersonalizado boolean NOT NULL DEFAULT true;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS versionSat citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS pais citext NOT NULL DEFAULT 'MEX';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS estado citext;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS municipio citext;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS codigoPostal citext;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS esDomicilioConocido boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS idColonia citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS calle citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS numero citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS sinNumero boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS numeroInterior citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS sinNumeroInterior boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS idCliente integer NOT NULL DEFAULT -1;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS rfc citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS externo boolean NOT NULL DEFAULT false;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS clavePk integer NOT NULL DEFAULT -1;
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS nombre citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS entreCalle citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS entreCalleY citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS latitud citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS longitud citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.Domicilios ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
 -- The items of a comma-separated list, blanks left out.
 CREATE OR REPLACE FUNCTION regrep.lista(p text) RETURNS SETOF text LANGUAGE sql IMMUTABLE AS $$

@@ -22,73 +22,22 @@ CREATE TABLE IF NOT EXISTS alm.Articulos (
     Capacidad_Operacion numeric(18,4),
     Unidad_Operacion citext
 );
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Codigo integer;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Nombre citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Division citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Depto citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Familia citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Marca integer;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Estatus citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Inventariable integer;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Arancel citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS CodBarra_A1 citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS UnidadVta citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Unidad_Empaque citext;
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Capacidad_Operacion numeric(18,4);
-ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS Unidad_Operacion citext;
-ALTER TABLE alm.Articulos
-    ADD COLUMN IF NOT EXISTS Articulo citext,
-    ADD COLUMN IF NOT EXISTS Codigo integer,
-    ADD COLUMN IF NOT EXISTS Nombre citext,
-    ADD COLUMN IF NOT EXISTS Division citext,
-    ADD COLUMN IF NOT EXISTS Depto citext,
-    ADD COLUMN IF NOT EXISTS Familia citext,
-    ADD COLUMN IF NOT EXISTS Marca integer,
-    ADD COLUMN IF NOT EXISTS Estatus citext,
-    ADD COLUMN IF NOT EXISTS Inventariable integer,
-    ADD COLUMN IF NOT EXISTS Arancel citext,
-    ADD COLUMN IF NOT EXISTS CodBarra_A1 citext,
-    ADD COLUMN IF NOT EXISTS UnidadVta citext,
-    ADD COLUMN IF NOT EXISTS Unidad_Empaque citext,
-    ADD COLUMN IF NOT EXISTS Capacidad_Operacion numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Unidad_Operacion citext;
 CREATE TABLE IF NOT EXISTS alm.Divisiones (
     Division citext,
     Nombre citext
 );
-ALTER TABLE alm.Divisiones ADD COLUMN IF NOT EXISTS Division citext;
-ALTER TABLE alm.Divisiones ADD COLUMN IF NOT EXISTS Nombre citext;
-ALTER TABLE alm.Divisiones
-    ADD COLUMN IF NOT EXISTS Division citext,
-    ADD COLUMN IF NOT EXISTS Nombre citext;
 CREATE TABLE IF NOT EXISTS alm.Departamentos (
     Depto citext,
     Division citext,
     Nombre citext
 );
-ALTER TABLE alm.Departamentos ADD COLUMN IF NOT EXISTS Depto citext;
 ALTER TABLE alm.Departamentos ADD COLUMN IF NOT EXISTS Division citext;
-ALTER TABLE alm.Departamentos ADD COLUMN IF NOT EXISTS Nombre citext;
-ALTER TABLE alm.Departamentos
-    ADD COLUMN IF NOT EXISTS Depto citext,
-    ADD COLUMN IF NOT EXISTS Division citext,
-    ADD COLUMN IF NOT EXISTS Nombre citext;
 CREATE TABLE IF NOT EXISTS alm.Familias (
     Familia citext,
     Division citext,
     Depto citext,
     Nombre citext
 );
-ALTER TABLE alm.Familias ADD COLUMN IF NOT EXISTS Familia citext;
-ALTER TABLE alm.Familias ADD COLUMN IF NOT EXISTS Division citext;
-ALTER TABLE alm.Familias ADD COLUMN IF NOT EXISTS Depto citext;
-ALTER TABLE alm.Familias ADD COLUMN IF NOT EXISTS Nombre citext;
-ALTER TABLE alm.Familias
-    ADD COLUMN IF NOT EXISTS Familia citext,
-    ADD COLUMN IF NOT EXISTS Division citext,
-    ADD COLUMN IF NOT EXISTS Depto citext,
-    ADD COLUMN IF NOT EXISTS Nombre citext;
 CREATE TABLE IF NOT EXISTS MovtosInvent (
     Movimiento citext,
     Id_Empresa citext,
@@ -117,59 +66,9 @@ CREATE TABLE IF NOT EXISTS MovtosInvent (
     Fum timestamp,
     Id_Usuario citext
 );
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Tipo citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS TipoFactura citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Folio integer;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Estatus citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Fecha timestamp;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Movimiento1 citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Pedido1 citext;
 ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Referencia citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS NumeroFactura citext;
 ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Autonumsuc citext;
 ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Folio_Recosteo citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Proveedor citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Coment1 citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Coment2 citext;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS TCambio numeric(18,4);
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Renglones integer;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS CantArt numeric(18,4);
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Costo numeric(18,4);
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS IvaCosto numeric(18,4);
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Fum timestamp;
-ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Id_Usuario citext;
-ALTER TABLE MovtosInvent
-    ADD COLUMN IF NOT EXISTS Movimiento citext,
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext,
-    ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext,
-    ADD COLUMN IF NOT EXISTS Tipo citext,
-    ADD COLUMN IF NOT EXISTS TipoFactura citext,
-    ADD COLUMN IF NOT EXISTS Folio integer,
-    ADD COLUMN IF NOT EXISTS Estatus citext,
-    ADD COLUMN IF NOT EXISTS Fecha timestamp,
-    ADD COLUMN IF NOT EXISTS Movimiento1 citext,
-    ADD COLUMN IF NOT EXISTS Pedido1 citext,
-    ADD COLUMN IF NOT EXISTS Referencia citext,
-    ADD COLUMN IF NOT EXISTS NumeroFactura citext,
-    ADD COLUMN IF NOT EXISTS Autonumsuc citext,
-    ADD COLUMN IF NOT EXISTS Folio_Recosteo citext,
-    ADD COLUMN IF NOT EXISTS Proveedor citext,
-    ADD COLUMN IF NOT EXISTS Coment1 citext,
-    ADD COLUMN IF NOT EXISTS Coment2 citext,
-    ADD COLUMN IF NOT EXISTS TCambio numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Renglones integer,
-    ADD COLUMN IF NOT EXISTS CantArt numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Costo numeric(18,4),
-    ADD COLUMN IF NOT EXISTS IvaCosto numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Fum timestamp,
-    ADD COLUMN IF NOT EXISTS Id_Usuario citext;
 CREATE TABLE IF NOT EXISTS MovtosInventDet (
     Movimiento citext,
     Renglon integer,
@@ -193,49 +92,6 @@ CREATE TABLE IF NOT EXISTS MovtosInventDet (
     Fum timestamp,
     Id_Usuario citext
 );
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Cve_Sucursal citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Entrada numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Salida numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Iva numeric(18,4);
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Poliza citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS CPoliza citext;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Fum timestamp;
-ALTER TABLE MovtosInventDet ADD COLUMN IF NOT EXISTS Id_Usuario citext;
-ALTER TABLE MovtosInventDet
-    ADD COLUMN IF NOT EXISTS Movimiento citext,
-    ADD COLUMN IF NOT EXISTS Renglon integer,
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS Cve_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal1 citext,
-    ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext,
-    ADD COLUMN IF NOT EXISTS Articulo citext,
-    ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Entrada numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Salida numeric(18,4),
-    ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4),
-    ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Pedida numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Iva numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Pedido citext,
-    ADD COLUMN IF NOT EXISTS Poliza citext,
-    ADD COLUMN IF NOT EXISTS CPoliza citext,
-    ADD COLUMN IF NOT EXISTS Fum timestamp,
-    ADD COLUMN IF NOT EXISTS Id_Usuario citext;
 CREATE TABLE IF NOT EXISTS Existencias (
     Id_Empresa citext,
     Tienda citext,
@@ -246,23 +102,8 @@ CREATE TABLE IF NOT EXISTS Existencias (
     CostoProm numeric(18,4),
     Arancel citext
 );
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Tienda citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Existencia numeric(18,4);
 ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Disponible numeric(18,4);
 ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4);
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4);
-ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Arancel citext;
-ALTER TABLE Existencias
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Tienda citext,
-    ADD COLUMN IF NOT EXISTS Articulo citext,
-    ADD COLUMN IF NOT EXISTS Existencia numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Disponible numeric(18,4),
-    ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4),
-    ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Arancel citext;
 CREATE TABLE IF NOT EXISTS Facturas (
     Movimiento citext,
     Id_Empresa citext,
@@ -273,38 +114,12 @@ CREATE TABLE IF NOT EXISTS Facturas (
     Fecha timestamp,
     Folio integer
 );
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS TipoDocto citext;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Estatus citext;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Id_Cliente citext;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Fecha timestamp;
-ALTER TABLE Facturas ADD COLUMN IF NOT EXISTS Folio integer;
-ALTER TABLE Facturas
-    ADD COLUMN IF NOT EXISTS Movimiento citext,
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS TipoDocto citext,
-    ADD COLUMN IF NOT EXISTS Estatus citext,
-    ADD COLUMN IF NOT EXISTS Id_Cliente citext,
-    ADD COLUMN IF NOT EXISTS Fecha timestamp,
-    ADD COLUMN IF NOT EXISTS Folio integer;
 CREATE TABLE IF NOT EXISTS FacturasDet (
     Movimiento citext,
     Renglon integer,
     Articulo citext,
     Cantidad numeric(18,4)
 );
-ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4);
-ALTER TABLE FacturasDet
-    ADD COLUMN IF NOT EXISTS Movimiento citext,
-    ADD COLUMN IF NOT EXISTS Renglon integer,
-    ADD COLUMN IF NOT EXISTS Articulo citext,
-    ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4);
 CREATE TABLE IF NOT EXISTS PedidosTaller (
     Pedido citext,
     Tipo citext,
@@ -313,34 +128,12 @@ CREATE TABLE IF NOT EXISTS PedidosTaller (
     Id_Sucursal citext,
     Fecha timestamp
 );
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Tipo citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Estatus citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Fecha timestamp;
-ALTER TABLE PedidosTaller
-    ADD COLUMN IF NOT EXISTS Pedido citext,
-    ADD COLUMN IF NOT EXISTS Tipo citext,
-    ADD COLUMN IF NOT EXISTS Estatus citext,
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS Fecha timestamp;
 CREATE TABLE IF NOT EXISTS PedidosTallerDet (
     Pedido citext,
     Renglon integer,
     Articulo citext,
     Pedida numeric(18,4)
 );
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4);
-ALTER TABLE PedidosTallerDet
-    ADD COLUMN IF NOT EXISTS Pedido citext,
-    ADD COLUMN IF NOT EXISTS Renglon integer,
-    ADD COLUMN IF NOT EXISTS Articulo citext,
-    ADD COLUMN IF NOT EXISTS Pedida numeric(18,4);
 CREATE TABLE IF NOT EXISTS Pedidos (
     Pedido citext,
     Id_Empresa citext,
@@ -351,23 +144,6 @@ CREATE TABLE IF NOT EXISTS Pedidos (
     ServicioTaller citext,
     Proveedor citext
 );
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Fecha timestamp;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Estatus citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Observ1 citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS ServicioTaller citext;
-ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Proveedor citext;
-ALTER TABLE Pedidos
-    ADD COLUMN IF NOT EXISTS Pedido citext,
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS Fecha timestamp,
-    ADD COLUMN IF NOT EXISTS Estatus citext,
-    ADD COLUMN IF NOT EXISTS Observ1 citext,
-    ADD COLUMN IF NOT EXISTS ServicioTaller citext,
-    ADD COLUMN IF NOT EXISTS Proveedor citext;
 CREATE TABLE IF NOT EXISTS PedidosDet (
     Pedido citext,
     Renglon integer,
@@ -379,25 +155,6 @@ CREATE TABLE IF NOT EXISTS PedidosDet (
     CantPendiente numeric(18,4),
     Costo numeric(18,4)
 );
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4);
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Recibida numeric(18,4);
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4);
-ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4);
-ALTER TABLE PedidosDet
-    ADD COLUMN IF NOT EXISTS Pedido citext,
-    ADD COLUMN IF NOT EXISTS Renglon integer,
-    ADD COLUMN IF NOT EXISTS Id_Empresa citext,
-    ADD COLUMN IF NOT EXISTS Id_Sucursal citext,
-    ADD COLUMN IF NOT EXISTS Articulo citext,
-    ADD COLUMN IF NOT EXISTS Pedida numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Recibida numeric(18,4),
-    ADD COLUMN IF NOT EXISTS CantPendiente numeric(18,4),
-    ADD COLUMN IF NOT EXISTS Costo numeric(18,4);
 
 
 -- ---------------------------------------------------------------------------------------------
@@ -416,16 +173,6 @@ CREATE TABLE IF NOT EXISTS MovtosInventDetPedimento (
     CostoNeto numeric(18,4) NOT NULL DEFAULT 0,
     CostoProm numeric(18,4) NOT NULL DEFAULT 0
 );
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Renglon integer NOT NULL DEFAULT 1;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Pedimento citext;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Entrada numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS Salida numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS CostoNeto numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE MovtosInventDetPedimento ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
 
 CREATE TABLE IF NOT EXISTS ExistenciasxPedimento (
     Pedimento citext NOT NULL,
@@ -437,11 +184,6 @@ CREATE TABLE IF NOT EXISTS ExistenciasxPedimento (
     CostoProm numeric(18,4) NOT NULL DEFAULT 0,
     Arancel citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Pedimento citext;
-ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Existencia numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
@@ -461,18 +203,8 @@ CREATE TABLE IF NOT EXISTS ArticulosSinInv (
     Unidad_Operacion citext NOT NULL DEFAULT '',
     Capacidad_Operacion numeric(18,4) NOT NULL DEFAULT 0
 );
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Codigo citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Division citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Depto citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Familia citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Marca citext NOT NULL DEFAULT '';
 ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
 ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS UnidadVta citext NOT NULL DEFAULT 'PZA';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Unidad_Operacion citext NOT NULL DEFAULT '';
-ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Capacidad_Operacion numeric(18,4) NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS ExistenciasSinInv (
     Id_Empresa citext NOT NULL,
     Id_Sucursal citext NOT NULL,
@@ -482,13 +214,6 @@ CREATE TABLE IF NOT EXISTS ExistenciasSinInv (
     CostoProm numeric(18,4) NOT NULL DEFAULT 0,
     Arancel citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS Existencia numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE ExistenciasSinInv ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS MovtosSinInv (
     Movimiento citext PRIMARY KEY,
     Id_Empresa citext NOT NULL,
@@ -498,13 +223,6 @@ CREATE TABLE IF NOT EXISTS MovtosSinInv (
     Estatus citext NOT NULL DEFAULT 'Actualizad',
     Fecha timestamp NOT NULL
 );
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Tipo citext;
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Folio integer NOT NULL DEFAULT 0;
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'Actualizad';
-ALTER TABLE MovtosSinInv ADD COLUMN IF NOT EXISTS Fecha timestamp;
 CREATE TABLE IF NOT EXISTS MovtosSinInvDet (
     Movimiento citext NOT NULL,
     Renglon integer NOT NULL DEFAULT 1,
@@ -512,11 +230,6 @@ CREATE TABLE IF NOT EXISTS MovtosSinInvDet (
     Entrada numeric(18,4) NOT NULL DEFAULT 0,
     Salida numeric(18,4) NOT NULL DEFAULT 0
 );
-ALTER TABLE MovtosSinInvDet ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE MovtosSinInvDet ADD COLUMN IF NOT EXISTS Renglon integer NOT NULL DEFAULT 1;
-ALTER TABLE MovtosSinInvDet ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE MovtosSinInvDet ADD COLUMN IF NOT EXISTS Entrada numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE MovtosSinInvDet ADD COLUMN IF NOT EXISTS Salida numeric(18,4) NOT NULL DEFAULT 0;
 
 -- Tanker receipts: weighings, API gravity, litres and a photo.
 CREATE TABLE IF NOT EXISTS BitacoraPipas (
@@ -542,27 +255,6 @@ CREATE TABLE IF NOT EXISTS BitacoraPipas (
     Fum timestamp,
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Id_Bitacora integer;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Fecha timestamp;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS LtsFactura numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Pesada1 numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Pesada2 numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS PesadoNeto numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS GradosApi numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Gravedad numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS LtsCalculados numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS LtsFisicos numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS DifCalvsFac numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS DifCalvsFis numeric(18,4) DEFAULT 0;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Imagen bytea;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS RecPed citext NOT NULL DEFAULT '';
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Transporte citext NOT NULL DEFAULT '';
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Estatus integer NOT NULL DEFAULT 1;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Fum timestamp;
-ALTER TABLE BitacoraPipas ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- Names the older forms read without schema, when no other part made them: views over the
 -- catalogues (each company sees every article and catalogue row).
@@ -884,30 +576,12 @@ CREATE TABLE IF NOT EXISTS alm.ParametrosSKU (
     Fum timestamp DEFAULT now(),
     PRIMARY KEY (Id_Sucursal, SKU)
 );
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS SKU citext;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS Suministro citext NOT NULL DEFAULT 'MTS';
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS Fijo integer NOT NULL DEFAULT 0;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS DiasTransito integer NOT NULL DEFAULT 0;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS TiempoRev integer NOT NULL DEFAULT 7;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS RevExtra integer NOT NULL DEFAULT 0;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS TipoABC citext NOT NULL DEFAULT 'C';
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS EstatusAsignacion citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS InvMinimo numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS InvSugerido numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS EstatusInvMin citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS ZValue numeric(18,4) NOT NULL DEFAULT 1.65;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS MultiplosCompra numeric(18,4) NOT NULL DEFAULT 1;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS UnidadesTarima numeric(18,4) NOT NULL DEFAULT 1;
-ALTER TABLE alm.ParametrosSKU ADD COLUMN IF NOT EXISTS Fum timestamp DEFAULT now();
 -- SKUs bought under another SKU (the grouped articles of the purchasing sheet).
 CREATE TABLE IF NOT EXISTS alm.ArticulosAgrupados (
     SKU citext NOT NULL,
     Articulo citext NOT NULL,
     PRIMARY KEY (SKU, Articulo)
 );
-ALTER TABLE alm.ArticulosAgrupados ADD COLUMN IF NOT EXISTS SKU citext;
-ALTER TABLE alm.ArticulosAgrupados ADD COLUMN IF NOT EXISTS Articulo citext;
 
 -- Rows of the branches table-valued parameter (@Sucursales: Campo1..Campo5, the branch in Campo1).
 CREATE OR REPLACE FUNCTION reportes_sucursales_tvp(p jsonb) RETURNS SETOF citext LANGUAGE sql AS $$

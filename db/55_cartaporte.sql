@@ -17,16 +17,6 @@ CREATE TABLE IF NOT EXISTS ccp.trasladoCartaPorteTab (
     XmlCompleto text NOT NULL DEFAULT '',
     TimbreFiscal text NOT NULL DEFAULT ''
 );
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS LlaveGeneradaCartaPorte citext;
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS LlaveGeneradaTraslado citext;
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS IdEmpresa citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS IdSucursal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS FacturaRelacionada citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS FechaAlta timestamp NOT NULL DEFAULT now();
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS XmlCompleto text NOT NULL DEFAULT '';
-ALTER TABLE ccp.trasladoCartaPorteTab ADD COLUMN IF NOT EXISTS TimbreFiscal text NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS ccp.Ubicaciones (
     IDUbicacion citext NOT NULL,
@@ -48,47 +38,6 @@ CREATE TABLE IF NOT EXISTS ccp.Ubicaciones (
     Guid citext NOT NULL DEFAULT '',
     PRIMARY KEY (LlaveGeneradaCartaPorte, IDUbicacion)
 );
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS IDUbicacion citext;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS LlaveGeneradaCartaPorte citext;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS TipoUbicacion citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsOrigen boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsDestinoIntermedio boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsDestinoFinal boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsPersonaFisica boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsPersonaMoral boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsExtranjero boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Rfc citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS NumRegIdTrib citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS NombreRazonSocial citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS ApellidoPaterno citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS ApellidoMaterno citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS CodigoPostalResidenciaFiscal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS ResidenciaFiscal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS RegimenFiscal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS FechaSalidaLlegada timestamp NOT NULL DEFAULT now();
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS HoraSalidaLlegada citext NOT NULL DEFAULT '00:00';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS DistanciaRecorrida numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsTerritorioExtranjero boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsTerritorioNacional boolean NOT NULL DEFAULT true;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsCliente boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsSucursal boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS EsPersonalizado boolean NOT NULL DEFAULT true;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS IdEmpresa citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS IdSucursal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS IdCliente integer NOT NULL DEFAULT -1;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Calle citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS NumeroExterior citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS SinNumeroExterior boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS NumeroInterior citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS SinNumeroInterior boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Colonia citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Localidad citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Municipio citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Estado citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Referencia citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS CodigoPostal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Ubicaciones ADD COLUMN IF NOT EXISTS Guid citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS ccp.Mercancias (
     IdInterno bigserial PRIMARY KEY,
@@ -104,31 +53,6 @@ CREATE TABLE IF NOT EXISTS ccp.Mercancias (
     MercanciaImportada boolean NOT NULL DEFAULT false, Pedimento citext NOT NULL DEFAULT '', FraccionArancelaria citext NOT NULL DEFAULT '',
     MovimientoOrigen citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS IdInterno bigserial;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS LlaveGeneradaCartaPorte citext;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS EsArticuloInterno boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS CadProdServ citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS DescripcionFamiliaSat citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS IdEmpresa citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS DescripcionInterna citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS ClaveUnidad citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS Unidad citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS Dimensiones citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS EsPulgadas boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS EsCentimetros boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS RequiereNodoMaterialPeligroso boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS MaterialPeligroso boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS CveMaterialPeligroso citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS Embalaje citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS DescripcionEmbalaje citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS PesoEnKg numeric(18,4) NOT NULL DEFAULT 0;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS ValorMercancia numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS MercanciaImportada boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS Pedimento citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS FraccionArancelaria citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Mercancias ADD COLUMN IF NOT EXISTS MovimientoOrigen citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS ccp.Transporte (
     LlaveGeneradaCartaPorte citext PRIMARY KEY,
@@ -141,29 +65,6 @@ CREATE TABLE IF NOT EXISTS ccp.Transporte (
     Remolque2 boolean NOT NULL DEFAULT false, SubTipoRem2 citext NOT NULL DEFAULT '', Placa2 citext NOT NULL DEFAULT '', PropRem2 citext NOT NULL DEFAULT '',
     PesoVehicular numeric(18,2) NOT NULL DEFAULT 0, LogisticaInversa boolean NOT NULL DEFAULT false
 );
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS LlaveGeneradaCartaPorte citext;
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PermSCT citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS NumPermisoSCT citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS ConfigVehicular citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PlacaVM citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS AnioModelo citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS AseguraRespCivil citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PolizaRespCivil citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS AseguraMedioAmbiente citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PolizaMedAmbiente citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS AseguraCarga citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PolizaCarga citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PrimaSeguro numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS Remolque1 boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS SubTipoRem1 citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS Placa1 citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PropRem1 citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS Remolque2 boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS SubTipoRem2 citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS Placa2 citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PropRem2 citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS PesoVehicular numeric(18,2) NOT NULL DEFAULT 0;
-ALTER TABLE ccp.Transporte ADD COLUMN IF NOT EXISTS LogisticaInversa boolean NOT NULL DEFAULT false;
 
 CREATE TABLE IF NOT EXISTS ccp.Operador (
     LlaveGeneradaCartaPorte citext PRIMARY KEY,
@@ -176,30 +77,6 @@ CREATE TABLE IF NOT EXISTS ccp.Operador (
     NumeroInterior citext NOT NULL DEFAULT '', SinNumeroInterior boolean NOT NULL DEFAULT false,
     Referencia citext NOT NULL DEFAULT '', PartesTransporte citext NOT NULL DEFAULT ''
 );
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS LlaveGeneradaCartaPorte citext;
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS TipoFigura citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Rfc citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS NumLicencia citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS EsExtranjero boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS EsNacional boolean NOT NULL DEFAULT true;
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS NumRegIdTrib citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS ApPaterno citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS ApMaterno citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS ResidenciaFiscal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Estado citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Municipio citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Localidad citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Colonia citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS CodigoPostal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Calle citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS NumeroExterior citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS SinNumeroExterior boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS NumeroInterior citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS SinNumeroInterior boolean NOT NULL DEFAULT false;
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS Referencia citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operador ADD COLUMN IF NOT EXISTS PartesTransporte citext NOT NULL DEFAULT '';
 
 -- Catalogues: SAT places (one table, by level), SAT keys by catalogue number (CatalogosController),
 -- transport figures, vehicles and drivers of the company.
@@ -209,37 +86,15 @@ CREATE TABLE IF NOT EXISTS ccp.CatLugares (
     Localidad citext NOT NULL DEFAULT '', CodigoPostal citext NOT NULL DEFAULT '',
     PRIMARY KEY (Opcion, Id, Pais, Estado, CodigoPostal)
 );
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Opcion integer;
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Id citext;
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Descripcion citext;
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Estado citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Municipio citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS Localidad citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.CatLugares ADD COLUMN IF NOT EXISTS CodigoPostal citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS ccp.CatalogoSat (
     Opcion integer NOT NULL, Clave citext NOT NULL, Descripcion citext NOT NULL, PRIMARY KEY (Opcion, Clave)
 );
-ALTER TABLE ccp.CatalogoSat ADD COLUMN IF NOT EXISTS Opcion integer;
-ALTER TABLE ccp.CatalogoSat ADD COLUMN IF NOT EXISTS Clave citext;
-ALTER TABLE ccp.CatalogoSat ADD COLUMN IF NOT EXISTS Descripcion citext;
 CREATE TABLE IF NOT EXISTS ccp.CatTiposFigura (Id citext PRIMARY KEY, Descripcion citext NOT NULL);
-ALTER TABLE ccp.CatTiposFigura ADD COLUMN IF NOT EXISTS Id citext;
-ALTER TABLE ccp.CatTiposFigura ADD COLUMN IF NOT EXISTS Descripcion citext;
 CREATE TABLE IF NOT EXISTS ccp.Vehiculos (
     IdEmpresa citext NOT NULL, Placa citext NOT NULL, Marca citext NOT NULL DEFAULT '', Descripcion citext NOT NULL DEFAULT '',
     AnioModelo citext NOT NULL DEFAULT '', ConfigVehicular citext NOT NULL DEFAULT '', Aseguradora citext NOT NULL DEFAULT '',
     Poliza citext NOT NULL DEFAULT '', PesoVehicular numeric(18,2) NOT NULL DEFAULT 0, PRIMARY KEY (IdEmpresa, Placa)
 );
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS IdEmpresa citext;
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS Placa citext;
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS Marca citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS AnioModelo citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS ConfigVehicular citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS Aseguradora citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS Poliza citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Vehiculos ADD COLUMN IF NOT EXISTS PesoVehicular numeric(18,2) NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS ccp.Operadores (
     IdEmpresa citext NOT NULL, IdSucursal citext NOT NULL DEFAULT '', Rfc citext NOT NULL, Nombre citext NOT NULL DEFAULT '',
     ApPaterno citext NOT NULL DEFAULT '', ApMaterno citext NOT NULL DEFAULT '', Licencia citext NOT NULL DEFAULT '',
@@ -248,26 +103,7 @@ CREATE TABLE IF NOT EXISTS ccp.Operadores (
     Localidad citext NOT NULL DEFAULT '', CodigoPostal citext NOT NULL DEFAULT '', Colonia citext NOT NULL DEFAULT '',
     PRIMARY KEY (IdEmpresa, Rfc)
 );
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS IdEmpresa citext;
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS IdSucursal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Rfc citext;
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS ApPaterno citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS ApMaterno citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Licencia citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS OperadorMexicano boolean NOT NULL DEFAULT true;
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS NumRegIdTrib citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Calle citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT 'MEX';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Estado citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Municipio citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Localidad citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS CodigoPostal citext NOT NULL DEFAULT '';
-ALTER TABLE ccp.Operadores ADD COLUMN IF NOT EXISTS Colonia citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS ccp.Parametros (Pestana citext NOT NULL, Clave citext NOT NULL, Valor citext NOT NULL, PRIMARY KEY (Pestana, Clave));
-ALTER TABLE ccp.Parametros ADD COLUMN IF NOT EXISTS Pestana citext;
-ALTER TABLE ccp.Parametros ADD COLUMN IF NOT EXISTS Clave citext;
-ALTER TABLE ccp.Parametros ADD COLUMN IF NOT EXISTS Valor citext;
 
 -- ---------------------------------------------------------------------------------------------
 -- Helpers

@@ -1,21 +1,13 @@
 -- CRM: cases, activities and their comments, the workshop log a case shows.
 CREATE TABLE IF NOT EXISTS Clientes (id_Cliente citext PRIMARY KEY);
-ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS id_Cliente citext;
-ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS RFC citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS NombresUsuarioWeb (Id integer PRIMARY KEY, Nombre citext NOT NULL DEFAULT '', Usuario citext NOT NULL DEFAULT '');
-ALTER TABLE NombresUsuarioWeb ADD COLUMN IF NOT EXISTS Id integer;
-ALTER TABLE NombresUsuarioWeb ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
-ALTER TABLE NombresUsuarioWeb ADD COLUMN IF NOT EXISTS Usuario citext NOT NULL DEFAULT '';
 CREATE TABLE IF NOT EXISTS Empleados (Id_Empleado integer PRIMARY KEY);
-ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Id_Empleado integer;
 ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT '';
 ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS App citext NOT NULL DEFAULT '';
 ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Apm citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS RecepcionMaquinaria (Movimiento citext PRIMARY KEY);
-ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS CrmCasos (
@@ -36,22 +28,6 @@ CREATE TABLE IF NOT EXISTS CrmCasos (
     ChecaVence citext NOT NULL DEFAULT 'NO',
     FechaVence timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS FolioCaso citext;
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS id_Cliente citext;
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS FechaCreacion timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS TipoCaso citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS TituloCaso citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS EstatusCaso citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS RazonEstatus citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS id_FolioServicio citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS Origen citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS Prioridad citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS AsignadoA integer;
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS id_Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS ChecaVence citext NOT NULL DEFAULT 'NO';
-ALTER TABLE CrmCasos ADD COLUMN IF NOT EXISTS FechaVence timestamp NOT NULL DEFAULT now();
 
 CREATE TABLE IF NOT EXISTS CrmActividades (
     id_Actividad serial PRIMARY KEY,
@@ -70,21 +46,6 @@ CREATE TABLE IF NOT EXISTS CrmActividades (
     Fum timestamp NOT NULL DEFAULT now(),
     id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS id_Actividad serial;
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS FolioCaso citext;
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS TipoActividad citext NOT NULL DEFAULT 'TAREA';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS FechaActividad timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS TituloActividad citext NOT NULL DEFAULT '';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS DescripcionActividad citext NOT NULL DEFAULT '';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS RespuestaActividad citext NOT NULL DEFAULT '';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS PrioridadActividad citext NOT NULL DEFAULT 'MEDIA';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS ChecarVence citext NOT NULL DEFAULT 'NO';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS FechaVenceActividad timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'ACTIVO';
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS Enterado integer NOT NULL DEFAULT 0;
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS AsignadoA integer;
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmActividades ADD COLUMN IF NOT EXISTS id_Usuario citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS CrmActividadesDet (
     id serial PRIMARY KEY,
@@ -95,16 +56,8 @@ CREATE TABLE IF NOT EXISTS CrmActividadesDet (
     Fum timestamp NOT NULL DEFAULT now(),
     id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS id serial;
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS id_Actividad integer;
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS Comentario citext NOT NULL DEFAULT '';
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'PENDIENTE';
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE CrmActividadesDet ADD COLUMN IF NOT EXISTS id_Usuario citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS Bitacora (Servicio citext NOT NULL DEFAULT '');
-ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Servicio citext NOT NULL DEFAULT '';
 ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Id_Registro serial;
 ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
 ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;

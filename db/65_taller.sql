@@ -8,14 +8,7 @@ ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS CPostal citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS Maquinaria (Id_Maquinaria serial PRIMARY KEY);
-ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Maquinaria serial;
-ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
-ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Marca integer NOT NULL DEFAULT 0;
-ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Id_Modelo integer NOT NULL DEFAULT 0;
-ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Serie citext NOT NULL DEFAULT '';
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Es_Propia integer NOT NULL DEFAULT 0;
-
-ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Maquinaria integer NOT NULL DEFAULT 0;
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS FechaRecepcion timestamp NOT NULL DEFAULT now();
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Comentarios citext NOT NULL DEFAULT '';
@@ -26,8 +19,6 @@ ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Usuario_Recibio inte
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;
 
 CREATE TABLE IF NOT EXISTS AutorizacionesTaller (Id_Autorizacion citext PRIMARY KEY, Autoriza integer);
-ALTER TABLE AutorizacionesTaller ADD COLUMN IF NOT EXISTS Id_Autorizacion citext;
-ALTER TABLE AutorizacionesTaller ADD COLUMN IF NOT EXISTS Autoriza integer;
 
 CREATE TABLE IF NOT EXISTS PedidosTaller (
     Pedido citext PRIMARY KEY,
@@ -56,18 +47,12 @@ CREATE TABLE IF NOT EXISTS PedidosTaller (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Pedido citext;
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Movimiento citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Empresa citext;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS GrupoGastos citext NOT NULL DEFAULT '';
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Tipo citext NOT NULL DEFAULT 'TALLER';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS CodigoAutorizacion citext;
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Confirmo citext NOT NULL DEFAULT 'NO';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Solicita integer;
-ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DEFAULT 'CAPTURA';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS EstatusImpresion citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Moneda citext NOT NULL DEFAULT 'MXN';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Articulos integer NOT NULL DEFAULT 0;
@@ -107,9 +92,6 @@ CREATE TABLE IF NOT EXISTS PedidosTallerDet (
     Id_Usuario citext NOT NULL DEFAULT '',
     PRIMARY KEY (Pedido, Renglon)
 );
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pedido citext;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Renglon integer;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Articulo citext;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Factura citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Cotizacion citext NOT NULL DEFAULT '';
@@ -117,7 +99,6 @@ ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Estatus citext NOT NULL DE
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS PrecioVenta numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Iva numeric(18,4) NOT NULL DEFAULT 16;
-ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pedida numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Recibida numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Pendiente numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Devuelta numeric(18,4) NOT NULL DEFAULT 0;
@@ -137,15 +118,6 @@ CREATE TABLE IF NOT EXISTS Gob_RegistroPermisos (
     Registro citext NOT NULL DEFAULT '', Razon citext NOT NULL DEFAULT '', Supervisor citext NOT NULL DEFAULT '',
     Usuario citext NOT NULL DEFAULT '', Fecha timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Id serial;
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS TipoPermiso citext;
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Tabla citext NOT NULL DEFAULT '';
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Forma citext NOT NULL DEFAULT '';
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Registro citext NOT NULL DEFAULT '';
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Razon citext NOT NULL DEFAULT '';
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Supervisor citext NOT NULL DEFAULT '';
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Usuario citext NOT NULL DEFAULT '';
-ALTER TABLE Gob_RegistroPermisos ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
 
 -- Seed: the customer's welder (machine 1) received at the MATRIZ workshop, with a confirmed parts order.
 INSERT INTO Clientes (Id_Cliente, Nombre) VALUES ('1001', 'Constructora del Norte SA de CV') ON CONFLICT DO NOTHING;
@@ -177,16 +149,6 @@ CREATE TABLE IF NOT EXISTS alm.ArticulosRegalo (
     Id_Usuario citext NOT NULL DEFAULT '',
     PRIMARY KEY (Factura, Articulo)
 );
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Factura citext;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Id_Sucursal citext;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Id_Cliente citext;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Articulo citext;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Cantidad integer NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Entregada integer NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Pendiente integer NOT NULL DEFAULT 0;
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
-ALTER TABLE alm.ArticulosRegalo ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
 -- @opc 1: delivered lines, 2: pending lines, 3: the customer's id and name.
 CREATE FUNCTION alm.articulos_regalo_abc(opc integer, factura citext DEFAULT '0', idcliente integer DEFAULT 0, xfecha integer DEFAULT 0,
@@ -238,13 +200,6 @@ SELECT 'FAC-500', 'MATRIZ', '1001', current_date, Articulo, 3, 1, 2 FROM (SELECT
 
 -- The audit log (regLogs): each call records five fields.
 CREATE TABLE IF NOT EXISTS logs.Logs (Id serial PRIMARY KEY, Campo1 citext, Campo2 citext, Campo3 citext, Campo4 citext, Campo5 citext, Fecha timestamp NOT NULL DEFAULT now());
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Id serial;
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Campo1 citext;
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Campo2 citext;
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Campo3 citext;
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Campo4 citext;
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Campo5 citext;
-ALTER TABLE logs.Logs ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
 CREATE FUNCTION logs.abclogs(operacion integer, dttdatos jsonb, ierror integer DEFAULT 0, msg text DEFAULT '')
 RETURNS void LANGUAGE plpgsql AS $$
 BEGIN
@@ -261,15 +216,6 @@ CREATE TABLE IF NOT EXISTS regrep.FacturaDocumentoControl (
     eRepCliente integer NOT NULL DEFAULT 0, eAlmFact integer NOT NULL DEFAULT 0, rAlmFact integer NOT NULL DEFAULT 0,
     usuario citext NOT NULL DEFAULT '', fum timestamp NOT NULL DEFAULT now()
 );
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS movimiento citext;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS eFactAlm integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS rFactAlm integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS eAlmReparto integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS eRepCliente integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS eAlmFact integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS rAlmFact integer NOT NULL DEFAULT 0;
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
-ALTER TABLE regrep.FacturaDocumentoControl ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
 -- Movements by structure read the article's reference code.
 ALTER TABLE alm.Articulos ADD COLUMN IF NOT EXISTS CodigoRef citext NOT NULL DEFAULT '';
