@@ -34,16 +34,7 @@ Partial Public Module Conexiones
     ' ---- Combo loaders --------------------------------------------------------------------
 
     Private Function TablaArticulos(ByVal Sql As String, ByVal ParamArray Parametros() As Object) As DataTable
-        Dim Dt As New DataTable
-        Using Cmd As New SqlCommand(Sql, Glb_cnnServer())
-            For i = 0 To Parametros.Length - 1 Step 2
-                Cmd.Parameters.AddWithValue(Parametros(i), Parametros(i + 1))
-            Next
-            Using Da As New SqlDataAdapter(Cmd)
-                Da.Fill(Dt)
-            End Using
-        End Using
-        Return Dt
+        Return AlmTabla(Sql, Nothing, Parametros)
     End Function
 
     ''' <summary>Binds the table (value column first, text second); Todos puts 0/TODOS first.</summary>
@@ -93,12 +84,7 @@ Partial Public Module Conexiones
     ' ---- Existence checks (counts) --------------------------------------------------------
 
     Private Function CuentaArticulos(ByVal Sql As String, ByVal ParamArray Parametros() As Object) As Integer
-        Using Cmd As New SqlCommand(Sql, Glb_cnnServer())
-            For i = 0 To Parametros.Length - 1 Step 2
-                Cmd.Parameters.AddWithValue(Parametros(i), Parametros(i + 1))
-            Next
-            Return CInt(Cmd.ExecuteScalar())
-        End Using
+        Return CInt(AlmValor(Sql, Nothing, Parametros))
     End Function
 
     Public Function ExisteDivisiones(ByVal Division As Object) As Integer

@@ -58,8 +58,6 @@ Public Module Programa
     End Sub
 
     Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
-        ' A dialog that is shown again (a default instance) is a new one to answer.
-        If Atendida IsNot Nothing AndAlso (Atendida.IsDisposed OrElse Not Atendida.Visible) Then Atendida = Nothing
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Modal OrElse Not f.Visible Then Continue For
             If f.GetType.Name = "MessageBoxForm" Then
