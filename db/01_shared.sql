@@ -36,12 +36,12 @@ CREATE TABLE IF NOT EXISTS alm.Familias (
 CREATE TABLE IF NOT EXISTS Marcas (
     Id_Marca serial PRIMARY KEY,
     Marca citext NOT NULL DEFAULT '',
-    Ver_Articulos integer NOT NULL DEFAULT 0,
-    Ver_Herramienta integer NOT NULL DEFAULT 0,
-    Ver_Maquinaria integer NOT NULL DEFAULT 0,
-    Ver_Vehiculos integer NOT NULL DEFAULT 0,
-    Ver_EqComputo integer NOT NULL DEFAULT 0,
-    Ver_Mobiliario integer NOT NULL DEFAULT 0,
+    Ver_Articulos boolean NOT NULL DEFAULT false,
+    Ver_Herramienta boolean NOT NULL DEFAULT false,
+    Ver_Maquinaria boolean NOT NULL DEFAULT false,
+    Ver_Vehiculos boolean NOT NULL DEFAULT false,
+    Ver_EqComputo boolean NOT NULL DEFAULT false,
+    Ver_Mobiliario boolean NOT NULL DEFAULT false,
     Estatus integer NOT NULL DEFAULT 1,
     Fum timestamp DEFAULT now(),
     Id_Usuario integer NOT NULL DEFAULT 0

@@ -16,6 +16,8 @@ Public Module Settings
     Public PgPassword As String = "calvatix"
     Public Verbose As Boolean = False
     Public DbNames As New Dictionary(Of String, String)(StringComparer.Ordinal)
+    ' per table, view and function (unqualified name): its column names as its own definition in db/ writes them
+    Public ObjNames As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
     Public ReadOnly Schemas As String() = {"alm", "prov", "regrep", "ccp", "srv", "vtas", "logs", "sat", "cli"}
 
     Public ErrorLog As String
@@ -223,16 +225,48 @@ Public Module Program
         Return True
     End Function
 
-    ' identifiers as the db files write them, for result column names
+    ' identifiers as the db files write them, for result column names: per table, view and function (a function's
+    ' RETURNS TABLE list before the rest of its text), and the first spelling anywhere for what none of them names
     Private Sub CollectNames(text As String)
-        Try
-            For Each t In TSqlRewriter.Tokenize(text)
+        For Each st In SplitPgScript(text)
+            Dim toks As List(Of Tok)
+            Try
+                toks = TSqlRewriter.Tokenize(st.Item2)
+            Catch
+                Continue For
+            End Try
+            For Each t In toks
                 If t.Kind = TokKind.Ident AndAlso Not t.Quoted AndAlso t.Text.Any(Function(ch) Char.IsUpper(ch)) Then
                     Dim low = t.Text.ToLowerInvariant()
                     If Not Settings.DbNames.ContainsKey(low) Then Settings.DbNames(low) = t.Text
                 End If
             Next
-        Catch
-        End Try
+            ' CREATE [OR REPLACE] TABLE|VIEW|FUNCTION [IF NOT EXISTS] [schema.]name, ALTER TABLE [IF EXISTS] [ONLY] name
+            If toks.Count < 3 OrElse Not toks(0).IsWord("CREATE", "ALTER") Then Continue For
+            Dim k = 1
+            While k < toks.Count AndAlso toks(k).IsWord("OR", "REPLACE", "MATERIALIZED") : k += 1 : End While
+            If k >= toks.Count OrElse Not toks(k).IsWord("TABLE", "VIEW", "FUNCTION", "PROCEDURE") Then Continue For
+            k += 1
+            While k < toks.Count AndAlso toks(k).IsWord("IF", "NOT", "EXISTS", "ONLY") : k += 1 : End While
+            While k + 2 < toks.Count AndAlso toks(k + 1).Kind = TokKind.Dot : k += 2 : End While
+            If k >= toks.Count OrElse toks(k).Kind <> TokKind.Ident Then Continue For
+            Dim map As Dictionary(Of String, String) = Nothing
+            If Not Settings.ObjNames.TryGetValue(toks(k).Text, map) Then
+                map = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                Settings.ObjNames(toks(k).Text) = map
+            End If
+            For Each kv In TSqlRewriter.NamesOf(toks)
+                If Not map.ContainsKey(kv.Key) Then map(kv.Key) = kv.Value
+            Next
+            Dim r = toks.FindIndex(Function(x) x.IsWord("RETURNS"))
+            If r < 0 OrElse r + 2 >= toks.Count OrElse Not toks(r + 1).IsWord("TABLE") OrElse toks(r + 2).Kind <> TokKind.LParen Then Continue For
+            Dim depth = 0
+            For j = r + 2 To toks.Count - 1
+                If toks(j).Kind = TokKind.LParen Then depth += 1
+                If toks(j).Kind = TokKind.RParen Then depth -= 1
+                If depth = 0 Then Exit For
+                If depth = 1 AndAlso toks(j).Kind = TokKind.Ident AndAlso (toks(j - 1).Kind = TokKind.LParen OrElse toks(j - 1).Kind = TokKind.Comma) Then map(toks(j).Text) = toks(j).Text
+            Next
+        Next
     End Sub
 End Module

@@ -466,7 +466,7 @@ Public Class Session
                     End Function
         Try
             InSavepoint(run)
-        Catch ex As PostgresException When ex.SqlState = "22P02" AndAlso ex.MessageText.EndsWith(": """"")
+        Catch ex As PostgresException When (ex.SqlState = "22P02" OrElse ex.SqlState = "22007") AndAlso ex.MessageText.EndsWith(": """"")
             ' SQL Server takes '' as 0 for a number (1900-01-01 for a date): once more with those values,
             ' first for the parameters, else for the '' literals of the text made parameters
             Dim retried = False
@@ -950,6 +950,9 @@ Public Class Session
         Dim own = (_tranDepth = 0)
         If own Then PgExec("BEGIN") Else _spCounter += 1 : PgExec("SAVEPOINT __p" & _spCounter)
         Dim spName = "__p" & _spCounter
+        ' result columns as the function's own RETURNS TABLE list (else its text) writes them
+        Dim procNames As Dictionary(Of String, String) = Nothing
+        Settings.ObjNames.TryGetValue(pi.Name, procNames)
         Try
             Dim main As ResultSet
             Dim types As New List(Of String)
@@ -960,7 +963,7 @@ Public Class Session
                 Try
                     Using rd = c.ExecuteReader()
                         For i = 0 To rd.FieldCount - 1 : types.Add(rd.GetDataTypeName(i)) : Next
-                        main = ReadSet(rd, Nothing, Nothing)
+                        main = ReadSet(rd, procNames, Nothing)
                     End Using
                 Finally
                     Track(Nothing)
@@ -992,7 +995,7 @@ Public Class Session
             For Each cur In cursors
                 Using c As New NpgsqlCommand("FETCH ALL FROM " & Q(cur), _pg)
                     Using rd = c.ExecuteReader()
-                        result.Add(ReadSet(rd, Nothing, Nothing))
+                        result.Add(ReadSet(rd, procNames, Nothing))
                     End Using
                 End Using
             Next

@@ -302,7 +302,21 @@ Public Class TSqlRewriter
         For i = 1 To toks.Count - 1
             If toks(i).Kind = TokKind.Str AndAlso toks(i - 1).IsWord("AS") Then ps.PlainIdents.Add(toks(i).Text)
         Next
+        ' what the statement does not write (SELECT *): as the tables, views and functions it names define it
+        Dim m As Dictionary(Of String, String) = Nothing
+        For Each t In toks
+            If t.Kind <> TokKind.Ident OrElse Not Settings.ObjNames.TryGetValue(t.Text, m) Then Continue For
+            For Each kv In m
+                If Not ps.Names.ContainsKey(kv.Key) Then ps.Names(kv.Key) = kv.Value
+            Next
+        Next
     End Sub
+
+    Public Shared Function NamesOf(toks As List(Of Tok)) As Dictionary(Of String, String)
+        Dim ps As New PgStatement()
+        CollectNames(toks, ps)
+        Return ps.Names
+    End Function
 
     Public Shared Function Emit(toks As List(Of Tok)) As String
         Dim sb As New StringBuilder()

@@ -167,3 +167,24 @@ CREATE OPERATOR = (LEFTARG = citext, RIGHTARG = numeric, FUNCTION = tsql_txteqnu
 CREATE OPERATOR <> (LEFTARG = citext, RIGHTARG = numeric, FUNCTION = tsql_txtnenum);
 CREATE OPERATOR = (LEFTARG = numeric, RIGHTARG = citext, FUNCTION = tsql_numeqtxt);
 CREATE OPERATOR <> (LEFTARG = numeric, RIGHTARG = citext, FUNCTION = tsql_numnetxt);
+
+-- SQL Server compares strings without their trailing blanks ('A ' = 'a'): citext's comparisons, its sort order and its
+-- hash (in step, for keys, DISTINCT and joins) take the values without them; tsql_citext_* are citext's own functions
+CREATE FUNCTION tsql_citext_eq(citext, citext) RETURNS boolean LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_eq';
+CREATE OR REPLACE FUNCTION citext_eq(citext, citext) RETURNS boolean LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_eq(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_ne(citext, citext) RETURNS boolean LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_ne';
+CREATE OR REPLACE FUNCTION citext_ne(citext, citext) RETURNS boolean LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_ne(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_lt(citext, citext) RETURNS boolean LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_lt';
+CREATE OR REPLACE FUNCTION citext_lt(citext, citext) RETURNS boolean LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_lt(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_le(citext, citext) RETURNS boolean LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_le';
+CREATE OR REPLACE FUNCTION citext_le(citext, citext) RETURNS boolean LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_le(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_gt(citext, citext) RETURNS boolean LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_gt';
+CREATE OR REPLACE FUNCTION citext_gt(citext, citext) RETURNS boolean LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_gt(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_ge(citext, citext) RETURNS boolean LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_ge';
+CREATE OR REPLACE FUNCTION citext_ge(citext, citext) RETURNS boolean LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_ge(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_cmp(citext, citext) RETURNS integer LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_cmp';
+CREATE OR REPLACE FUNCTION citext_cmp(citext, citext) RETURNS integer LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_cmp(rtrim($1::text)::citext, rtrim($2::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_hash(citext) RETURNS integer LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_hash';
+CREATE OR REPLACE FUNCTION citext_hash(citext) RETURNS integer LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_hash(rtrim($1::text)::citext); END $$;
+CREATE FUNCTION tsql_citext_hash_extended(citext, bigint) RETURNS bigint LANGUAGE c IMMUTABLE STRICT PARALLEL SAFE AS '$libdir/citext', 'citext_hash_extended';
+CREATE OR REPLACE FUNCTION citext_hash_extended(citext, bigint) RETURNS bigint LANGUAGE plpgsql IMMUTABLE STRICT PARALLEL SAFE AS $$ BEGIN RETURN tsql_citext_hash_extended(rtrim($1::text)::citext, $2); END $$;

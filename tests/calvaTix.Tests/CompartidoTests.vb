@@ -83,4 +83,136 @@ Public Class CompartidoTests
         End Using
     End Sub
 
+    ' ---------------------------------------------------------------- the stand-in answers as SQL Server (issue 19)
+
+    ''' <summary>
+    ''' Familias, Nuevo, the SAT key search: its SQL takes Coalesce(date, '') as SQL Server does
+    ''' (1900-01-01), lists the key of "soldadura", and the key picked fills the family.
+    ''' </summary>
+    <Fact>
+    Public Sub LaBusquedaDeClaveSatListaYLlenaLaClaveDeLaFamilia()
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Familias"), frmAbcFamilias)
+        Programa.Clic(f, "cmdNuevo")
+        Dim s = Global.calvaTix.My.MyProject.Forms.FrmSelc_ClaveProdServ
+        Programa.Responde()
+        Programa.AlMostrar = Sub(d)
+                                 s.txtFiltro.Text = "soldadura"
+                                 Programa.Clic(s, "cmdRefrescar")
+                                 s.Grid.CurrentCell = s.Grid.Rows(0).Cells(1)
+                                 Programa.Clic(s, "cmdAceptar")
+                             End Sub
+        Programa.Clic(f, "BtnBusca_cClave")
+        Assert.Empty(Programa.Mensajes)
+        Assert.Equal("23271700", f.Txtc_ClaveProdServ.Text)
+        Assert.Equal("Electrodos de soldadura", f.txtDescripcion_SAT.Text)
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Traspasos Recibidos, Recepcionar: the picker of sent transfers sends the receiving branch
+    ''' with a blank after it, which SQL Server's comparison ignores, so a transfer sent from
+    ''' MATRIZ to SALTILLO with pieces to receive is listed. The picker's own loading runs on an
+    ''' instance not shown: shown, Mono enters the row Rows.Add is still adding (issue 20).
+    ''' </summary>
+    <Fact>
+    Public Sub ElSelectorDeTraspasosEnviadosListaLosDeLaSucursalQueRecibe()
+        Programa.Principal()
+        Dim dt As New DataTable
+        dt.Columns.Add("Articulo") : dt.Columns.Add("cantidad", GetType(Decimal))
+        dt.Rows.Add("ALM-001", 1D)
+        Dim Enviado = Conexiones.ALM_SP_Insertar_MovtosInvent({"EAGLE", "MATRIZ", "SALTILLO", Pub_FechayHora_Str(Now, 0), "", "TRAENV", "ENVIO PRUEBA", "", "", "", "", ""}, dt)(0)
+        Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", Enviado))
+        Dim f = CType(Programa.AbreDesdeMenu("Almacén", "Traspasos Recibidos"), FrmTraspasosRecibidos)
+        Programa.Clic(f, "btnRecepcionar")
+        Dim s As New frmSelTraEnv
+        s.Txt_Id_Sucursal_Ori.Text = f.cboOrigen.Text
+        s.Txt_Id_Sucursal_Des.Text = f.cboDestino.Text
+        GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
+        Assert.Contains(Enviado, s.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Movimiento").Value)))
+        s.Dispose()
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Carta Porte, Crear: the location search ("Buscar ubicacion") and the operator tab's search
+    ''' read the result columns by the names that the procedures' result lists spell ("rfc",
+    ''' "RFC"), and the row picked fills the tab.
+    ''' </summary>
+    <Fact>
+    Public Sub LasBusquedasDeUbicacionYOperadorLlenanLaCartaPorte()
+        Dim abc = CType(Programa.AbreDesdeMenu("Carta Porte", "Carta Porte"), frmAbcCartaPorte)
+        Programa.Responde()
+        Programa.Clic(abc, "cmdNuevo")
+        Dim editor = abc.TabCreacion.Controls.OfType(Of frmPrincipalCartaPorte).Single()
+        Dim Busca = Sub(Ubicacion As frmUbicacion, Sucursal As String)
+                        Application.DoEvents()
+                        Ubicacion.rbSucursal.Checked = True
+                        Programa.AlMostrar = Sub(d)
+                                                 Dim m = CType(d, frmModalBusquedaCartaPorte)
+                                                 m.cbFiltro1.SelectedValue = "SUCURSAL"
+                                                 m.cbFiltro2.SelectedValue = "EAGLE"
+                                                 m.txtSugerencia.Text = Sucursal
+                                                 Programa.Clic(m, "btnBuscar")
+                                                 m.dgvBusqueda.Rows(0).Selected = True
+                                                 Programa.Clic(m, "btnAceptar")
+                                             End Sub
+                        Programa.Clic(Ubicacion, "btnBuscarUbicacion")
+                        ' Mono disables the editor while the search is open, so the imported
+                        ' country did not load its states: the country is picked again.
+                        Ubicacion.cbPais.SelectedIndex = 0
+                        Ubicacion.cbPais.SelectedValue = "MEX"
+                    End Sub
+        Dim u = editor.pnlForma.Controls.OfType(Of frmUbicacion).Single()
+        Busca(u, "MATRIZ")
+        Assert.Empty(Programa.Mensajes)
+        Assert.Equal("EEQ010101AB1", u.txtRfc.Text)
+        Assert.Equal("Eagle Equipos SA de CV", u.txtNombre.Text)
+        u.cbEstado.SelectedValue = "NLE"
+        u.cbCodigoPostal.SelectedValue = "64000"
+        editor.btnGuardar.PerformClick()
+        editor.btnDestino.PerformClick()
+        Dim d2 = editor.pnlForma.Controls.OfType(Of frmUbicacion).Single()
+        Busca(d2, "SALTILLO")
+        d2.cbEstado.SelectedValue = "COA"
+        d2.cbCodigoPostal.SelectedValue = "25000"
+        d2.txtHoraLlegadaSalida.Text = "12:00"
+        d2.nupKmRecorridos.Value = 85
+        editor.btnGuardar.PerformClick()
+
+        editor.btnOperador.PerformClick()
+        Application.DoEvents()
+        Dim o = editor.pnlForma.Controls.OfType(Of frmOperador).Single()
+        Programa.Responde()
+        Programa.AlMostrar = Sub(d)
+                                 Dim m = CType(d, frmModalBusquedaCartaPorte)
+                                 m.cbFiltro1.SelectedValue = "EAGLE"
+                                 Programa.Clic(m, "btnBuscar")
+                                 m.dgvBusqueda.Rows(0).Selected = True
+                                 Programa.Clic(m, "btnAceptar")
+                             End Sub
+        Programa.Clic(o, "btnImportarOperador")
+        Assert.Empty(Programa.Mensajes)
+        Assert.Equal("PEGJ800101AB1", o.txtRfcOperador.Text)
+        Assert.Equal("JUAN", o.txtNombreOperador.Text)
+        abc.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Catálogos, Marcas: the "applies to" flags come back as bit (Boolean), so the grid's check
+    ''' boxes show what the database holds (LINCOLN: artículos and maquinaria; CATERPILLAR: only
+    ''' maquinaria).
+    ''' </summary>
+    <Fact>
+    Public Sub ElGridDeMarcasMarcaLasCasillasQueLaBaseTiene()
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Marcas"), FrmMarcas)
+        Programa.Responde()
+        Programa.Clic(f, "CmdRefrescar")
+        Dim Renglon = Function(Marca As String) f.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColMarca").Value) = Marca)
+        Assert.Equal(True, Renglon("LINCOLN").Cells("col_Articulos").Value)
+        Assert.Equal(True, Renglon("LINCOLN").Cells("ColMaquinaria").Value)
+        Assert.Equal(False, Renglon("CATERPILLAR").Cells("col_Articulos").Value)
+        Assert.Equal(True, Renglon("CATERPILLAR").Cells("ColMaquinaria").Value)
+        f.Close()
+    End Sub
+
 End Class
