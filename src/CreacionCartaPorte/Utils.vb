@@ -45,8 +45,9 @@ Namespace CreacionCartaPorte
         End Sub
         Public Function ObtenValorCombobox(ByRef cb As ComboBox) As String
             ' Returns "-01" when the combo is unbound, empty, disabled or has no selection. An
-            ' unbound placeholder therefore always gives "-01".
-            Return If(cb.DataSource IsNot Nothing AndAlso cb.Items.Count > 0 AndAlso cb.Enabled,
+            ' unbound placeholder therefore always gives "-01". Mono disables the whole form while
+            ' a search dialog is open over it: the combo is not disabled by that.
+            Return If(cb.DataSource IsNot Nothing AndAlso cb.Items.Count > 0 AndAlso (cb.Enabled OrElse Not cb.FindForm().Enabled),
                 CType(IIf(String.IsNullOrEmpty(CStr(cb.SelectedValue)), "-01", cb.SelectedValue), String),
                 "-01")
         End Function

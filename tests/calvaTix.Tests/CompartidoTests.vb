@@ -157,24 +157,19 @@ Public Class CompartidoTests
                                                  Programa.Clic(m, "btnAceptar")
                                              End Sub
                         Programa.Clic(Ubicacion, "btnBuscarUbicacion")
-                        ' Mono disables the editor while the search is open, so the imported
-                        ' country did not load its states: the country is picked again.
-                        Ubicacion.cbPais.SelectedIndex = 0
-                        Ubicacion.cbPais.SelectedValue = "MEX"
                     End Sub
         Dim u = editor.pnlForma.Controls.OfType(Of frmUbicacion).Single()
         Busca(u, "MATRIZ")
         Assert.Empty(Programa.Mensajes)
         Assert.Equal("EEQ010101AB1", u.txtRfc.Text)
         Assert.Equal("Eagle Equipos SA de CV", u.txtNombre.Text)
-        u.cbEstado.SelectedValue = "NLE"
-        u.cbCodigoPostal.SelectedValue = "64000"
+        ' The imported address fills its lists (Mono disables the editor while the search is open).
+        Assert.Equal("NLE", u.cbEstado.SelectedValue)
+        Assert.Equal("64000", u.cbCodigoPostal.SelectedValue)
         editor.btnGuardar.PerformClick()
         editor.btnDestino.PerformClick()
         Dim d2 = editor.pnlForma.Controls.OfType(Of frmUbicacion).Single()
         Busca(d2, "SALTILLO")
-        d2.cbEstado.SelectedValue = "COA"
-        d2.cbCodigoPostal.SelectedValue = "25000"
         d2.txtHoraLlegadaSalida.Text = "12:00"
         d2.nupKmRecorridos.Value = 85
         editor.btnGuardar.PerformClick()
