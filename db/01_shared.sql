@@ -164,10 +164,10 @@ INSERT INTO alm.Familias (Division, Depto, Familia, Nombre, c_ClaveProdServ) VAL
  ('01', '01', '01-01-01', 'FILTROS', '40161500'),
  ('02', '02', '02-02-01', 'ELECTRODOS', '23271700') ON CONFLICT DO NOTHING;
 INSERT INTO Marcas (Marca, Ver_Articulos, Ver_Maquinaria) VALUES ('LINCOLN', 1, 1), ('EAGLE', 1, 0), ('CATERPILLAR', 0, 1);
-INSERT INTO alm.Articulos (Articulo, Id_Empresa, Nombre, Codigo, Division, Depto, Familia, Marca, UnidadVta, c_ClaveUnidad, Estatus) VALUES
- ('000001', 'EAGLE', 'FILTRO DE ACEITE 15W', 1, '01', '01', '01-01-01', 2, 'PZA', 'H87', 'ACTIVO'),
- ('000002', 'EAGLE', 'ELECTRODO 6013 1/8', 2, '02', '02', '02-02-01', 1, 'KG', 'KGM', 'ACTIVO'),
- ('000003', 'EAGLE', 'FILTRO DE AIRE (BAJA)', 3, '01', '01', '01-01-01', 2, 'PZA', 'H87', 'BAJA') ON CONFLICT DO NOTHING;
+INSERT INTO alm.Articulos (Articulo, Id_Empresa, Nombre, Codigo, Division, Depto, Familia, Marca, UnidadVta, c_ClaveUnidad, Estatus, codbarra_a1) VALUES
+ ('000001', 'EAGLE', 'FILTRO DE ACEITE 15W', 1, '01', '01', '01-01-01', 2, 'PZA', 'H87', 'ACTIVO', '000001'),
+ ('000002', 'EAGLE', 'ELECTRODO 6013 1/8', 2, '02', '02', '02-02-01', 1, 'KG', 'KGM', 'ACTIVO', '000002'),
+ ('000003', 'EAGLE', 'FILTRO DE AIRE (BAJA)', 3, '01', '01', '01-01-01', 2, 'PZA', 'H87', 'BAJA', '000003') ON CONFLICT DO NOTHING;
 INSERT INTO Proveedores (Id_Empresa, Proveedor, Nombre, Rfc, Domicilio, Estatus) VALUES
  ('EAGLE', '100', 'Aceros del Norte SA de CV', 'ANO900101AA1', 'Av. Acero 5, Monterrey', 'NORMAL'),
  ('EAGLE', '200', 'Refacciones Baja SA', 'RBA910101BB2', 'Calle 2, Saltillo', 'SUSPENDIDO') ON CONFLICT DO NOTHING;

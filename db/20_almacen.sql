@@ -282,7 +282,7 @@ ON CONFLICT DO NOTHING;
 INSERT INTO alm.Articulos (Id_Empresa, Articulo, Nombre)
 SELECT 'EAGLE', A.Articulo, A.Nombre FROM (VALUES ('ALM-001', 'TORNILLO HEXAGONAL 1/2'), ('ALM-002', 'TUERCA 1/2'), ('ALM-003', 'RONDANA PLANA 1/2')) AS A(Articulo, Nombre)
 WHERE NOT EXISTS (SELECT 1 FROM alm.Articulos X WHERE X.Id_Empresa = 'EAGLE' AND X.Articulo = A.Articulo);
-UPDATE alm.Articulos SET UnidadVta = 'PZA', Division = 'FERRETERIA', Depto = 'TORNILLERIA', Familia = 'SUJETADORES', Costo = 10, Iva = 16
+UPDATE alm.Articulos SET UnidadVta = 'PZA', Division = 'FERRETERIA', Depto = 'TORNILLERIA', Familia = 'SUJETADORES', Costo = 10, Iva = 16, codbarra_a1 = Articulo
 WHERE Id_Empresa = 'EAGLE' AND Articulo IN ('ALM-001', 'ALM-002', 'ALM-003');
 
 INSERT INTO Existencias (Id_Empresa, Tienda, Articulo, Existencia, CostoProm) VALUES

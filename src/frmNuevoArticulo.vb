@@ -288,6 +288,8 @@ Err_InsertaXmlArticuloOri:
         CargaDivisiones(CmbDivision, False)
         CargaUbicacionesAlmacen(CmbUbicacion, False)
         CmbEstatus.Text = "ACTIVO"
+        CargaDepartamentos(CmbDepartamento, "", False)
+        CargaMarcas(CmbMarca, "ARTICULOS", False)
         CargaFamilias(CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
         pubCargaUnidadesVenta(CmbUnidadUso, False)
         CargaUbicacionesAlmacen(CmbUbicacion, True)
@@ -295,6 +297,10 @@ Err_InsertaXmlArticuloOri:
         TxtArticulo.Text = String.Format("{0:000000}", SiguienteArticulo(Nothing))
         TxtArticulo.Focus()
         Text = My.Application.Info.ProductName & " ( Nuevo Articulo )"
+    End Sub
+
+    Private Sub TxtArticulo_TextChanged(sender As Object, e As EventArgs) Handles TxtArticulo.TextChanged
+        txtCodigoBarra.Text = TxtArticulo.Text
     End Sub
 
     Private Sub TxtArticulo_LostFocus(sender As Object, e As EventArgs) Handles TxtArticulo.LostFocus

@@ -81,6 +81,35 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
+    Public Sub DosArticulosRapidosSeRegistranYSeListan()
+        ' The user types the name and the consecutive (the code's number), picks department,
+        ' division and family, registers, answers Yes for another, then No.
+        Dim Codigos As New List(Of String)
+        Programa.Responde("Yes", "No")
+        Programa.AlMostrar = Sub(d)
+                                 Dim q = CType(d, frmNuevoArticulo)
+                                 For Each Nombre In {"TORNILLO RAPIDO", "TUERCA RAPIDA"}
+                                     Codigos.Add(q.TxtArticulo.Text)
+                                     q.TxtNombreArticulo.Text = Nombre
+                                     q.TxtCodigo.Text = CStr(CInt(q.TxtArticulo.Text))
+                                     q.CmbDepartamento.SelectedValue = "01"
+                                     q.CmbDivision.SelectedValue = "01"
+                                     Pierde(q, "CmbDivision")
+                                     q.CmbFamilia.SelectedValue = "01-01-01"
+                                     Programa.Clic(q, "CmdAceptar")
+                                 Next
+                                 If q.Visible Then q.Close()
+                             End Sub
+        Programa.AbreDesdeMenu("Catálogos", "Nuevo Articulo Rapido")
+        Assert.Equal(2, Programa.Mensajes.Where(Function(x) x.Contains("Se Registro Correctamente")).Count)
+        Assert.Equal(Codigos(1), CStr(Programa.Valor("SELECT codbarra_a1 FROM alm.Articulos WHERE Articulo = @p0", Codigos(1))))
+        Dim f = Articulos()
+        Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigos(0))
+        Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigos(1))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub UnArticuloSeModificaYSeDaDeBaja()
         Dim f = Articulos()
         Dim Codigo = "000001"
