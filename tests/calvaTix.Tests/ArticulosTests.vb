@@ -111,8 +111,10 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub UnArticuloSeModificaYSeDaDeBaja()
-        Dim f = Articulos()
         Dim Codigo = "000001"
+        ' A run before left it INACTIVO, out of the list.
+        Programa.Valor("UPDATE alm.Articulos SET Estatus = 'ACTIVO' WHERE Articulo = @p0", Codigo)
+        Dim f = Articulos()
 
         ' Modify: the frontier VAT is saved from its own box, the user id is the user's.
         Elige(f.Grid, Codigo)
