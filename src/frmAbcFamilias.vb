@@ -279,7 +279,7 @@ L0:
         Sql = Sql & " (Select CoalEsce(Count(*),0) From alm.Articulos    "
         Sql = Sql & " Where Familia  = Fam.Familia) As Articulos, Coalesce(Fam.IdUsuario,'') As IdUsuario ,"
         Sql = Sql & " Coalesce(fam.c_ClaveProdServ,'') as c_ClaveProdServ, Coalesce((Select a.Descripcion From sat.c_ClaveProdServ a Where a.c_ClaveProdServ = Fam.c_ClaveProdServ ),'') as  DescripcionSAT,"
-        Sql = Sql & " Coalesce(Fam.Fum,GetDate()) As Fum"
+        Sql = Sql & " Coalesce(Fam.Fum,GetDate()) As Fum, Coalesce(Fam.Id_CuentaCtb,'') As Id_CuentaCtb"
         Sql = Sql & " From alm.Familias Fam      "
         ' Rows with an empty Familia never reach the grid or the report.
         Sql = Sql & " Where FAM.FAMILIA <>'' "

@@ -166,6 +166,18 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
+    Public Sub ElReporteDeFamiliasLlevaLaCuentaContable()
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Familias"), frmAbcFamilias)
+        Programa.Responde("Yes")
+        Programa.Clic(f, "BtnReporte")
+        Dim Dt = CType(GetType(frmAbcFamilias).GetField("dtFamilias", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DataTable)
+        Assert.Equal("INVENTARIO REFACCIONES", Dt.Select("Familia = '01-01-01'").Single()("NombreCuentaCtb"))
+        Assert.Contains(Application.OpenForms.OfType(Of FrmReporte), Function(r) r.Text.Contains("Familias"))
+        For Each r As FrmReporte In Application.OpenForms.OfType(Of FrmReporte).ToList : r.Close() : Next
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub UnArticuloSinInventarioTomaElCodigoTAC()
         Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Articulos sin Inventario"), frmArticulosSinInv)
         Dim Siguiente = CInt(Programa.Valor("SELECT COALESCE(MAX(Codigo), 0) + 1 FROM ArticulosSinInv WHERE Id_Empresa = 'EAGLE'"))
