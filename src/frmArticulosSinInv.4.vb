@@ -65,7 +65,7 @@ Partial Public Class frmArticulosSinInv
         ' The timestamp is sent as text in year/month/day 24-hour form, so the server converts it
         ' rather than receiving a typed datetime.
         objcmm.Parameters.AddWithValue("@Fum", Format(Now, "yyyy/MM/dd HH:mm:ss"))
-        objcmm.Parameters.AddWithValue("@Id_usuario", Trim(TxtCodigo.Text))
+        objcmm.Parameters.AddWithValue("@Id_usuario", Glb_Usuario)
         ' The parameter is typed as Image explicitly so that DBNull still goes out as an image
         ' value, which clears any stored picture instead of keeping the old one.
         If IsNothing(aImagen) Then

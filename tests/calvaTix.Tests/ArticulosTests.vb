@@ -195,6 +195,13 @@ Public Class ArticulosTests
         f.TxtId_Maquinaria_R.Text = "1"
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal("ESCOBILLA PRUEBA", CStr(Programa.Valor("SELECT Nombre FROM ArticulosSinInv WHERE Articulo = @p0 AND Id_Empresa = 'EAGLE'", Codigo)))
+
+        ' Modify: the user who changed it is the session's.
+        Elige(f.Grid, Codigo)
+        Programa.Clic(f, "cmdModificar")
+        f.txtComentarios.Text = "REVISADO"
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM ArticulosSinInv WHERE Articulo = @p0 AND Comentarios = 'REVISADO'", Codigo)))
         f.Close()
     End Sub
 
