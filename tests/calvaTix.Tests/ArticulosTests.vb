@@ -81,9 +81,40 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
-    Public Sub UnArticuloSeModificaYSeDaDeBaja()
+    Public Sub DosArticulosRapidosSeRegistranYSeListan()
+        ' The user types the name and the consecutive (the code's number), picks department,
+        ' division and family, registers, answers Yes for another, then No.
+        Dim Codigos As New List(Of String)
+        Programa.Responde("Yes", "No")
+        Programa.AlMostrar = Sub(d)
+                                 Dim q = CType(d, frmNuevoArticulo)
+                                 For Each Nombre In {"TORNILLO RAPIDO", "TUERCA RAPIDA"}
+                                     Codigos.Add(q.TxtArticulo.Text)
+                                     q.TxtNombreArticulo.Text = Nombre
+                                     q.TxtCodigo.Text = CStr(CInt(q.TxtArticulo.Text))
+                                     q.CmbDepartamento.SelectedValue = "01"
+                                     q.CmbDivision.SelectedValue = "01"
+                                     Pierde(q, "CmbDivision")
+                                     q.CmbFamilia.SelectedValue = "01-01-01"
+                                     Programa.Clic(q, "CmdAceptar")
+                                 Next
+                                 If q.Visible Then q.Close()
+                             End Sub
+        Programa.AbreDesdeMenu("Catálogos", "Nuevo Articulo Rapido")
+        Assert.Equal(2, Programa.Mensajes.Where(Function(x) x.Contains("Se Registro Correctamente")).Count)
+        Assert.Equal(Codigos(1), CStr(Programa.Valor("SELECT codbarra_a1 FROM alm.Articulos WHERE Articulo = @p0", Codigos(1))))
         Dim f = Articulos()
+        Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigos(0))
+        Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigos(1))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub UnArticuloSeModificaYSeDaDeBaja()
         Dim Codigo = "000001"
+        ' A run before left it INACTIVO, out of the list.
+        Programa.Valor("UPDATE alm.Articulos SET Estatus = 'ACTIVO' WHERE Articulo = @p0", Codigo)
+        Dim f = Articulos()
 
         ' Modify: the frontier VAT is saved from its own box, the user id is the user's.
         Elige(f.Grid, Codigo)
@@ -135,6 +166,18 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
+    Public Sub ElReporteDeFamiliasLlevaLaCuentaContable()
+        Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Familias"), frmAbcFamilias)
+        Programa.Responde("Yes")
+        Programa.Clic(f, "BtnReporte")
+        Dim Dt = CType(GetType(frmAbcFamilias).GetField("dtFamilias", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DataTable)
+        Assert.Equal("INVENTARIO REFACCIONES", Dt.Select("Familia = '01-01-01'").Single()("NombreCuentaCtb"))
+        Assert.Contains(Application.OpenForms.OfType(Of FrmReporte), Function(r) r.Text.Contains("Familias"))
+        For Each r As FrmReporte In Application.OpenForms.OfType(Of FrmReporte).ToList : r.Close() : Next
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub UnArticuloSinInventarioTomaElCodigoTAC()
         Dim f = CType(Programa.AbreDesdeMenu("Catálogos", "Articulos sin Inventario"), frmArticulosSinInv)
         Dim Siguiente = CInt(Programa.Valor("SELECT COALESCE(MAX(Codigo), 0) + 1 FROM ArticulosSinInv WHERE Id_Empresa = 'EAGLE'"))
@@ -152,6 +195,13 @@ Public Class ArticulosTests
         f.TxtId_Maquinaria_R.Text = "1"
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal("ESCOBILLA PRUEBA", CStr(Programa.Valor("SELECT Nombre FROM ArticulosSinInv WHERE Articulo = @p0 AND Id_Empresa = 'EAGLE'", Codigo)))
+
+        ' Modify: the user who changed it is the session's.
+        Elige(f.Grid, Codigo)
+        Programa.Clic(f, "cmdModificar")
+        f.txtComentarios.Text = "REVISADO"
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM ArticulosSinInv WHERE Articulo = @p0 AND Comentarios = 'REVISADO'", Codigo)))
         f.Close()
     End Sub
 
