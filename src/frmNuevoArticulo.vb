@@ -353,6 +353,6 @@ Err_InsertaXmlArticuloOri:
         frmNuevaMarca.txtTipo.Text = "ARTICULOS"
         frmNuevaMarca.ShowDialog()
         CargaMarcas(CmbMarca, "ARTICULOS", False)
-        CmbFamilia.Text = Trim(aMarca)
+        CmbMarca.Text = Trim(aMarca)
     End Sub
 End Class
