@@ -320,7 +320,7 @@ BEGIN
         fechaLlegada = current_date, fechaHoraRetornoReal = now(), usuario = COALESCE(parcadusuario, ''), fum = now()
     WHERE S.idSalida = parintidsalida;
     UPDATE regrep.SalidasFacturas F SET estatus = 'ENTREGADA', fum = now() WHERE F.idSalida = parintidsalida AND F.estatus = 'PROGRAMADA';
-    UPDATE facturas F SET Estatus_Reparto = 'ENTREGADA', Fecha_Entrega = now()
+    UPDATE facturas F SET Estatus_Reparto = 'ENTREGADA', iCliente = 1, Fecha_Entrega = now()
     WHERE F.Movimiento IN (SELECT X.idMovimiento FROM regrep.SalidasFacturas X WHERE X.idSalida = parintidsalida AND X.estatus = 'ENTREGADA');
     UPDATE facturas F SET Estatus_Reparto = 'PROCESO'
     WHERE F.Movimiento IN (SELECT X.idMovimiento FROM regrep.SalidasFacturas X WHERE X.idSalida = parintidsalida AND X.estatus = 'IMPOSIBLE');

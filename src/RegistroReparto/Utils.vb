@@ -40,7 +40,9 @@ Namespace RegistroReparto
         End Sub
 
         Public Sub ReadOnlyGrid(ByRef dgv As DataGridView, ByVal soloLectura As Boolean)
-            ' Column by column, so that a caller can reopen one column afterwards.
+            ' Column by column, so that a caller can reopen one column afterwards: the grid as a
+            ' whole (read-only in the search dialog's designer) would keep every column shut.
+            dgv.ReadOnly = False
             For Each c As DataGridViewColumn In dgv.Columns
                 c.ReadOnly = soloLectura
             Next

@@ -32,6 +32,18 @@ Public Class RepartoEntregasTests
         Throw New Exception("No hay renglón " & columna & "=" & valor.ToString)
     End Sub
 
+    ''' <summary>The user's click (CellContentClick) or double click (CellDoubleClick) on a grid's cell.</summary>
+    Private Shared Sub EnCelda(ByVal dgv As DataGridView, ByVal evento As String, ByVal fila As Integer, ByVal columna As Integer)
+        dgv.CurrentCell = dgv.Rows(fila).Cells(columna)
+        GetType(DataGridView).GetMethod("On" & evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                                        {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(dgv, {New DataGridViewCellEventArgs(columna, fila)})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Fila(ByVal dgv As DataGridView, ByVal columna As String, ByVal valor As String) As Integer
+        Return dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) Trim(CStr(r.Cells(columna).Value)) = valor).Index
+    End Function
+
     Private Shared Sub Espera()
         For i = 1 To 5
             Application.DoEvents()
@@ -45,7 +57,7 @@ Public Class RepartoEntregasTests
         Programa.Valor("DELETE FROM regrep.SolicitudFacturas")
         Programa.Valor("DELETE FROM regrep.SolicitudesOptimizacion")
         Programa.Valor("DELETE FROM regrep.SalidasFacturas WHERE idMovimiento LIKE 'RE%'")
-        Programa.Valor("UPDATE facturas SET Estatus_Reparto = 'PROCESO' WHERE Movimiento LIKE 'RE%'")
+        Programa.Valor("UPDATE facturas SET Estatus_Reparto = 'PROCESO', iCliente = 0, Fecha_Entrega = NULL WHERE Movimiento LIKE 'RE%'")
     End Sub
 
     ''' <summary>Opens the trips window on a new manual trip and saves its header.</summary>
@@ -91,10 +103,13 @@ Public Class RepartoEntregasTests
                               b.cbFiltro1.SelectedValue = "EAGLE"
                               b.cbFiltro2.SelectedValue = "MATRIZ"
                               b.btnBuscar.PerformClick()
-                              For Each r As DataGridViewRow In b.Grid.Rows
-                                  If {"RE0001", "RE0002"}.Contains(r.Cells(1).Value.ToString) Then r.Cells(0).Value = True
-                              Next
+                              ' Ticked with the mouse, as the user does: the grid must let column 0 be ticked.
+                              EnCelda(b.Grid, "CellContentClick", Fila(b.Grid, "movimiento", "RE0001"), 0)
+                              EnCelda(b.Grid, "CellContentClick", Fila(b.Grid, "movimiento", "RE0002"), 0)
+                              ' The click on Aceptar takes the focus from the grid, which keeps the last tick.
+                              b.btnAceptar.Select()
                               b.btnAceptar.PerformClick()
+                              If b.Visible Then b.Close()
                           End Sub
         Dim nueva = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
         nueva.btnAnadirFactura.PerformClick()
@@ -118,6 +133,22 @@ Public Class RepartoEntregasTests
         Assert.Equal(1085D, CDec(Programa.Valor("SELECT kmFinal FROM regrep.Salidas WHERE idSalida = @p0", id)))
         Assert.Equal("ENTREGADA", Programa.Valor("SELECT Estatus_Reparto FROM facturas WHERE Movimiento = 'RE0002'").ToString)
         Assert.Equal(2, detalle.dgvFacturas.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells("estatus").Value.ToString = "ENTREGADA"))
+
+        ' The delivery period report counts them delivered to the customer, on the day of the return.
+        Dim reporte = CType(Programa.AbreDesdeMenu("Reparto", "Reporte de Periodos de Entrega"), frmReportePeriodosEntrega)
+        reporte.ChkRegiones.Checked = True
+        reporte.ChkZonas.Checked = True
+        reporte.ChkSucursales.Checked = True
+        reporte.dtFechaInicio.Value = Date.Today.AddDays(-1)
+        reporte.dtFechaFin.Value = Date.Today
+        Programa.Clic(reporte, "btnBuscar")
+        EnCelda(reporte.dgvZonas, "CellDoubleClick", Fila(reporte.dgvZonas, "DgvZonasIdZona", "Z1"), 0)
+        EnCelda(reporte.dgvSucursales, "CellDoubleClick", Fila(reporte.dgvSucursales, "DgvSucursalesIdSucursal", "MATRIZ"), 0)
+        For Each m In {"RE0001", "RE0002"}
+            Dim r = reporte.dgvHistoricoSucursal.Rows(Fila(reporte.dgvHistoricoSucursal, "DgvDetalleSucMovimiento", m))
+            Assert.Equal("ENTREGADA", r.Cells("DgvDetalleSucEstado").Value.ToString)
+            Assert.Equal(Date.Today, CDate(r.Cells("DgvDetalleSucFechaLlegada").Value).Date)
+        Next
     End Sub
 
     <Fact>
