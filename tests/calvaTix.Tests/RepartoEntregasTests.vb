@@ -51,13 +51,13 @@ Public Class RepartoEntregasTests
         Next
     End Sub
 
-    ''' <summary>The seed's invoices RE0001-RE0004 back to waiting, on no trip or request.</summary>
+    ''' <summary>The seed's invoices RE0001-RE0004 back to waiting, on no trip, request or delivery order (the orders' test takes pending invoices too).</summary>
     Private Shared Sub Reinicia()
         Programa.Valor("DELETE FROM regrep.SolicitudRutas")
         Programa.Valor("DELETE FROM regrep.SolicitudFacturas")
         Programa.Valor("DELETE FROM regrep.SolicitudesOptimizacion")
         Programa.Valor("DELETE FROM regrep.SalidasFacturas WHERE idMovimiento LIKE 'RE%'")
-        Programa.Valor("UPDATE facturas SET Estatus_Reparto = 'PROCESO', iCliente = 0, Fecha_Entrega = NULL WHERE Movimiento LIKE 'RE%'")
+        Programa.Valor("UPDATE facturas SET Estatus_Reparto = 'PROCESO', iCliente = 0, Fecha_Entrega = NULL, OrdenReparto = NULL, iReparto = 0 WHERE Movimiento LIKE 'RE%'")
     End Sub
 
     ''' <summary>Opens the trips window on a new manual trip and saves its header.</summary>
