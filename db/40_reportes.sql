@@ -231,23 +231,24 @@ CREATE TABLE IF NOT EXISTS MovtosSinInvDet (
     Salida numeric(18,4) NOT NULL DEFAULT 0
 );
 
--- Tanker receipts: weighings, API gravity, litres and a photo.
+-- Tanker receipts: weighings, API gravity, litres and a photo. The numbers are money, which takes the
+-- form's text with thousands separators ("35,000.00").
 CREATE TABLE IF NOT EXISTS BitacoraPipas (
     Id_Bitacora integer PRIMARY KEY,
     Id_Empresa citext NOT NULL DEFAULT '',
     Fecha timestamp,
     Articulo citext NOT NULL DEFAULT '',
     Descripcion citext NOT NULL DEFAULT '',
-    LtsFactura numeric(18,4) DEFAULT 0,
-    Pesada1 numeric(18,4) DEFAULT 0,
-    Pesada2 numeric(18,4) DEFAULT 0,
-    PesadoNeto numeric(18,4) DEFAULT 0,
-    GradosApi numeric(18,4) DEFAULT 0,
-    Gravedad numeric(18,4) DEFAULT 0,
-    LtsCalculados numeric(18,4) DEFAULT 0,
-    LtsFisicos numeric(18,4) DEFAULT 0,
-    DifCalvsFac numeric(18,4) DEFAULT 0,
-    DifCalvsFis numeric(18,4) DEFAULT 0,
+    LtsFactura tsql_money DEFAULT 0,
+    Pesada1 tsql_money DEFAULT 0,
+    Pesada2 tsql_money DEFAULT 0,
+    PesadoNeto tsql_money DEFAULT 0,
+    GradosApi tsql_money DEFAULT 0,
+    Gravedad tsql_money DEFAULT 0,
+    LtsCalculados tsql_money DEFAULT 0,
+    LtsFisicos tsql_money DEFAULT 0,
+    DifCalvsFac tsql_money DEFAULT 0,
+    DifCalvsFis tsql_money DEFAULT 0,
     Imagen bytea,
     RecPed citext NOT NULL DEFAULT '',
     Transporte citext NOT NULL DEFAULT '',

@@ -1,6 +1,6 @@
 Public Class FrmSelImagen
     Private Sub FrmSelImagen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        pBox.Image = ByteArrayToImage(selImagen)
+        pBox.Image = selImagen
         ' StretchImage fills the borderless form and does not keep the aspect ratio.
         pBox.SizeMode = PictureBoxSizeMode.StretchImage
     End Sub

@@ -21,7 +21,7 @@ Partial Public Module NetVariables
     Public BtnCancelar As Boolean
 
     ' Picker results.
-    Public selImagen As Byte()
+    Public selImagen As Image
     Public iId_MaquinariaSel As Integer
     Public sMarca As String = ""
     Public sModelo As String = ""

@@ -466,8 +466,9 @@ Public Class Session
                     End Function
         Try
             InSavepoint(run)
-        Catch ex As PostgresException When ex.SqlState = "22P02" AndAlso ex.MessageText.EndsWith(": """"")
-            ' SQL Server takes '' as 0 for a number (1900-01-01 for a date): once more with those values,
+        Catch ex As PostgresException When ex.SqlState = "22P02" AndAlso (ex.MessageText.EndsWith(": """"") OrElse ex.MessageText.Contains("type numeric:"))
+            ' SQL Server takes '' as 0 for a number (1900-01-01 for a date), and text such as '35,000.00' into money:
+            ' once more with those values,
             ' first for the parameters, else for the '' literals of the text made parameters
             Dim retried = False
             If EmptyToZero(st, args, ovr) Then
@@ -526,11 +527,12 @@ Public Class Session
         Return res
     End Function
 
-    ' Empty strings sent for parameters that PostgreSQL takes as numbers or dates: the values SQL Server converts them to.
+    ' Empty strings sent for parameters that PostgreSQL takes as numbers or dates, and text with thousands separators
+    ' for money (tsql_money): the values SQL Server converts them to.
     Private Function EmptyToZero(st As PgStatement, args As List(Of RpcParam), ovr As Dictionary(Of String, String)) As Boolean
         If ovr.Count > 0 Then Return False
         Dim prms = ParamsFor(st, args, Nothing)
-        If Not prms.Any(Function(x) x.NpgsqlDbType = NpgsqlDbType.Unknown AndAlso TypeOf x.Value Is String AndAlso CStr(x.Value).Trim() = "") Then Return False
+        If Not prms.Any(Function(x) x.NpgsqlDbType = NpgsqlDbType.Unknown AndAlso TypeOf x.Value Is String AndAlso (CStr(x.Value).Trim() = "" OrElse CStr(x.Value).Contains(","))) Then Return False
         Dim decl = prms.Select(Function(x) PgTypeName(x.NpgsqlDbType)).ToList()
         Dim types As String() = Nothing
         Try
@@ -544,6 +546,11 @@ Public Class Session
         End Try
         For k = 0 To prms.Count - 1
             Dim p = prms(k)
+            Dim m As Decimal
+            If types(k) = "tsql_money" AndAlso p.NpgsqlDbType = NpgsqlDbType.Unknown AndAlso TypeOf p.Value Is String AndAlso
+               (CStr(p.Value).Trim() = "" OrElse Decimal.TryParse(CStr(p.Value), NumberStyles.Number, CultureInfo.InvariantCulture, m)) Then
+                ovr(st.ParamNames(k)) = m.ToString(CultureInfo.InvariantCulture) : Continue For
+            End If
             If p.NpgsqlDbType <> NpgsqlDbType.Unknown OrElse Not TypeOf p.Value Is String OrElse CStr(p.Value).Trim() <> "" Then Continue For
             Select Case types(k)
                 Case "integer", "smallint", "bigint", "double precision", "real", "boolean" : ovr(st.ParamNames(k)) = "0"

@@ -158,6 +158,9 @@ BEGIN
   RETURN v;
 END $$;
 
+-- money: SQL Server's 4 decimals; the stand-in takes text such as '35,000.00' (and '' as 0) into it as SQL Server does
+CREATE DOMAIN tsql_money AS numeric(19,4);
+
 -- a text column compared with a number: SQL Server converts the text to the number
 CREATE FUNCTION tsql_txteqnum(citext, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT trim($1::text)::numeric = $2 $$;
 CREATE FUNCTION tsql_txtnenum(citext, numeric) RETURNS boolean LANGUAGE sql IMMUTABLE STRICT AS $$ SELECT trim($1::text)::numeric <> $2 $$;

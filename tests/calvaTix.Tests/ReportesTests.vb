@@ -160,11 +160,25 @@ Public Class ReportesTests
         Ctl(Of TextBox)(f, "TxtArticulo").Text = "900001"
         Ctl(Of TextBox)(f, "txtRecPed").Text = "RPK0000002"
         Ctl(Of PictureBox)(f, "pictureBox1").Image = New Drawing.Bitmap(8, 8)
+        ' The boxes' text as the form formats it, thousands separators included.
+        Ctl(Of TextBox)(f, "txtLtsFactura").Text = "35,000.00"
+        Ctl(Of TextBox)(f, "txtLtsCalculados").Text = "33,500.00"
+        Ctl(Of TextBox)(f, "txtDifCalcvdFact").Text = "-1,500.000"
         Programa.Responde()
         Clic(f, "CmdAceptar")
         Dim id = CInt(Programa.Valor("SELECT MAX(Id_Bitacora) FROM BitacoraPipas WHERE RecPed = 'RPK0000002' AND Imagen IS NOT NULL AND Estatus = 1"))
+        Assert.Equal(-1500D, CDec(Programa.Valor("SELECT DifCalvsFac FROM BitacoraPipas WHERE Id_Bitacora = @p0 AND LtsFactura = 35000", id)))
         Dim g = Ctl(Of DataGridView)(f, "Grid")
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = id)
+        ' Ver Foto opens the photo in FrmSelImagen.
+        g.CurrentCell = g.Rows(fila).Cells("ColVerFoto")
+        Dim Foto As Drawing.Image = Nothing
+        Programa.AlMostrar = Sub(m)
+                                 Foto = Ctl(Of PictureBox)(m, "pBox").Image
+                                 m.Close()
+                             End Sub
+        Llama(f, "Grid_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("ColVerFoto").Index, fila))
+        Assert.Equal(8, Foto.Width)
         g.CurrentCell = g.Rows(fila).Cells(0)
         ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
         Programa.Responde("Yes")
@@ -176,6 +190,29 @@ Public Class ReportesTests
         Clic(f, "CmdEliminar")
         Programa.AlMostrar = Nothing
         Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BitacoraDePipasSeModificaConSusCantidades()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f = Abre("Reportes", "Bitácora de pipas")
+        Clic(f, "CmdRefrescar")
+        Dim g = Ctl(Of DataGridView)(f, "Grid")
+        g.CurrentCell = g.Rows(Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = 1)).Cells(0)
+        Programa.Responde()
+        Programa.AlMostrar = Sub(m)
+                                 Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
+                                 Ctl(Of TextBox)(m, "txtPassword").Text = "super"
+                                 Clic(m, "cmdAceptar")
+                             End Sub
+        Clic(f, "CmdModificar")
+        Programa.AlMostrar = Nothing
+        ' The record comes back as "30,000.00"; the physical litres are typed anew.
+        Ctl(Of TextBox)(f, "txtLtosFisicos").Text = "29,950.50"
+        Programa.Responde("Yes")
+        Clic(f, "CmdAceptar")
+        Assert.Equal({30000D, 29950.5D}, {CDec(Programa.Valor("SELECT LtsFactura FROM BitacoraPipas WHERE Id_Bitacora = 1")), CDec(Programa.Valor("SELECT LtsFisicos FROM BitacoraPipas WHERE Id_Bitacora = 1"))})
         f.Close()
     End Sub
 
