@@ -435,11 +435,14 @@ BEGIN
     IF v_fecha IS NULL THEN
         iError := 1; msg := 'No existe el movimiento ' || movimiento; RETURN;
     END IF;
-    FOR art IN SELECT DISTINCT D.Articulo FROM MovtosInventDet D WHERE D.Movimiento = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.movimiento LOOP
+    -- each article of the movement in the branch, or in every branch it moves in (TODAS)
+    FOR art IN SELECT DISTINCT D.Articulo, S.Id_Sucursal FROM MovtosInventDet D INNER JOIN MovtosInventDet S ON S.Articulo = D.Articulo AND S.Id_Empresa = v_emp
+               WHERE D.Movimiento = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.movimiento
+                 AND (S.Id_Sucursal = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal OR ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal IN ('TODAS', 'TODOS')) LOOP
         v_exist := 0; v_cto := 0;
         FOR r IN SELECT D.Movimiento, D.Renglon, COALESCE(D.Entrada, 0) AS Entrada, COALESCE(D.Salida, 0) AS Salida, COALESCE(D.CostoNeto, 0) AS CostoNeto, M.Fecha
                  FROM MovtosInvent M INNER JOIN MovtosInventDet D ON D.Movimiento = M.Movimiento AND D.Id_Empresa = M.Id_Empresa
-                 WHERE M.Id_Empresa = v_emp AND D.Id_Sucursal = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal
+                 WHERE M.Id_Empresa = v_emp AND D.Id_Sucursal = art.Id_Sucursal
                    AND D.Articulo = art.Articulo AND M.Estatus = 'Actualizad'
                  ORDER BY M.Fecha, M.Movimiento, D.Renglon LOOP
             IF r.Entrada > 0 AND v_exist + r.Entrada <> 0 THEN

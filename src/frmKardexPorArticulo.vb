@@ -130,7 +130,9 @@ L0:
         cmd.Parameters.AddWithValue("@Id_Empresa", Trim(Glb_Id_Empresa))
         cmd.Parameters.AddWithValue("@Id_Sucursal", Cbo_Id_Sucursal.Text.Trim)
         cmd.Parameters.AddWithValue("@Articulo", Trim(txt_Articulo.Text))
-        cmd.Parameters.AddWithValue("@FechaIni", Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00")
+        ' Monthly, the opening balance is the stock before the month's first day, where its movements begin.
+        Dim Desde As Date = If(ChkMensual.Checked, New Date(CmbEjercicio.Value, Math.Max(1, NumMes(CmbPeriodo.Text)), 1), DpFechaIni.Value)
+        cmd.Parameters.AddWithValue("@FechaIni", Format(Desde, "yyyy/MM/dd") & " 00:00:00")
     End Sub
 
     ''' <summary>
@@ -209,7 +211,7 @@ L0:
 
         Sql_Ant = EstableceSqlExistencias_Ant()
         cmd = New SqlCommand(Sql_Ant, Glb_cnnServer())
-        ' The opening query takes its date from DpFechaIni in both modes.
+        ' The opening query takes its date from the month (Mensual) or from DpFechaIni.
         AgregaParametrosExistencias_Ant(cmd)
         rd = cmd.ExecuteReader
 

@@ -57,6 +57,32 @@ Public Class ReportesTests
         Assert.Equal({10D, 20D, 15D, 12D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColExistencia"))))
         Assert.Equal({100D, 110D, 110D, 110D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColCostoProm"))))
         Assert.Equal(1320D, CDec(Celda(g, 4, "ColCosto_Act")))
+        ' Monthly, March 2024 opens with the 20 in stock before March 1, whatever Fecha Inicial says.
+        f.ChkMensual.Checked = True
+        f.CmbEjercicio.Value = 2024
+        f.CmbPeriodo.Text = "MARZO"
+        Clic(f, "CmdRefrescar")
+        Assert.Equal({20D, 15D, 12D}, Enumerable.Range(0, 3).Select(Function(i) CDec(Celda(g, i, "ColExistencia"))))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KardexValorizadoRecalculaElCostoEnTodasLasSucursales()
+        Programa.Valor("UPDATE MovtosInventDet SET CostoProm = 0 WHERE Movimiento IN ('RPK0000003', 'RPK0000004')")
+        Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
+        f.txt_Articulo.Text = "900001"
+        f.Cbo_Id_Sucursal.Text = "TODAS"
+        f.ChkMensual.Checked = False
+        f.DpFechaIni.Value = New Date(2024, 1, 1)
+        f.DpFechaFin.Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Dim g = f.GridKardex
+        Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) Celda(g, i, "ColMovimiento") = "RPK0000002")
+        g.CurrentCell = g.Rows(fila).Cells("ColCostoProm")
+        Programa.Responde("Yes")
+        Llama(f, "GridKardex_CellContentDoubleClick", g, New DataGridViewCellEventArgs(g.Columns("ColCostoProm").Index, fila))
+        Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
+        Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000004'")))
         f.Close()
     End Sub
 
