@@ -473,7 +473,7 @@ Public Class Session
             Dim retried = False
             If EmptyToZero(st, args, ovr) Then
                 InSavepoint(run) : retried = True
-            ElseIf st.Tokens IsNot Nothing AndAlso st.Tokens.Any(Function(x) x.Kind = TokKind.Str AndAlso x.Text = "") Then
+            ElseIf ex.MessageText.EndsWith(": """"") AndAlso st.Tokens IsNot Nothing AndAlso st.Tokens.Any(Function(x) x.Kind = TokKind.Str AndAlso x.Text = "") Then
                 _rw.EmptyLiteralsAsParams = True
                 Dim st2 As PgStatement
                 Try
