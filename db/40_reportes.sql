@@ -231,23 +231,24 @@ CREATE TABLE IF NOT EXISTS MovtosSinInvDet (
     Salida numeric(18,4) NOT NULL DEFAULT 0
 );
 
--- Tanker receipts: weighings, API gravity, litres and a photo.
+-- Tanker receipts: weighings, API gravity, litres and a photo. The numbers are money, which takes the
+-- form's text with thousands separators ("35,000.00").
 CREATE TABLE IF NOT EXISTS BitacoraPipas (
     Id_Bitacora integer PRIMARY KEY,
     Id_Empresa citext NOT NULL DEFAULT '',
     Fecha timestamp,
     Articulo citext NOT NULL DEFAULT '',
     Descripcion citext NOT NULL DEFAULT '',
-    LtsFactura numeric(18,4) DEFAULT 0,
-    Pesada1 numeric(18,4) DEFAULT 0,
-    Pesada2 numeric(18,4) DEFAULT 0,
-    PesadoNeto numeric(18,4) DEFAULT 0,
-    GradosApi numeric(18,4) DEFAULT 0,
-    Gravedad numeric(18,4) DEFAULT 0,
-    LtsCalculados numeric(18,4) DEFAULT 0,
-    LtsFisicos numeric(18,4) DEFAULT 0,
-    DifCalvsFac numeric(18,4) DEFAULT 0,
-    DifCalvsFis numeric(18,4) DEFAULT 0,
+    LtsFactura tsql_money DEFAULT 0,
+    Pesada1 tsql_money DEFAULT 0,
+    Pesada2 tsql_money DEFAULT 0,
+    PesadoNeto tsql_money DEFAULT 0,
+    GradosApi tsql_money DEFAULT 0,
+    Gravedad tsql_money DEFAULT 0,
+    LtsCalculados tsql_money DEFAULT 0,
+    LtsFisicos tsql_money DEFAULT 0,
+    DifCalvsFac tsql_money DEFAULT 0,
+    DifCalvsFis tsql_money DEFAULT 0,
     Imagen bytea,
     RecPed citext NOT NULL DEFAULT '',
     Transporte citext NOT NULL DEFAULT '',
@@ -434,11 +435,14 @@ BEGIN
     IF v_fecha IS NULL THEN
         iError := 1; msg := 'No existe el movimiento ' || movimiento; RETURN;
     END IF;
-    FOR art IN SELECT DISTINCT D.Articulo FROM MovtosInventDet D WHERE D.Movimiento = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.movimiento LOOP
+    -- each article of the movement in the branch, or in every branch it moves in (TODAS)
+    FOR art IN SELECT DISTINCT D.Articulo, S.Id_Sucursal FROM MovtosInventDet D INNER JOIN MovtosInventDet S ON S.Articulo = D.Articulo AND S.Id_Empresa = v_emp
+               WHERE D.Movimiento = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.movimiento
+                 AND (S.Id_Sucursal = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal OR ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal IN ('TODAS', 'TODOS')) LOOP
         v_exist := 0; v_cto := 0;
         FOR r IN SELECT D.Movimiento, D.Renglon, COALESCE(D.Entrada, 0) AS Entrada, COALESCE(D.Salida, 0) AS Salida, COALESCE(D.CostoNeto, 0) AS CostoNeto, M.Fecha
                  FROM MovtosInvent M INNER JOIN MovtosInventDet D ON D.Movimiento = M.Movimiento AND D.Id_Empresa = M.Id_Empresa
-                 WHERE M.Id_Empresa = v_emp AND D.Id_Sucursal = ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO.id_sucursal
+                 WHERE M.Id_Empresa = v_emp AND D.Id_Sucursal = art.Id_Sucursal
                    AND D.Articulo = art.Articulo AND M.Estatus = 'Actualizad'
                  ORDER BY M.Fecha, M.Movimiento, D.Renglon LOOP
             IF r.Entrada > 0 AND v_exist + r.Entrada <> 0 THEN
