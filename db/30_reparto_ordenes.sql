@@ -538,6 +538,12 @@ INSERT INTO facturas (Movimiento, Id_Empresa, Id_Sucursal, Tipo, TipoDocto, Esta
 ON CONFLICT DO NOTHING;
 UPDATE facturas SET Fecha_Entrega = Fecha + interval '2 hours' WHERE Movimiento = 'RP0006' AND Fecha_Entrega IS NULL;
 
+-- The articles the seed's invoices and deliveries name.
+INSERT INTO alm.Articulos (Articulo, Id_Empresa, Nombre, UnidadVta, c_ClaveUnidad, c_ClaveProdServ) VALUES
+ ('SOLD-100', 'EAGLE', 'SOLDADORA 100A', 'PZA', 'H87', '23271400'), ('CAB-10', 'EAGLE', 'CABLE 10M', 'PZA', 'H87', '26121600'),
+ ('ELEC-1', 'EAGLE', 'VARILLA PARA SOLDAR 1/8', 'KG', 'KGM', '23271800'), ('CAR-1', 'EAGLE', 'CARETA', 'PZA', 'H87', '46181700'),
+ ('GUA-1', 'EAGLE', 'GUANTES', 'PAR', 'PR', '46181504')
+ON CONFLICT DO NOTHING;
 INSERT INTO facturasdet (Movimiento, Renglon, Id_Empresa, Articulo, Concepto, Cantidad, UnidadVta, PrecioVenta, Importe, Impuesto,
                          c_ClaveUnidad, c_ClaveProdServ, c_TipoFactor, c_Tasa, c_Impuesto) VALUES
  ('RP0001', 1, 'EAGLE', 'SOLD-100', 'SOLDADORA 100A', 1, 'PZA', 700, 700, 112, 'H87', '23271400', 'Tasa', 0.16, '002'),

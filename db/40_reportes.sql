@@ -477,7 +477,7 @@ INSERT INTO MovtosInvent (Movimiento, Id_Empresa, Id_Sucursal, Id_Sucursal1, Tip
  ('RPK0000001', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 1, 'Actualizad', '2024-01-10 10:00', '', 'OC-1', 'F-100', 'MTY-1', '', 'COMPRA INICIAL', '', 1, '2024-01-10 10:00', 'ADMIN'),
  ('RPK0000002', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 2, 'Actualizad', '2024-02-05 10:00', '', 'OC-2', 'F-101', 'MTY-2', '', 'COMPRA', '', 1, '2024-02-05 10:00', 'ADMIN'),
  ('RPK0000003', 'EAGLE', 'MATRIZ', '', 'SALIDA', 'FACTURA', 3, 'Actualizad', '2024-03-01 12:00', 'RPF0000001', 'FAC-1', 'A-1', 'MTY-3', '', 'VENTA', '', 1, '2024-03-01 12:00', 'ADMIN'),
- ('RPK0000004', 'EAGLE', 'MATRIZ', 'SALTILLO', 'TRAENV', '', 4, 'Actualizad', '2024-03-15 09:00', '', 'TR-1', '', 'MTY-4', '', 'ENVIO A SALTILLO', '', 1, '2024-03-15 09:00', 'ADMIN'),
+ ('RPK0000004', 'EAGLE', 'MATRIZ', 'SALTILLO', 'TRAENV', '', 4, 'ACTUALIZAD', '2024-03-15 09:00', '', 'TR-1', '', 'MTY-4', '', 'ENVIO A SALTILLO', '', 1, '2024-03-15 09:00', 'ADMIN'),
  ('RPK0000005', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 5, 'Actualizad', '2023-01-15 10:00', '', 'OC-0', 'F-090', 'MTY-5', '', 'COMPRA', '', 1, '2023-01-15 10:00', 'ADMIN'),
  ('RPK0000006', 'EAGLE', 'MATRIZ', '', 'SALIDA', 'FACTURA', 6, 'Actualizad', '2023-06-01 12:00', '', 'FAC-0', 'A-0', 'MTY-6', '', 'VENTA', '', 1, '2023-06-01 12:00', 'ADMIN'),
  ('RPK0000007', 'EAGLE', 'MATRIZ', '', 'RECPED', '', 7, 'Actualizad', '2024-01-20 10:00', '', 'OC-3', 'F-102', 'MTY-7', '', 'COMPRA', '', 1, '2024-01-20 10:00', 'ADMIN')

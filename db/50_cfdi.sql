@@ -114,6 +114,7 @@ BEGIN
             sat_Estado = coalesce($9, ''), sat_EstatusCancelacion = coalesce($10, '')
         WHERE Cve_Documento = scve_documento;
         IF NOT FOUND THEN ierror := 1; msg := 'No existe el CFDI ' || scve_documento; END IF;
+        UPDATE ccp.trasladoCartaPorteTab SET Estatus = 'CANCELADA' WHERE LlaveGeneradaCartaPorte = scve_documento;
     ELSE
         ierror := 1; msg := 'Opcion no valida';
     END IF;
@@ -256,7 +257,7 @@ CREATE OR REPLACE FUNCTION CFDI_SP_Traslado_Datos(movimiento_cfdi text) RETURNS 
         T.PlacaVM::text, T.ConfigVehicular::text, T.AnioModeloVM, T.PermSCT::text, T.NumPermisoSCT::text, T.AseguraRespCivil::text, T.PolizaRespCivil::text,
         T.RFCOperador::text, T.NombreOperador::text, T.NumLicencia::text, T.DistanciaRecorrida,
         D.Articulo::text, coalesce(A.Nombre, D.Articulo)::text, D.Cantidad, coalesce(A.UnidadVta, 'PZA')::text,
-        coalesce(A.c_ClaveProdServ, '01010101')::text, coalesce(A.c_ClaveUnidad, 'H87')::text, D.Cantidad
+        coalesce(nullif(A.c_ClaveProdServ, ''), '01010101')::text, coalesce(nullif(A.c_ClaveUnidad, ''), 'H87')::text, D.Cantidad
     FROM CFDI_Traslados T
     JOIN movtosinvent M ON M.Movimiento = T.Movimiento
     JOIN movtosinventdet D ON D.Movimiento = T.Movimiento
@@ -264,7 +265,7 @@ CREATE OR REPLACE FUNCTION CFDI_SP_Traslado_Datos(movimiento_cfdi text) RETURNS 
     LEFT JOIN Gob_Rel_DirEmpSuc S ON S.Id_Empresa = M.Id_Empresa AND S.Id_Sucursal = M.Id_Sucursal
     LEFT JOIN Gob_Rel_DirEmpSuc S1 ON S1.Id_Empresa = M.Id_Empresa AND S1.Id_Sucursal = M.Id_Sucursal1
     LEFT JOIN alm.Articulos A ON A.Id_Empresa = M.Id_Empresa AND A.Articulo = D.Articulo
-    WHERE T.Movimiento_CFDI = movimiento_cfdi
+    WHERE T.Movimiento_CFDI = $1
     ORDER BY D.Renglon;
 $$ LANGUAGE sql;
 
@@ -283,8 +284,8 @@ ON CONFLICT DO NOTHING;
 CREATE OR REPLACE FUNCTION CFDI_SP_Guarda_CartaPorte_Traslado(movimiento text, placavm text, configvehicular text, aniomodelovm integer,
     permsct text, numpermisosct text, aseguraresp text, polizaresp text, rfcoperador text, nombreoperador text, numlicencia text,
     distancia numeric) RETURNS void AS $$
-    UPDATE CFDI_Traslados SET PlacaVM = placavm, ConfigVehicular = configvehicular, AnioModeloVM = aniomodelovm, PermSCT = permsct,
-        NumPermisoSCT = numpermisosct, AseguraRespCivil = aseguraresp, PolizaRespCivil = polizaresp, RFCOperador = rfcoperador,
-        NombreOperador = nombreoperador, NumLicencia = numlicencia, DistanciaRecorrida = distancia, ConCartaPorte = true
+    UPDATE CFDI_Traslados SET PlacaVM = $2, ConfigVehicular = $3, AnioModeloVM = $4, PermSCT = $5,
+        NumPermisoSCT = $6, AseguraRespCivil = aseguraresp, PolizaRespCivil = polizaresp, RFCOperador = $9,
+        NombreOperador = $10, NumLicencia = $11, DistanciaRecorrida = distancia, ConCartaPorte = true
     WHERE CFDI_Traslados.Movimiento = CFDI_SP_Guarda_CartaPorte_Traslado.movimiento AND Estatus <> 'CANCELADO';
 $$ LANGUAGE sql;

@@ -155,7 +155,7 @@ BEGIN
     OPEN c1 FOR SELECT '-01'::text AS id, '-TODAS-'::text AS descripcion
         UNION ALL (SELECT S.Id_Sucursal::text, S.Nombre::text FROM Gob_Rel_DirEmpSuc S WHERE S.Id_Empresa = parcadempresa ORDER BY 1);
     RETURN NEXT c1;
-    OPEN c2 FOR SELECT * FROM (VALUES ('-01', '-TODOS-'), ('CAPTURA', 'CAPTURA'), ('TERMINADA', 'TERMINADA'), ('TIMBRADA', 'TIMBRADA')) v(id, descripcion);
+    OPEN c2 FOR SELECT * FROM (VALUES ('-01', '-TODOS-'), ('CAPTURA', 'CAPTURA'), ('TERMINADA', 'TERMINADA'), ('TIMBRADA', 'TIMBRADA'), ('CANCELADA', 'CANCELADA')) v(id, descripcion);
     RETURN NEXT c2;
 END $$ LANGUAGE plpgsql;
 
@@ -311,6 +311,11 @@ BEGIN
     WHERE LlaveGeneradaCartaPorte = parcadllavegeneradacartaporte;
     parbitexito := FOUND;
     parcadmensaje := CASE WHEN FOUND THEN 'Se timbró la carta porte ' || parcadllavegeneradacartaporte ELSE 'No existe la carta porte' END;
+    -- The stamped CFDI goes to the CFDI store too, where its cancellation (CancelacionFiscalV4) finds it.
+    IF parbitexito THEN
+        PERFORM CLI_SP_SetInfo_FiscalBD(1, parcadllavegeneradacartaporte, parcadxmlcompleto, now()::timestamp,
+            coalesce(substring(parcadtimbrefiscal FROM 'UUID="([^"]+)"'), ''));
+    END IF;
 END $$ LANGUAGE plpgsql;
 
 -- Data of the PDF (CFDI_CCartaPorte_20.rpt): the stamped XML with the patterns that extract its
@@ -530,8 +535,8 @@ BEGIN
     END IF;
     INSERT INTO ccp.Mercancias (LlaveGeneradaCartaPorte, EsArticuloInterno, CadProdServ, DescripcionFamiliaSat, IdEmpresa, Articulo, DescripcionInterna,
         Cantidad, ClaveUnidad, Unidad, PesoEnKg, ValorMercancia, MovimientoOrigen)
-    SELECT parcadllavecartaporte, true, coalesce(A.c_ClaveProdServ, '01010101'), coalesce(F.Descripcion, ''), D.Id_Empresa, D.Articulo, coalesce(A.Nombre, D.Articulo),
-        D.Cantidad, coalesce(A.c_ClaveUnidad, 'H87'), coalesce(A.UnidadVta, 'PZA'), D.Cantidad, D.Cantidad * D.CostoNeto, D.Movimiento
+    SELECT parcadllavecartaporte, true, coalesce(nullif(A.c_ClaveProdServ, ''), '01010101'), coalesce(F.Descripcion, ''), D.Id_Empresa, D.Articulo, coalesce(A.Nombre, D.Articulo),
+        D.Cantidad, coalesce(nullif(A.c_ClaveUnidad, ''), 'H87'), coalesce(A.UnidadVta, 'PZA'), D.Cantidad, D.Cantidad * D.CostoNeto, D.Movimiento
     FROM jsonb_array_elements(partabmovtosseleccionados) r
     JOIN movtosinventdet D ON D.Movimiento = r->>0
     LEFT JOIN alm.Articulos A ON A.Id_Empresa = D.Id_Empresa AND A.Articulo = D.Articulo

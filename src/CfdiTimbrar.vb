@@ -860,6 +860,7 @@ Module CfdiTimbrar
                 cmd.Parameters.Add("@msg", SqlDbType.NVarChar, 250)
                 cmd.Parameters("@msg").Direction = ParameterDirection.Output
                 cmd.ExecuteNonQuery()
+                xmlReader.Close()
                 ' A nonzero @iError means the procedure refused the data, and @msg carries its
                 ' reason. The caller then receives False.
                 If cmd.Parameters("@iError").Value <> 0 Then
@@ -951,6 +952,7 @@ Module CfdiTimbrar
                 cmd.Parameters.Add("@msg", SqlDbType.NVarChar, 250)
                 cmd.Parameters("@msg").Direction = ParameterDirection.Output
                 cmd.ExecuteNonQuery()
+                xmlReader.Close()
                 If cmd.Parameters("@iError").Value <> 0 Then
                     MsgBox("Error al Intentar Guardar informacion  [" + cmd.Parameters("@msg").Value + "]", MsgBoxStyle.Exclamation, "SP_Aplicar_Teso")
                     GuardarInfoCFDI = False

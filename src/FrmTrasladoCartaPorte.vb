@@ -27,7 +27,7 @@ Public Class FrmTrasladoCartaPorte
             {"PolizaResp", Trim(TxtPoliza.Text)}, {"RfcOperador", Trim(TxtRfcOperador.Text)}, {"NombreOperador", Trim(TxtNombreOperador.Text)},
             {"NumLicencia", Trim(TxtLicencia.Text)}, {"Distancia", CDec(TxtDistancia.Text)}})
         Movimiento = True
-        Hide()
+        Close()
     End Sub
 
     Private Sub BtnCancelar_Click(sender As Object, e As EventArgs) Handles BtnCancelar.Click

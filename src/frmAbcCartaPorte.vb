@@ -379,6 +379,31 @@ Public Class frmAbcCartaPorte
   End Sub
 
   Private Sub btnCancelaTimbre_Click(sender As Object, e As EventArgs) Handles btnCancelaTimbre.Click
+    'Validamos seleccion
+    If dgvCartasPorte.SelectedRows Is Nothing OrElse dgvCartasPorte.SelectedRows.Count = 0 Then
+      MsgBox("No se ha seleccionado ningún registro para cancelar", MsgBoxStyle.Exclamation, "Error (Cancelar timbre)")
+      Exit Sub
+    End If
+    'Validamos que esté timbrado
+    Dim timbre As String = dgvCartasPorte.SelectedRows(0).Cells("ColTimbre").Value.ToString()
+    If String.IsNullOrWhiteSpace(timbre) Then
+      MsgBox("El documento no ha sido timbrado", MsgBoxStyle.Exclamation, "Error (Cancelar timbre)")
+      Exit Sub
+    End If
+    Dim llaveCp As String = dgvCartasPorte.SelectedRows(0).Cells("ColLlaveGenerada").Value.ToString()
+    If MsgBox("¿Desea cancelar el timbre " & timbre & " de la carta porte " & llaveCp & "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Cancelar timbre") <> MsgBoxResult.Yes Then Exit Sub
+
+    ' The CFDI de traslado has the company as issuer and receiver and a zero total.
+    Glb_Rfc_R_Cfdi = Glb_Rfc_Empresa
+    Glb_Total_Cfdi = 0
+    Glb_Tipo_Cfdi = "T"
+    Glb_cMotivoCANC_CFDI = "02"
+    Glb_UUID_Rel_CFDI = ""
+    Try
+      If CfdiTimbrar.CancelacionFiscalV4(False, llaveCp, timbre) Then RealizaBusqueda()
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error (Cancelar timbre)")
+    End Try
   End Sub
 
   Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles dtFechaInicio.ValueChanged

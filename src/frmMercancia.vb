@@ -786,7 +786,7 @@ Public Class frmMercancia
     Public Sub CatalogoSATSeleccionado(ByRef grid As DataGridView, ByRef txtSeleccionado As TextBox)
         Dim dr = grid.SelectedRows
         If dr.Count = 0 Then Return
-        Dim valor As String = grid.SelectedRows(0).Cells("descripcion").Value.ToString
+        Dim valor As String = grid.SelectedRows(0).Cells("id").Value.ToString
         txtSeleccionado.Text = valor
     End Sub
 
@@ -796,9 +796,9 @@ Public Class frmMercancia
             MsgBox("No se ha seleccionado ningún registro", MsgBoxStyle.Exclamation, "Error (Selecciona ítem)")
             Return
         Else
-            Dim valor As String = grid.SelectedRows(0).Cells("descripcion").Value.ToString
-            ' The selected "descripcion" goes into the box that opened the search. That fires the
-            ' box's TextChanged lookup, which fills the matching description box.
+            Dim valor As String = grid.SelectedRows(0).Cells("id").Value.ToString
+            ' The selected key goes into the box that opened the search. That fires the box's
+            ' TextChanged lookup, which fills the matching description box.
             Me._textBoxDestinoInfo.Text = valor
             sender.Close()
         End If

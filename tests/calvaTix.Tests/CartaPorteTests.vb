@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Carta Porte: a waybill made through the forms as the program joins them (menu Carta Porte,
-''' Nuevo, the editor's tabs), finished, exported and taken to stamping; and the refusals of a
-''' missing required field and of finishing an incomplete waybill.
+''' Nuevo, the editor's tabs), finished, exported, taken to stamping and its stamp cancelled; and
+''' the refusals of a missing required field and of finishing an incomplete waybill.
 ''' </summary>
 Public Class CartaPorteTests
 
@@ -46,12 +46,23 @@ Public Class CartaPorteTests
         u.txtNoExt.Text = "100"
     End Sub
 
-    ''' <summary>One goods line typed on the goods tab (not from the catalogue), saved with the tab's button.</summary>
+    ''' <summary>
+    ''' One goods line typed on the goods tab (not from the catalogue), its product key picked in the
+    ''' SAT catalogue search (Enter in the key's box), saved with the tab's button.
+    ''' </summary>
     Private Shared Sub AgregaMercancia(ByVal m As frmMercancia, ByVal descripcion As String, ByVal peso As String)
         Ctl(Of Button)(m, "btnNuevo").PerformClick()
         m.rbArticuloNoEnCatalogo.Checked = True
         m.txtArticulo.Text = descripcion
-        m.txtClaveProdServ.Text = "24101500"
+        AlMostrar = Sub(d)
+                        Dim busqueda = CType(d, frmModalBusquedaCartaPorte)
+                        busqueda.txtSugerencia.Text = "24101500"
+                        busqueda.btnBuscar.PerformClick()
+                        busqueda.btnAceptar.PerformClick()
+                    End Sub
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.txtClaveProdServ, {New KeyPressEventArgs(ChrW(13))})
+        AlMostrar = Nothing
+        Assert.Equal("24101500", m.txtClaveProdServ.Text)
         m.txtCantidad.Text = "1"
         m.txtClaveUnidad.Text = "H87"
         m.txtPeso.Text = peso
@@ -147,6 +158,10 @@ Public Class CartaPorteTests
         Dim ruta = IO.Path.Combine(NetVariables.Glb_URL_COMPROBANTES, "V4", "EAGLE", "complementos", llave & ".xml")
         Assert.Contains("cartaporte20:CartaPorte", IO.File.ReadAllText(ruta))
         Assert.Equal("TERMINADA", Programa.Valor("SELECT Estatus FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave))
+        ' Cancelar Timbre refuses a waybill that is not stamped.
+        Responde()
+        Ctl(Of Button)(abc, "btnCancelaTimbre").PerformClick()
+        Assert.True(Mensajes.Any(Function(d) d.Contains("no ha sido timbrado")), String.Join(" | ", Mensajes))
 
         ' Sealed by the test, the waybill's XML is stamped, its stamp stored, and its PDF shown.
         CfdiTests.SellaConCsdDePrueba(ruta)
@@ -167,6 +182,16 @@ Public Class CartaPorteTests
         Assert.Equal("2.0", complemento.Rows(0)("versionComplemento"))
         Assert.Equal(2, CType(datos.Database.Tables("dtMercancia").DataSource, DataTable).Rows.Count)
         reporte.Close()
+
+        ' Cancelar Timbre, confirmed: the PAC cancels the stamp, its acuse is stored and the list shows
+        ' the waybill cancelled.
+        fila.Selected = True
+        Responde("Yes")
+        Ctl(Of Button)(abc, "btnCancelaTimbre").PerformClick()
+        Assert.True(Mensajes.Any(Function(d) d.Contains("cancelado Satisfactoriamente")), String.Join(" | ", Mensajes))
+        Assert.Equal("Cancelado", Programa.Valor("SELECT Estado FROM CFDI_Info WHERE Cve_Documento = @p0", llave))
+        fila = abc.dgvCartasPorte.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("ColLlaveGenerada").Value) = llave)
+        Assert.Equal("CANCELADA", fila.Cells("ColEstatus").Value)
         abc.Close()
     End Sub
 
