@@ -58,11 +58,16 @@ Partial Module Conexiones
         Return Now
     End Function
 
-    ''' <summary>Next folio of the type at the branch (by number: seeded folios need not be zero-padded), and the movement key built from them.</summary>
+    ''' <summary>
+    ''' Next folio of the type at the branch (by number: seeded folios need not be zero-padded), and the
+    ''' movement key built from them with the branch's short key (Gob_Rel_DirEmpSuc.Clave), so that the
+    ''' key fits the 20 characters of the movement report's table (SAL-TRAREC-000001).
+    ''' </summary>
     Private Function AlmNuevoMovimiento(ByVal Empresa As String, ByVal Sucursal As String, ByVal Tipo As String, ByVal Tr As SqlTransaction, ByRef Folio As Integer) As String
         Folio = CInt(If(AlmValor("SELECT MAX(CAST(Folio AS int)) FROM movtosinvent WHERE Id_Empresa = @E AND id_sucursal = @S AND Tipo = @T AND ISNUMERIC(Folio) = 1", Tr,
                                  "@E", Empresa, "@S", Sucursal, "@T", Tipo), 0)) + 1
-        Return Trim(Sucursal) & "-" & Trim(Tipo) & "-" & Folio.ToString("000000")
+        Dim clave = Trim(CStr(If(AlmValor("SELECT Clave FROM Gob_Rel_DirEmpSuc WHERE Id_Empresa = @E AND Id_Sucursal = @S", Tr, "@E", Empresa, "@S", Sucursal), "")))
+        Return If(clave = "", Trim(Sucursal), clave) & "-" & Trim(Tipo) & "-" & Folio.ToString("000000")
     End Function
 
     ''' <summary>Renglones, articles, cost and VAT of the movement, from its lines.</summary>
@@ -414,25 +419,33 @@ Partial Module Conexiones
 
     ' ---------------------------------------------------------------- report SQL
 
-    ''' <summary>Header of the movement report: type, folio, date, status, reference document, branches, supplier, user.</summary>
+    ''' <summary>
+    ''' Header of the movement report: type, folio, date, status, reference document, branches,
+    ''' order, supplier, user; under the names both kinds of readers use (the transfer forms' and the
+    ''' receipt, adjustment, return and exit forms').
+    ''' </summary>
     Public Function EstableceSqlReporteMovtosAlmacen(ByVal Movimiento As String, ByVal Tipo As String) As String
         Dim mov = Replace(Trim(Movimiento), "'", "''")
-        Return "SELECT M.Tipo AS TipoMovimiento, M.Folio AS FolioAlmacen, M.fecha AS Fecha, M.estatus AS Estatus, COALESCE(M.TipoFactura, '') AS DoctoRef, " &
-               "COALESCE(M.NumeroFactura, '') AS FolioDoctoRef, COALESCE(M.FechaFactura, M.fecha) AS FechaDoctoOrigen, COALESCE(M.coment1, '') AS Concepto, " &
-               "COALESCE(M.coment2, '') AS Comentarios, M.id_sucursal AS SucOrigen, COALESCE(M.id_sucursal1, '') AS SucDestino, COALESCE(M.Pedido1, '') AS OC, " &
-               "COALESCE(M.FechaFactura, M.fecha) AS FechaOC, '' AS Comprador, COALESCE(M.proveedor, '') AS Proveedor, COALESCE(P.nombre, '') AS NombreProveedor, " &
-               "COALESCE(P.Domicilio, '') AS DomicilioProveedor, M.id_usuario AS id_Usuario " &
+        Return "SELECT M.Tipo AS TipoMovimiento, M.Tipo AS Tipo, M.Folio AS FolioAlmacen, M.Folio AS Folio, M.fecha AS Fecha, M.estatus AS Estatus, " &
+               "COALESCE(M.TipoFactura, '') AS DoctoRef, COALESCE(M.TipoFactura, '') AS DoctoOrigen, COALESCE(M.NumeroFactura, '') AS FolioDoctoRef, " &
+               "COALESCE(M.NumeroFactura, '') AS FolioDoctoOrigen, COALESCE(M.FechaFactura, M.fecha) AS FechaDoctoOrigen, COALESCE(M.coment1, '') AS Concepto, " &
+               "COALESCE(M.coment1, '') AS Coment1, COALESCE(M.coment2, '') AS Comentarios, COALESCE(M.coment2, '') AS Referencia, M.id_sucursal AS SucOrigen, " &
+               "M.id_sucursal AS id_sucursal, COALESCE(M.id_sucursal1, '') AS SucDestino, COALESCE(M.Pedido1, '') AS OC, COALESCE(O.Fecha, M.fecha) AS FechaOC, " &
+               "'' AS SolicitaPedido, '' AS Comprador, COALESCE(M.movimiento1, '') AS MovimientoRecPed, COALESCE(M.proveedor, '') AS Proveedor, " &
+               "COALESCE(P.nombre, '') AS NombreProveedor, COALESCE(P.Domicilio, '') AS DireccionProveedor, '' AS ColoniaProveedor, " &
+               "COALESCE(P.Ciudad, '') AS CiudadProveedor, '' AS EstadoProveedor, '' AS PaisProveedor, M.id_usuario AS id_Usuario " &
                "FROM movtosinvent M LEFT JOIN proveedores P ON P.proveedor = M.proveedor AND P.Id_Empresa = M.Id_Empresa " &
+               "LEFT JOIN Pedidos O ON O.Pedido = M.Pedido1 AND O.Id_Empresa = M.Id_Empresa " &
                "WHERE M.Movimiento = '" & mov & "'"
     End Function
 
     ''' <summary>Lines of the movement report, with the article's division, department, family and unit.</summary>
     Public Function EstableceSqlReporteMovtosAlmacenDetalle(ByVal Movimiento As String) As String
         Dim mov = Replace(Trim(Movimiento), "'", "''")
-        Return "SELECT D.renglon, M.Tipo, M.Movimiento, D.articulo AS Articulo, COALESCE(A.Division, '') AS Division, COALESCE(A.Depto, '') AS Depto, " &
-               "COALESCE(A.Familia, '') AS Familia, COALESCE(A.unidadvta, '') AS UnidadVta, COALESCE(A.nombre, '') AS nombre, D.cantidad AS Cantidad, D.Pedida, " &
+        Return "SELECT D.renglon AS renglon, M.Tipo AS Tipo, M.Movimiento AS Movimiento, D.articulo AS Articulo, COALESCE(A.Division, '') AS Division, COALESCE(A.Depto, '') AS Depto, " &
+               "COALESCE(A.Familia, '') AS Familia, COALESCE(A.unidadvta, '') AS UnidadVta, COALESCE(A.nombre, '') AS nombre, D.cantidad AS Cantidad, D.Pedida AS Pedida, " &
                "D.costoneto AS Costo, D.iva AS Iva, D.costoneto * D.cantidad AS SubTotal, D.costoneto * D.cantidad * D.iva / 100 AS Impuesto, " &
-               "D.costoneto * D.cantidad * (1 + D.iva / 100) AS Importe " &
+               "D.costoneto * D.cantidad * (1 + D.iva / 100) AS Importe, 0 AS Descuento, 0 AS PorcDscto " &
                "FROM movtosinventdet D INNER JOIN movtosinvent M ON M.Movimiento = D.movimiento " &
                "LEFT JOIN alm.Articulos A ON A.articulo = D.articulo AND A.id_empresa = D.id_empresa " &
                "WHERE D.movimiento = '" & mov & "' ORDER BY D.renglon"

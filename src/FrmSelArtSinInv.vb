@@ -163,6 +163,8 @@ Public Class FrmSelArtTaldedex
         cmdAceptar_Click(sender, e)
     End Sub
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
+        ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving between cells, by mouse or keyboard, keeps Glb_Articulo on the current row, so
         ' Enter and double-click accept that row.
         Grid_CellContentClick(sender, e)

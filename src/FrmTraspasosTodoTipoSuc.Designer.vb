@@ -117,6 +117,7 @@ Partial Class FrmTraspasosTodoTipoSuc
         Me.ColRFum = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColRId_Usuario = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ColES = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ColEntradaSalida = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.pnlEnv.SuspendLayout()
         Me.FrameConsultas.SuspendLayout()
         Me.FrameAcciones.SuspendLayout()
@@ -935,7 +936,7 @@ Partial Class FrmTraspasosTodoTipoSuc
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.GridEnviados.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.GridEnviados.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.GridEnviados.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColESucursalOri, Me.ColEMovimiento, Me.ColETipoMovimiento, Me.ColEFolioAlmacen, Me.ColESucursalDes, Me.colEMovimiento1, Me.ColETipoMovimiento1, Me.ColEFolio1Almacen, Me.ColEEstatus, Me.ColEPoliza, Me.ColEFecha, Me.ColEConcepto, Me.ColERenglones, Me.ColECantidadArt, Me.ColESubtotal, Me.ColEImpIva, Me.ColEImporte, Me.ColEFum, Me.ColEId_Usuario})
+        Me.GridEnviados.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ColESucursalOri, Me.ColEMovimiento, Me.ColETipoMovimiento, Me.ColEFolioAlmacen, Me.ColESucursalDes, Me.colEMovimiento1, Me.ColETipoMovimiento1, Me.ColEFolio1Almacen, Me.ColEEstatus, Me.ColEPoliza, Me.ColEFecha, Me.ColEConcepto, Me.ColERenglones, Me.ColECantidadArt, Me.ColESubtotal, Me.ColEImpIva, Me.ColEImporte, Me.ColEFum, Me.ColEId_Usuario, Me.ColEntradaSalida})
         Me.GridEnviados.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GridEnviados.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.GridEnviados.EnableHeadersVisualStyles = False
@@ -1080,6 +1081,12 @@ Partial Class FrmTraspasosTodoTipoSuc
         Me.ColEId_Usuario.HeaderText = "id_Usuario"
         Me.ColEId_Usuario.Name = "ColEId_Usuario"
         Me.ColEId_Usuario.Width = 115
+        '
+        'ColEntradaSalida
+        '
+        Me.ColEntradaSalida.HeaderText = "EntradaSalida"
+        Me.ColEntradaSalida.Name = "ColEntradaSalida"
+        Me.ColEntradaSalida.Visible = False
         '
         'TabRecibidos
         '

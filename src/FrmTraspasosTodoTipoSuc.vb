@@ -66,6 +66,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
     Friend WithEvents ColRFum As DataGridViewTextBoxColumn
     Friend WithEvents ColRId_Usuario As DataGridViewTextBoxColumn
     Friend WithEvents ColES As DataGridViewTextBoxColumn
+    Friend WithEvents ColEntradaSalida As DataGridViewTextBoxColumn
 
 #Region " Programa "
 
@@ -92,12 +93,8 @@ Partial Public Class FrmTraspasosTodoTipoSuc
     ''' </summary>
     Private Transa As SqlTransaction
 
-    ''' <summary>
-    ''' Both tables stay Nothing until assigned, so reading Rows or Columns before that throws
-    ''' NullReferenceException.
-    ''' </summary>
-    Private dtDetalleMovtosInv As DataTable
-    Private dtDetalleMovtosInvTempo As DataTable
+    Private dtDetalleMovtosInv As New DataTable("DetalleMovtosInvent")
+    Private dtDetalleMovtosInvTempo As New DataTable("DetalleMovtosInventTempo")
 
     ''' <summary>
     ''' This typed table comes from dsAlmacen and stays Nothing until an instance is assigned.

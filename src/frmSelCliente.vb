@@ -143,6 +143,8 @@ Err_RellenaGrid:
     End Sub
 
     Private Sub Grid_CellEnter(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEnter
+        ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving between cells with the keyboard updates the chosen customer too, not just
         ' clicking.
         Call Grid_CellContentClick(sender, e)

@@ -163,6 +163,8 @@ L0:
     End Sub
 
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
+        ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         Grid_CellContentClick(sender, e)
     End Sub
 

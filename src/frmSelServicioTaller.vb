@@ -150,6 +150,8 @@ Public Class frmSelServicioTaller
     End Sub
 
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
+        ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving between cells also copies the row, so the shared values always follow the current
         ' row.
         Grid_CellContentClick(sender, e)

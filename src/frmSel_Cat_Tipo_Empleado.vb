@@ -135,6 +135,8 @@ NotificaError:
     End Sub
 
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
+        ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
+        If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving with the keyboard updates the selection the same way a click does.
         Grid_CellContentClick(sender, e)
     End Sub

@@ -65,6 +65,17 @@ Public Class AlmacenTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Prints the movement of the form's current row (answering Yes) and gives the viewer's lines; the viewer is closed.</summary>
+    Private Shared Function Reporte(ByVal Forma As Form) As DataTable
+        Responde("Yes")
+        Clic(Forma, "CmdReporteResumido")
+        Dim v = Application.OpenForms.OfType(Of FrmReporte).LastOrDefault()
+        Assert.True(v IsNot Nothing, String.Join(" / ", Mensajes))
+        Dim datos = CType(CType(v.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource, DataTable)
+        v.Close()
+        Return datos
+    End Function
+
     ' ---------------------------------------------------------------- transfers (issue 6)
 
     ''' <summary>Request of two articles MATRIZ -> SALTILLO, request, accept, send, receive one short, post, unpost; a posted receipt can't be deleted.</summary>
@@ -155,6 +166,12 @@ Public Class AlmacenTests
         Assert.Equal(s1 + 5, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2 + 2, Existencia("SALTILLO", "ALM-002"))
 
+        ' Its report lists the received lines (the key fits the report's table; the lines carry the discount columns).
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
+        Dim lineas = Reporte(r)
+        Assert.Equal({"ALM-001", "ALM-002"}, lineas.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("Articulo"))).ToArray())
+        Assert.Equal(rec, CStr(lineas.Rows(0)("Movimiento")))
+
         ' A posted receipt is not deleted.
         Clic(r, "cmdRefrescar")
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
@@ -168,6 +185,66 @@ Public Class AlmacenTests
         Assert.Equal(s1, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2, Existencia("SALTILLO", "ALM-002"))
         r.Close() : f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The all-branch form: a request of 4 ALM-001 from MATRIZ to TIENDA (a customers' branch, which
+    ''' the other transfer form does not list) requested, accepted, sent (posted: the stock leaves MATRIZ)
+    ''' and received at TIENDA, where its receipt is captured.
+    ''' </summary>
+    <Fact>
+    Public Sub TraspasoEntreTodoTipoDeSucursal()
+        Dim f = Abre("Traspasos (Todo Tipo de Sucursal)")
+        Assert.IsType(Of FrmTraspasosTodoTipoSuc)(f)
+        Dim m1 = Existencia("MATRIZ", "ALM-001")
+        Dim mov = ""
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim det = CType(d, FrmTraspasosDet)
+                        det.txtSucOrigen.Text = "MATRIZ"
+                        det.txtSucDestino.Text = "TIENDA"
+                        det.txtConcepto.Text = "PRUEBA TODO TIPO"
+                        det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "4" : det.BtnAgregar.PerformClick()
+                        det.CmdAceptar.PerformClick()
+                        mov = det.txtMovimiento.Text
+                    End Sub
+        Clic(f, "cmdNuevo")
+        Assert.True(mov <> "", String.Join(" / ", Mensajes))
+
+        Clic(f, "cmdRefrescar")
+        Dim grid = CType(C(f, "Grid"), DataGridView)
+        Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
+        Responde() : Clic(f, "BtnSolicitar")
+        Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        Clic(f, "btnTabTraEnv")
+        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "TIENDA"
+        Clic(f, "cmdRefrescar")
+        Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
+        Responde()
+        AlMostrar = Sub(d) CType(d, FrmTraspasosDet).CmdAceptar.PerformClick()
+        Clic(f, "btnAceptarSol")
+        Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
+        Responde() : Clic(f, "btnEnviar")
+        Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
+        Assert.Equal(m1 - 4, Existencia("MATRIZ", "ALM-001"))
+
+        Clic(f, "btnTabTraRec")
+        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "MATRIZ"
+        Clic(f, "cmdRefrescar")
+        Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
+        Assert.True(Selecciona(gridR, "ColRMovimiento", env), String.Join(" / ", Mensajes))
+        Responde()
+        AlMostrar = Sub(d) d.Close()
+        Clic(f, "btnRecibir")
+        Dim rec = NetVariables.glb_sMovimientoTraRec
+        Assert.Equal("TIENDA", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC' AND movimiento1 = @p1", rec, env))))
+        Assert.Equal(4D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0", rec)))
+        f.Close()
     End Sub
 
     ''' <summary>The wrappers refuse what the statuses don't allow.</summary>
@@ -191,6 +268,20 @@ Public Class AlmacenTests
 
     ' ---------------------------------------------------------------- receipts, returns, counts (issue 7)
 
+    ''' <summary>Looks for the supplier's pending orders with btnBuscaOC and picks OC-ALM-0001 in the picker (frmSelOrdenCompra) by clicking its concept.</summary>
+    Private Shared Sub EligeOrden(ByVal f As Form)
+        Responde("Yes")
+        AlMostrar = Sub(d)
+                        Dim g = CType(C(CType(d, frmSelOrdenCompra), "Grid"), DataGridView)
+                        For Each r As DataGridViewRow In g.Rows
+                            If CStr(r.Cells(0).Value) = "OC-ALM-0001" Then g.CurrentCell = r.Cells(2)
+                        Next
+                        Clic(d, "cmdAceptar")
+                    End Sub
+        Clic(f, "btnBuscaOC")
+        Assert.True(ErrorDeForma Is Nothing, If(ErrorDeForma Is Nothing, "", ErrorDeForma.ToString()))
+    End Sub
+
     ''' <summary>
     ''' The seeded order OC-ALM-0001 (50 ALM-001, 30 ALM-002) received partly (20 and 30) and posted:
     ''' the stock rises and the order's pending falls; then 5 ALM-001 of that receipt go back to the
@@ -207,13 +298,8 @@ Public Class AlmacenTests
         Clic(f, "cmdNuevo")
         CType(C(f, "cboSucursal"), ComboBox).Text = "TIENDA"
         CType(C(f, "TxtProovedor"), TextBox).Text = "300"
-        ' What btnBuscaOC does once its picker (frmSelOrdenCompra, articles part) hands back the order:
-        ' the picker itself fails under Mono while filling its grid (its CellEnter reads the row being
-        ' added).
-        Dim frm = CType(f, frmRececpionPedidos)
-        Responde() : frm.RellenaGridDetallePedidos("OC-ALM-0001")
-        CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
-        CType(C(f, "TxtConcepto"), TextBox).Text = "ORDEN DE COMPRA DE TORNILLERIA"
+        EligeOrden(f)
+        Assert.Equal("OC-ALM-0001", CType(C(f, "txtOC"), TextBox).Text)
         Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
         Assert.True(dt.Select("Articulo = 'ALM-001'").Length = 1, String.Join(" / ", Mensajes) & " err=" & If(ErrorDeForma Is Nothing, "", ErrorDeForma.ToString()))
         Dim linea = dt.Select("Articulo = 'ALM-001'").Single()
@@ -225,6 +311,13 @@ Public Class AlmacenTests
         Assert.Equal(e1 + 20, Existencia("TIENDA", "ALM-001"))
         Assert.Equal(e2 + 30, Existencia("TIENDA", "ALM-002"))
         Assert.Equal(p1 - 20, CDec(Programa.Valor("SELECT CantPendiente FROM PedidosDet WHERE Pedido = 'OC-ALM-0001' AND Articulo = 'ALM-001'")))
+
+        ' Its report, from the list: the receipt's two lines.
+        Clic(f, "CmdCancela")
+        CType(C(f, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
+        Clic(f, "cmdRefrescar")
+        Assert.True(Selecciona(CType(C(f, "Grid"), DataGridView), "ColMovimiento", rec), String.Join(" / ", Mensajes))
+        Assert.Equal(2, Reporte(f).Select("Movimiento = '" & rec & "'").Length)
 
         ' Return 5 ALM-001 of the receipt.
         Dim d2 = Abre("Devoluciones a Proveedor")
@@ -260,7 +353,28 @@ Public Class AlmacenTests
         Responde() : Clic(d2, "BtnActualizar")
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", devpro))))
         Assert.Equal(e1 + 15, Existencia("TIENDA", "ALM-001"))
+        Assert.True(Selecciona(CType(C(d2, "Grid"), DataGridView), "ColMovimiento", devpro), String.Join(" / ", Mensajes))
+        Assert.Equal(1, Reporte(d2).Select("Movimiento = '" & devpro & "'").Length)
         d2.Close() : f.Close()
+    End Sub
+
+    ''' <summary>The picker of articles without stock (FrmSelArtSinInv) opens from Articulos de Produccion, lists them and hands back the one picked.</summary>
+    <Fact>
+    Public Sub ElSelectorDeArticulosSinInventarioEntregaElElegido()
+        Programa.Principal()
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos de Produccion")
+        NetVariables.Glb_Articulo = ""
+        Responde()
+        AlMostrar = Sub(d)
+                        CType(C(d, "TxtArticulo"), TextBox).Text = "TAC"
+                        Clic(d, "cmdRefrescar")
+                        Dim g = CType(C(d, "Grid"), DataGridView)
+                        g.CurrentCell = g.Rows(0).Cells(1)
+                        Clic(d, "cmdAceptar")
+                    End Sub
+        Clic(f, "CmdArticuloFiltro")
+        Assert.True(CType(C(f, "TxtArticuloFiltro"), TextBox).Text = "TAC000001", String.Join(" / ", Mensajes))
+        f.Close()
     End Sub
 
     ''' <summary>A cancelled receipt is deleted only with the supervisor's authorisation; without it, it stays.</summary>
@@ -336,6 +450,7 @@ Public Class AlmacenTests
         Assert.IsType(Of FrmSalidas)(f)
         Clic(f, "cmdRefrescar")
         Assert.True(Selecciona(CType(C(f, "Grid"), DataGridView), "ColMovimiento", "MATRIZ-SALIDA-000001"), String.Join(" / ", Mensajes))
+        Assert.Equal(1, Reporte(f).Select("Movimiento = 'MATRIZ-SALIDA-000001'").Length)
 
         Dim d = Abre("Movimientos Diarios de Almacen")
         Assert.IsType(Of frmMovtosDiariosAlmacen)(d)
@@ -355,10 +470,7 @@ Public Class AlmacenTests
         Clic(f, "cmdNuevo")
         CType(C(f, "cboSucursal"), ComboBox).Text = "TIENDA"
         CType(C(f, "TxtProovedor"), TextBox).Text = "300"
-        ' What btnBuscaOC does with the order its picker hands back.
-        Dim frm = CType(f, frmEntradaPorAjuste)
-        Responde() : frm.RellenaGridDetallePedidos("OC-ALM-0001")
-        CType(C(f, "txtOC"), TextBox).Text = "OC-ALM-0001"
+        EligeOrden(f)
         CType(C(f, "TxtConcepto"), TextBox).Text = "AJUSTE DE ENTRADA"
         Dim dt = CType(C(f, "dtDetalleMovtosInv"), DataTable)
         Assert.True(dt.Rows.Count = 2, String.Join(" / ", Mensajes))
@@ -369,6 +481,11 @@ Public Class AlmacenTests
         Dim mov = Trim(CStr(Programa.Valor("SELECT MAX(Movimiento) FROM movtosinvent WHERE Tipo = 'EAJ' AND Id_Sucursal = 'TIENDA'")))
         Assert.True(Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))) = "ACTUALIZAD", String.Join(" / ", Mensajes))
         Assert.Equal(antes + 3, Existencia("TIENDA", "ALM-001"))
+        Clic(f, "CmdCancela")
+        CType(C(f, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
+        Clic(f, "cmdRefrescar")
+        Assert.True(Selecciona(CType(C(f, "Grid"), DataGridView), "ColMovimiento", mov), String.Join(" / ", Mensajes))
+        Assert.Equal(2, Reporte(f).Select("Movimiento = '" & mov & "'").Length)
         f.Close()
     End Sub
 
