@@ -196,6 +196,7 @@ ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Costo numeric(18,4) NOT NULL DEF
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Descto1 numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS ImpIva numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Devuelta numeric(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE PedidosDet ADD COLUMN IF NOT EXISTS Cve_Documento citext NOT NULL DEFAULT '';
 
 -- Physical counts: one per branch, year and month; Estatus 0 open, 1 closed.
 CREATE TABLE IF NOT EXISTS invfisicos (

@@ -86,5 +86,9 @@ INSERT INTO CrmActividadesDet (id_Actividad, Comentario, Estatus, id_Usuario) VA
  (2, 'Gracias', 'LEIDO', 'ADMIN');
 INSERT INTO Bitacora (Fecha, Id_Empleado, HrInicio, HrFin, Descripcion, Servicio, id_Usuario) VALUES
  (current_date, 501, '09:00', '11:30', 'Diagnóstico del sistema hidráulico', 'RM-100', 1);
+-- The purchase order of the service's parts, received whole.
+INSERT INTO Pedidos (Id_Empresa, Id_Sucursal, Pedido, Proveedor, ServicioTaller) VALUES ('EAGLE', 'MATRIZ', 'OC-SRV-100', '100', 'RM-100') ON CONFLICT DO NOTHING;
+INSERT INTO PedidosDet (Id_Empresa, Id_Sucursal, Pedido, Renglon, Articulo, Costo, ImpIva, Pedida, Recibida, CantPendiente) VALUES
+ ('EAGLE', 'MATRIZ', 'OC-SRV-100', 1, '000001', 150, 24, 1, 1, 0) ON CONFLICT DO NOTHING;
 
 INSERT INTO Gob_PerfilesPermisos VALUES (2, 'MODIFICAR_ESTATUSCASO') ON CONFLICT DO NOTHING;

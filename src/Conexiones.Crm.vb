@@ -30,11 +30,15 @@ Partial Module Conexiones
         End Using
     End Function
 
-    ''' <summary>Sets an activity's status inside the caller's transaction; the board repaints from the refresh globals.</summary>
-    Public Function CambiaEstatusActividadCRM(ByVal IdActividad As String, ByVal Estatus As String, ByVal Transaccion As SqlTransaction) As Boolean
+    ''' <summary>
+    ''' Sets an activity's status inside the caller's transaction, with the answer when one is given;
+    ''' the board repaints from the refresh globals.
+    ''' </summary>
+    Public Function CambiaEstatusActividadCRM(ByVal IdActividad As String, ByVal Estatus As String, ByVal Transaccion As SqlTransaction, Optional ByVal Respuesta As String = Nothing) As Boolean
         Try
-            Using cmd As New SqlCommand("UPDATE CrmActividades SET Estatus = @Estatus, Fum = @Fum WHERE id_Actividad = @id", Transaccion.Connection, Transaccion)
+            Using cmd As New SqlCommand("UPDATE CrmActividades SET Estatus = @Estatus, Fum = @Fum" & If(Respuesta Is Nothing, "", ", RespuestaActividad = @Respuesta") & " WHERE id_Actividad = @id", Transaccion.Connection, Transaccion)
                 cmd.Parameters.AddWithValue("@Estatus", Trim(Estatus))
+                If Respuesta IsNot Nothing Then cmd.Parameters.AddWithValue("@Respuesta", Trim(Respuesta))
                 cmd.Parameters.AddWithValue("@Fum", Now)
                 cmd.Parameters.AddWithValue("@id", CInt(Trim(IdActividad)))
                 If cmd.ExecuteNonQuery() <> 1 Then Return False
@@ -83,11 +87,11 @@ Partial Module Conexiones
         ComEncTot = c(0) : ComEncLeidos = c(1) : ComEncNOLeidos = c(2)
     End Sub
 
-    ''' <summary>Lists the customer's cases (ABIERTOS: not finished or cancelled) and the given folio.</summary>
+    ''' <summary>Lists the given folio first, then the customer's cases (ABIERTOS: not finished or cancelled).</summary>
     Public Sub CargaCasosCliente(ByVal Cbo As ComboBox, ByVal IdCliente As String, ByVal Tipo As String, ByVal Folio As String)
         Dim Sql = "SELECT FolioCaso, TituloCaso FROM CrmCasos WHERE (id_Cliente = @Cliente"
         If UCase(Trim(Tipo)) = "ABIERTOS" Then Sql &= " AND EstatusCaso NOT IN ('FINALIZADO','CANCELADO')"
-        Sql &= ") OR FolioCaso = @Folio ORDER BY FolioCaso"
+        Sql &= ") OR FolioCaso = @Folio ORDER BY CASE WHEN FolioCaso = @Folio THEN 0 ELSE 1 END, FolioCaso"
         Dim dt As New DataTable
         Using da As New SqlDataAdapter(Sql, Glb_cnnServer)
             da.SelectCommand.Parameters.AddWithValue("@Cliente", Trim(IdCliente))
@@ -110,11 +114,10 @@ Partial Module Conexiones
 
     ''' <summary>Sets a case's status with the reason.</summary>
     Public Function SP_UpdateEstatusCasos(ByVal Folio As String, ByVal Estatus As String, ByVal Motivo As String) As Boolean
-        Using cmd As New SqlCommand("UPDATE CrmCasos SET EstatusCaso = @Estatus, RazonEstatus = @Motivo, Fum = @Fum, id_Usuario = @Usuario WHERE FolioCaso = @Folio", Glb_cnnServer)
+        Using cmd As New SqlCommand("UPDATE CrmCasos SET EstatusCaso = @Estatus, RazonEstatus = @Motivo, Fum = @Fum WHERE FolioCaso = @Folio", Glb_cnnServer)
             cmd.Parameters.AddWithValue("@Estatus", Trim(Estatus))
             cmd.Parameters.AddWithValue("@Motivo", Trim(Motivo))
             cmd.Parameters.AddWithValue("@Fum", Now)
-            cmd.Parameters.AddWithValue("@Usuario", Trim(Glb_Usuario))
             cmd.Parameters.AddWithValue("@Folio", Trim(Folio))
             Return cmd.ExecuteNonQuery() = 1
         End Using

@@ -47,8 +47,17 @@ Public Class MdiPrincipal
     ''' <summary>Shows a form as an MDI child, or brings it to the front when it is open.</summary>
     Public Sub AbreForma(ByVal Forma As Form)
         If Not Forma.Visible Then Forma.MdiParent = Me
+        ' A form that closes itself in its own Load (after its message) is closed once shown: Mono's
+        ' MDI window fails on a child closed while it is being created.
+        Dim Cerrar = False
+        Dim Aplaza As FormClosingEventHandler = Sub(s, e)
+                                                    e.Cancel = True
+                                                    Cerrar = True
+                                                End Sub
+        AddHandler Forma.FormClosing, Aplaza
         Forma.Show()
-        Forma.BringToFront()
+        RemoveHandler Forma.FormClosing, Aplaza
+        If Cerrar Then Forma.Close() Else Forma.BringToFront()
     End Sub
 
     Private Sub Agrega(ByVal Menu As ToolStripMenuItem, ByVal Texto As String, ByVal Abre As Action)

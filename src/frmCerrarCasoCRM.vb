@@ -22,7 +22,7 @@ Public Class frmCerrarCasoCRM
 
 
         Call CargaCasosCliente(CmbFolioCaso, Trim(txtIdCliente.Text), "ABIERTOS", Trim(txtFolioCaso.Text)) ' CARGA CASOS PARA EL CLIENTE SELECCIONADO
-        ' The first case is selected only when a folio was passed in.
+        ' The folio passed in is listed first, and selected only when one was passed in.
         If Trim(txtFolioCaso.Text) <> "0" And Trim(txtFolioCaso.Text) <> "" Then
             If CmbFolioCaso.Items.Count >= 1 Then
                 CmbFolioCaso.SelectedIndex = 0

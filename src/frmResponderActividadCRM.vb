@@ -71,7 +71,7 @@ Public Class frmResponderActividadCRM
 
         Glb_cnnServer.Dispose()
         Transa = Glb_cnnServer.BeginTransaction
-        If CambiaEstatusActividadCRM(txtIdActividad.Text, Estatus, Transa) Then
+        If CambiaEstatusActividadCRM(txtIdActividad.Text, Estatus, Transa, TxtRespuesta.Text) Then
             Transa.Commit()
             Me.Close()
         Else

@@ -67,8 +67,41 @@ Public Class CrmTests
     End Function
 
     <Fact>
+    Public Sub UnaClaveQueNoExisteDaElMensajeDeLaFormaYElProgramaSigue()
+        For Each Entrada In {"Responder actividad", "Cerrar actividad", "Bitácora de un caso", "Artículos pedidos de un caso"}
+            Dim Abiertas = Programa.Principal.MdiChildren.Length
+            AbreConClave(Entrada, "99999")
+            Assert.Equal(Abiertas, Programa.Principal.MdiChildren.Length)
+            If Entrada.EndsWith("actividad") Then Assert.Contains(Programa.Mensajes, Function(m) m.Contains("99999, No Fue Localizada"))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LaRespuestaDeUnaActividadSeGuardaYSeLeeAlCerrarla()
+        Dim Id = CInt(Programa.Valor("SELECT id_Actividad FROM CrmActividades WHERE TituloActividad = 'Revisar montacargas'"))
+        Programa.Valor("UPDATE CrmActividades SET Estatus = 'ACTIVO' WHERE id_Actividad = @p0", Id)
+        Dim r = CType(AbreConClave("Responder actividad", CStr(Id)), frmResponderActividadCRM)
+        Dim Respuesta = "Sello cambiado " & Now.Ticks
+        r.TxtRespuesta.Text = Respuesta
+        Programa.Clic(r, "cmdAceptar")
+        Dim c = CType(AbreConClave("Cerrar actividad", CStr(Id)), frmCerrarActividadCRM)
+        Assert.Equal(Respuesta, c.TxtRespuesta.Text)
+        c.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LosArticulosPedidosDelServicioDelCasoSeListan()
+        Dim f = CType(AbreConClave("Artículos pedidos de un caso", "9001"), frmVerArticulosPedido)
+        Assert.Empty(Programa.Mensajes)
+        Assert.Equal("OC-SRV-100", f.Grid.Rows(0).Cells("ColPedido").Value)
+        Assert.Equal("000001", f.Grid.Rows(0).Cells("Articulo").Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub CerrarUnaActividadLaFinaliza()
         Dim Id = CInt(Programa.Valor("SELECT id_Actividad FROM CrmActividades WHERE TituloActividad = 'Enviar cotización'"))
+        Programa.Valor("UPDATE CrmActividades SET Estatus = 'ACTIVO' WHERE id_Actividad = @p0", Id)
         Dim c = CType(AbreConClave("Cerrar actividad", CStr(Id)), frmCerrarActividadCRM)
         Assert.True(c.OptFinalizado.Checked)
         Programa.Clic(c, "cmdAceptar")
@@ -87,17 +120,30 @@ Public Class CrmTests
     End Sub
 
     <Fact>
-    Public Sub CerrarElCasoDeOtroUsuarioSinSupervisorSeRechaza()
+    Public Sub ElCasoTecleadoDeOtroUsuarioCambiaSoloConSupervisorYSuCreadorQueda()
+        Programa.Valor("UPDATE CrmCasos SET EstatusCaso = 'ACTIVO' WHERE FolioCaso IN ('9001', '9002')")
         Dim c = CType(AbreConClave("Estatus de un caso", "9002"), frmCerrarCasoCRM)
+        Assert.Equal("9002", CStr(c.CmbFolioCaso.SelectedValue))
         c.DpFechaCreacion.Value = Date.Today
         c.OptCancelado.Checked = True
         c.TxtDescripcion.Text = "Ya no se requiere"
         ' The supervisor's dialog is closed without a key.
         Programa.AlMostrar = Sub(s) s.Close()
         Programa.Clic(c, "cmdAceptar")
-        c.Close()
         Assert.Equal("ACTIVO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9002'"))
         Assert.Contains(Programa.Mensajes, Function(m) m.Contains("Permiso"))
+        ' With the supervisor's key: the case typed changes, the customer's other case does not.
+        Programa.Responde("OK", "OK")
+        Programa.AlMostrar = Sub(d)
+                                 Dim s = CType(d, frmSupervisor)
+                                 s.txtUsuario.Text = "SUPER"
+                                 s.txtPassword.Text = "super"
+                                 s.AcceptButton.PerformClick()
+                             End Sub
+        Programa.Clic(c, "cmdAceptar")
+        Assert.Equal("CANCELADO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9002'"))
+        Assert.Equal("ACTIVO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9001'"))
+        Assert.Equal("SUPER", Programa.Valor("SELECT id_Usuario FROM CrmCasos WHERE FolioCaso = '9002'"))
     End Sub
 
 End Class
