@@ -439,6 +439,9 @@ Public Class RepartoEntregasTests
         GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
             Invoke(dgv, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
         Assert.Equal(1, CInt(Programa.Valor("SELECT eFactAlm FROM regrep.FacturaDocumentoControl WHERE movimiento = 'RE0001'")))
+        ' Looked up again, the step shows ticked.
+        f.btnRefrescar.PerformClick()
+        Assert.Equal(True, dgv.Rows(movs.IndexOf("RE0001")).Cells("DgvDoctosEFactRAlm").Value)
         Assert.Empty(Mensajes)
     End Sub
 

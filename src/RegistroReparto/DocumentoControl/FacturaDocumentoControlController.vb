@@ -31,8 +31,8 @@ Namespace RegistroReparto.DocumentoControl
                             ByVal facturaFin As Date, ByVal usarFiltrosMovimiento As Boolean, ByVal idOperador As Integer,
                             ByVal salidaInicio As Date, ByVal salidaFin As Date) As DataTable
             Dim Sql = "SELECT COALESCE(S.estatus, 'SIN SALIDA') AS estado, F.Id_Sucursal AS idSucursal, F.fecha AS fechaFacturacion, F.movimiento, " &
-                      "CASE WHEN D.eFactAlm = 1 THEN 1 ELSE 0 END AS eFactAlm, CASE WHEN D.rFactAlm = 1 THEN 1 ELSE 0 END AS rFactAlm, CASE WHEN D.eAlmReparto = 1 THEN 1 ELSE 0 END AS eAlmReparto, " &
-                      "CASE WHEN D.eRepCliente = 1 THEN 1 ELSE 0 END AS eRepCliente, CASE WHEN D.eAlmFact = 1 THEN 1 ELSE 0 END AS eAlmFact, CASE WHEN D.rAlmFact = 1 THEN 1 ELSE 0 END AS rAlmFact, " &
+                      "CAST(CASE WHEN D.eFactAlm = 1 THEN 1 ELSE 0 END AS bit) AS eFactAlm, CAST(CASE WHEN D.rFactAlm = 1 THEN 1 ELSE 0 END AS bit) AS rFactAlm, CAST(CASE WHEN D.eAlmReparto = 1 THEN 1 ELSE 0 END AS bit) AS eAlmReparto, " &
+                      "CAST(CASE WHEN D.eRepCliente = 1 THEN 1 ELSE 0 END AS bit) AS eRepCliente, CAST(CASE WHEN D.eAlmFact = 1 THEN 1 ELSE 0 END AS bit) AS eAlmFact, CAST(CASE WHEN D.rAlmFact = 1 THEN 1 ELSE 0 END AS bit) AS rAlmFact, " &
                       "F.nomfac AS nombreCliente, COALESCE(V.Nombre, '') AS nombreVendedor " &
                       "FROM facturas F LEFT JOIN regrep.FacturaDocumentoControl D ON D.movimiento = F.movimiento " &
                       "LEFT JOIN regrep.SalidasFacturas SF ON SF.idMovimiento = F.movimiento LEFT JOIN regrep.Salidas S ON S.idSalida = SF.idSalida " &
