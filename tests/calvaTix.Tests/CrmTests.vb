@@ -35,8 +35,11 @@ Public Class CrmTests
 
     <Fact>
     Public Sub UnComentarioNuevoSeGuardaYLasCuentasDelEncargoCambian()
-        Dim f = Tablero()
         Dim Id = CInt(Programa.Valor("SELECT id_Actividad FROM CrmActividades WHERE TituloActividad = 'Pedir refacción'"))
+        ' The seed's thread again (a used database holds the last run's comment, read).
+        Programa.Valor("DELETE FROM CrmActividadesDet WHERE id_Actividad = @p0 AND Comentario = 'La bomba ya llegó'", Id)
+        Programa.Valor("UPDATE CrmActividadesDet SET Estatus = 'PENDIENTE' WHERE id_Actividad = @p0 AND id_Usuario = 'SUPER'", Id)
+        Dim f = Tablero()
         Dim fila = FilaDe(f.GridEncargos, "ColIdActEncargo", Id)
         Assert.Equal("1", CStr(f.GridEncargos.Rows(fila).Cells("ColComEncargosNL").Value))
         Programa.Responde("OK")

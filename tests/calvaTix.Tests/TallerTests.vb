@@ -70,6 +70,7 @@ Public Class TallerTests
 
     <Fact>
     Public Sub LaCantidadEntregadaDeUnArticuloDeRegaloSeCambia()
+        Programa.Valor("UPDATE alm.ArticulosRegalo SET Entregada = 1, Pendiente = 2 WHERE Factura = 'FAC-500'")
         Dim f = CType(Programa.AbreDesdeMenu("Taller", "Artículos de regalo"), FrmEntregaArtRegalo)
         Programa.Clic(f, "CmdConsultar")
         Dim fila = f.dgv_Detalle.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = "FAC-500").Index
