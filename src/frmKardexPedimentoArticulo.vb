@@ -669,7 +669,8 @@ L0:
 
     End Sub
 
-    Private Sub GridKardex_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub GridKardex_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellDoubleClick
 
         Dim FilaSel As Integer = e.RowIndex
         ' A negative row index is the column header.

@@ -840,7 +840,8 @@ L0:
     ''' ACT_CTO_MOV_KDX permission. Summary rows hold an empty ColMovimiento, so Mov is blank for
     ''' them.
     ''' </summary>
-    Private Sub GridKardex_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub GridKardex_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellDoubleClick
         Dim Mov As String
         Dim rc As Integer = e.RowIndex
         Dim sucursal As String
