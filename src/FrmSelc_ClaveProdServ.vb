@@ -127,7 +127,8 @@ Public Class FrmSelc_ClaveProdServ
 
     End Sub
 
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
 
         Dim rowIndex As Integer = e.RowIndex
 
@@ -157,7 +158,8 @@ Public Class FrmSelc_ClaveProdServ
 
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         ' esta función es para que dispare cuando haces Clicke Doble
         cmdAceptar_Click(sender, e)
     End Sub

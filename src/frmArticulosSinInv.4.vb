@@ -365,9 +365,9 @@ Errores:
         Dim sDesc As String = CStr(Grid.Rows(iResponse).Cells("ColNombre").Value)
 
 
-        ' Only the column named ColAplicaciones opens the dialog, compared without case or
-        ' surrounding spaces.
-        If Grid.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLAPLICACIONES" And Grid.CurrentCell.RowIndex <= Grid.Rows.Count - 1 And Grid.Rows.Count >= 1 Then
+        ' Only the Aplicaciones button column (named ColDependencia) opens the dialog, compared
+        ' without case or surrounding spaces.
+        If Grid.Columns(e.ColumnIndex).Name.Trim.ToUpper = "COLDEPENDENCIA" And Grid.CurrentCell.RowIndex <= Grid.Rows.Count - 1 And Grid.Rows.Count >= 1 Then
 
             ' The labels are filled on the shared dialog instance before it is shown modally.
             frmAplicacionArtMaq.lblArticulo.Text = sArticulo

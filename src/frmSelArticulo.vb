@@ -207,7 +207,8 @@ L0:
     ''' The chosen article is published to NetVariables here. Aceptar, double-click and Enter
     ''' only close the form, so they return whatever row was last clicked.
     ''' </summary>
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         ' With no rows there is no current cell, so the globals are cleared instead.
         If Grid.Rows.Count >= 1 Then
             NetVariables.Glb_Articulo = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColArticulo").Value.ToString)
@@ -232,7 +233,8 @@ L0:
         Me.Close()
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 

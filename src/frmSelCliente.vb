@@ -120,7 +120,8 @@ Err_RellenaGrid:
         Call RellenaGrid()
     End Sub
 
-    Private Sub Grid_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         If (Grid.Rows.Count() >= 1) Then
 
             ' Glb_IdCliente is set on every cell entry, so it holds the last row visited even if
@@ -138,7 +139,8 @@ Err_RellenaGrid:
         Me.Close()
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         Call cmdAceptar_Click(sender, e)
     End Sub
 

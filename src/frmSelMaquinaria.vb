@@ -130,7 +130,8 @@ Err_RellenaGrid:
 
     End Sub
 
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
 
         If Grid.Rows.Count >= 1 Then
             iId_MaquinariaSel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
@@ -154,7 +155,8 @@ Err_RellenaGrid:
         Me.Close()
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 

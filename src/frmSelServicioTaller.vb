@@ -120,7 +120,8 @@ Public Class frmSelServicioTaller
         RellenaGrid()
     End Sub
 
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         If Grid.Rows.Count >= 1 Then
 
             ' Cell indexes follow the column order set in the designer: 1 is Pedido, 2 is
@@ -145,7 +146,8 @@ Public Class frmSelServicioTaller
         Me.Close()
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 

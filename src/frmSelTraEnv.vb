@@ -110,7 +110,8 @@ Public Class frmSelTraEnv
         RellenaGrid()
     End Sub
 
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         ' Also runs from CellEnter, so moving with the keyboard updates the selection too.
         If Grid.Rows.Count() >= 1 Then
             sTraEnv_Sel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Movimiento").Value.ToString)
@@ -135,7 +136,8 @@ Public Class frmSelTraEnv
         Me.Close()
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 

@@ -110,7 +110,8 @@ NotificaError:
         RellenaGrid()
     End Sub
 
-    Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
+    ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
+    Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         If Grid.Rows.Count >= 1 Then
             ' Cells 1 and 2 are Clave and Nombre by designer column order; reordering the columns
             ' changes what the calling screen receives.
@@ -130,7 +131,8 @@ NotificaError:
         Me.Close()
     End Sub
 
-    Private Sub Grid_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentDoubleClick
+    ' On the cell's double-click: Mono never raises CellContentDoubleClick.
+    Private Sub Grid_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 

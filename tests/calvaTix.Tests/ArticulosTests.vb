@@ -213,7 +213,8 @@ Public Class ArticulosTests
         f.txtFiltro.Text = "ELECTRODO"
         Programa.Clic(f, "cmdRefrescar")
         f.Grid.CurrentCell = f.Grid.Rows(0).Cells("ColArticulo")
-        f.Grid.GetType.GetMethod("OnCellContentClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Grid, {New DataGridViewCellEventArgs(f.Grid.CurrentCell.ColumnIndex, 0)})
+        ' A click on a text cell: under Mono it raises CellClick, not CellContentClick.
+        f.Grid.GetType.GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Grid, {New DataGridViewCellEventArgs(f.Grid.CurrentCell.ColumnIndex, 0)})
         Assert.Equal("000002", NetVariables.Glb_Articulo)
         f.Close()
     End Sub
