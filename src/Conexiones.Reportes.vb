@@ -266,7 +266,7 @@ Partial Module Conexiones
         Return " AND " & Campo & " IN (" & String.Join(", ", Enumerable.Range(Desde, Cuantos).Select(Function(i) "@p" & i)) & ")"
     End Function
 
-    ''' <summary>Binds the companies to a list: column 0 the name (shown), column 1 Id_Empresa (the value).</summary>
+    ''' <summary>Binds the companies to a list: column 0 the name (shown), column 1 Id_Empresa (the value), the session's company selected.</summary>
     Public Sub LlenarEmprsDataList(ByVal Lista As ListBox)
         Dim dt As New DataTable
         Using da As New SqlDataAdapter("SELECT Nombre, Id_Empresa FROM Gob_Empresas ORDER BY Id_Empresa", Glb_cnnServer)
@@ -276,7 +276,7 @@ Partial Module Conexiones
         Lista.DisplayMember = "Nombre"
         Lista.ValueMember = "Id_Empresa"
         Lista.DataSource = dt
-        Lista.ClearSelected()
+        Lista.SelectedValue = Glb_Id_Empresa
     End Sub
 
     ''' <summary>Lists the regions of a company's branches.</summary>
