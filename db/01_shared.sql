@@ -89,9 +89,11 @@ CREATE TABLE IF NOT EXISTS alm.Articulos (
     Id_Usuario citext NOT NULL DEFAULT ''
 );
 
-CREATE OR REPLACE VIEW divisiones AS SELECT * FROM alm.Divisiones;
-CREATE OR REPLACE VIEW deptos AS SELECT * FROM alm.Departamentos;
-CREATE OR REPLACE VIEW familias AS SELECT * FROM alm.Familias;
+-- The older forms read a catalogue's name by its code, some also by company: one row a code,
+-- with the company of the articles filed under it.
+CREATE OR REPLACE VIEW divisiones AS SELECT D.Division, D.Nombre, (SELECT MIN(A.Id_Empresa) FROM alm.Articulos A WHERE A.Division = D.Division) AS Id_Empresa FROM alm.Divisiones D;
+CREATE OR REPLACE VIEW deptos AS SELECT D.Depto, D.Nombre, (SELECT MIN(A.Id_Empresa) FROM alm.Articulos A WHERE A.Depto = D.Depto) AS Id_Empresa FROM alm.Departamentos D;
+CREATE OR REPLACE VIEW familias AS SELECT F.Familia, F.Division, F.Depto, F.Nombre, (SELECT MIN(A.Id_Empresa) FROM alm.Articulos A WHERE A.Familia = F.Familia) AS Id_Empresa FROM alm.Familias F;
 CREATE OR REPLACE VIEW articulos AS SELECT * FROM alm.Articulos;
 
 CREATE TABLE IF NOT EXISTS Proveedores (

@@ -257,7 +257,7 @@ CREATE TABLE IF NOT EXISTS BitacoraPipas (
 );
 
 -- Names the older forms read without schema, when no other part made them: views over the
--- catalogues (each company sees every article and catalogue row).
+-- branches and articles (each company sees every article).
 DO $$
 BEGIN
     IF to_regclass('public.sucursales') IS NULL THEN
@@ -265,15 +265,6 @@ BEGIN
     END IF;
     IF to_regclass('public.articulos') IS NULL THEN
         CREATE VIEW Articulos AS SELECT A.*, E.Id_Empresa FROM alm.Articulos A CROSS JOIN Gob_Empresas E;
-    END IF;
-    IF to_regclass('public.divisiones') IS NULL THEN
-        CREATE VIEW Divisiones AS SELECT D.Division, D.Nombre, E.Id_Empresa FROM alm.Divisiones D CROSS JOIN Gob_Empresas E;
-    END IF;
-    IF to_regclass('public.deptos') IS NULL THEN
-        CREATE VIEW Deptos AS SELECT D.Depto, D.Division, D.Nombre, E.Id_Empresa FROM alm.Departamentos D CROSS JOIN Gob_Empresas E;
-    END IF;
-    IF to_regclass('public.familias') IS NULL THEN
-        CREATE VIEW Familias AS SELECT F.Familia, F.Division, F.Depto, F.Nombre, E.Id_Empresa FROM alm.Familias F CROSS JOIN Gob_Empresas E;
     END IF;
 END $$;
 
@@ -466,10 +457,10 @@ INSERT INTO alm.Divisiones (Division, Nombre) VALUES ('D90', 'LUBRICANTES') ON C
 INSERT INTO alm.Departamentos (Depto, Division, Nombre) VALUES ('P90', 'D90', 'ACEITES') ON CONFLICT DO NOTHING;
 INSERT INTO alm.Familias (Familia, Division, Depto, Nombre) VALUES ('F90', 'D90', 'P90', 'HIDRAULICOS') ON CONFLICT DO NOTHING;
 INSERT INTO Marcas (Marca, Ver_Articulos) SELECT 'HIDROLUB', 1 WHERE NOT EXISTS (SELECT 1 FROM Marcas WHERE Marca = 'HIDROLUB');
-INSERT INTO alm.Articulos (Articulo, Codigo, Nombre, Division, Depto, Familia, Marca, Estatus, Inventariable, Arancel, CodBarra_A1, UnidadVta, Unidad_Empaque, Capacidad_Operacion, Unidad_Operacion) VALUES
- ('900001', 90001, 'ACEITE HIDRAULICO 19L', 'D90', 'P90', 'F90', 0, 'ACTIVO', 1, 'E-01', '7500000900001', 'CUB', 'CAJA', 19, 'LT'),
- ('900002', 90002, 'FILTRO DE AIRE', 'D90', 'P90', 'F90', 0, 'ACTIVO', 1, 'E-02', '7500000900002', 'PZA', 'PZA', 1, 'PZA'),
- ('900003', 90003, 'BANDA EN V', 'D90', 'P90', 'F90', 0, 'ACTIVO', 1, 'A-01', '7500000900003', 'PZA', 'PZA', 1, 'PZA')
+INSERT INTO alm.Articulos (Articulo, Id_Empresa, Codigo, Nombre, Division, Depto, Familia, Marca, Estatus, Inventariable, Arancel, CodBarra_A1, UnidadVta, Unidad_Empaque, Capacidad_Operacion, Unidad_Operacion) VALUES
+ ('900001', 'EAGLE', 90001, 'ACEITE HIDRAULICO 19L', 'D90', 'P90', 'F90', 0, 'ACTIVO', 1, 'E-01', '7500000900001', 'CUB', 'CAJA', 19, 'LT'),
+ ('900002', 'EAGLE', 90002, 'FILTRO DE AIRE', 'D90', 'P90', 'F90', 0, 'ACTIVO', 1, 'E-02', '7500000900002', 'PZA', 'PZA', 1, 'PZA'),
+ ('900003', 'EAGLE', 90003, 'BANDA EN V', 'D90', 'P90', 'F90', 0, 'ACTIVO', 1, 'A-01', '7500000900003', 'PZA', 'PZA', 1, 'PZA')
 ON CONFLICT DO NOTHING;
 UPDATE alm.Articulos SET Marca = (SELECT MIN(Id_Marca) FROM Marcas WHERE Marca = 'HIDROLUB') WHERE Articulo IN ('900001', '900002', '900003');
 
