@@ -456,7 +456,18 @@ L0:
         End If
 
         If MsgBox("Deseas Generar El Reporte del Kardex del Articulo : " & Trim(txt_Articulo.Text) & " ? ", vbYesNo + vbQuestion, "Confirmar la Generacion del Reporte") = vbYes Then
-
+            If GeneraReporteKardex() Then
+                Dim Frm As New FrmReporte
+                NombreReporteCrystal = "rptKardexArticulos.rpt"
+                Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtKardex)
+                Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
+                Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Kardex por Pedimento del Articulo : " & Trim(txt_Articulo.Text) & "'"
+                Frm.Text = "Kardex por Pedimento del Articulo"
+                Frm.Visor.ReportSource = Reporte
+                Frm.WindowState = FormWindowState.Maximized
+                Frm.Show()
+            End If
         End If
 
     End Sub
@@ -553,11 +564,11 @@ L0:
 
             ExistenciaAnt = Exist
 
-            CostoProm_Ant = dr("ImpCtoProm_ant")
+            ' The opening query gives the stock before the start (Ex_Ant) and no cost, so the
+            ' opening cost and amount stay 0.
             Saldo = Exist * CostoProm_Ant
-            ImporteTot_Ant = dr("ImpTot_ant")
 
-            Uniexi_ant = dr("UniExi_ant")
+            Uniexi_ant = dr("Ex_Ant")
 
             RowTemp = DtKardex.NewRow
             RowTemp("Id_Sucursal") = Trim(Cbo_Id_Sucursal.Text)

@@ -633,6 +633,19 @@ L0:
             Exit Sub
         End If
 
+        If GeneraReporteKardex() Then
+            Dim Frm As New FrmReporte
+            NombreReporteCrystal = "rptKardexArticulos.rpt"
+            Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+            Reporte.SetDataSource(DtKardex)
+            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
+            Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Kardex Valorizado del Articulo : " & Trim(txt_Articulo.Text) & "'"
+            Frm.Text = "Kardex Valorizado del Articulo"
+            Frm.Visor.ReportSource = Reporte
+            Frm.WindowState = FormWindowState.Maximized
+            Frm.Show()
+        End If
+
     End Sub
 
     ''' <summary>
@@ -719,16 +732,18 @@ L0:
 
             If ChkMensual.Checked = True Then
                 FechaIni = EjerCons & "/" & MesCons - 1 & "/" & UltimoDiaMes(EjerCons, NombreMes(MesCons - 1))
-                ExAnterior = ExistenciaArticulo(Trim(txt_Articulo.Text), Trim(Cbo_Id_Empresa.Text), Trim(Cbo_Id_Sucursal.Text), FechaIni, "", "", Nothing)
+                ExAnterior = ExistenciaArticulo(Trim(txt_Articulo.Text), Trim(Glb_Id_Empresa), Trim(Cbo_Id_Sucursal.Text), FechaIni, "", "", Nothing)
             Else
-                ExAnterior = ExistenciaArticulo(Trim(txt_Articulo.Text), Trim(Cbo_Id_Empresa.Text), Trim(Cbo_Id_Sucursal.Text), Format(DateAdd(DateInterval.Day, -1, DpFechaIni.Value), "yyyy/MM/dd"), "", "", Nothing)
+                ExAnterior = ExistenciaArticulo(Trim(txt_Articulo.Text), Trim(Glb_Id_Empresa), Trim(Cbo_Id_Sucursal.Text), Format(DateAdd(DateInterval.Day, -1, DpFechaIni.Value), "yyyy/MM/dd"), "", "", Nothing)
             End If
 
+            ' The opening query gives the average cost (CostoProm) and the stock (Ex_Ant) before
+            ' the start; the opening amount is the stock at that cost.
             Saldo = ExAnterior
-            Debe = rd("ImpCtoProm_ant")
+            Debe = rd("CostoProm")
             UniExi = ExAnterior * Debe
-            Haber = rd("ImpTot_ant")
-            UniExi_ant = rd("UniExi_ant")
+            Haber = UniExi
+            UniExi_ant = rd("Ex_Ant")
 
             RowTemp = DtKardex.NewRow()
             RowTemp("Id_Empresa") = Trim(Cbo_Id_Empresa.Text)

@@ -276,7 +276,18 @@ L0:
         Else
 
             If MsgBox("Deseas Generar El Reporte del Kardex del Articulo : " & Trim(txt_Articulo.Text) & " ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmar la Generacion del Reporte") = MsgBoxResult.Yes Then
-
+                If GeneraReporteKardex() Then
+                    Dim Frm As New FrmReporte
+                    NombreReporteCrystal = "rptKardexArticulos.rpt"
+                    Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                    Reporte.SetDataSource(DtKardex)
+                    Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
+                    Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Monitor de Costos del Articulo : " & Trim(txt_Articulo.Text) & "'"
+                    Frm.Text = "Monitor de Costos del Articulo"
+                    Frm.Visor.ReportSource = Reporte
+                    Frm.WindowState = FormWindowState.Maximized
+                    Frm.Show()
+                End If
             End If
         End If
 
@@ -293,6 +304,44 @@ L0:
 
     Dim DtKardex As New dsAlmacen.rptKardexArticulosDataTable
     Dim RowTemp As DataRow
+
+    ''' <summary>
+    ''' Fills DtKardex for the report with the monitor's movements (the same query as the grid),
+    ''' valued at the kardex's average cost. Returns True only when there are movements.
+    ''' </summary>
+    Private Function GeneraReporteKardex() As Boolean
+        On Error GoTo L0
+        Dim Rs As SqlClient.SqlDataReader
+        GeneraReporteKardex = False
+        DtKardex.Rows.Clear()
+        Me.Cursor = Cursors.WaitCursor
+        Rs = RPT_SP_MonitorCostos(Glb_Id_Empresa, Trim(txt_Articulo.Text), If(Trim(UCase(Cbo_Id_Sucursal.Text)) = "TODOS" Or Trim(UCase(Cbo_Id_Sucursal.Text)) = "TODAS" Or Trim(UCase(Cbo_Id_Sucursal.Text)) = "0", "0", Cbo_Id_Sucursal.Text))
+        While Rs.Read
+            RowTemp = DtKardex.NewRow()
+            RowTemp("Id_Empresa") = Trim(Glb_Id_Empresa)
+            RowTemp("Id_Sucursal") = Trim(Rs("Id_Sucursal"))
+            RowTemp("Fecha") = Format(Rs("Fecha"), "yyyy/MM/dd")
+            RowTemp("Articulo") = Trim(Rs("articulo"))
+            RowTemp("Nombre") = Trim(txtNombreArticulo.Text)
+            RowTemp("Tipo") = Trim(Rs("Tipo"))
+            RowTemp("Folio") = Trim(Rs("Movimiento"))
+            RowTemp("Entrada") = FormatNumber(Rs("Entrada"), 2)
+            RowTemp("Salida") = FormatNumber(Rs("Salida"), 2)
+            RowTemp("Existencia") = FormatNumber(Rs("Exist_Final"), 2)
+            RowTemp("Costo") = FormatNumber(Rs("CPKardex"), 2)
+            RowTemp("Debe") = FormatNumber(Rs("Entrada") * Rs("CPKardex"), 2)
+            RowTemp("Haber") = FormatNumber(Rs("Salida") * Rs("CPKardex"), 2)
+            RowTemp("Saldo") = FormatNumber(Rs("Exist_Final") * Rs("CPKardex"), 2)
+            DtKardex.Rows.Add(RowTemp)
+        End While
+        Rs.Close()
+        Me.Cursor = Cursors.Default
+        Return DtKardex.Rows.Count > 0
+L0:
+        Me.Cursor = Cursors.Default
+        GeneraReporteKardex = False
+        MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteKardex )")
+    End Function
 
     Private Sub Label9_Click(sender As Object, e As EventArgs) Handles Label9.Click
 
