@@ -201,13 +201,45 @@ L0:     Cursor = Cursors.Default
             End If
         End If
     End Sub
+    ''' <summary>
+    ''' Runs the query of the tab shown with the grid's filters; True when it returns rows.
+    ''' </summary>
     Private Function GeneraReporteExistencias() As Boolean
         On Error GoTo L0
-        GoTo L99
+        Dim Rs As SqlDataReader
+        Dim SucursalSel As String, DivisionSel As String, DeptoSel As String, FamiliaSel As String, CodigoSDKSel As String
+        GeneraReporteExistencias = False
+
+        If Trim(UCase(CmbSucursal.Text)) = ("TODOS") Or Trim(UCase(CmbSucursal.Text)) = ("TODAS") Or Trim(UCase(CmbSucursal.Text)) = "0" Then SucursalSel = "0" Else SucursalSel = CmbSucursal.Text
+        If Trim(UCase(CboDivisionConsulta.Text)) = ("TODOS") Or Trim(UCase(CboDivisionConsulta.Text)) = ("TODAS") Or Len(Trim(CboDivisionConsulta.Text)) <= 0 Then DivisionSel = "0" Else DivisionSel = CboDivisionConsulta.Text
+        If Trim(UCase(CboDeptoConsulta.Text)) = ("TODOS") Or Trim(UCase(CboDeptoConsulta.Text)) = ("TODAS") Or Len(Trim(CboDeptoConsulta.Text)) <= 0 Then DeptoSel = "0" Else DeptoSel = CboDeptoConsulta.Text
+        If Trim(UCase(CboFamiliaConsulta.Text)) = ("TODOS") Or Trim(UCase(CboFamiliaConsulta.Text)) = ("TODAS") Or Len(Trim(CboFamiliaConsulta.Text)) <= 0 Then FamiliaSel = "0" Else FamiliaSel = CboFamiliaConsulta.Text
+        If Trim(UCase(txtCodigoSDK.Text)) = ("TODOS") Or Trim(UCase(txtCodigoSDK.Text)) = ("") Or Trim(UCase(txtCodigoSDK.Text)) = ("0") Then CodigoSDKSel = "0" Else CodigoSDKSel = txtCodigoSDK.Text
+
+        If iOptRpt = 1 Then
+            Rs = ALM_SP_RPT_ART_LENTO_MOVTO(Glb_Id_Empresa, SucursalSel, CodigoSDKSel, Trim(txtFiltro.Text), DivisionSel, DeptoSel, FamiliaSel, CInt(txtDiasAlm.Text), Pub_FechayHora_Str(DpFechaUltSal.Value, 2))
+        Else
+            Rs = ALM_SP_RPT_ART_LENTO_MOVTO_RR(Glb_Id_Empresa, SucursalSel, CodigoSDKSel, Trim(txtFiltro.Text), DivisionSel, DeptoSel, FamiliaSel)
+        End If
+
+        Cursor = Cursors.WaitCursor
+        TotalUltimo = 0
+        If Rs.HasRows Then
+            While Rs.Read
+                TotalUltimo = UltimoCosto * Rs.Item("Existencia")
+            End While
+            GeneraReporteExistencias = True
+        End If
+
+        Cursor = Cursors.Default
+        Rs.Close()
+        Rs = Nothing
+        Exit Function
 L0:
+        Cursor = Cursors.Default
+        Rs = Nothing
         GeneraReporteExistencias = False
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteExistencias )")
-L99:
     End Function
     Private Sub BtnExportarAExcel_Click_1(sender As Object, e As EventArgs) Handles BtnExportarAExcel.Click
         If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", vbQuestion + vbYesNo, "Exportar a Excel") = vbYes Then
