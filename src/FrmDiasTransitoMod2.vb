@@ -27,7 +27,7 @@ Public Class FrmDiasTransitoMod2
             Dim data_datos As DataTable
             Dim dicc1 As New Dictionary(Of String, Object)
             dicc1.Add("nameProcedure", "alm.AsignacionTiemposSKU")
-            dicc1.Add("@opc", 1)
+            dicc1.Add("@opc", opcMod)
             dicc1.Add("@SKU", SKU)
             ' Value is Decimal; with no decimal places set it holds whole days.
             dicc1.Add("@Dias", Convert.ToInt32(NumericUpDown1.Value))

@@ -64,7 +64,7 @@ Public Class frmImportaProyeccionVta
                 Using package As New ExcelPackage(file)
 
                     ' Only the first worksheet is read.
-                    Dim sheet As ExcelWorksheet = package.Workbook.Worksheets(0)
+                    Dim sheet As ExcelWorksheet = package.Workbook.Worksheets(1)
 
                     Dim requiredColumns = New String() {"SUCURSAL", "SKU", "NUEVA ASIGNACION", "ESTATUS ASIGNACION", "INV MINIMO", "ESTATUS INV MIN"}
 
