@@ -22,11 +22,8 @@ Public Class ReportesTests
         Return CType(F.Controls.Find(Nombre, True).First, T)
     End Function
 
-    ''' <summary>Chooses EAGLE and every region, zone and branch in a dashboard's lists.</summary>
+    ''' <summary>Chooses every region, zone and branch in a dashboard's lists (the hidden company list holds the session's).</summary>
     Private Shared Sub EligeTodo(ByVal F As Form)
-        Dim lb1 = Ctl(Of ListBox)(F, "lb1")
-        lb1.SelectedIndex = lb1.FindStringExact("Eagle Equipos SA de CV")
-        Application.DoEvents()
         For Each n In {"lb3", "lb4", "lb2"}
             Dim lb = Ctl(Of ListBox)(F, n)
             For i = 0 To lb.Items.Count - 1
@@ -38,6 +35,31 @@ Public Class ReportesTests
 
     Private Shared Function Celda(ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String) As String
         Return Convert.ToString(Grid.Rows(Fila).Cells(Columna).Value).Trim
+    End Function
+
+    ''' <summary>Answers Yes to a form's Reporte and returns the rows of the report window it opens, closing it.</summary>
+    Private Shared Function Reporte(ByVal F As Form) As DataTable
+        Dim Antes = Application.OpenForms.OfType(Of FrmReporte).Count
+        Programa.Responde("Yes")
+        Clic(F, "CmdReporte")
+        Assert.Equal(Antes + 1, Application.OpenForms.OfType(Of FrmReporte).Count)
+        Dim r = Application.OpenForms.OfType(Of FrmReporte).Last()
+        Dim Datos = CType(r.Visor.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Tablas()
+        r.Close()
+        Return If(Datos.Count > 0, Datos(0), New DataTable)
+    End Function
+
+    ''' <summary>The rows of the modal dialog a click on the form's button opens (its grid), closing it.</summary>
+    Private Shared Function Modal(ByVal F As Form, ByVal Boton As String, ByVal Grid As String) As DataGridView
+        Dim g As DataGridView = Nothing
+        Programa.Responde()
+        Programa.AlMostrar = Sub(m)
+                                 g = Ctl(Of DataGridView)(m, Grid)
+                                 m.Close()
+                             End Sub
+        Clic(F, Boton)
+        Programa.AlMostrar = Nothing
+        Return g
     End Function
 
     ' ---------------------------------------------------------------- issue 13
@@ -57,6 +79,11 @@ Public Class ReportesTests
         Assert.Equal({10D, 20D, 15D, 12D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColExistencia"))))
         Assert.Equal({100D, 110D, 110D, 110D}, Enumerable.Range(1, 4).Select(Function(i) CDec(Celda(g, i, "ColCostoProm"))))
         Assert.Equal(1320D, CDec(Celda(g, 4, "ColCosto_Act")))
+        ' The report from February opens with the stock and cost left by January's entry.
+        f.DpFechaIni.Value = New Date(2024, 2, 1)
+        Dim r = Reporte(f)
+        Assert.Equal({"SALINI", "RECPED", "SALIDA", "TRAENV"}, r.Rows.Cast(Of DataRow).Select(Function(x) CStr(x("Tipo"))))
+        Assert.Equal({10D, 1000D, 12D}, {CDec(r.Rows(0)("Existencia")), CDec(r.Rows(0)("Saldo")), CDec(r.Rows(3)("Existencia"))})
         f.Close()
     End Sub
 
@@ -72,6 +99,43 @@ Public Class ReportesTests
         Dim g = f.GridKardex
         Dim movs = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "Col_Movimiento")).Where(Function(m) m.StartsWith("RPK")).ToList
         Assert.Equal({"RPK0000001", "RPK0000002", "RPK0000003", "RPK0000004"}, movs)
+        Dim r = Reporte(f)
+        Assert.Equal(12D, CDec(r.Rows(r.Rows.Count - 1)("Existencia")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KardexPorPedimentoTraeElArticuloDeLaEmpresaYSuReporte()
+        Dim f = CType(Abre("Reportes", "Kardex por pedimento"), frmKardexPedimentoArticulo)
+        f.txt_Articulo.Text = "900001"
+        Programa.Responde()
+        Llama(f, "txtArticulo_LostFocus", f.txt_Articulo, EventArgs.Empty)
+        Assert.Empty(Programa.Mensajes)
+        Assert.Equal("ACEITE HIDRAULICO 19L", f.txtNombreArticulo.Text)
+        f.txtPedimento.Text = "24-47-3001-4000123"
+        f.Cbo_Id_Sucursal.Text = "MATRIZ"
+        f.ChkMensual.Checked = False
+        f.DpFechaIni.Value = New Date(2024, 1, 1)
+        f.DpFechaFin.Value = New Date(2024, 12, 31)
+        Clic(f, "CmdRefrescar")
+        Assert.Equal(5D, CDec(Celda(f.GridKardex, 2, "ColExistencia")))
+        f.DpFechaIni.Value = New Date(2024, 2, 1)
+        Dim r = Reporte(f)
+        Assert.Equal("SALINI", CStr(r.Rows(0)("Tipo")))
+        Assert.Equal(10D, CDec(r.Rows(0)("Existencia")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExistenciasPorPedimentoConLosNombresDelCatalogo()
+        Dim f = CType(Abre("Reportes", "Existencias por pedimento"), frmExistenciasxPedimento)
+        Programa.Responde()
+        Clic(f, "CmdRefrescar")
+        Assert.Empty(Programa.Mensajes)
+        Dim g = f.Grid
+        Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) Celda(g, i, "ColPedimento") = "24-47-3001-4000123")
+        Assert.Equal("900001", Celda(g, fila, "ColArticulo"))
+        Assert.Equal({"LUBRICANTES", "ACEITES", "HIDRAULICOS"}, {Celda(g, fila, "Col_Division"), Celda(g, fila, "Col_Depto"), Celda(g, fila, "Col_Familia")})
         f.Close()
     End Sub
 
@@ -85,6 +149,7 @@ Public Class ReportesTests
         Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
         Assert.Contains("900002", arts)
         Assert.DoesNotContain("900001", arts)
+        Reporte(f)
         f.Close()
     End Sub
 
@@ -127,6 +192,9 @@ Public Class ReportesTests
         f.txt_Articulo.Text = "900001"
         Clic(f, "CmdRefrescar")
         Assert.True(f.GridKardex.Rows.Count >= 4)
+        Dim r = Reporte(f)
+        Assert.Equal(f.GridKardex.Rows.Count, r.Rows.Count)
+        Assert.Equal(1320D, CDec(r.Rows(3)("Saldo")))
         f.Close()
     End Sub
 
@@ -193,6 +261,9 @@ Public Class ReportesTests
         Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_NeSe").Text)
         Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_FillRate").Text)
         Assert.Equal((50).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_otif").Text)
+        ' DETALLE PEDIDO: one row a line of the 4 invoices.
+        Dim d = Modal(f, "ExportarTodos", "dgv_Cabecera")
+        Assert.Equal({"RPF0000001", "RPF0000003", "RPF0000004", "RPF0000005"}, d.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells("Movimiento").Value)).Distinct())
         f.Close()
     End Sub
 
@@ -208,6 +279,7 @@ Public Class ReportesTests
         Assert.Equal(2, g.Rows.Count)
         Assert.Equal("SALTILLO", Convert.ToString(g.Rows(1).Cells("Sucursal").Value))
         Assert.Equal(100D, CDec(g.Rows(1).Cells("NeSe").Value))
+        Assert.Equal(4, Modal(f, "Button2", "dgv_Cabecera").Rows.Cast(Of DataGridViewRow).Select(Function(x) x.Cells("Movimiento").Value).Distinct().Count())
         f.Close()
     End Sub
 
@@ -224,6 +296,16 @@ Public Class ReportesTests
         Llama(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
         Dim d = Ctl(Of DataGridView)(f, "Dgv_Detalle")
         Assert.Equal({"RPF0000004", "RPF0000005"}, Enumerable.Range(0, d.Rows.Count).Select(Function(i) Convert.ToString(d.Rows(i).Cells("Movimiento").Value)))
+        ' The invoice's fill-rate modal: 8 of 10 served.
+        Dim Surtida As Object = Nothing
+        Programa.Responde()
+        Programa.AlMostrar = Sub(m)
+                                 Surtida = Ctl(Of DataGridView)(m, "dgv_Detalle").Rows(0).Cells("Surtida").Value
+                                 m.Close()
+                             End Sub
+        Llama(f, "Dgv_Detalle_CellDoubleClick", d, New DataGridViewCellEventArgs(0, 0))
+        Programa.AlMostrar = Nothing
+        Assert.Equal(8D, CDec(Surtida))
         f.Close()
     End Sub
 
@@ -235,12 +317,17 @@ Public Class ReportesTests
         Dim skus = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Convert.ToString(g.Rows(i).Cells(0).Value)).ToList
         Assert.Equal({"900001", "900002", "900003"}, skus)
         Assert.Equal("MTO", Convert.ToString(g.Rows(1).Cells(14).Value))
-        Dim dias As New FrmDiasTransitoMod2 With {.opcMod = 1, .SKU = "900003", .Dias = 5, .Descripcion = "BANDA EN V"}
-        dias.Show()
-        Ctl(Of NumericUpDown)(dias, "NumericUpDown1").Value = 12
+        ' The REV EXTRA cell of 900003: its days are saved as review days, not as transit days.
+        Dim Transito = Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")
         Programa.Responde()
-        Clic(dias, "CmdAceptar")
-        Assert.Equal(12, CInt(Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
+        Programa.AlMostrar = Sub(m)
+                                 Ctl(Of NumericUpDown)(m, "NumericUpDown1").Value = 12
+                                 Clic(m, "CmdAceptar")
+                             End Sub
+        Llama(f, "dgv_Info_CellClick", g, New DataGridViewCellEventArgs(27, 2))
+        Programa.AlMostrar = Nothing
+        Assert.Equal(12, CInt(Programa.Valor("SELECT RevExtra FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
+        Assert.Equal(Transito, Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'"))
         f.Close()
     End Sub
 
@@ -278,27 +365,39 @@ Public Class ReportesTests
     <Fact>
     Public Sub ImportarParametrosRechazaElRenglonMaloYCargaLosBuenos()
         Dim f = Abre("Servicio y compras", "Importar parámetros de inventario")
-        ' The rows as the form reads them from the workbook (its columns and types).
-        Dim t As New DataTable
-        t.Columns.Add("SUCURSAL", GetType(String)) : t.Columns.Add("SKU", GetType(String))
-        t.Columns.Add("NUEVA ASIGNACION", GetType(Char)) : t.Columns.Add("ESTATUS ASIGNACION", GetType(String))
-        t.Columns.Add("INV MINIMO", GetType(Decimal)) : t.Columns.Add("ESTATUS INV MIN", GetType(String))
-        t.Rows.Add("SALTILLO", "900003", "B"c, "ACTIVO", 3D, "ACTIVO")
-        t.Rows.Add("SALTILLO", "999999", "A"c, "ACTIVO", 1D, "ACTIVO")
-        f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
         Dim Rechazos As New List(Of Form)
-        Programa.Responde()
-        Programa.AlMostrar = Sub(m)
-                                 Rechazos.Add(m)
-                                 m.Close()
-                             End Sub
-        Llama(f, "ValidarInfo", t)
-        Programa.AlMostrar = Nothing
+        ' Importar: the workbook is picked in the form's file dialog and read from its first sheet.
+        Dim Importa = Sub(Renglones As Object()())
+                          Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), "calvatix_parametros.xlsx")
+                          If IO.File.Exists(Archivo) Then IO.File.Delete(Archivo)
+                          Using Paquete As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Archivo))
+                              Dim Hoja = Paquete.Workbook.Worksheets.Add("Hoja1")
+                              Hoja.Cells(1, 1).LoadFromArrays({New Object() {"SUCURSAL", "SKU", "NUEVA ASIGNACION", "ESTATUS ASIGNACION", "INV MINIMO", "ESTATUS INV MIN"}}.Concat(Renglones))
+                              Paquete.Save()
+                          End Using
+                          Programa.Responde()
+                          Programa.AlMostrar = Sub(m)
+                                                   If TypeOf m Is FrmSKUIncorrectos Then
+                                                       Rechazos.Add(m)
+                                                       m.Close()
+                                                   Else
+                                                       ' The file dialog: the path typed in its file name box, then Open.
+                                                       Dim Pila As New Stack(Of Control)({m})
+                                                       Do
+                                                           Dim c = Pila.Pop()
+                                                           If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = Archivo : Exit Do
+                                                           For Each h As Control In c.Controls : Pila.Push(h) : Next
+                                                       Loop
+                                                       CType(m.AcceptButton, Button).PerformClick()
+                                                   End If
+                                               End Sub
+                          Clic(f, "cmdImportar")
+                          Programa.AlMostrar = Nothing
+                      End Sub
+        Importa({New Object() {"SALTILLO", "900003", "B", "ACTIVO", 3, "ACTIVO"}, New Object() {"SALTILLO", "999999", "A", "ACTIVO", 1, "ACTIVO"}})
         Assert.Contains(Rechazos, Function(m) TypeOf m Is FrmSKUIncorrectos)
-        t.Rows.RemoveAt(1)
-        f.GetType().GetField("puedeCargar", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, True)
+        Importa({New Object() {"SALTILLO", "900003", "B", "ACTIVO", 3, "ACTIVO"}})
         Programa.Responde()
-        Llama(f, "ValidarInfo", t)
         Clic(f, "CmdRevisar")
         Assert.Contains("Se realizo la carga correctamente.", Programa.Mensajes)
         Assert.Equal(3D, CDec(Programa.Valor("SELECT InvMinimo FROM alm.ParametrosSKU WHERE Id_Sucursal = 'SALTILLO' AND SKU = '900003'")))
