@@ -746,7 +746,7 @@ LANGUAGE sql AS $$
     ORDER BY A.Articulo
 $$;
 
--- Sets the transit days (LT) of a SKU ('TODOS' = every SKU); @opc 3 sets the extra review days.
+-- Sets the transit days (LT) of a SKU ('TODOS' = every SKU); @opc 2 sets the review time, 3 the extra review days.
 CREATE OR REPLACE FUNCTION alm.AsignacionTiemposSKU(opc integer DEFAULT 1, sku citext DEFAULT 'TODOS', dias integer DEFAULT 0,
                                                     ierror integer DEFAULT 0, msg text DEFAULT '')
 RETURNS TABLE (Resultado text) LANGUAGE plpgsql AS $$
@@ -754,6 +754,8 @@ RETURNS TABLE (Resultado text) LANGUAGE plpgsql AS $$
 BEGIN
     IF opc = 3 THEN
         UPDATE alm.ParametrosSKU P SET RevExtra = dias, Fum = now() WHERE sku = 'TODOS' OR P.SKU = sku;
+    ELSIF opc = 2 THEN
+        UPDATE alm.ParametrosSKU P SET TiempoRev = dias, Fum = now() WHERE sku = 'TODOS' OR P.SKU = sku;
     ELSE
         UPDATE alm.ParametrosSKU P SET DiasTransito = dias, Fum = now() WHERE sku = 'TODOS' OR P.SKU = sku;
     END IF;

@@ -317,16 +317,16 @@ Public Class ReportesTests
         Dim skus = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Convert.ToString(g.Rows(i).Cells(0).Value)).ToList
         Assert.Equal({"900001", "900002", "900003"}, skus)
         Assert.Equal("MTO", Convert.ToString(g.Rows(1).Cells(14).Value))
-        ' The REV EXTRA cell of 900003: its days are saved as review days, not as transit days.
+        ' TIEMPO REV: the days are saved as every SKU's review time, not as its transit days.
         Dim Transito = Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")
         Programa.Responde()
         Programa.AlMostrar = Sub(m)
-                                 Ctl(Of NumericUpDown)(m, "NumericUpDown1").Value = 12
+                                 Ctl(Of NumericUpDown)(m, "NumericUpDown1").Value = 9
                                  Clic(m, "CmdAceptar")
                              End Sub
-        Llama(f, "dgv_Info_CellClick", g, New DataGridViewCellEventArgs(27, 2))
+        Clic(f, "Button2")
         Programa.AlMostrar = Nothing
-        Assert.Equal(12, CInt(Programa.Valor("SELECT RevExtra FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
+        Assert.Equal(9, CInt(Programa.Valor("SELECT TiempoRev FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'")))
         Assert.Equal(Transito, Programa.Valor("SELECT DiasTransito FROM alm.ParametrosSKU WHERE Id_Sucursal = '' AND SKU = '900003'"))
         f.Close()
     End Sub
