@@ -359,18 +359,7 @@ L0:
             Exit Sub
         Else
             If MsgBox("Deseas Generar El Reporte del Kardex del Articulo : " & Trim(txt_Articulo.Text) & " ? ", vbQuestion + vbYesNo, "Confirmar la Generacion del Reporte") = vbYes Then
-                If GeneraReporteKardex() Then
-                    Dim Frm As New FrmReporte
-                    NombreReporteCrystal = "rptKardexArticulos.rpt"
-                    Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
-                    Reporte.SetDataSource(DtKardex)
-                    Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                    Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Kardex del Articulo : " & Trim(txt_Articulo.Text) & "'"
-                    Frm.Text = "Kardex del Articulo"
-                    Frm.Visor.ReportSource = Reporte
-                    Frm.WindowState = FormWindowState.Maximized
-                    Frm.Show()
-                End If
+                If GeneraReporteKardex() Then MuestraReporteKardex(Reporte, DtKardex, "Kardex del Articulo", txt_Articulo.Text)
             End If
         End If
 

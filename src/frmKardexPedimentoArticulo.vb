@@ -456,18 +456,7 @@ L0:
         End If
 
         If MsgBox("Deseas Generar El Reporte del Kardex del Articulo : " & Trim(txt_Articulo.Text) & " ? ", vbYesNo + vbQuestion, "Confirmar la Generacion del Reporte") = vbYes Then
-            If GeneraReporteKardex() Then
-                Dim Frm As New FrmReporte
-                NombreReporteCrystal = "rptKardexArticulos.rpt"
-                Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
-                Reporte.SetDataSource(DtKardex)
-                Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Kardex por Pedimento del Articulo : " & Trim(txt_Articulo.Text) & "'"
-                Frm.Text = "Kardex por Pedimento del Articulo"
-                Frm.Visor.ReportSource = Reporte
-                Frm.WindowState = FormWindowState.Maximized
-                Frm.Show()
-            End If
+            If GeneraReporteKardex() Then MuestraReporteKardex(Reporte, DtKardex, "Kardex por Pedimento del Articulo", txt_Articulo.Text)
         End If
 
     End Sub

@@ -635,18 +635,7 @@ L0:
             Exit Sub
         End If
 
-        If GeneraReporteKardex() Then
-            Dim Frm As New FrmReporte
-            NombreReporteCrystal = "rptKardexArticulos.rpt"
-            Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
-            Reporte.SetDataSource(DtKardex)
-            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-            Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Kardex Valorizado del Articulo : " & Trim(txt_Articulo.Text) & "'"
-            Frm.Text = "Kardex Valorizado del Articulo"
-            Frm.Visor.ReportSource = Reporte
-            Frm.WindowState = FormWindowState.Maximized
-            Frm.Show()
-        End If
+        If GeneraReporteKardex() Then MuestraReporteKardex(Reporte, DtKardex, "Kardex Valorizado del Articulo", txt_Articulo.Text)
 
     End Sub
 

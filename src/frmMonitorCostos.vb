@@ -276,18 +276,7 @@ L0:
         Else
 
             If MsgBox("Deseas Generar El Reporte del Kardex del Articulo : " & Trim(txt_Articulo.Text) & " ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirmar la Generacion del Reporte") = MsgBoxResult.Yes Then
-                If GeneraReporteKardex() Then
-                    Dim Frm As New FrmReporte
-                    NombreReporteCrystal = "rptKardexArticulos.rpt"
-                    Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
-                    Reporte.SetDataSource(DtKardex)
-                    Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                    Reporte.DataDefinition.FormulaFields("Filtro").Text = "'Monitor de Costos del Articulo : " & Trim(txt_Articulo.Text) & "'"
-                    Frm.Text = "Monitor de Costos del Articulo"
-                    Frm.Visor.ReportSource = Reporte
-                    Frm.WindowState = FormWindowState.Maximized
-                    Frm.Show()
-                End If
+                If GeneraReporteKardex() Then MuestraReporteKardex(Reporte, DtKardex, "Monitor de Costos del Articulo", txt_Articulo.Text)
             End If
         End If
 
