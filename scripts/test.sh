@@ -5,4 +5,19 @@ cd "$(dirname "$0")/.."
 bash scripts/prepare.sh
 # The program is used in Mexico: dates and numbers in the es-MX culture.
 export MONO_IOMAP=all LANG=es_MX.UTF-8 DOTNET_CLI_UI_LANGUAGE=en CALVATIX_SQL_PORT=${PORT:-1433}
-xvfb-run -a dotnet test tests/calvaTix.Tests --logger "console;verbosity=normal"
+dotnet build tests/calvaTix.Tests -v q -nologo
+# Mono 6.8's libgdiplus now and then aborts the test host with a native crash (heap corruption in
+# its text measuring), which is no test's failure, and the crashed host may hang: it is stopped,
+# and the tests are run once more.
+export MONO_DEBUG=no-gdb-backtrace
+log=$(mktemp)
+for try in 1 2; do
+  rc=0
+  timeout -k 20 480 xvfb-run -a dotnet test tests/calvaTix.Tests --no-build --logger "console;verbosity=normal" >"$log" 2>&1 || rc=$?
+  cat "$log"
+  [ "$rc" -eq 0 ] && break
+  grep -q "Native Crash Reporting\|Test host process crashed" "$log" || break
+  echo "The test host crashed in native code; running the tests once more."
+done
+rm -f "$log"
+exit "$rc"
