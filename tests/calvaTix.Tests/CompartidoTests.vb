@@ -111,8 +111,7 @@ Public Class CompartidoTests
     ''' <summary>
     ''' Traspasos Recibidos, Recepcionar: the picker of sent transfers sends the receiving branch
     ''' with a blank after it, which SQL Server's comparison ignores, so a transfer sent from
-    ''' MATRIZ to SALTILLO with pieces to receive is listed. The picker's own loading runs on an
-    ''' instance not shown: shown, Mono enters the row Rows.Add is still adding (issue 20).
+    ''' MATRIZ to SALTILLO with pieces to receive is listed, and the row clicked fills the receipt.
     ''' </summary>
     <Fact>
     Public Sub ElSelectorDeTraspasosEnviadosListaLosDeLaSucursalQueRecibe()
@@ -124,12 +123,18 @@ Public Class CompartidoTests
         Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", Enviado))
         Dim f = CType(Programa.AbreDesdeMenu("Almacén", "Traspasos Recibidos"), FrmTraspasosRecibidos)
         Programa.Clic(f, "btnRecepcionar")
-        Dim s As New frmSelTraEnv
-        s.Txt_Id_Sucursal_Ori.Text = f.cboOrigen.Text
-        s.Txt_Id_Sucursal_Des.Text = f.cboDestino.Text
-        GetType(Form).GetMethod("OnLoad", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s, {EventArgs.Empty})
-        Assert.Contains(Enviado, s.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Movimiento").Value)))
-        s.Dispose()
+        Programa.AlMostrar = Sub(d)
+                                 Programa.AlMostrar = Nothing
+                                 Dim s = CType(d, frmSelTraEnv)
+                                 Dim Fila = s.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Movimiento").Value) = Enviado)
+                                 s.Grid.CurrentCell = Fila.Cells(0)
+                                 ' The user's click on the row (Mono raises CellClick, not CellContentClick).
+                                 GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                     Invoke(s.Grid, {New DataGridViewCellEventArgs(0, Fila.Index)})
+                                 Programa.Clic(s, "cmdAceptar")
+                             End Sub
+        Programa.Clic(f, "btnBuscaOC")
+        Assert.Equal(Enviado, f.txtMovTraEnv.Text)
         f.Close()
     End Sub
 
