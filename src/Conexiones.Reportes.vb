@@ -138,7 +138,6 @@ Partial Module Conexiones
 
     Private ReadOnly Meses As String() = {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO", "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}
 
-    ''' <summary>Month number of a Spanish month name (ENERO = 1), 0 when unknown.</summary>
     ''' <summary>The kardex report of an article (rptKardexArticulos.rpt) on its rows, shown in FrmReporte.</summary>
     Public Sub MuestraReporteKardex(ByVal Reporte As CrystalDecisions.CrystalReports.Engine.ReportDocument, ByVal Datos As DataTable, ByVal Titulo As String, ByVal Articulo As String)
         Dim Frm As New FrmReporte
@@ -153,6 +152,7 @@ Partial Module Conexiones
         Frm.Show()
     End Sub
 
+    ''' <summary>Month number of a Spanish month name (ENERO = 1), 0 when unknown.</summary>
     Public Function NumMes(ByVal Nombre As String) As Integer
         Return Array.IndexOf(Meses, UCase(Trim(Nombre))) + 1
     End Function
