@@ -10,14 +10,16 @@ dotnet build tests/calvaTix.Tests -v q -nologo
 # its text measuring), which is no test's failure, and the crashed host may hang: it is stopped,
 # and the tests are run once more.
 export MONO_DEBUG=no-gdb-backtrace
-log=$(mktemp)
+# Mono's file dialogs keep their last folder in $HOME/.mono and hang when that folder is gone (an
+# earlier clone's): the tests run with a home of their own.
+log=$(mktemp) home=$(mktemp -d)
 for try in 1 2; do
   rc=0
-  timeout -k 20 480 xvfb-run -a dotnet test tests/calvaTix.Tests --no-build --logger "console;verbosity=normal" >"$log" 2>&1 || rc=$?
+  HOME=$home timeout -k 20 480 xvfb-run -a dotnet test tests/calvaTix.Tests --no-build --logger "console;verbosity=normal" >"$log" 2>&1 || rc=$?
   cat "$log"
   [ "$rc" -eq 0 ] && break
   grep -q "Native Crash Reporting\|Test host process crashed" "$log" || break
   echo "The test host crashed in native code; running the tests once more."
 done
-rm -f "$log"
+rm -rf "$log" "$home"
 exit "$rc"
