@@ -12,7 +12,7 @@ Partial Module Conexiones
 
     ' ---------------------------------------------------------------- small helpers
 
-    Private Function AlmComando(ByVal Sql As String, ByVal Tr As SqlTransaction, ByVal ParamArray Valores() As Object) As SqlCommand
+    Friend Function AlmComando(ByVal Sql As String, ByVal Tr As SqlTransaction, ByVal ParamArray Valores() As Object) As SqlCommand
         Dim cmd As New SqlCommand(Sql, Glb_cnnServer, Tr)
         For i = 0 To Valores.Length - 1 Step 2
             cmd.Parameters.AddWithValue(CStr(Valores(i)), If(Valores(i + 1), DBNull.Value))

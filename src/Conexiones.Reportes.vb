@@ -9,12 +9,9 @@ Imports System.IO
 Partial Module Conexiones
 
     Private Function ComandoSP(ByVal Nombre As String, ByVal ParamArray Pares() As Object) As SqlCommand
-        Dim cmd As New SqlCommand(Nombre, Glb_cnnServer)
+        Dim cmd = AlmComando(Nombre, Nothing, Pares)
         cmd.CommandType = CommandType.StoredProcedure
         cmd.CommandTimeout = 0
-        For i = 0 To Pares.Length - 1 Step 2
-            cmd.Parameters.AddWithValue(CStr(Pares(i)), If(Pares(i + 1), DBNull.Value))
-        Next
         Return cmd
     End Function
 

@@ -7,46 +7,26 @@ Namespace RegistroReparto
     ''' </summary>
     Friend Class RegRepDatos
 
-        ''' <summary>Builds a command; pars holds name/value pairs ("@Empresa", value, ...).</summary>
-        Private Shared Function Comando(ByVal texto As String, ByVal tipo As CommandType, ByVal pars() As Object) As SqlCommand
-            Dim cmd As New SqlCommand(texto, Glb_cnnServer())
-            cmd.CommandType = tipo
-            For i As Integer = 0 To pars.Length - 2 Step 2
-                Dim valor As Object = pars(i + 1)
-                cmd.Parameters.AddWithValue(CStr(pars(i)), If(valor Is Nothing, DBNull.Value, valor))
-            Next
-            Return cmd
+        ''' <summary>Runs a statement or a stored procedure; pars holds name/value pairs ("@Empresa", value, ...).</summary>
+        Private Shared Function Llena(ByVal texto As String, ByVal tipo As CommandType, ByVal pars() As Object) As DataTable
+            Dim dt As New DataTable
+            Using cmd = AlmComando(texto, Nothing, pars)
+                cmd.CommandType = tipo
+                Using da As New SqlDataAdapter(cmd)
+                    da.Fill(dt)
+                End Using
+            End Using
+            Return dt
         End Function
 
         ''' <summary>Runs a parameterised SELECT and returns its rows.</summary>
         Public Shared Function Consulta(ByVal sql As String, ParamArray pars() As Object) As DataTable
-            Return ConsultaLista(sql, pars)
-        End Function
-
-        ''' <summary>Consulta with the pairs already in an array (a ParamArray handed on).</summary>
-        Public Shared Function ConsultaLista(ByVal sql As String, ByVal pars() As Object) As DataTable
-            Dim dt As New DataTable
-            Using cmd = Comando(sql, CommandType.Text, pars)
-                Using da As New SqlDataAdapter(cmd)
-                    da.Fill(dt)
-                End Using
-            End Using
-            Return dt
+            Return Llena(sql, CommandType.Text, pars)
         End Function
 
         ''' <summary>Runs a stored procedure that returns one result set.</summary>
         Public Shared Function TablaSp(ByVal sp As String, ParamArray pars() As Object) As DataTable
-            Return TablaSpLista(sp, pars)
-        End Function
-
-        Private Shared Function TablaSpLista(ByVal sp As String, ByVal pars() As Object) As DataTable
-            Dim dt As New DataTable
-            Using cmd = Comando(sp, CommandType.StoredProcedure, pars)
-                Using da As New SqlDataAdapter(cmd)
-                    da.Fill(dt)
-                End Using
-            End Using
-            Return dt
+            Return Llena(sp, CommandType.StoredProcedure, pars)
         End Function
 
         ''' <summary>
@@ -54,11 +34,7 @@ Namespace RegistroReparto
         ''' back by reference.
         ''' </summary>
         Public Shared Function EjecutaId(ByVal sp As String, ByRef mensaje As String, ByRef id As String, ParamArray pars() As Object) As Boolean
-            Return EjecutaLista(sp, mensaje, id, pars)
-        End Function
-
-        Private Shared Function EjecutaLista(ByVal sp As String, ByRef mensaje As String, ByRef id As String, ByVal pars() As Object) As Boolean
-            Dim dt As DataTable = TablaSpLista(sp, pars)
+            Dim dt As DataTable = TablaSp(sp, pars)
             If dt.Rows.Count = 0 Then
                 mensaje = "Sin respuesta de " & sp
                 Return False
@@ -71,7 +47,7 @@ Namespace RegistroReparto
         ''' <summary>Ejecuta without the id.</summary>
         Public Shared Function Ejecuta(ByVal sp As String, ByRef mensaje As String, ParamArray pars() As Object) As Boolean
             Dim id As String = String.Empty
-            Return EjecutaLista(sp, mensaje, id, pars)
+            Return EjecutaId(sp, mensaje, id, pars)
         End Function
 
         ''' <summary>Puts the "-01" (none) row first in an id/descripcion table.</summary>
