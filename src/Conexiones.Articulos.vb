@@ -37,38 +37,27 @@ Partial Public Module Conexiones
         Return AlmTabla(Sql, Nothing, Parametros)
     End Function
 
-    ''' <summary>Binds the table (value column first, text second); Todos puts 0/TODOS first.</summary>
-    Private Sub LlenaComboArticulos(ByVal Cbo As ComboBox, ByVal Dt As DataTable, ByVal Todos As Boolean, Optional ByVal Cero As Object = "0")
-        If Todos Then
-            Dim R = Dt.NewRow : R(0) = Cero : R(1) = "TODOS" : Dt.Rows.InsertAt(R, 0)
-        End If
-        Cbo.DataSource = Nothing
-        Cbo.DisplayMember = Dt.Columns(1).ColumnName
-        Cbo.ValueMember = Dt.Columns(0).ColumnName
-        Cbo.DataSource = Dt
-    End Sub
-
     ''' <summary>The brands shown for machinery (Marcas.Ver_Maquinaria).</summary>
     Public Sub CargaMarcasMaquinaria(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
         CargaMarcas(Cbo, "MAQUINARIA", Todos)
     End Sub
 
     Public Sub CargaTiposMaquinaria(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
-        LlenaComboArticulos(Cbo, TablaArticulos("SELECT Id_TipoMaquinaria, TipoMaquinaria FROM TipoMaquinaria ORDER BY TipoMaquinaria"), Todos, 0)
+        LlenaComboTabla(Cbo, TablaArticulos("SELECT Id_TipoMaquinaria, TipoMaquinaria FROM TipoMaquinaria ORDER BY TipoMaquinaria"), Todos, 0, "TODOS")
     End Sub
 
     ''' <summary>The models of the type and brand (0 or empty: any).</summary>
     Public Sub CargaModelosMaquinaria(ByVal Cbo As ComboBox, ByVal Tipo As Object, ByVal Marca As Object, ByVal Todos As Boolean)
         Dim iTipo = If(IsNumeric(Tipo), CInt(Tipo), 0)
         Dim iMarca = If(IsNumeric(Marca), CInt(Marca), 0)
-        LlenaComboArticulos(Cbo, TablaArticulos("SELECT Id_Modelo, Modelo FROM ModeloMaquinaria " &
-                                                "WHERE (@Tipo = 0 OR Id_TipoMaquinaria = @Tipo) AND (@Marca = 0 OR Id_Marca = @Marca) ORDER BY Modelo",
-                                                "@Tipo", iTipo, "@Marca", iMarca), Todos, 0)
+        LlenaComboTabla(Cbo, TablaArticulos("SELECT Id_Modelo, Modelo FROM ModeloMaquinaria " &
+                                            "WHERE (@Tipo = 0 OR Id_TipoMaquinaria = @Tipo) AND (@Marca = 0 OR Id_Marca = @Marca) ORDER BY Modelo",
+                                            "@Tipo", iTipo, "@Marca", iMarca), Todos, 0, "TODOS")
     End Sub
 
     ''' <summary>The units of measure (value c_ClaveUnidad, text Unidad); Todos puts 0/TODOS first.</summary>
     Public Sub CargaUnidadMedida(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
-        LlenaComboArticulos(Cbo, TablaArticulos("SELECT c_ClaveUnidad, Unidad FROM alm.UnidadesMedida ORDER BY Unidad"), Todos)
+        LlenaComboTabla(Cbo, TablaArticulos("SELECT c_ClaveUnidad, Unidad FROM alm.UnidadesMedida ORDER BY Unidad"), Todos, "0", "TODOS")
     End Sub
 
     ''' <summary>The sales units (frmNuevoArticulo stores the text).</summary>
@@ -78,7 +67,7 @@ Partial Public Module Conexiones
 
     ''' <summary>The warehouse locations (kept in the articles' Arancel column); Todos puts 0/TODOS first.</summary>
     Public Sub CargaUbicacionesAlmacen(ByVal Cbo As ComboBox, ByVal Todos As Boolean)
-        LlenaComboArticulos(Cbo, TablaArticulos("SELECT Ubicacion, Ubicacion AS Nombre FROM alm.UbicacionesAlmacen ORDER BY Ubicacion"), Todos)
+        LlenaComboTabla(Cbo, TablaArticulos("SELECT Ubicacion, Ubicacion AS Nombre FROM alm.UbicacionesAlmacen ORDER BY Ubicacion"), Todos, "0", "TODOS")
     End Sub
 
     ' ---- Existence checks (counts) --------------------------------------------------------

@@ -96,14 +96,7 @@ Partial Module Conexiones
                 da.Fill(dt)
             End Using
         End Using
-        If Todos Then
-            Dim r = dt.NewRow
-            r("Id_Vehiculo") = "0" : r("Vehiculo") = "TODOS"
-            dt.Rows.InsertAt(r, 0)
-        End If
-        Cbo.DataSource = dt
-        Cbo.DisplayMember = "Vehiculo"
-        Cbo.ValueMember = "Id_Vehiculo"
+        LlenaComboTabla(Cbo, dt, Todos, "0", "TODOS")
     End Sub
 
     ''' <summary>Employees of a type (Cat_Tipo_Empleado) into a combo: value the Clave column (s_Empleado or Id_Empleado), text the name; "TODOS" has value "0".</summary>
@@ -122,14 +115,7 @@ Partial Module Conexiones
                 da.Fill(dt)
             End Using
         End Using
-        If Todos Then
-            Dim r = dt.NewRow
-            r("Clave") = "0" : r("Nombre") = "TODOS"
-            dt.Rows.InsertAt(r, 0)
-        End If
-        Cbo.DataSource = dt
-        Cbo.DisplayMember = "Nombre"
-        Cbo.ValueMember = "Clave"
+        LlenaComboTabla(Cbo, dt, Todos, "0", "TODOS")
     End Sub
 
     ''' <summary>Salesmen (Cat_Tipo_Empleado VENDEDOR, value Id_Empleado as facturas.Id_Vendedor) of a branch ("" = all).</summary>

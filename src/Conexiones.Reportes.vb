@@ -106,6 +106,11 @@ Partial Module Conexiones
         Using da As New SqlDataAdapter(Sql, Glb_cnnServer)
             da.Fill(dt)
         End Using
+        LlenaComboTabla(Cbo, dt, Todos, ValorTodos, TextoTodos)
+    End Sub
+
+    ''' <summary>Binds the table (value column first, text second); Todos puts ValorTodos/TextoTodos first.</summary>
+    Private Sub LlenaComboTabla(ByVal Cbo As Object, ByVal dt As DataTable, ByVal Todos As Boolean, ByVal ValorTodos As Object, ByVal TextoTodos As String)
         If Todos Then
             Dim r = dt.NewRow
             r(0) = ValorTodos : r(1) = TextoTodos
@@ -126,11 +131,6 @@ Partial Module Conexiones
     ''' <summary>Fills a combo with the branch types (Gob_Sucursales.Cve_Tipo), TODAS first.</summary>
     Public Sub pubRellenarCboTipoSucursalTodas(ByVal Cbo As Object)
         LlenaComboTabla(Cbo, "SELECT DISTINCT Cve_Tipo AS Valor, Cve_Tipo AS Texto FROM Gob_Sucursales ORDER BY Cve_Tipo", True, "", "TODAS")
-    End Sub
-
-    ''' <summary>Fills a combo with the warehouse locations (the articles' Arancel); Todos adds TODOS (value 0).</summary>
-    Public Sub CargaUbicacionesAlmacen(ByVal Cbo As Object, ByVal Todos As Boolean)
-        LlenaComboTabla(Cbo, "SELECT DISTINCT Arancel AS Valor, Arancel AS Texto FROM alm.Articulos WHERE COALESCE(Arancel, '') <> '' ORDER BY Arancel", Todos, "0", "TODOS")
     End Sub
 
     Private ReadOnly Meses As String() = {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO", "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}
