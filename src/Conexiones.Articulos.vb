@@ -151,15 +151,7 @@ Partial Public Module Conexiones
 
     ''' <summary>A new active brand shown for the kind of item (ARTICULOS, MAQUINARIA, ...).</summary>
     Public Function InsertaMarca(ByVal Nombre As String, ByVal Tipo As String) As Boolean
-        Dim Columna As String
-        Select Case UCase(Trim(Tipo))
-            Case "HERRAMIENTA" : Columna = "Ver_Herramienta"
-            Case "MAQUINARIA" : Columna = "Ver_Maquinaria"
-            Case "VEHICULOS" : Columna = "Ver_Vehiculos"
-            Case "EQCOMPUTO" : Columna = "Ver_EqComputo"
-            Case "MOBILIARIO" : Columna = "Ver_Mobiliario"
-            Case Else : Columna = "Ver_Articulos"
-        End Select
+        Dim Columna = ColumnaMarca(Tipo)
         Try
             Using Cmd As New SqlCommand("INSERT INTO Marcas (Marca, " & Columna & ", Estatus, Fum, Id_Usuario) VALUES (@Marca, 1, 1, @Fum, @Usuario)", Glb_cnnServer())
                 Cmd.Parameters.AddWithValue("@Marca", Trim(Nombre))

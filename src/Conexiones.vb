@@ -240,17 +240,21 @@ Public Module Conexiones
                                       New SqlParameter("@Depto", If(SinFiltro(Depto), "", Trim(Depto.ToString)))), "Nombre", "Valor")
     End Sub
 
+    ''' <summary>The Marcas column that shows a brand for a kind of item (ARTICULOS, HERRAMIENTA, MAQUINARIA, ...).</summary>
+    Private Function ColumnaMarca(ByVal Tipo As String) As String
+        Select Case UCase(Trim(Tipo))
+            Case "HERRAMIENTA" : Return "Ver_Herramienta"
+            Case "MAQUINARIA" : Return "Ver_Maquinaria"
+            Case "VEHICULOS" : Return "Ver_Vehiculos"
+            Case "EQCOMPUTO" : Return "Ver_EqComputo"
+            Case "MOBILIARIO" : Return "Ver_Mobiliario"
+            Case Else : Return "Ver_Articulos"
+        End Select
+    End Function
+
     ''' <summary>The active brands shown for a kind of item (ARTICULOS, HERRAMIENTA, MAQUINARIA, ...); value Id_Marca.</summary>
     Public Sub CargaMarcas(ByVal Cbo As Object, ByVal Tipo As String, ByVal Todos As Boolean)
-        Dim Columna As String
-        Select Case UCase(Trim(Tipo))
-            Case "HERRAMIENTA" : Columna = "Ver_Herramienta"
-            Case "MAQUINARIA" : Columna = "Ver_Maquinaria"
-            Case "VEHICULOS" : Columna = "Ver_Vehiculos"
-            Case "EQCOMPUTO" : Columna = "Ver_EqComputo"
-            Case "MOBILIARIO" : Columna = "Ver_Mobiliario"
-            Case Else : Columna = "Ver_Articulos"
-        End Select
+        Dim Columna = ColumnaMarca(Tipo)
         Dim Dt As New DataTable
         Dt.Columns.Add("Valor", GetType(Integer))
         Dt.Columns.Add("Nombre", GetType(String))
