@@ -254,7 +254,6 @@ Public Class Session
                 Dim args = ps.Skip(2).ToList()
                 RunStatements(w, stmt, args, True)
                 ' output parameters of sp_executesql come back as sent
-                Dim tail As New TdsWriter()
                 w.ReturnStatus(0)
                 For Each a In args.Where(Function(x) x.IsOutput)
                     w.ReturnValue(a.Ordinal, a.Name, a.Type.ForOutput(), a.Value)
