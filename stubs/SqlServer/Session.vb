@@ -354,16 +354,22 @@ Public Class Session
     ''' <summary>Runs a batch's statements; tokens go to w. In an RPC the DONE tokens are DONEINPROC.</summary>
     Private Sub RunStatements(w As TdsWriter, text As String, args As List(Of RpcParam), inRpc As Boolean)
         _lastFailed = False
+        Dim doneTok = If(inRpc, TOK_DONEINPROC, TOK_DONE)
         Dim stmts As List(Of List(Of Tok))
         Try
             stmts = TSqlRewriter.Split(TSqlRewriter.Tokenize(text))
         Catch ex As Exception
             WriteError(w, ex)
-            w.Done(DONE_ERROR, 0, 0, If(inRpc, TOK_DONEINPROC, TOK_DONE))
+            w.Done(DONE_ERROR, 0, 0, doneTok)
             _lastFailed = True
             Return
         End Try
-        Dim doneTok = If(inRpc, TOK_DONEINPROC, TOK_DONE)
+        _rw.TextParams.Clear()
+        If args IsNot Nothing Then
+            For Each a In args
+                If a.Type.IsText OrElse TypeOf a.Value Is String Then _rw.TextParams.Add(a.Key)
+            Next
+        End If
         Dim wroteDone = False
         Dim lastIgnored = False
         For si = 0 To stmts.Count - 1
@@ -371,12 +377,6 @@ Public Class Session
             Dim st As PgStatement = Nothing
             Try
                 ' rewritten only now: @@IDENTITY and @@ROWCOUNT take the previous statements' values
-                _rw.TextParams.Clear()
-                If args IsNot Nothing Then
-                    For Each a In args
-                        If a.Type.IsText OrElse TypeOf a.Value Is String Then _rw.TextParams.Add(a.Key)
-                    Next
-                End If
                 st = _rw.RewriteStatement(stmts(si))
                 _lastSql = st.Original & vbLf & "  -> " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName)
                 If Settings.Verbose Then Console.Error.WriteLine("sql: " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName))
