@@ -830,13 +830,19 @@ Public Class Session
         Public ArgModes As String()
         Public NumDefaults As Integer
 
-        ' IN parameters without a default that the call leaves out (SQL Server's error 201)
-        Public Function Missing(sent As IEnumerable(Of String)) As List(Of String)
+        ' the parameters a call passes values to (IN, INOUT, VARIADIC), in order
+        Public Function InArgs() As List(Of String)
             Dim ins As New List(Of String)
             For i = 0 To ArgNames.Length - 1
                 Dim m = If(ArgModes Is Nothing, "i", ArgModes(i))
                 If m = "i" OrElse m = "b" OrElse m = "v" Then ins.Add(ArgNames(i))
             Next
+            Return ins
+        End Function
+
+        ' IN parameters without a default that the call leaves out (SQL Server's error 201)
+        Public Function Missing(sent As IEnumerable(Of String)) As List(Of String)
+            Dim ins = InArgs()
             Dim required = ins.Take(Math.Max(0, ins.Count - NumDefaults))
             Return required.Where(Function(a) Not sent.Contains(a, StringComparer.OrdinalIgnoreCase)).ToList()
         End Function
@@ -864,15 +870,6 @@ Public Class Session
         End Using
     End Function
 
-    Private Shared Function ModeOf(pi As ProcInfo, argName As String) As String
-        For i = 0 To pi.ArgNames.Length - 1
-            If String.Equals(pi.ArgNames(i), argName, StringComparison.OrdinalIgnoreCase) Then
-                Return If(pi.ArgModes Is Nothing, "i", pi.ArgModes(i))
-            End If
-        Next
-        Return Nothing
-    End Function
-
     Private Shared Function Q(n As String) As String
         Return """" & n.Replace("""", """""") & """"
     End Function
@@ -885,9 +882,9 @@ Public Class Session
             Dim values As New List(Of NpgsqlParameter)
             Dim pi = FindProc(procName)
             If pi Is Nothing Then Throw New StatementError(2812, "Could not find stored procedure '" & procName & "'.")
+            Dim inArgs = pi.InArgs()
             For Each p In ps
-                Dim mode = ModeOf(pi, p.Key)
-                If mode Is Nothing OrElse mode = "o" OrElse mode = "t" Then Continue For
+                If Not inArgs.Contains(p.Key, StringComparer.OrdinalIgnoreCase) Then Continue For
                 values.Add(ToNpgsql(p, True))
                 argSql.Add(Q(p.Key.ToLowerInvariant()) & " => $" & values.Count)
             Next
@@ -920,7 +917,7 @@ Public Class Session
         If pi Is Nothing Then Throw New StatementError(2812, "Could not find stored procedure '" & st.ProcName & "'.")
         Dim names As New List(Of String)
         Dim argSql As New List(Of String)
-        Dim inArgs = pi.ArgNames.Where(Function(x, i) pi.ArgModes Is Nothing OrElse pi.ArgModes(i) = "i" OrElse pi.ArgModes(i) = "b" OrElse pi.ArgModes(i) = "v").ToList()
+        Dim inArgs = pi.InArgs()
         Dim pos = 0
         For Each a In st.ExecArgs
             Dim expr = _rw.RewriteExpr(a.Value, names)
@@ -928,8 +925,7 @@ Public Class Session
                 If pos < inArgs.Count Then argSql.Add(Q(inArgs(pos).ToLowerInvariant()) & " => " & expr) Else argSql.Add(expr)
                 pos += 1
             Else
-                Dim mode = ModeOf(pi, a.Key)
-                If mode Is Nothing OrElse mode = "o" OrElse mode = "t" Then Continue For
+                If Not inArgs.Contains(a.Key, StringComparer.OrdinalIgnoreCase) Then Continue For
                 argSql.Add(Q(a.Key) & " => " & expr)
             End If
         Next
