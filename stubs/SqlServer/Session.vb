@@ -515,8 +515,7 @@ Public Class Session
     Private Function ParamsFor(st As PgStatement, args As List(Of RpcParam), ovr As Dictionary(Of String, String)) As List(Of NpgsqlParameter)
         Dim res As New List(Of NpgsqlParameter)
         For Each n In st.ParamNames
-            Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
-            If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
+            Dim a = ArgFor(args, n)
             If ovr IsNot Nothing AndAlso ovr.ContainsKey(n) Then
                 res.Add(New NpgsqlParameter With {.NpgsqlDbType = NpgsqlDbType.Unknown, .Value = ovr(n)})
             Else
@@ -524,6 +523,13 @@ Public Class Session
             End If
         Next
         Return res
+    End Function
+
+    ' The parameter the statement names @n (SQL Server's error 137 when none was sent).
+    Private Shared Function ArgFor(args As List(Of RpcParam), n As String) As RpcParam
+        Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
+        If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
+        Return a
     End Function
 
     ' Empty strings sent for parameters that PostgreSQL takes as numbers or dates, and text with thousands separators
@@ -931,9 +937,7 @@ Public Class Session
         Next
         Dim values As New List(Of NpgsqlParameter)
         For Each n In names
-            Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
-            If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
-            values.Add(ToNpgsql(a, True))
+            values.Add(ToNpgsql(ArgFor(args, n), True))
         Next
         Dim sets = CallProc(pi, argSql, values, New String() {}, New Dictionary(Of String, Object))
         For Each rs In sets
