@@ -294,9 +294,7 @@ Public Class TSqlRewriter
             Dim isCall = (i + 1 < toks.Count AndAlso toks(i + 1).Kind = TokKind.LParen)
             If Not isCall Then ps.PlainIdents.Add(t.Text)
             Dim isAlias = (i > 0 AndAlso toks(i - 1).IsWord("AS"))
-            If isAlias OrElse Not ps.Names.ContainsKey(t.Text) Then
-                If Not (t.Quoted AndAlso t.Text.Contains(" "c) = False AndAlso False) Then ps.Names(t.Text.ToLowerInvariant()) = t.Text
-            End If
+            If isAlias OrElse Not ps.Names.ContainsKey(t.Text) Then ps.Names(t.Text.ToLowerInvariant()) = t.Text
         Next
         ' aliases given as strings: AS 'Name'
         For i = 1 To toks.Count - 1
