@@ -914,7 +914,7 @@ Public Class TSqlRewriter
 
     ''' <summary>Rewrites an EXEC argument expression; @names become $n appended to paramNames.</summary>
     Public Function RewriteExpr(toks As List(Of Tok), paramNames As List(Of String)) As String
-        Dim t = New List(Of Tok)(toks.Select(Function(x) New Tok(x.Kind, x.Text, x.Space) With {.Quoted = x.Quoted}))
+        Dim t = Clone(toks)
         RewriteNames(t)
         RewriteFunctions(t)
         Dim ps As New PgStatement()
