@@ -487,8 +487,7 @@ Public Class TSqlRewriter
         {"iif", "tsql_iif"}, {"getdate", "tsql_getdate"}, {"sysdatetime", "tsql_getdate"}, {"getutcdate", "tsql_getutcdate"},
         {"ceiling", "ceil"}, {"square", "tsql_square"}, {"patindex", "tsql_patindex"}, {"eomonth", "tsql_eomonth"},
         {"ascii", "ascii"}, {"reverse", "reverse"}, {"stuff", "tsql_stuff"}, {"db_name", "current_database"}, {"suser_sname", "tsql_user"},
-        {"user_name", "tsql_user"}, {"host_name", "tsql_host"}, {"ident_current", "tsql_ident_current"}, {"round", "tsql_round"},
-        {"try_convert", "convert"}, {"try_cast", "cast"}}
+        {"user_name", "tsql_user"}, {"host_name", "tsql_host"}, {"ident_current", "tsql_ident_current"}, {"round", "tsql_round"}}
 
     Private Sub RewriteFunctions(t As List(Of Tok))
         Dim isDdl = t.Count > 0 AndAlso t(0).IsWord("CREATE", "ALTER")
