@@ -116,13 +116,8 @@ Public Class TSqlRewriter
                     sb.Append(sql(i)) : i += 1
                 End While
                 t = New Tok(TokKind.Str, sb.ToString())
-            ElseIf c = "["c Then
-                Dim e = sql.IndexOf("]"c, i + 1)
-                If e < 0 Then e = n
-                t = New Tok(TokKind.Ident, sql.Substring(i + 1, e - i - 1)) With {.Quoted = True}
-                i = e + 1
-            ElseIf c = """"c Then
-                Dim e = sql.IndexOf(""""c, i + 1)
+            ElseIf c = "["c OrElse c = """"c Then
+                Dim e = sql.IndexOf(If(c = "["c, "]"c, """"c), i + 1)
                 If e < 0 Then e = n
                 t = New Tok(TokKind.Ident, sql.Substring(i + 1, e - i - 1)) With {.Quoted = True}
                 i = e + 1
