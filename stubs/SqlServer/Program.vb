@@ -141,8 +141,7 @@ Public Module Program
             If Directory.Exists(Settings.DbDir) Then
                 Dim files = Directory.GetFiles(Settings.DbDir, "*.sql").OrderBy(Function(f) Path.GetFileName(f), StringComparer.Ordinal).ToList()
                 For Each f In files
-                    ApplyFile(c, f)
-                    CollectNames(File.ReadAllText(f))
+                    CollectNames(ApplyFile(c, f))
                 Next
                 Console.WriteLine("applied " & files.Count & " file(s) of " & Settings.DbDir)
             Else
@@ -152,9 +151,11 @@ Public Module Program
         End Using
     End Sub
 
-    Private Sub ApplyFile(c As NpgsqlConnection, f As String)
+    ' Returns the file's statements (start offset, text).
+    Private Function ApplyFile(c As NpgsqlConnection, f As String) As List(Of Tuple(Of Integer, String))
         Dim text = File.ReadAllText(f)
-        For Each st In SplitPgScript(text)
+        Dim stmts = SplitPgScript(text)
+        For Each st In stmts
             Try
                 Using cmd As New NpgsqlCommand(st.Item2, c)
                     cmd.CommandTimeout = 0
@@ -167,7 +168,8 @@ Public Module Program
                                       "statement: " & st.Item2.Trim())
             End Try
         Next
-    End Sub
+        Return stmts
+    End Function
 
     ' Splits a PostgreSQL script at top-level semicolons (quotes, dollar quotes and comments respected).
     ' Returns (start offset, statement text).
@@ -227,8 +229,8 @@ Public Module Program
 
     ' identifiers as the db files write them, for result column names: per table, view and function (a function's
     ' RETURNS TABLE list before the rest of its text), and the first spelling anywhere for what none of them names
-    Private Sub CollectNames(text As String)
-        For Each st In SplitPgScript(text)
+    Private Sub CollectNames(stmts As List(Of Tuple(Of Integer, String)))
+        For Each st In stmts
             Dim toks As List(Of Tok)
             Try
                 toks = TSqlRewriter.Tokenize(st.Item2)
