@@ -748,29 +748,22 @@ Public Class TdsType
                 Buffer.BlockCopy(mag, 0, b, 0, Math.Min(16, mag.Length))
                 w.U8(17) : w.U8(If(neg, 0, 1)) : w.Raw(b)
             Case BIGVARBIN, BIGBINARY
-                Dim b As Byte() = Nothing
-                If Not isNull Then b = If(TypeOf v Is Byte(), DirectCast(v, Byte()), Encoding.UTF8.GetBytes(v.ToString()))
-                If MaxLen = &HFFFF Then w.Plp(b) : Return
-                If b Is Nothing Then w.U16(&HFFFF) : Return
-                If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
-                w.U16(b.Length) : w.Raw(b)
+                WriteVarBytes(w, If(isNull, Nothing, If(TypeOf v Is Byte(), DirectCast(v, Byte()), Encoding.UTF8.GetBytes(v.ToString()))))
             Case NVARCHAR, NCHAR, XML
-                Dim b As Byte() = Nothing
-                If Not isNull Then b = Encoding.Unicode.GetBytes(ToText(v))
-                If MaxLen = &HFFFF OrElse Code = XML Then w.Plp(b) : Return
-                If b Is Nothing Then w.U16(&HFFFF) : Return
-                If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
-                w.U16(b.Length) : w.Raw(b)
+                WriteVarBytes(w, If(isNull, Nothing, Encoding.Unicode.GetBytes(ToText(v))))
             Case BIGVARCHR, BIGCHAR
-                Dim b As Byte() = Nothing
-                If Not isNull Then b = Latin1.GetBytes(ToText(v))
-                If MaxLen = &HFFFF Then w.Plp(b) : Return
-                If b Is Nothing Then w.U16(&HFFFF) : Return
-                If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
-                w.U16(b.Length) : w.Raw(b)
+                WriteVarBytes(w, If(isNull, Nothing, Latin1.GetBytes(ToText(v))))
             Case Else
                 Throw New NotSupportedException("cannot write TDS type 0x" & Code.ToString("X2"))
         End Select
+    End Sub
+
+    ' A variable-length value (Nothing = NULL): PLP for (max) and xml, else a 2-byte length, cut at MaxLen.
+    Private Sub WriteVarBytes(w As TdsWriter, b As Byte())
+        If MaxLen = &HFFFF OrElse Code = XML Then w.Plp(b) : Return
+        If b Is Nothing Then w.U16(&HFFFF) : Return
+        If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
+        w.U16(b.Length) : w.Raw(b)
     End Sub
 
     ''' <summary>The type to answer an output parameter with, from the type the client declared.</summary>
