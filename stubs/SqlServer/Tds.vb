@@ -545,32 +545,17 @@ Public Class TdsType
                 If sign = 0 Then d = -d
                 Return d
             Case BIGVARBIN, BIGBINARY
-                If MaxLen = &HFFFF Then
-                    Dim b = r.Plp()
-                    If b Is Nothing Then Return DBNull.Value
-                    Return b
-                End If
-                Dim n = r.U16()
-                If n = &HFFFF Then Return DBNull.Value
-                Return r.Bytes(n)
+                Dim b = ReadVarBytes(r)
+                If b Is Nothing Then Return DBNull.Value
+                Return b
             Case BIGVARCHR, BIGCHAR
-                If MaxLen = &HFFFF Then
-                    Dim b = r.Plp()
-                    If b Is Nothing Then Return DBNull.Value
-                    Return Latin1.GetString(b)
-                End If
-                Dim n = r.U16()
-                If n = &HFFFF Then Return DBNull.Value
-                Return Latin1.GetString(r.Bytes(n))
+                Dim b = ReadVarBytes(r)
+                If b Is Nothing Then Return DBNull.Value
+                Return Latin1.GetString(b)
             Case NVARCHAR, NCHAR
-                If MaxLen = &HFFFF Then
-                    Dim b = r.Plp()
-                    If b Is Nothing Then Return DBNull.Value
-                    Return Encoding.Unicode.GetString(b)
-                End If
-                Dim n = r.U16()
-                If n = &HFFFF Then Return DBNull.Value
-                Return Encoding.Unicode.GetString(r.Bytes(n))
+                Dim b = ReadVarBytes(r)
+                If b Is Nothing Then Return DBNull.Value
+                Return Encoding.Unicode.GetString(b)
             Case XML
                 Dim b = r.Plp()
                 If b Is Nothing Then Return DBNull.Value
@@ -628,6 +613,14 @@ Public Class TdsType
                 Return rows
         End Select
         Throw New NotSupportedException("TDS type 0x" & Code.ToString("X2"))
+    End Function
+
+    ' A variable-length value: PLP for (max), else a 2-byte length; Nothing for NULL.
+    Private Function ReadVarBytes(r As TdsReader) As Byte()
+        If MaxLen = &HFFFF Then Return r.Plp()
+        Dim n = r.U16()
+        If n = &HFFFF Then Return Nothing
+        Return r.Bytes(n)
     End Function
 
     Private Shared ReadOnly Base1900 As New DateTime(1900, 1, 1)
