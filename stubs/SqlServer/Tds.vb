@@ -301,11 +301,16 @@ Public Class TdsWriter
         U8(token) : U16(status) : U16(curCmd) : I64(count)
     End Sub
 
+    ' A token whose body (built in its own writer) follows a 2-byte length.
+    Private Sub Token(tok As Integer, body As TdsWriter)
+        Dim b = body.ToArray()
+        U8(tok) : U16(b.Length) : Raw(b)
+    End Sub
+
     Public Sub EnvChange(type As Integer, newV As String, oldV As String)
         Dim t As New TdsWriter()
         t.U8(type) : t.BVarChar(newV) : t.BVarChar(oldV)
-        Dim b = t.ToArray()
-        U8(&HE3) : U16(b.Length) : Raw(b)
+        Token(&HE3, t)
     End Sub
 
     Public Sub EnvChangeBytes(type As Integer, newV As Byte(), oldV As Byte())
@@ -313,16 +318,14 @@ Public Class TdsWriter
         t.U8(type)
         t.U8(newV.Length) : t.Raw(newV)
         t.U8(oldV.Length) : t.Raw(oldV)
-        Dim b = t.ToArray()
-        U8(&HE3) : U16(b.Length) : Raw(b)
+        Token(&HE3, t)
     End Sub
 
     Public Sub Message(isError As Boolean, number As Integer, state As Integer, cls As Integer, text As String, Optional proc As String = "")
         Dim t As New TdsWriter()
         t.I32(number) : t.U8(state) : t.U8(cls)
         t.USVarChar(text) : t.BVarChar("calvaTix-standin") : t.BVarChar(proc) : t.I32(1)
-        Dim b = t.ToArray()
-        U8(If(isError, &HAA, &HAB)) : U16(b.Length) : Raw(b)
+        Token(If(isError, &HAA, &HAB), t)
     End Sub
 
     Public Sub LoginAck(tdsVersion As UInteger)
@@ -331,8 +334,7 @@ Public Class TdsWriter
         t.U8(CInt(tdsVersion >> 24)) : t.U8(CInt((tdsVersion >> 16) And &HFF)) : t.U8(CInt((tdsVersion >> 8) And &HFF)) : t.U8(CInt(tdsVersion And &HFF))
         t.BVarChar("Microsoft SQL Server")
         t.U8(12) : t.U8(0) : t.U8(&H7) : t.U8(&HD0)
-        Dim b = t.ToArray()
-        U8(&HAD) : U16(b.Length) : Raw(b)
+        Token(&HAD, t)
     End Sub
 
     Public Sub ColMetadata(cols As IList(Of OutColumn))
