@@ -254,7 +254,6 @@ Public Class Session
                 Dim args = ps.Skip(2).ToList()
                 RunStatements(w, stmt, args, True)
                 ' output parameters of sp_executesql come back as sent
-                Dim tail As New TdsWriter()
                 w.ReturnStatus(0)
                 For Each a In args.Where(Function(x) x.IsOutput)
                     w.ReturnValue(a.Ordinal, a.Name, a.Type.ForOutput(), a.Value)
@@ -355,16 +354,22 @@ Public Class Session
     ''' <summary>Runs a batch's statements; tokens go to w. In an RPC the DONE tokens are DONEINPROC.</summary>
     Private Sub RunStatements(w As TdsWriter, text As String, args As List(Of RpcParam), inRpc As Boolean)
         _lastFailed = False
+        Dim doneTok = If(inRpc, TOK_DONEINPROC, TOK_DONE)
         Dim stmts As List(Of List(Of Tok))
         Try
             stmts = TSqlRewriter.Split(TSqlRewriter.Tokenize(text))
         Catch ex As Exception
             WriteError(w, ex)
-            w.Done(DONE_ERROR, 0, 0, If(inRpc, TOK_DONEINPROC, TOK_DONE))
+            w.Done(DONE_ERROR, 0, 0, doneTok)
             _lastFailed = True
             Return
         End Try
-        Dim doneTok = If(inRpc, TOK_DONEINPROC, TOK_DONE)
+        _rw.TextParams.Clear()
+        If args IsNot Nothing Then
+            For Each a In args
+                If a.Type.IsText OrElse TypeOf a.Value Is String Then _rw.TextParams.Add(a.Key)
+            Next
+        End If
         Dim wroteDone = False
         Dim lastIgnored = False
         For si = 0 To stmts.Count - 1
@@ -372,12 +377,6 @@ Public Class Session
             Dim st As PgStatement = Nothing
             Try
                 ' rewritten only now: @@IDENTITY and @@ROWCOUNT take the previous statements' values
-                _rw.TextParams.Clear()
-                If args IsNot Nothing Then
-                    For Each a In args
-                        If a.Type.IsText OrElse TypeOf a.Value Is String Then _rw.TextParams.Add(a.Key)
-                    Next
-                End If
                 st = _rw.RewriteStatement(stmts(si))
                 _lastSql = st.Original & vbLf & "  -> " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName)
                 If Settings.Verbose Then Console.Error.WriteLine("sql: " & If(st.Sql, st.Kind.ToString() & " " & st.ProcName))
@@ -516,8 +515,7 @@ Public Class Session
     Private Function ParamsFor(st As PgStatement, args As List(Of RpcParam), ovr As Dictionary(Of String, String)) As List(Of NpgsqlParameter)
         Dim res As New List(Of NpgsqlParameter)
         For Each n In st.ParamNames
-            Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
-            If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
+            Dim a = ArgFor(args, n)
             If ovr IsNot Nothing AndAlso ovr.ContainsKey(n) Then
                 res.Add(New NpgsqlParameter With {.NpgsqlDbType = NpgsqlDbType.Unknown, .Value = ovr(n)})
             Else
@@ -525,6 +523,13 @@ Public Class Session
             End If
         Next
         Return res
+    End Function
+
+    ' The parameter the statement names @n (SQL Server's error 137 when none was sent).
+    Private Shared Function ArgFor(args As List(Of RpcParam), n As String) As RpcParam
+        Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
+        If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
+        Return a
     End Function
 
     ' Empty strings sent for parameters that PostgreSQL takes as numbers or dates, and text with thousands separators
@@ -831,13 +836,19 @@ Public Class Session
         Public ArgModes As String()
         Public NumDefaults As Integer
 
-        ' IN parameters without a default that the call leaves out (SQL Server's error 201)
-        Public Function Missing(sent As IEnumerable(Of String)) As List(Of String)
+        ' the parameters a call passes values to (IN, INOUT, VARIADIC), in order
+        Public Function InArgs() As List(Of String)
             Dim ins As New List(Of String)
             For i = 0 To ArgNames.Length - 1
                 Dim m = If(ArgModes Is Nothing, "i", ArgModes(i))
                 If m = "i" OrElse m = "b" OrElse m = "v" Then ins.Add(ArgNames(i))
             Next
+            Return ins
+        End Function
+
+        ' IN parameters without a default that the call leaves out (SQL Server's error 201)
+        Public Function Missing(sent As IEnumerable(Of String)) As List(Of String)
+            Dim ins = InArgs()
             Dim required = ins.Take(Math.Max(0, ins.Count - NumDefaults))
             Return required.Where(Function(a) Not sent.Contains(a, StringComparer.OrdinalIgnoreCase)).ToList()
         End Function
@@ -865,15 +876,6 @@ Public Class Session
         End Using
     End Function
 
-    Private Shared Function ModeOf(pi As ProcInfo, argName As String) As String
-        For i = 0 To pi.ArgNames.Length - 1
-            If String.Equals(pi.ArgNames(i), argName, StringComparison.OrdinalIgnoreCase) Then
-                Return If(pi.ArgModes Is Nothing, "i", pi.ArgModes(i))
-            End If
-        Next
-        Return Nothing
-    End Function
-
     Private Shared Function Q(n As String) As String
         Return """" & n.Replace("""", """""") & """"
     End Function
@@ -886,9 +888,9 @@ Public Class Session
             Dim values As New List(Of NpgsqlParameter)
             Dim pi = FindProc(procName)
             If pi Is Nothing Then Throw New StatementError(2812, "Could not find stored procedure '" & procName & "'.")
+            Dim inArgs = pi.InArgs()
             For Each p In ps
-                Dim mode = ModeOf(pi, p.Key)
-                If mode Is Nothing OrElse mode = "o" OrElse mode = "t" Then Continue For
+                If Not inArgs.Contains(p.Key, StringComparer.OrdinalIgnoreCase) Then Continue For
                 values.Add(ToNpgsql(p, True))
                 argSql.Add(Q(p.Key.ToLowerInvariant()) & " => $" & values.Count)
             Next
@@ -921,7 +923,7 @@ Public Class Session
         If pi Is Nothing Then Throw New StatementError(2812, "Could not find stored procedure '" & st.ProcName & "'.")
         Dim names As New List(Of String)
         Dim argSql As New List(Of String)
-        Dim inArgs = pi.ArgNames.Where(Function(x, i) pi.ArgModes Is Nothing OrElse pi.ArgModes(i) = "i" OrElse pi.ArgModes(i) = "b" OrElse pi.ArgModes(i) = "v").ToList()
+        Dim inArgs = pi.InArgs()
         Dim pos = 0
         For Each a In st.ExecArgs
             Dim expr = _rw.RewriteExpr(a.Value, names)
@@ -929,16 +931,13 @@ Public Class Session
                 If pos < inArgs.Count Then argSql.Add(Q(inArgs(pos).ToLowerInvariant()) & " => " & expr) Else argSql.Add(expr)
                 pos += 1
             Else
-                Dim mode = ModeOf(pi, a.Key)
-                If mode Is Nothing OrElse mode = "o" OrElse mode = "t" Then Continue For
+                If Not inArgs.Contains(a.Key, StringComparer.OrdinalIgnoreCase) Then Continue For
                 argSql.Add(Q(a.Key) & " => " & expr)
             End If
         Next
         Dim values As New List(Of NpgsqlParameter)
         For Each n In names
-            Dim a = If(args, New List(Of RpcParam)).FirstOrDefault(Function(x) x.Key = n)
-            If a Is Nothing Then Throw New StatementError(137, "Must declare the scalar variable ""@" & n & """.")
-            values.Add(ToNpgsql(a, True))
+            values.Add(ToNpgsql(ArgFor(args, n), True))
         Next
         Dim sets = CallProc(pi, argSql, values, New String() {}, New Dictionary(Of String, Object))
         For Each rs In sets

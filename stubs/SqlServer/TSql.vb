@@ -116,13 +116,8 @@ Public Class TSqlRewriter
                     sb.Append(sql(i)) : i += 1
                 End While
                 t = New Tok(TokKind.Str, sb.ToString())
-            ElseIf c = "["c Then
-                Dim e = sql.IndexOf("]"c, i + 1)
-                If e < 0 Then e = n
-                t = New Tok(TokKind.Ident, sql.Substring(i + 1, e - i - 1)) With {.Quoted = True}
-                i = e + 1
-            ElseIf c = """"c Then
-                Dim e = sql.IndexOf(""""c, i + 1)
+            ElseIf c = "["c OrElse c = """"c Then
+                Dim e = sql.IndexOf(If(c = "["c, "]"c, """"c), i + 1)
                 If e < 0 Then e = n
                 t = New Tok(TokKind.Ident, sql.Substring(i + 1, e - i - 1)) With {.Quoted = True}
                 i = e + 1
@@ -294,9 +289,7 @@ Public Class TSqlRewriter
             Dim isCall = (i + 1 < toks.Count AndAlso toks(i + 1).Kind = TokKind.LParen)
             If Not isCall Then ps.PlainIdents.Add(t.Text)
             Dim isAlias = (i > 0 AndAlso toks(i - 1).IsWord("AS"))
-            If isAlias OrElse Not ps.Names.ContainsKey(t.Text) Then
-                If Not (t.Quoted AndAlso t.Text.Contains(" "c) = False AndAlso False) Then ps.Names(t.Text.ToLowerInvariant()) = t.Text
-            End If
+            If isAlias OrElse Not ps.Names.ContainsKey(t.Text) Then ps.Names(t.Text.ToLowerInvariant()) = t.Text
         Next
         ' aliases given as strings: AS 'Name'
         For i = 1 To toks.Count - 1
@@ -489,8 +482,7 @@ Public Class TSqlRewriter
         {"iif", "tsql_iif"}, {"getdate", "tsql_getdate"}, {"sysdatetime", "tsql_getdate"}, {"getutcdate", "tsql_getutcdate"},
         {"ceiling", "ceil"}, {"square", "tsql_square"}, {"patindex", "tsql_patindex"}, {"eomonth", "tsql_eomonth"},
         {"ascii", "ascii"}, {"reverse", "reverse"}, {"stuff", "tsql_stuff"}, {"db_name", "current_database"}, {"suser_sname", "tsql_user"},
-        {"user_name", "tsql_user"}, {"host_name", "tsql_host"}, {"ident_current", "tsql_ident_current"}, {"round", "tsql_round"},
-        {"try_convert", "convert"}, {"try_cast", "cast"}}
+        {"user_name", "tsql_user"}, {"host_name", "tsql_host"}, {"ident_current", "tsql_ident_current"}, {"round", "tsql_round"}}
 
     Private Sub RewriteFunctions(t As List(Of Tok))
         Dim isDdl = t.Count > 0 AndAlso t(0).IsWord("CREATE", "ALTER")
@@ -916,7 +908,7 @@ Public Class TSqlRewriter
 
     ''' <summary>Rewrites an EXEC argument expression; @names become $n appended to paramNames.</summary>
     Public Function RewriteExpr(toks As List(Of Tok), paramNames As List(Of String)) As String
-        Dim t = New List(Of Tok)(toks.Select(Function(x) New Tok(x.Kind, x.Text, x.Space) With {.Quoted = x.Quoted}))
+        Dim t = Clone(toks)
         RewriteNames(t)
         RewriteFunctions(t)
         Dim ps As New PgStatement()

@@ -301,11 +301,16 @@ Public Class TdsWriter
         U8(token) : U16(status) : U16(curCmd) : I64(count)
     End Sub
 
+    ' A token whose body (built in its own writer) follows a 2-byte length.
+    Private Sub Token(tok As Integer, body As TdsWriter)
+        Dim b = body.ToArray()
+        U8(tok) : U16(b.Length) : Raw(b)
+    End Sub
+
     Public Sub EnvChange(type As Integer, newV As String, oldV As String)
         Dim t As New TdsWriter()
         t.U8(type) : t.BVarChar(newV) : t.BVarChar(oldV)
-        Dim b = t.ToArray()
-        U8(&HE3) : U16(b.Length) : Raw(b)
+        Token(&HE3, t)
     End Sub
 
     Public Sub EnvChangeBytes(type As Integer, newV As Byte(), oldV As Byte())
@@ -313,16 +318,14 @@ Public Class TdsWriter
         t.U8(type)
         t.U8(newV.Length) : t.Raw(newV)
         t.U8(oldV.Length) : t.Raw(oldV)
-        Dim b = t.ToArray()
-        U8(&HE3) : U16(b.Length) : Raw(b)
+        Token(&HE3, t)
     End Sub
 
     Public Sub Message(isError As Boolean, number As Integer, state As Integer, cls As Integer, text As String, Optional proc As String = "")
         Dim t As New TdsWriter()
         t.I32(number) : t.U8(state) : t.U8(cls)
         t.USVarChar(text) : t.BVarChar("calvaTix-standin") : t.BVarChar(proc) : t.I32(1)
-        Dim b = t.ToArray()
-        U8(If(isError, &HAA, &HAB)) : U16(b.Length) : Raw(b)
+        Token(If(isError, &HAA, &HAB), t)
     End Sub
 
     Public Sub LoginAck(tdsVersion As UInteger)
@@ -331,8 +334,7 @@ Public Class TdsWriter
         t.U8(CInt(tdsVersion >> 24)) : t.U8(CInt((tdsVersion >> 16) And &HFF)) : t.U8(CInt((tdsVersion >> 8) And &HFF)) : t.U8(CInt(tdsVersion And &HFF))
         t.BVarChar("Microsoft SQL Server")
         t.U8(12) : t.U8(0) : t.U8(&H7) : t.U8(&HD0)
-        Dim b = t.ToArray()
-        U8(&HAD) : U16(b.Length) : Raw(b)
+        Token(&HAD, t)
     End Sub
 
     Public Sub ColMetadata(cols As IList(Of OutColumn))
@@ -545,32 +547,17 @@ Public Class TdsType
                 If sign = 0 Then d = -d
                 Return d
             Case BIGVARBIN, BIGBINARY
-                If MaxLen = &HFFFF Then
-                    Dim b = r.Plp()
-                    If b Is Nothing Then Return DBNull.Value
-                    Return b
-                End If
-                Dim n = r.U16()
-                If n = &HFFFF Then Return DBNull.Value
-                Return r.Bytes(n)
+                Dim b = ReadVarBytes(r)
+                If b Is Nothing Then Return DBNull.Value
+                Return b
             Case BIGVARCHR, BIGCHAR
-                If MaxLen = &HFFFF Then
-                    Dim b = r.Plp()
-                    If b Is Nothing Then Return DBNull.Value
-                    Return Latin1.GetString(b)
-                End If
-                Dim n = r.U16()
-                If n = &HFFFF Then Return DBNull.Value
-                Return Latin1.GetString(r.Bytes(n))
+                Dim b = ReadVarBytes(r)
+                If b Is Nothing Then Return DBNull.Value
+                Return Latin1.GetString(b)
             Case NVARCHAR, NCHAR
-                If MaxLen = &HFFFF Then
-                    Dim b = r.Plp()
-                    If b Is Nothing Then Return DBNull.Value
-                    Return Encoding.Unicode.GetString(b)
-                End If
-                Dim n = r.U16()
-                If n = &HFFFF Then Return DBNull.Value
-                Return Encoding.Unicode.GetString(r.Bytes(n))
+                Dim b = ReadVarBytes(r)
+                If b Is Nothing Then Return DBNull.Value
+                Return Encoding.Unicode.GetString(b)
             Case XML
                 Dim b = r.Plp()
                 If b Is Nothing Then Return DBNull.Value
@@ -628,6 +615,14 @@ Public Class TdsType
                 Return rows
         End Select
         Throw New NotSupportedException("TDS type 0x" & Code.ToString("X2"))
+    End Function
+
+    ' A variable-length value: PLP for (max), else a 2-byte length; Nothing for NULL.
+    Private Function ReadVarBytes(r As TdsReader) As Byte()
+        If MaxLen = &HFFFF Then Return r.Plp()
+        Dim n = r.U16()
+        If n = &HFFFF Then Return Nothing
+        Return r.Bytes(n)
     End Function
 
     Private Shared ReadOnly Base1900 As New DateTime(1900, 1, 1)
@@ -748,29 +743,22 @@ Public Class TdsType
                 Buffer.BlockCopy(mag, 0, b, 0, Math.Min(16, mag.Length))
                 w.U8(17) : w.U8(If(neg, 0, 1)) : w.Raw(b)
             Case BIGVARBIN, BIGBINARY
-                Dim b As Byte() = Nothing
-                If Not isNull Then b = If(TypeOf v Is Byte(), DirectCast(v, Byte()), Encoding.UTF8.GetBytes(v.ToString()))
-                If MaxLen = &HFFFF Then w.Plp(b) : Return
-                If b Is Nothing Then w.U16(&HFFFF) : Return
-                If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
-                w.U16(b.Length) : w.Raw(b)
+                WriteVarBytes(w, If(isNull, Nothing, If(TypeOf v Is Byte(), DirectCast(v, Byte()), Encoding.UTF8.GetBytes(v.ToString()))))
             Case NVARCHAR, NCHAR, XML
-                Dim b As Byte() = Nothing
-                If Not isNull Then b = Encoding.Unicode.GetBytes(ToText(v))
-                If MaxLen = &HFFFF OrElse Code = XML Then w.Plp(b) : Return
-                If b Is Nothing Then w.U16(&HFFFF) : Return
-                If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
-                w.U16(b.Length) : w.Raw(b)
+                WriteVarBytes(w, If(isNull, Nothing, Encoding.Unicode.GetBytes(ToText(v))))
             Case BIGVARCHR, BIGCHAR
-                Dim b As Byte() = Nothing
-                If Not isNull Then b = Latin1.GetBytes(ToText(v))
-                If MaxLen = &HFFFF Then w.Plp(b) : Return
-                If b Is Nothing Then w.U16(&HFFFF) : Return
-                If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
-                w.U16(b.Length) : w.Raw(b)
+                WriteVarBytes(w, If(isNull, Nothing, Latin1.GetBytes(ToText(v))))
             Case Else
                 Throw New NotSupportedException("cannot write TDS type 0x" & Code.ToString("X2"))
         End Select
+    End Sub
+
+    ' A variable-length value (Nothing = NULL): PLP for (max) and xml, else a 2-byte length, cut at MaxLen.
+    Private Sub WriteVarBytes(w As TdsWriter, b As Byte())
+        If MaxLen = &HFFFF OrElse Code = XML Then w.Plp(b) : Return
+        If b Is Nothing Then w.U16(&HFFFF) : Return
+        If b.Length > MaxLen Then ReDim Preserve b(MaxLen - 1)
+        w.U16(b.Length) : w.Raw(b)
     End Sub
 
     ''' <summary>The type to answer an output parameter with, from the type the client declared.</summary>
