@@ -2,15 +2,13 @@
 -- frmSelFacturasPendEntrega, frmFacturasRepartoA, frmAbc_Repartidores.
 -- Tables with the columns the program's SQL names, the ALM_/GRAL_/CLI_SP_* procedures as
 -- functions (parameters named as the T-SQL ones without '@'), and seed rows for company EAGLE.
--- Shared tables (facturas, Cli_edocta, Nom_empleados, ActFijos_Vehiculo, ...) are created only
--- when missing and get their columns with ADD COLUMN IF NOT EXISTS.
+-- Nom_Empleados (01_shared.sql), Cat_Tipo_Empleado and facturasdet (10_articulos.sql) are made by
+-- earlier parts; this part adds its columns to them, and to its own shared tables (facturas,
+-- Cli_edocta, ActFijos_Vehiculo, ...), with ADD COLUMN IF NOT EXISTS.
 
 -- ---------------------------------------------------------------------------------------------
 -- Employees, drivers, vehicles
 -- ---------------------------------------------------------------------------------------------
-CREATE TABLE IF NOT EXISTS Nom_Empleados (
-    Id_Empleado integer PRIMARY KEY
-);
 -- Daily wage (the delivery cost report charges one day a trip).
 ALTER TABLE Nom_Empleados ADD COLUMN IF NOT EXISTS Sueldo numeric(18,2) NOT NULL DEFAULT 0;
 
@@ -23,9 +21,6 @@ CREATE TABLE IF NOT EXISTS Nom_Rel_Emp_Emp (
 );
 
 -- Employee roles (REPARTIDOR, VENDEDOR, ...) per company.
-CREATE TABLE IF NOT EXISTS Cat_Tipo_Empleado (
-    Id serial PRIMARY KEY
-);
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Email citext NOT NULL DEFAULT '';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 ALTER TABLE Cat_Tipo_Empleado ADD COLUMN IF NOT EXISTS Id_Usuario_Fum citext NOT NULL DEFAULT '';
@@ -88,7 +83,7 @@ ALTER TABLE facturas ADD COLUMN IF NOT EXISTS OrdenReparto citext;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iAlmacen integer NOT NULL DEFAULT 1;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iReparto integer NOT NULL DEFAULT 0;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iCliente integer NOT NULL DEFAULT 0;
--- 1 = the customer picks it up, 2 = delivered by a delivery order.
+-- 1 = the customer picks it up, 2 = delivered by a delivery order or a trip, 3 = the salesman takes it.
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iTipoEntrega integer NOT NULL DEFAULT 2;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Fecha_Entrega timestamp;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iLiberada integer NOT NULL DEFAULT 0;
@@ -103,11 +98,6 @@ ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Fecha_E_Alm_Fac timestamp;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Fecha_R_Alm_Fac timestamp;
 ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Usuario_Rel_Doc citext NOT NULL DEFAULT '';
 
-CREATE TABLE IF NOT EXISTS facturasdet (
-    Movimiento citext NOT NULL,
-    Renglon integer NOT NULL,
-    PRIMARY KEY (Movimiento, Renglon)
-);
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Renglon integer;
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL DEFAULT '';
 ALTER TABLE facturasdet ADD COLUMN IF NOT EXISTS Pedido citext NOT NULL DEFAULT '';
@@ -574,8 +564,8 @@ ON CONFLICT DO NOTHING;
 
 -- =============================================================================================
 -- Delivery cost and delivery period reports (issue 10): frmReparto, frmReportePeriodosEntrega.
--- Regions and zones of the company's branches, and the trips (regrep.Salidas, whose tables the
--- trips part also writes: created only when missing, my columns added) with their costs.
+-- Regions and zones of the company's branches, and the trips (regrep.Salidas and its invoices,
+-- which the trips part, 35_reparto_entregas.sql, completes with its columns) with their costs.
 -- =============================================================================================
 CREATE TABLE IF NOT EXISTS regrep.Regiones (
     empresa citext NOT NULL,
@@ -610,6 +600,7 @@ ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaLlegada date;
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS horaLlegada citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS kmPrevio numeric(18,2) NOT NULL DEFAULT 0;
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS kmFinal numeric(18,2) NOT NULL DEFAULT 0;
+-- PROGRAMADA -> EN RUTA (departure) -> CERRADA (return); a closed trip can be reopened.
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
 -- Costs of the trip: fuel price a litre and other expenses (tolls, meals).
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS precioLitro numeric(18,2) NOT NULL DEFAULT 0;
@@ -620,6 +611,7 @@ CREATE TABLE IF NOT EXISTS regrep.SalidasFacturas (
     idMovimiento citext NOT NULL,
     PRIMARY KEY (idSalida, idMovimiento)
 );
+-- PROGRAMADA -> ENTREGADA at the return, or IMPOSIBLE (with motivo).
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS motivo citext;
 -- The row's number, the key the cost report drills into the items with.

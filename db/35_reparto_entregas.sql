@@ -1,30 +1,14 @@
 -- Deliveries, trips and delivery settings (issue 9): the RegistroReparto layer's tables and its
 -- regrep.* procedures (as functions, parameters named as the T-SQL ones without '@'), with seed
 -- rows for company EAGLE. Every writing procedure answers one row (exito, mensaje, id).
--- Tables the delivery-orders part also creates (facturas, facturasdet, ActFijos_Vehiculo,
--- Cat_Tipo_Empleado, regrep.Salidas, ...) are created only when missing and get their columns
--- with ADD COLUMN IF NOT EXISTS.
-
--- ---------------------------------------------------------------------------------------------
--- Shared tables: the columns this part reads
--- ---------------------------------------------------------------------------------------------
-CREATE TABLE IF NOT EXISTS facturas (Movimiento citext PRIMARY KEY);
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS Estatus_Reparto citext NOT NULL DEFAULT 'PROCESO';
--- 1 = the customer picks it up, 2 = delivered by the company, 3 = the salesman takes it.
-ALTER TABLE facturas ADD COLUMN IF NOT EXISTS iTipoEntrega integer NOT NULL DEFAULT 2;
-
-CREATE TABLE IF NOT EXISTS facturasdet (Movimiento citext NOT NULL, Renglon integer NOT NULL, PRIMARY KEY (Movimiento, Renglon));
-
-CREATE TABLE IF NOT EXISTS ActFijos_Vehiculo (Id_Vehiculo integer PRIMARY KEY);
-
-CREATE TABLE IF NOT EXISTS Cat_Tipo_Empleado (Id serial PRIMARY KEY);
+-- The invoices (facturas, facturasdet), vehicles, employee roles and the trips' tables
+-- (regrep.Salidas, SalidasFacturas, SalidasFacturasArticulos, VehiculoReparto, PeriodosEntrega)
+-- are the delivery-orders part's (30_reparto_ordenes.sql): this part adds its columns with
+-- ADD COLUMN IF NOT EXISTS.
 
 -- ---------------------------------------------------------------------------------------------
 -- Trips (salidas) and their invoices
 -- ---------------------------------------------------------------------------------------------
-CREATE TABLE IF NOT EXISTS regrep.Salidas (idSalida serial PRIMARY KEY);
--- PROGRAMADA -> EN RUTA (departure) -> CERRADA (return); a closed trip can be reopened.
-ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaHoraSalidaReal timestamp;
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fechaHoraRetornoReal timestamp;
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS idSolicitud integer;
@@ -32,15 +16,9 @@ ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS esVendedor boolean NOT NULL 
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.Salidas ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
 
-CREATE TABLE IF NOT EXISTS regrep.SalidasFacturas (idSalida integer NOT NULL, idMovimiento citext NOT NULL, PRIMARY KEY (idSalida, idMovimiento));
--- PROGRAMADA -> ENTREGADA at the return, or IMPOSIBLE (with motivo).
-ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS estatus citext NOT NULL DEFAULT 'PROGRAMADA';
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS idMotivoRetraso integer;
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS usuario citext NOT NULL DEFAULT '';
 ALTER TABLE regrep.SalidasFacturas ADD COLUMN IF NOT EXISTS fum timestamp NOT NULL DEFAULT now();
-
-CREATE TABLE IF NOT EXISTS regrep.SalidasFacturasArticulos (idSalida integer NOT NULL, idMovimiento citext NOT NULL, renglon integer NOT NULL,
-    PRIMARY KEY (idSalida, idMovimiento, renglon));
 
 -- ---------------------------------------------------------------------------------------------
 -- Settings: measures, skills, delivery periods, urgent-delivery reasons
@@ -66,7 +44,6 @@ CREATE TABLE IF NOT EXISTS regrep.Skills (
     usuario citext NOT NULL DEFAULT '',
     fum timestamp NOT NULL DEFAULT now()
 );
-CREATE TABLE IF NOT EXISTS regrep.PeriodosEntrega (id_empresa citext NOT NULL, id_sucursal citext NOT NULL, PRIMARY KEY (id_empresa, id_sucursal));
 CREATE TABLE IF NOT EXISTS regrep.MotivosEntregaUrgente (
     id serial PRIMARY KEY,
     descripcion citext NOT NULL,
@@ -78,8 +55,6 @@ CREATE TABLE IF NOT EXISTS regrep.MotivosEntregaUrgente (
 -- ---------------------------------------------------------------------------------------------
 -- Vehicles: delivery settings of owned vehicles (tipo 'P') and rented vehicles (tipo 'R')
 -- ---------------------------------------------------------------------------------------------
-CREATE TABLE IF NOT EXISTS regrep.VehiculoReparto (id_vehiculo integer PRIMARY KEY);
-ALTER TABLE regrep.VehiculoReparto ADD COLUMN IF NOT EXISTS rendimiento numeric(18,2) NOT NULL DEFAULT 0;
 CREATE TABLE IF NOT EXISTS regrep.VehiculoSkills (
     tipo citext NOT NULL, id_vehiculo integer NOT NULL, renglon integer NOT NULL,
     activo boolean NOT NULL DEFAULT true, usuario citext NOT NULL DEFAULT '', fum timestamp NOT NULL DEFAULT now(),
