@@ -143,14 +143,8 @@ CREATE TABLE IF NOT EXISTS FacturasDet (
 ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Articulo citext NOT NULL DEFAULT '';
 ALTER TABLE FacturasDet ADD COLUMN IF NOT EXISTS Cantidad numeric(18,4) NOT NULL DEFAULT 0;
 
--- Purchase orders (frmSelOrdenCompra).
-CREATE TABLE IF NOT EXISTS Pedidos (
-    Pedido citext NOT NULL
-);
+-- Purchase orders (frmSelOrdenCompra; Pedidos is the shared part's).
 ALTER TABLE Pedidos ADD COLUMN IF NOT EXISTS Observ1 citext NOT NULL DEFAULT '';
-CREATE TABLE IF NOT EXISTS PedidosDet (
-    Pedido citext NOT NULL
-);
 
 -- Inventory movements' detail and the operation types (frmSelOrdenCompra, frmSelRecPed, frmSelTraEnv).
 CREATE TABLE IF NOT EXISTS MovtosInventDet (

@@ -74,14 +74,13 @@ CREATE TABLE IF NOT EXISTS movtosinvent (
     Fum timestamp NOT NULL DEFAULT now(),
     Id_Usuario citext NOT NULL DEFAULT ''
 );
+-- The shared part creates MovtosInvent too: the columns the warehouse SQL names are added here.
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Cve_Sucursal1 citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS FechaFactura timestamp;
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS TCambio numeric(18,4) NOT NULL DEFAULT 1;
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS CFDI_Traslado citext NOT NULL DEFAULT '';
 ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS XML_Traslado citext NOT NULL DEFAULT '';
--- The shared part creates MovtosInvent too: the columns the warehouse SQL names are added here.
-ALTER TABLE movtosinvent ADD COLUMN IF NOT EXISTS Id_Empresa citext NOT NULL;
 -- Folio is text, zero-padded ('000001'): the program reads it as COALESCE(M.Folio, '').
 DO $$ BEGIN
   IF (SELECT data_type FROM information_schema.columns WHERE table_schema = 'public' AND table_name = 'movtosinvent' AND column_name = 'folio') <> 'USER-DEFINED' THEN

@@ -1,125 +1,18 @@
 -- Part Reportes (issues 13 and 14): stock reports, kardex, stock maintenance, service dashboards,
--- purchasing management. Tables that other parts also create are made with CREATE TABLE IF NOT
--- EXISTS and completed with ADD COLUMN IF NOT EXISTS, so the merged db/ applies in name order.
+-- purchasing management. The articles, catalogues, movements, stock, invoices and purchase orders
+-- are made by the earlier parts (01 to 35): this part adds the columns it reads with ADD COLUMN
+-- IF NOT EXISTS. The workshop's orders (65_taller.sql completes them) are made here, as this
+-- part's seed fills them.
 
 -- ---------------------------------------------------------------------------------------------
 -- Tables shared with the warehouse, invoicing, workshop and article parts (columns this part reads)
 -- ---------------------------------------------------------------------------------------------
-CREATE TABLE IF NOT EXISTS alm.Articulos (
-    Articulo citext,
-    Codigo integer,
-    Nombre citext,
-    Division citext,
-    Depto citext,
-    Familia citext,
-    Marca integer,
-    Estatus citext,
-    Inventariable integer,
-    Arancel citext,
-    CodBarra_A1 citext,
-    UnidadVta citext,
-    Unidad_Empaque citext,
-    Capacidad_Operacion numeric(18,4),
-    Unidad_Operacion citext
-);
-CREATE TABLE IF NOT EXISTS alm.Divisiones (
-    Division citext,
-    Nombre citext
-);
-CREATE TABLE IF NOT EXISTS alm.Departamentos (
-    Depto citext,
-    Division citext,
-    Nombre citext
-);
 ALTER TABLE alm.Departamentos ADD COLUMN IF NOT EXISTS Division citext;
-CREATE TABLE IF NOT EXISTS alm.Familias (
-    Familia citext,
-    Division citext,
-    Depto citext,
-    Nombre citext
-);
-CREATE TABLE IF NOT EXISTS MovtosInvent (
-    Movimiento citext,
-    Id_Empresa citext,
-    Id_Sucursal citext,
-    Id_Sucursal1 citext,
-    Cve_Sucursal1 citext,
-    Tipo citext,
-    TipoFactura citext,
-    Folio integer,
-    Estatus citext,
-    Fecha timestamp,
-    Movimiento1 citext,
-    Pedido1 citext,
-    Referencia citext,
-    NumeroFactura citext,
-    Autonumsuc citext,
-    Folio_Recosteo citext,
-    Proveedor citext,
-    Coment1 citext,
-    Coment2 citext,
-    TCambio numeric(18,4),
-    Renglones integer,
-    CantArt numeric(18,4),
-    Costo numeric(18,4),
-    IvaCosto numeric(18,4),
-    Fum timestamp,
-    Id_Usuario citext
-);
 ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Referencia citext;
 ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Autonumsuc citext;
 ALTER TABLE MovtosInvent ADD COLUMN IF NOT EXISTS Folio_Recosteo citext;
-CREATE TABLE IF NOT EXISTS MovtosInventDet (
-    Movimiento citext,
-    Renglon integer,
-    Id_Empresa citext,
-    Id_Sucursal citext,
-    Cve_Sucursal citext,
-    Id_Sucursal1 citext,
-    Cve_Sucursal1 citext,
-    Articulo citext,
-    Cantidad numeric(18,4),
-    Entrada numeric(18,4),
-    Salida numeric(18,4),
-    CostoNeto numeric(18,4),
-    CostoProm numeric(18,4),
-    Pedida numeric(18,4),
-    Pendiente numeric(18,4),
-    Iva numeric(18,4),
-    Pedido citext,
-    Poliza citext,
-    CPoliza citext,
-    Fum timestamp,
-    Id_Usuario citext
-);
-CREATE TABLE IF NOT EXISTS Existencias (
-    Id_Empresa citext,
-    Tienda citext,
-    Articulo citext,
-    Existencia numeric(18,4),
-    Disponible numeric(18,4),
-    CostoUltimo numeric(18,4),
-    CostoProm numeric(18,4),
-    Arancel citext
-);
 ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS Disponible numeric(18,4);
 ALTER TABLE Existencias ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4);
-CREATE TABLE IF NOT EXISTS Facturas (
-    Movimiento citext,
-    Id_Empresa citext,
-    Id_Sucursal citext,
-    TipoDocto citext,
-    Estatus citext,
-    Id_Cliente citext,
-    Fecha timestamp,
-    Folio integer
-);
-CREATE TABLE IF NOT EXISTS FacturasDet (
-    Movimiento citext,
-    Renglon integer,
-    Articulo citext,
-    Cantidad numeric(18,4)
-);
 CREATE TABLE IF NOT EXISTS PedidosTaller (
     Pedido citext,
     Tipo citext,
@@ -134,28 +27,6 @@ CREATE TABLE IF NOT EXISTS PedidosTallerDet (
     Articulo citext,
     Pedida numeric(18,4)
 );
-CREATE TABLE IF NOT EXISTS Pedidos (
-    Pedido citext,
-    Id_Empresa citext,
-    Id_Sucursal citext,
-    Fecha timestamp,
-    Estatus citext,
-    Observ1 citext,
-    ServicioTaller citext,
-    Proveedor citext
-);
-CREATE TABLE IF NOT EXISTS PedidosDet (
-    Pedido citext,
-    Renglon integer,
-    Id_Empresa citext,
-    Id_Sucursal citext,
-    Articulo citext,
-    Pedida numeric(18,4),
-    Recibida numeric(18,4),
-    CantPendiente numeric(18,4),
-    Costo numeric(18,4)
-);
-
 
 -- ---------------------------------------------------------------------------------------------
 -- Tables of this part
@@ -174,35 +45,13 @@ CREATE TABLE IF NOT EXISTS MovtosInventDetPedimento (
     CostoProm numeric(18,4) NOT NULL DEFAULT 0
 );
 
-CREATE TABLE IF NOT EXISTS ExistenciasxPedimento (
-    Pedimento citext NOT NULL,
-    Articulo citext NOT NULL,
-    Id_Empresa citext NOT NULL,
-    Id_Sucursal citext NOT NULL,
-    Existencia numeric(18,4) NOT NULL DEFAULT 0,
-    CostoUltimo numeric(18,4) NOT NULL DEFAULT 0,
-    CostoProm numeric(18,4) NOT NULL DEFAULT 0,
-    Arancel citext NOT NULL DEFAULT ''
-);
+-- Stock by customs entry (ExistenciasxPedimento, the articles part's).
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS CostoUltimo numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS CostoProm numeric(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE ExistenciasxPedimento ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
 
--- Articles kept outside the inventory (services, consumables) and their own stock and movements.
-CREATE TABLE IF NOT EXISTS ArticulosSinInv (
-    Articulo citext PRIMARY KEY,
-    Codigo citext NOT NULL DEFAULT '',
-    Nombre citext NOT NULL DEFAULT '',
-    Division citext NOT NULL DEFAULT '',
-    Depto citext NOT NULL DEFAULT '',
-    Familia citext NOT NULL DEFAULT '',
-    Marca citext NOT NULL DEFAULT '',
-    Arancel citext NOT NULL DEFAULT '',
-    Estatus citext NOT NULL DEFAULT 'ACTIVO',
-    UnidadVta citext NOT NULL DEFAULT 'PZA',
-    Unidad_Operacion citext NOT NULL DEFAULT '',
-    Capacidad_Operacion numeric(18,4) NOT NULL DEFAULT 0
-);
+-- Articles kept outside the inventory (services, consumables; ArticulosSinInv is the articles
+-- part's) and their own stock and movements.
 ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS Arancel citext NOT NULL DEFAULT '';
 ALTER TABLE ArticulosSinInv ADD COLUMN IF NOT EXISTS UnidadVta citext NOT NULL DEFAULT 'PZA';
 CREATE TABLE IF NOT EXISTS ExistenciasSinInv (
@@ -257,17 +106,8 @@ CREATE TABLE IF NOT EXISTS BitacoraPipas (
     Id_Usuario citext NOT NULL DEFAULT ''
 );
 
--- Names the older forms read without schema, when no other part made them: views over the
--- branches and articles (each company sees every article).
-DO $$
-BEGIN
-    IF to_regclass('public.sucursales') IS NULL THEN
-        CREATE VIEW Sucursales AS SELECT Id_Empresa, Id_Sucursal, Clave, Nombre FROM Gob_Rel_DirEmpSuc;
-    END IF;
-    IF to_regclass('public.articulos') IS NULL THEN
-        CREATE VIEW Articulos AS SELECT A.*, E.Id_Empresa FROM alm.Articulos A CROSS JOIN Gob_Empresas E;
-    END IF;
-END $$;
+-- The branches as the older forms read them, without schema (the articles' view is the shared part's).
+CREATE VIEW Sucursales AS SELECT Id_Empresa, Id_Sucursal, Clave, Nombre FROM Gob_Rel_DirEmpSuc;
 
 -- ---------------------------------------------------------------------------------------------
 -- Stored procedures of the stock reports and kardex (PostgreSQL functions, T-SQL names)

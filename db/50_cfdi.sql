@@ -9,19 +9,7 @@ ALTER TABLE Gob_Rel_DirEmpSuc ADD COLUMN IF NOT EXISTS CPostal citext NOT NULL D
 UPDATE Gob_Empresas SET Empresa = Nombre, c_RegimenFiscal = '601' WHERE Empresa = '';
 UPDATE Gob_Rel_DirEmpSuc SET CPostal = CASE Id_Sucursal WHEN 'SALTILLO' THEN '25000' ELSE '64000' END WHERE CPostal = '';
 
--- Articles: SAT keys (alm.Articulos is the shared part's).
-CREATE TABLE IF NOT EXISTS alm.Articulos (
-    Id_Empresa citext NOT NULL,
-    Articulo citext NOT NULL,
-    Nombre citext NOT NULL DEFAULT '',
-    PRIMARY KEY (Id_Empresa, Articulo)
-);
-
--- Invoices (facturas/facturasdet may come from the delivery-orders part too).
-CREATE TABLE IF NOT EXISTS facturas (Movimiento citext PRIMARY KEY);
-
-CREATE TABLE IF NOT EXISTS facturasdet (Movimiento citext NOT NULL, Renglon integer NOT NULL, PRIMARY KEY (Movimiento, Renglon));
-
+-- Invoices: facturas and facturasdet are the delivery-orders part's (30_reparto_ordenes.sql).
 CREATE TABLE IF NOT EXISTS Cli_TipoDoctos (
     Tipo citext NOT NULL,
     Id_Empresa citext NOT NULL,
@@ -41,8 +29,8 @@ CREATE TABLE IF NOT EXISTS MovtosArticulosPedimento (
     Pedimento citext NOT NULL
 );
 
--- Customer account statement: credit/debit notes and the CFDI data of each document.
-CREATE TABLE IF NOT EXISTS CLI_EdoCta (Cve_Documento citext PRIMARY KEY);
+-- Customer account statement (the delivery-orders part's Cli_edocta): credit/debit notes and the
+-- CFDI data of each document.
 ALTER TABLE CLI_EdoCta ADD COLUMN IF NOT EXISTS Id_Sucursal citext NOT NULL DEFAULT '';
 ALTER TABLE CLI_EdoCta ADD COLUMN IF NOT EXISTS TipoDoc citext NOT NULL DEFAULT '';
 ALTER TABLE CLI_EdoCta ADD COLUMN IF NOT EXISTS CveTipoDocto citext NOT NULL DEFAULT '';
@@ -202,8 +190,6 @@ $$ LANGUAGE sql;
 
 -- CFDI de traslado of a transfer (FrmTraspasos): one record a movement, with the Carta Porte
 -- data FrmTrasladoCartaPorte captures. movtosinvent is the warehouse part's.
-CREATE TABLE IF NOT EXISTS movtosinvent (Movimiento citext PRIMARY KEY);
-CREATE TABLE IF NOT EXISTS movtosinventdet (Movimiento citext NOT NULL, Renglon integer NOT NULL, PRIMARY KEY (Movimiento, Renglon));
 CREATE SEQUENCE IF NOT EXISTS CFDI_Traslados_Folio;
 CREATE TABLE IF NOT EXISTS CFDI_Traslados (
     Movimiento_CFDI citext PRIMARY KEY,

@@ -1,5 +1,6 @@
 -- CRM: cases, activities and their comments, the workshop log a case shows.
-CREATE TABLE IF NOT EXISTS Clientes (id_Cliente citext PRIMARY KEY);
+-- Clientes (01_shared.sql), RecepcionMaquinaria and Bitacora (10_articulos.sql) are made by earlier
+-- parts; this part adds its columns to them.
 
 CREATE TABLE IF NOT EXISTS NombresUsuarioWeb (Id integer PRIMARY KEY, Nombre citext NOT NULL DEFAULT '', Usuario citext NOT NULL DEFAULT '');
 CREATE TABLE IF NOT EXISTS Empleados (Id_Empleado integer PRIMARY KEY);
@@ -7,7 +8,6 @@ ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Nombre citext NOT NULL DEFAULT ''
 ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS App citext NOT NULL DEFAULT '';
 ALTER TABLE Empleados ADD COLUMN IF NOT EXISTS Apm citext NOT NULL DEFAULT '';
 
-CREATE TABLE IF NOT EXISTS RecepcionMaquinaria (Movimiento citext PRIMARY KEY);
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Folio citext NOT NULL DEFAULT '';
 
 CREATE TABLE IF NOT EXISTS CrmCasos (
@@ -57,7 +57,6 @@ CREATE TABLE IF NOT EXISTS CrmActividadesDet (
     id_Usuario citext NOT NULL DEFAULT ''
 );
 
-CREATE TABLE IF NOT EXISTS Bitacora (Servicio citext NOT NULL DEFAULT '');
 ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Id_Registro serial;
 ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Fecha timestamp NOT NULL DEFAULT now();
 ALTER TABLE Bitacora ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT NULL DEFAULT 0;

@@ -1,4 +1,6 @@
 -- Workshop: machines received for service, their parts orders, gift items, audit log.
+-- Maquinaria and RecepcionMaquinaria (10_articulos.sql) and PedidosTaller, PedidosTallerDet
+-- (40_reportes.sql) are made by earlier parts; this part adds its columns to them.
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Direccion citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS EntreCalles citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Colonia citext NOT NULL DEFAULT '';
@@ -7,7 +9,6 @@ ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Edo citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS Pais citext NOT NULL DEFAULT '';
 ALTER TABLE Clientes ADD COLUMN IF NOT EXISTS CPostal citext NOT NULL DEFAULT '';
 
-CREATE TABLE IF NOT EXISTS Maquinaria (Id_Maquinaria serial PRIMARY KEY);
 ALTER TABLE Maquinaria ADD COLUMN IF NOT EXISTS Es_Propia integer NOT NULL DEFAULT 0;
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS FechaRecepcion timestamp NOT NULL DEFAULT now();
 ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Concepto citext NOT NULL DEFAULT '';
@@ -20,33 +21,6 @@ ALTER TABLE RecepcionMaquinaria ADD COLUMN IF NOT EXISTS Id_Empleado integer NOT
 
 CREATE TABLE IF NOT EXISTS AutorizacionesTaller (Id_Autorizacion citext PRIMARY KEY, Autoriza integer);
 
-CREATE TABLE IF NOT EXISTS PedidosTaller (
-    Pedido citext PRIMARY KEY,
-    Movimiento citext NOT NULL,
-    Fecha timestamp NOT NULL DEFAULT now(),
-    Id_Empresa citext NOT NULL,
-    Id_Sucursal citext NOT NULL,
-    Id_Cliente citext NOT NULL DEFAULT '',
-    GrupoGastos citext NOT NULL DEFAULT '',
-    Tipo citext NOT NULL DEFAULT 'TALLER',
-    CodigoAutorizacion citext,
-    Confirmo citext NOT NULL DEFAULT 'NO',
-    Solicita integer,
-    Estatus citext NOT NULL DEFAULT 'CAPTURA',
-    EstatusImpresion citext NOT NULL DEFAULT '',
-    Moneda citext NOT NULL DEFAULT 'MXN',
-    Articulos integer NOT NULL DEFAULT 0,
-    Cantidad numeric(18,4) NOT NULL DEFAULT 0,
-    Renglones integer NOT NULL DEFAULT 0,
-    SubtotalCosto numeric(18,4) NOT NULL DEFAULT 0,
-    SubtotalPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
-    ImpuestosCosto numeric(18,4) NOT NULL DEFAULT 0,
-    ImpuestosVenta numeric(18,4) NOT NULL DEFAULT 0,
-    TotalCosto numeric(18,4) NOT NULL DEFAULT 0,
-    TotalPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
-    Fum timestamp NOT NULL DEFAULT now(),
-    Id_Usuario citext NOT NULL DEFAULT ''
-);
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Movimiento citext;
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Cliente citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS GrupoGastos citext NOT NULL DEFAULT '';
@@ -67,31 +41,6 @@ ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS TotalPrecioVenta numeric(18,4
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Fum timestamp NOT NULL DEFAULT now();
 ALTER TABLE PedidosTaller ADD COLUMN IF NOT EXISTS Id_Usuario citext NOT NULL DEFAULT '';
 
-CREATE TABLE IF NOT EXISTS PedidosTallerDet (
-    Pedido citext NOT NULL,
-    Renglon integer NOT NULL,
-    Articulo citext NOT NULL,
-    Descripcion citext NOT NULL DEFAULT '',
-    Factura citext NOT NULL DEFAULT '',
-    Cotizacion citext NOT NULL DEFAULT '',
-    Estatus citext NOT NULL DEFAULT 'CAPTURA',
-    Costo numeric(18,4) NOT NULL DEFAULT 0,
-    PrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
-    Iva numeric(18,4) NOT NULL DEFAULT 16,
-    Pedida numeric(18,4) NOT NULL DEFAULT 0,
-    Recibida numeric(18,4) NOT NULL DEFAULT 0,
-    Pendiente numeric(18,4) NOT NULL DEFAULT 0,
-    Devuelta numeric(18,4) NOT NULL DEFAULT 0,
-    ImporteCosto numeric(18,4) NOT NULL DEFAULT 0,
-    ImportePrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
-    ImpIvaCosto numeric(18,4) NOT NULL DEFAULT 0,
-    ImpIvaPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
-    SubtotalCosto numeric(18,4) NOT NULL DEFAULT 0,
-    SubtotalPrecioVenta numeric(18,4) NOT NULL DEFAULT 0,
-    Fum timestamp NOT NULL DEFAULT now(),
-    Id_Usuario citext NOT NULL DEFAULT '',
-    PRIMARY KEY (Pedido, Renglon)
-);
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Descripcion citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Factura citext NOT NULL DEFAULT '';
 ALTER TABLE PedidosTallerDet ADD COLUMN IF NOT EXISTS Cotizacion citext NOT NULL DEFAULT '';
