@@ -418,13 +418,9 @@ CREATE TABLE IF NOT EXISTS alm.ArticulosAgrupados (
     PRIMARY KEY (SKU, Articulo)
 );
 
--- Rows of the branches table-valued parameter (@Sucursales: Campo1..Campo5, the branch in Campo1).
-CREATE OR REPLACE FUNCTION reportes_sucursales_tvp(p jsonb) RETURNS SETOF citext LANGUAGE sql AS $$
-    SELECT (r->>0)::citext FROM jsonb_array_elements(COALESCE(p, '[]'::jsonb)) r
-$$;
-
 -- Invoices of the service period (0 = the two dates, 1 = the week of the start, 2 = its month)
 -- with their promise and whether they were delivered on time and complete.
+-- p_sucursales: the branches table-valued parameter (@Sucursales: Campo1..Campo5, the branch in Campo1).
 CREATE OR REPLACE FUNCTION reportes_servicio(p_ini timestamp, p_fin timestamp, p_periodo integer, p_cliente citext, p_articulo citext,
                                              p_empresa citext, p_sucursales jsonb, p_todos integer DEFAULT 1)
 RETURNS TABLE (Movimiento citext, Id_Empresa citext, Id_Sucursal citext, Id_Cliente citext, Cliente citext, Folio integer, FechaPedido timestamp,
@@ -445,7 +441,7 @@ LANGUAGE sql AS $$
     WHERE F.TipoDocto = 'FACTURA' AND F.Fecha >= R.Desde AND F.Fecha < R.Hasta
       AND (COALESCE(p_empresa, '') IN ('', '0') OR F.Id_Empresa = p_empresa)
       AND (COALESCE(p_cliente, '0') IN ('0', '') OR F.Id_Cliente = p_cliente)
-      AND (NOT EXISTS (SELECT 1 FROM reportes_sucursales_tvp(p_sucursales)) OR F.Id_Sucursal IN (SELECT * FROM reportes_sucursales_tvp(p_sucursales)))
+      AND (NOT EXISTS (SELECT 1 FROM regrep.valores(p_sucursales)) OR F.Id_Sucursal IN (SELECT * FROM regrep.valores(p_sucursales)))
       AND (COALESCE(p_todos, 1) = 1 OR F.FechaEntrega IS NOT NULL)
 $$;
 
