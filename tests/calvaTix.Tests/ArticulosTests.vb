@@ -212,9 +212,8 @@ Public Class ArticulosTests
         f.Show()
         f.txtFiltro.Text = "ELECTRODO"
         Programa.Clic(f, "cmdRefrescar")
-        f.Grid.CurrentCell = f.Grid.Rows(0).Cells("ColArticulo")
         ' A click on a text cell: under Mono it raises CellClick, not CellContentClick.
-        f.Grid.GetType.GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Grid, {New DataGridViewCellEventArgs(f.Grid.CurrentCell.ColumnIndex, 0)})
+        Programa.ClicCelda(f.Grid, "CellClick", "ColArticulo", 0)
         Assert.Equal("000002", NetVariables.Glb_Articulo)
         f.Close()
     End Sub

@@ -60,7 +60,7 @@ Public Class CartaPorteTests
                         busqueda.btnBuscar.PerformClick()
                         busqueda.btnAceptar.PerformClick()
                     End Sub
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.txtClaveProdServ, {New KeyPressEventArgs(ChrW(13))})
+        Dispara(m.txtClaveProdServ, "KeyPress", New KeyPressEventArgs(ChrW(13)))
         AlMostrar = Nothing
         Assert.Equal("24101500", m.txtClaveProdServ.Text)
         m.txtCantidad.Text = "1"

@@ -127,10 +127,8 @@ Public Class CompartidoTests
                                  Programa.AlMostrar = Nothing
                                  Dim s = CType(d, frmSelTraEnv)
                                  Dim Fila = s.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Movimiento").Value) = Enviado)
-                                 s.Grid.CurrentCell = Fila.Cells(0)
                                  ' The user's click on the row (Mono raises CellClick, not CellContentClick).
-                                 GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                                     Invoke(s.Grid, {New DataGridViewCellEventArgs(0, Fila.Index)})
+                                 Programa.ClicCelda(s.Grid, "CellClick", 0, Fila.Index)
                                  Programa.Clic(s, "cmdAceptar")
                              End Sub
         Programa.Clic(f, "btnBuscaOC")

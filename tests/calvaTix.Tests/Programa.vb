@@ -93,6 +93,27 @@ Public Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Raises a control's event (LostFocus, KeyPress, CellClick, CellContentClick ...) as the user's action does.</summary>
+    Public Sub Dispara(ByVal Control As Control, ByVal Evento As String, ByVal e As EventArgs)
+        Control.GetType().GetMethod("On" & Evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(Control, {e})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A click on a grid's cell: it becomes the current cell, and its cell event is raised.</summary>
+    Public Sub ClicCelda(ByVal Grid As DataGridView, ByVal Evento As String, ByVal Columna As String, ByVal Fila As Integer)
+        ClicCelda(Grid, Evento, Grid.Columns(Columna).Index, Fila)
+    End Sub
+
+    Public Sub ClicCelda(ByVal Grid As DataGridView, ByVal Evento As String, ByVal Columna As Integer, ByVal Fila As Integer)
+        Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
+        Dispara(Grid, Evento, New DataGridViewCellEventArgs(Columna, Fila))
+    End Sub
+
+    ''' <summary>The index of the grid's first row whose cell in the column holds the value (blanks trimmed).</summary>
+    Public Function Fila(ByVal Grid As DataGridView, ByVal Columna As String, ByVal Valor As String) As Integer
+        Return Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Trim(CStr(r.Cells(Columna).Value)) = Valor).Index
+    End Function
+
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
         Principal()

@@ -32,18 +32,6 @@ Public Class RepartoEntregasTests
         Throw New Exception("No hay renglón " & columna & "=" & valor.ToString)
     End Sub
 
-    ''' <summary>The user's click (CellContentClick) or double click (CellDoubleClick) on a grid's cell.</summary>
-    Private Shared Sub EnCelda(ByVal dgv As DataGridView, ByVal evento As String, ByVal fila As Integer, ByVal columna As Integer)
-        dgv.CurrentCell = dgv.Rows(fila).Cells(columna)
-        GetType(DataGridView).GetMethod("On" & evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
-                                        {GetType(DataGridViewCellEventArgs)}, Nothing).Invoke(dgv, {New DataGridViewCellEventArgs(columna, fila)})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Fila(ByVal dgv As DataGridView, ByVal columna As String, ByVal valor As String) As Integer
-        Return dgv.Rows.Cast(Of DataGridViewRow).First(Function(r) Trim(CStr(r.Cells(columna).Value)) = valor).Index
-    End Function
-
     Private Shared Sub Espera()
         For i = 1 To 5
             Application.DoEvents()
@@ -104,8 +92,8 @@ Public Class RepartoEntregasTests
                               b.cbFiltro2.SelectedValue = "MATRIZ"
                               b.btnBuscar.PerformClick()
                               ' Ticked with the mouse, as the user does: the grid must let column 0 be ticked.
-                              EnCelda(b.Grid, "CellContentClick", Fila(b.Grid, "movimiento", "RE0001"), 0)
-                              EnCelda(b.Grid, "CellContentClick", Fila(b.Grid, "movimiento", "RE0002"), 0)
+                              ClicCelda(b.Grid, "CellContentClick", 0, Fila(b.Grid, "movimiento", "RE0001"))
+                              ClicCelda(b.Grid, "CellContentClick", 0, Fila(b.Grid, "movimiento", "RE0002"))
                               ' The click on Aceptar takes the focus from the grid, which keeps the last tick.
                               b.btnAceptar.Select()
                               b.btnAceptar.PerformClick()
@@ -142,8 +130,8 @@ Public Class RepartoEntregasTests
         reporte.dtFechaInicio.Value = Date.Today.AddDays(-1)
         reporte.dtFechaFin.Value = Date.Today
         Programa.Clic(reporte, "btnBuscar")
-        EnCelda(reporte.dgvZonas, "CellDoubleClick", Fila(reporte.dgvZonas, "DgvZonasIdZona", "Z1"), 0)
-        EnCelda(reporte.dgvSucursales, "CellDoubleClick", Fila(reporte.dgvSucursales, "DgvSucursalesIdSucursal", "MATRIZ"), 0)
+        ClicCelda(reporte.dgvZonas, "CellDoubleClick", 0, Fila(reporte.dgvZonas, "DgvZonasIdZona", "Z1"))
+        ClicCelda(reporte.dgvSucursales, "CellDoubleClick", 0, Fila(reporte.dgvSucursales, "DgvSucursalesIdSucursal", "MATRIZ"))
         For Each m In {"RE0001", "RE0002"}
             Dim r = reporte.dgvHistoricoSucursal.Rows(Fila(reporte.dgvHistoricoSucursal, "DgvDetalleSucMovimiento", m))
             Assert.Equal("ENTREGADA", r.Cells("DgvDetalleSucEstado").Value.ToString)
@@ -465,10 +453,8 @@ Public Class RepartoEntregasTests
         Dim movs = dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("DgvDoctosMovimiento").Value)).ToList
         Assert.Contains("RE0001", movs)
         Assert.DoesNotContain("RE0002", movs)
-        Dim celda = dgv.Rows(movs.IndexOf("RE0001")).Cells("DgvDoctosEFactRAlm")
-        celda.Value = True
-        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(dgv, {New DataGridViewCellEventArgs(celda.ColumnIndex, celda.RowIndex)})
+        dgv.Rows(movs.IndexOf("RE0001")).Cells("DgvDoctosEFactRAlm").Value = True
+        ClicCelda(dgv, "CellContentClick", "DgvDoctosEFactRAlm", movs.IndexOf("RE0001"))
         Assert.Equal(1, CInt(Programa.Valor("SELECT eFactAlm FROM regrep.FacturaDocumentoControl WHERE movimiento = 'RE0001'")))
         ' Looked up again, the step shows ticked.
         f.btnRefrescar.PerformClick()

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Delivery orders, invoice delivery tracking, drivers (issue 8) and the delivery cost and period
 ''' reports (issue 10), each job driven through the forms' own code as the Reparto menu opens them.
@@ -23,22 +21,6 @@ Public Class RepartoOrdenesTests
     End Sub
 
     ' ---- helpers -------------------------------------------------------------------------------
-
-    ''' <summary>Raises a control's event (LostFocus, CellClick, CellContentClick ...) as the user's action does.</summary>
-    Private Shared Sub Dispara(ByVal Control As Control, ByVal Evento As String, ByVal e As EventArgs)
-        Control.GetType().GetMethod("On" & Evento, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(Control, {e})
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>A click on a grid's cell: it becomes the current cell, and its cell event is raised.</summary>
-    Private Shared Sub ClicCelda(ByVal Grid As DataGridView, ByVal Evento As String, ByVal Columna As String, ByVal Fila As Integer)
-        Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
-        Dispara(Grid, Evento, New DataGridViewCellEventArgs(Grid.Columns(Columna).Index, Fila))
-    End Sub
-
-    Private Shared Function Fila(ByVal Grid As DataGridView, ByVal Columna As String, ByVal Valor As String) As Integer
-        Return Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Trim(CStr(r.Cells(Columna).Value)) = Valor).Index
-    End Function
 
     Private Shared Function Reporte() As FrmReporte
         Return Application.OpenForms.OfType(Of FrmReporte).Last()

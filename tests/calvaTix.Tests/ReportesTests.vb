@@ -105,11 +105,9 @@ Public Class ReportesTests
         Clic(f, "CmdRefrescar")
         Dim g = f.GridKardex
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) Celda(g, i, "ColMovimiento") = "RPK0000002")
-        g.CurrentCell = g.Rows(fila).Cells("ColCostoProm")
         Programa.Responde("Yes")
         ' The user's double-click on the cell (Mono raises CellDoubleClick, never CellContentDoubleClick).
-        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(g, {New DataGridViewCellEventArgs(g.Columns("ColCostoProm").Index, fila)})
+        ClicCelda(g, "CellDoubleClick", "ColCostoProm", fila)
         Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
         Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000004'")))
         f.Close()
