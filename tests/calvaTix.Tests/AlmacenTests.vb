@@ -59,12 +59,6 @@ Public Class AlmacenTests
         Return f
     End Function
 
-    ''' <summary>Calls a form's own (private) handler, as its event would.</summary>
-    Private Shared Sub Invoca(ByVal Obj As Object, ByVal Metodo As String, ByVal ParamArray Args() As Object)
-        Obj.GetType().GetMethod(Metodo, Banderas).Invoke(Obj, Args)
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Prints the movement of the form's current row (answering Yes) and gives the viewer's lines; the viewer is closed.</summary>
     Private Shared Function Reporte(ByVal Forma As Form) As DataTable
         Responde("Yes")

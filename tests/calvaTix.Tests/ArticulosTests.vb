@@ -8,7 +8,7 @@ Public Class ArticulosTests
 
     ''' <summary>Runs the form's LostFocus handler of the control, as leaving it does.</summary>
     Private Shared Sub Pierde(ByVal f As Form, ByVal Control As String)
-        f.GetType.GetMethod(Control & "_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.Controls.Find(Control, True)(0), EventArgs.Empty})
+        Programa.Invoca(f, Control & "_LostFocus", f.Controls.Find(Control, True)(0), EventArgs.Empty)
     End Sub
 
     Private Shared Function Articulos() As frmArticulos

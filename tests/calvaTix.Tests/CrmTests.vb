@@ -1,12 +1,9 @@
-Imports System.Reflection
-
 Public Class CrmTests
 
     ' The board's grid clicks run the form's own handlers, as a click on the cell does.
     Private Shared Sub ClicCelda(ByVal Forma As Form, ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String)
         Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
-        Dim h = Forma.GetType.GetMethod(Grid.Name & "_CellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        h.Invoke(Forma, {Grid, New DataGridViewCellEventArgs(Grid.Columns(Columna).Index, Fila)})
+        Programa.Invoca(Forma, Grid.Name & "_CellContentClick", Grid, New DataGridViewCellEventArgs(Grid.Columns(Columna).Index, Fila))
     End Sub
 
     Private Shared Function Tablero() As frmActividadesUsuario

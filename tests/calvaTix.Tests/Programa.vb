@@ -93,6 +93,12 @@ Public Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
+    Public Sub Invoca(ByVal Obj As Object, ByVal Metodo As String, ByVal ParamArray Args() As Object)
+        Obj.GetType().GetMethod(Metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.IgnoreCase).Invoke(Obj, Args)
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Raises a control's event (LostFocus, KeyPress, CellClick, CellContentClick ...) as the user's action does.</summary>
     Public Sub Dispara(ByVal Control As Control, ByVal Evento As String, ByVal e As EventArgs)
         Control.GetType().GetMethod("On" & Evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(Control, {e})

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Stock reports, kardex, stock maintenance, dashboards and purchasing (part Reportes), driven
 ''' through the forms as the main menu opens them, on the seed of db/40_reportes.sql.
@@ -11,11 +9,6 @@ Public Class ReportesTests
         Assert.NotNull(f)
         Return f
     End Function
-
-    ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
-    Private Shared Sub Llama(ByVal Obj As Object, ByVal Metodo As String, ParamArray Args() As Object)
-        Obj.GetType().GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Obj, Args)
-    End Sub
 
     ''' <summary>The named control of the form.</summary>
     Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
@@ -135,7 +128,7 @@ Public Class ReportesTests
         Dim f = CType(Abre("Reportes", "Kardex por pedimento"), frmKardexPedimentoArticulo)
         f.txt_Articulo.Text = "900001"
         Programa.Responde()
-        Llama(f, "txtArticulo_LostFocus", f.txt_Articulo, EventArgs.Empty)
+        Invoca(f, "txtArticulo_LostFocus", f.txt_Articulo, EventArgs.Empty)
         Assert.Empty(Programa.Mensajes)
         Assert.Equal("ACEITE HIDRAULICO 19L", f.txtNombreArticulo.Text)
         f.txtPedimento.Text = "24-47-3001-4000123"
@@ -271,7 +264,7 @@ Public Class ReportesTests
                                  Foto = Ctl(Of PictureBox)(m, "pBox").Image
                                  m.Close()
                              End Sub
-        Llama(f, "Grid_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("ColVerFoto").Index, fila))
+        Invoca(f, "Grid_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("ColVerFoto").Index, fila))
         Assert.Equal(8, Foto.Width)
         g.CurrentCell = g.Rows(fila).Cells(0)
         ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
@@ -356,7 +349,7 @@ Public Class ReportesTests
         Clic(f, "btnBuscar")
         Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
         Assert.Equal(2, g.Rows.Count)
-        Llama(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
+        Invoca(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
         Dim d = Ctl(Of DataGridView)(f, "Dgv_Detalle")
         Assert.Equal({"RPF0000004", "RPF0000005"}, Enumerable.Range(0, d.Rows.Count).Select(Function(i) Convert.ToString(d.Rows(i).Cells("Movimiento").Value)))
         ' The invoice's fill-rate modal: 8 of 10 served.
@@ -366,7 +359,7 @@ Public Class ReportesTests
                                  Surtida = Ctl(Of DataGridView)(m, "dgv_Detalle").Rows(0).Cells("Surtida").Value
                                  m.Close()
                              End Sub
-        Llama(f, "Dgv_Detalle_CellDoubleClick", d, New DataGridViewCellEventArgs(0, 0))
+        Invoca(f, "Dgv_Detalle_CellDoubleClick", d, New DataGridViewCellEventArgs(0, 0))
         Programa.AlMostrar = Nothing
         Assert.Equal(8D, CDec(Surtida))
         f.Close()

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Public Class TallerTests
 
     Private Shared Function Pedidos() As FrmPedidosServicioTaller
@@ -19,10 +17,9 @@ Public Class TallerTests
         Dim f = Pedidos()
         Programa.Clic(f, "CmdConsultar")
         ' The delivered quantities are typed in the lines' grid, as a user edits the cells.
-        Dim FinEdicion = f.GetType.GetMethod("GridArti_CellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each r In f.GridArti.Rows.Cast(Of DataGridViewRow).Where(Function(x) CStr(x.Cells("ColArticulo").Value) <> "").ToList
             r.Cells("ColRecibida").Value = 2
-            FinEdicion.Invoke(f, {f.GridArti, New DataGridViewCellEventArgs(f.GridArti.Columns("ColRecibida").Index, r.Index)})
+            Programa.Invoca(f, "GridArti_CellEndEdit", f.GridArti, New DataGridViewCellEventArgs(f.GridArti.Columns("ColRecibida").Index, r.Index))
         Next
         Programa.Responde("OK")
         Programa.Clic(f, "CmdAceptar")
@@ -80,7 +77,7 @@ Public Class TallerTests
                                  m.NupEntregado.Value = 3
                                  Programa.Clic(m, "CmdAceptar")
                              End Sub
-        f.GetType.GetMethod("dgv_Detalle_CellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.dgv_Detalle, New DataGridViewCellEventArgs(1, fila)})
+        Programa.Invoca(f, "dgv_Detalle_CellDoubleClick", f.dgv_Detalle, New DataGridViewCellEventArgs(1, fila))
         Assert.Equal(3, CInt(Programa.Valor("SELECT Entregada FROM alm.ArticulosRegalo WHERE Factura = 'FAC-500'")))
         Assert.Equal(0, CInt(Programa.Valor("SELECT Pendiente FROM alm.ArticulosRegalo WHERE Factura = 'FAC-500'")))
         f.Close()
