@@ -5,11 +5,6 @@
 ''' </summary>
 Public Class CartaPorteTests
 
-    ''' <summary>A control of a form by its name (the designers declare some of them Private).</summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True).Single(), T)
-    End Function
-
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function

@@ -93,6 +93,11 @@ Public Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>A control of a form by its name (the designers declare some of them Private).</summary>
+    Public Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
+        Return CType(F.Controls.Find(Nombre, True).Single(), T)
+    End Function
+
     ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
     Public Sub Invoca(ByVal Obj As Object, ByVal Metodo As String, ByVal ParamArray Args() As Object)
         Obj.GetType().GetMethod(Metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.IgnoreCase).Invoke(Obj, Args)

@@ -10,11 +10,6 @@ Public Class ReportesTests
         Return f
     End Function
 
-    ''' <summary>The named control of the form.</summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
-        Return CType(F.Controls.Find(Nombre, True).First, T)
-    End Function
-
     ''' <summary>Chooses every region, zone and branch in a dashboard's lists (the hidden company list holds the session's).</summary>
     Private Shared Sub EligeTodo(ByVal F As Form)
         For Each n In {"lb3", "lb4", "lb2"}
