@@ -134,12 +134,7 @@ Public Class CrmTests
         Assert.Contains(Programa.Mensajes, Function(m) m.Contains("Permiso"))
         ' With the supervisor's key: the case typed changes, the customer's other case does not.
         Programa.Responde("OK", "OK")
-        Programa.AlMostrar = Sub(d)
-                                 Dim s = CType(d, frmSupervisor)
-                                 s.txtUsuario.Text = "SUPER"
-                                 s.txtPassword.Text = "super"
-                                 s.AcceptButton.PerformClick()
-                             End Sub
+        Programa.AlMostrar = AddressOf Programa.AutorizaSupervisor
         Programa.Clic(c, "cmdAceptar")
         Assert.Equal("CANCELADO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9002'"))
         Assert.Equal("ACTIVO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9001'"))

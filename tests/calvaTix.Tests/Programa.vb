@@ -125,6 +125,14 @@ Public Module Programa
         Return Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Trim(CStr(r.Cells(Columna).Value)) = Valor).Index
     End Function
 
+    ''' <summary>For AlMostrar: the supervisor SUPER types his key in frmSupervisor and accepts.</summary>
+    Public Sub AutorizaSupervisor(ByVal d As Form)
+        Dim s = CType(d, frmSupervisor)
+        s.txtUsuario.Text = "SUPER"
+        s.txtPassword.Text = "super"
+        s.AcceptButton.PerformClick()
+    End Sub
+
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
         Principal()

@@ -264,11 +264,7 @@ Public Class ReportesTests
         g.CurrentCell = g.Rows(fila).Cells(0)
         ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
         Programa.Responde("Yes")
-        Programa.AlMostrar = Sub(m)
-                                 Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
-                                 Ctl(Of TextBox)(m, "txtPassword").Text = "super"
-                                 Clic(m, "cmdAceptar")
-                             End Sub
+        Programa.AlMostrar = AddressOf AutorizaSupervisor
         Clic(f, "CmdEliminar")
         Programa.AlMostrar = Nothing
         Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
@@ -283,11 +279,7 @@ Public Class ReportesTests
         Dim g = Ctl(Of DataGridView)(f, "Grid")
         g.CurrentCell = g.Rows(Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = 1)).Cells(0)
         Programa.Responde()
-        Programa.AlMostrar = Sub(m)
-                                 Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
-                                 Ctl(Of TextBox)(m, "txtPassword").Text = "super"
-                                 Clic(m, "cmdAceptar")
-                             End Sub
+        Programa.AlMostrar = AddressOf AutorizaSupervisor
         Clic(f, "CmdModificar")
         Programa.AlMostrar = Nothing
         ' The record comes back as "30,000.00"; the physical litres are typed anew.

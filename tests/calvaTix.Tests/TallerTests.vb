@@ -39,10 +39,7 @@ Public Class TallerTests
         Programa.Responde("OK", "Yes", "OK")
         Programa.AlMostrar = Sub(d)
                                  If TypeOf d Is frmSupervisor Then
-                                     Dim s = CType(d, frmSupervisor)
-                                     s.txtUsuario.Text = "SUPER"
-                                     s.txtPassword.Text = "super"
-                                     s.AcceptButton.PerformClick()
+                                     Programa.AutorizaSupervisor(d)
                                  Else
                                      d.Controls.OfType(Of TextBox).First().Text = "Faltó cotizar una pieza"
                                      d.AcceptButton.PerformClick()
