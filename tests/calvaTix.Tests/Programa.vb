@@ -133,6 +133,14 @@ Public Module Programa
         s.AcceptButton.PerformClick()
     End Sub
 
+    ''' <summary>Ends a test of the windows it left open: no dialog is answered any more, the menu's windows are closed.</summary>
+    Public Sub CierraVentanas()
+        AlMostrar = Nothing
+        For Each f In Principal().MdiChildren
+            f.Close()
+        Next
+    End Sub
+
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
         Principal()

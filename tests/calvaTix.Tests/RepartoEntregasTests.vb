@@ -14,10 +14,7 @@ Public Class RepartoEntregasTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Programa.AlMostrar = Nothing
-        For Each f In Programa.Principal().MdiChildren
-            f.Close()
-        Next
+        Programa.CierraVentanas()
     End Sub
 
     Private Shared Sub Selecciona(ByVal dgv As DataGridView, ByVal columna As String, ByVal valor As Object)

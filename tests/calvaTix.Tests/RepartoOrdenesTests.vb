@@ -14,10 +14,7 @@ Public Class RepartoOrdenesTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Programa.AlMostrar = Nothing
-        For Each f In Programa.Principal().MdiChildren
-            f.Close()
-        Next
+        Programa.CierraVentanas()
     End Sub
 
     ' ---- helpers -------------------------------------------------------------------------------
