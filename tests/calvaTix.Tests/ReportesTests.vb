@@ -25,6 +25,16 @@ Public Class ReportesTests
         Return Convert.ToString(Grid.Rows(Fila).Cells(Columna).Value).Trim
     End Function
 
+    ''' <summary>A kardex form on article 900001 at the branch, day by day through 2024, refreshed.</summary>
+    Private Shared Sub Kardex2024(ByVal F As Form, ByVal Sucursal As String)
+        Ctl(Of TextBox)(F, "txt_Articulo").Text = "900001"
+        Ctl(Of ComboBox)(F, "Cbo_Id_Sucursal").Text = Sucursal
+        Ctl(Of CheckBox)(F, "ChkMensual").Checked = False
+        Ctl(Of DateTimePicker)(F, "DpFechaIni").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(F, "DpFechaFin").Value = New Date(2024, 12, 31)
+        Clic(F, "CmdRefrescar")
+    End Sub
+
     ''' <summary>Answers Yes to a form's Reporte and returns the rows of the report window it opens, closing it.</summary>
     Private Shared Function Reporte(ByVal F As Form) As DataTable
         Dim Antes = Application.OpenForms.OfType(Of FrmReporte).Count
@@ -55,12 +65,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub KardexValorizadoLlevaExistenciaYCostoPromedio()
         Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
-        f.txt_Articulo.Text = "900001"
-        f.Cbo_Id_Sucursal.Text = "MATRIZ"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "MATRIZ")
         Dim g = f.GridKardex
         Assert.Equal("SALINI", Celda(g, 0, "ColTipoMovto"))
         Assert.Equal({"RECPED", "RECPED", "SALIDA", "TRAENV"}, Enumerable.Range(1, 4).Select(Function(i) Celda(g, i, "ColTipoMovto")))
@@ -85,12 +90,7 @@ Public Class ReportesTests
     Public Sub KardexValorizadoRecalculaElCostoEnTodasLasSucursales()
         Programa.Valor("UPDATE MovtosInventDet SET CostoProm = 0 WHERE Movimiento IN ('RPK0000003', 'RPK0000004')")
         Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
-        f.txt_Articulo.Text = "900001"
-        f.Cbo_Id_Sucursal.Text = "TODAS"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "TODAS")
         Dim g = f.GridKardex
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) Celda(g, i, "ColMovimiento") = "RPK0000002")
         Programa.Responde("Yes")
@@ -104,12 +104,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub KardexDelArticuloListaEntradasYSalidas()
         Dim f = CType(Abre("Reportes", "Kardex del artículo"), frmKardex)
-        f.txt_Articulo.Text = "900001"
-        f.Cbo_Id_Sucursal.Text = "MATRIZ"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "MATRIZ")
         Dim g = f.GridKardex
         Dim movs = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "Col_Movimiento")).Where(Function(m) m.StartsWith("RPK")).ToList
         Assert.Equal({"RPK0000001", "RPK0000002", "RPK0000003", "RPK0000004"}, movs)
@@ -127,11 +122,7 @@ Public Class ReportesTests
         Assert.Empty(Programa.Mensajes)
         Assert.Equal("ACEITE HIDRAULICO 19L", f.txtNombreArticulo.Text)
         f.txtPedimento.Text = "24-47-3001-4000123"
-        f.Cbo_Id_Sucursal.Text = "MATRIZ"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "MATRIZ")
         Assert.Equal(5D, CDec(Celda(f.GridKardex, 2, "ColExistencia")))
         f.DpFechaIni.Value = New Date(2024, 2, 1)
         Dim r = Reporte(f)
