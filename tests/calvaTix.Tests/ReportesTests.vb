@@ -10,8 +10,11 @@ Public Class ReportesTests
         Return f
     End Function
 
-    ''' <summary>Chooses every region, zone and branch in a dashboard's lists (the hidden company list holds the session's).</summary>
-    Private Shared Sub EligeTodo(ByVal F As Form)
+    ''' <summary>
+    ''' Chooses every region, zone and branch in a dashboard's lists (the hidden company list holds the
+    ''' session's) and looks up March 2024 as a date range.
+    ''' </summary>
+    Private Shared Sub BuscaMarzo2024(ByVal F As Form)
         For Each n In {"lb3", "lb4", "lb2"}
             Dim lb = Ctl(Of ListBox)(F, n)
             For i = 0 To lb.Items.Count - 1
@@ -19,6 +22,10 @@ Public Class ReportesTests
             Next
             Application.DoEvents()
         Next
+        Ctl(Of RadioButton)(F, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(F, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(F, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(F, "btnBuscar")
     End Sub
 
     Private Shared Function Celda(ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String) As String
@@ -286,11 +293,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub DashboardGlobalDaNeSeFillRateYOtifDelSeed()
         Dim f = Abre("Servicio y compras", "Dashboard global")
-        EligeTodo(f)
-        Ctl(Of RadioButton)(f, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
-        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
-        Clic(f, "btnBuscar")
+        BuscaMarzo2024(f)
         ' 4 invoices: 3 on time, 3 complete, 2 both.
         Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_NeSe").Text)
         Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_FillRate").Text)
@@ -304,11 +307,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub DashboardPorSucursalDaUnRenglonPorSucursal()
         Dim f = Abre("Servicio y compras", "Dashboard por sucursal")
-        EligeTodo(f)
-        Ctl(Of RadioButton)(f, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
-        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
-        Clic(f, "btnBuscar")
+        BuscaMarzo2024(f)
         Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
         Assert.Equal(2, g.Rows.Count)
         Assert.Equal("SALTILLO", Convert.ToString(g.Rows(1).Cells("Sucursal").Value))
@@ -320,11 +319,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub SlaPorSucursalYSuDetalle()
         Dim f = Abre("Servicio y compras", "SLA de logística")
-        EligeTodo(f)
-        Ctl(Of RadioButton)(f, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
-        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
-        Clic(f, "btnBuscar")
+        BuscaMarzo2024(f)
         Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
         Assert.Equal(2, g.Rows.Count)
         Invoca(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
