@@ -72,6 +72,47 @@ Public Class AlmacenTests
 
     ' ---------------------------------------------------------------- transfers (issue 6)
 
+    ''' <summary>
+    ''' The transfer form's captured request, requested from the list, accepted on the sent tab
+    ''' (receiving branch Destino) as its detail dialog gives it, and sent: gives the posted TRAENV.
+    ''' </summary>
+    Private Shared Function SolicitaAceptaYEnvia(ByVal f As Form, ByVal mov As String, ByVal Destino As String) As String
+        Clic(f, "cmdRefrescar")
+        Dim grid = CType(C(f, "Grid"), DataGridView)
+        Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
+        Responde() : Clic(f, "BtnSolicitar")
+        Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        Clic(f, "btnTabTraEnv")
+        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = Destino
+        Clic(f, "cmdRefrescar")
+        Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
+        Responde()
+        AlMostrar = Sub(d) CType(d, FrmTraspasosDet).CmdAceptar.PerformClick()
+        Clic(f, "btnAceptarSol")
+        Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
+
+        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
+        Responde() : Clic(f, "btnEnviar")
+        Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
+        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
+        Return env
+    End Function
+
+    ''' <summary>The sent transfer received on the transfer form's received tab (sending branch MATRIZ): gives the TRAREC it captures.</summary>
+    Private Shared Function Recibe(ByVal f As Form, ByVal env As String) As String
+        Clic(f, "btnTabTraRec")
+        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "MATRIZ"
+        Clic(f, "cmdRefrescar")
+        Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
+        Assert.True(Selecciona(gridR, "ColRMovimiento", env), String.Join(" / ", Mensajes))
+        Responde()
+        AlMostrar = Sub(d) d.Close()
+        Clic(f, "btnRecibir")
+        Return NetVariables.glb_sMovimientoTraRec
+    End Function
+
     ''' <summary>Request of two articles MATRIZ -> SALTILLO, request, accept, send, receive one short, post, unpost; a posted receipt can't be deleted.</summary>
     <Fact>
     Public Sub TraspasoSolicitadoEnviadoYRecibidoMueveLasExistencias()
@@ -97,47 +138,19 @@ Public Class AlmacenTests
         Assert.NotEqual("", mov)
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
-        ' Request it from the list.
-        Clic(f, "cmdRefrescar")
-        Dim grid = CType(C(f, "Grid"), DataGridView)
-        Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
-        Responde() : Clic(f, "BtnSolicitar")
-        Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
-
-        ' Accept it on the sent tab (receiving branch SALTILLO), sending 5 and 3.
-        Clic(f, "btnTabTraEnv")
-        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "SALTILLO"
-        Clic(f, "cmdRefrescar")
-        Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
-        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
-        Responde()
-        AlMostrar = Sub(d) CType(d, FrmTraspasosDet).CmdAceptar.PerformClick()
-        Clic(f, "btnAceptarSol")
-        Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
-
-        ' Send it: the TRAENV is posted and the stock leaves MATRIZ.
-        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
-        Responde() : Clic(f, "btnEnviar")
-        Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
-        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
+        ' Requested, accepted sending 5 and 3, and sent: the stock leaves MATRIZ.
+        Dim env = SolicitaAceptaYEnvia(f, mov, "SALTILLO")
         Assert.Equal(m1 - 5, Existencia("MATRIZ", "ALM-001"))
         Assert.Equal(m2 - 3, Existencia("MATRIZ", "ALM-002"))
 
-        ' Receive it on the received tab (sending branch MATRIZ): a TRAREC in CAPTURA at SALTILLO.
-        Clic(f, "btnTabTraRec")
-        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "MATRIZ"
-        Clic(f, "cmdRefrescar")
-        Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
-        Assert.True(Selecciona(gridR, "ColRMovimiento", env), String.Join(" / ", Mensajes))
-        Responde()
-        AlMostrar = Sub(d) d.Close()
-        Clic(f, "btnRecibir")
-        Dim rec = NetVariables.glb_sMovimientoTraRec
+        ' Received: a TRAREC in CAPTURA at SALTILLO.
+        Dim rec = Recibe(f, env)
         Assert.Equal("SALTILLO", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC'", rec))))
 
         ' Received quantities: one ALM-002 short, captured in the detail dialog that a double click
         ' on the receipt opens.
         Clic(f, "cmdRefrescar")
+        Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
         Assert.True(Selecciona(gridR, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Responde()
         AlMostrar = Sub(d)
@@ -205,37 +218,10 @@ Public Class AlmacenTests
         Clic(f, "cmdNuevo")
         Assert.True(mov <> "", String.Join(" / ", Mensajes))
 
-        Clic(f, "cmdRefrescar")
-        Dim grid = CType(C(f, "Grid"), DataGridView)
-        Assert.True(Selecciona(grid, "ColMovimiento", mov), String.Join(" / ", Mensajes))
-        Responde() : Clic(f, "BtnSolicitar")
-        Assert.Equal("PENDIENTE", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
-
-        Clic(f, "btnTabTraEnv")
-        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "TIENDA"
-        Clic(f, "cmdRefrescar")
-        Dim gridE = CType(C(f, "GridEnviados"), DataGridView)
-        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
-        Responde()
-        AlMostrar = Sub(d) CType(d, FrmTraspasosDet).CmdAceptar.PerformClick()
-        Clic(f, "btnAceptarSol")
-        Assert.Equal("ACEPTADO", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
-
-        Assert.True(Selecciona(gridE, "ColEMovimiento", mov), String.Join(" / ", Mensajes))
-        Responde() : Clic(f, "btnEnviar")
-        Dim env = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", mov)))
-        Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", env))))
+        Dim env = SolicitaAceptaYEnvia(f, mov, "TIENDA")
         Assert.Equal(m1 - 4, Existencia("MATRIZ", "ALM-001"))
 
-        Clic(f, "btnTabTraRec")
-        CType(C(f, "CboSucursalOriConsultaE"), ComboBox).Text = "MATRIZ"
-        Clic(f, "cmdRefrescar")
-        Dim gridR = CType(C(f, "GridRecibidos"), DataGridView)
-        Assert.True(Selecciona(gridR, "ColRMovimiento", env), String.Join(" / ", Mensajes))
-        Responde()
-        AlMostrar = Sub(d) d.Close()
-        Clic(f, "btnRecibir")
-        Dim rec = NetVariables.glb_sMovimientoTraRec
+        Dim rec = Recibe(f, env)
         Assert.Equal("TIENDA", Trim(CStr(Programa.Valor("SELECT id_sucursal FROM movtosinvent WHERE Movimiento = @p0 AND Tipo = 'TRAREC' AND movimiento1 = @p1", rec, env))))
         Assert.Equal(4D, CDec(Programa.Valor("SELECT cantidad FROM movtosinventdet WHERE movimiento = @p0", rec)))
         f.Close()
