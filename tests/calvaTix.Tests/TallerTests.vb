@@ -2,11 +2,15 @@ Public Class TallerTests
 
     Private Shared Function Pedidos() As FrmPedidosServicioTaller
         Dim f = CType(Programa.AbreDesdeMenu("Taller", "Pedidos de servicio de taller"), FrmPedidosServicioTaller)
-        Programa.Clic(f, "CmdRefrescar")
-        Dim fila = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Index
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows(fila).Cells("ColPedido")
+        EligePT1(f)
         Return f
     End Function
+
+    ''' <summary>The list refreshed, with the seed's order PT-1 as its current row.</summary>
+    Private Shared Sub EligePT1(ByVal f As FrmPedidosServicioTaller)
+        Programa.Clic(f, "CmdRefrescar")
+        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+    End Sub
 
     Private Shared Function Estatus() As String
         Return CStr(Programa.Valor("SELECT Estatus FROM PedidosTaller WHERE Pedido = 'PT-1'"))
@@ -26,16 +30,14 @@ Public Class TallerTests
         Assert.Equal(0, CInt(Programa.Valor("SELECT COUNT(*) FROM PedidosTallerDet WHERE Pedido = 'PT-1' AND (Recibida <> 2 OR Pendiente <> 0)")))
 
         ' Post: asked and confirmed.
-        Programa.Clic(f, "CmdRefrescar")
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        EligePT1(f)
         Programa.Responde("Yes", "OK")
         Programa.Clic(f, "CmdActualizar")
         Assert.Equal("ACTUALIZAD", Estatus())
 
         ' Unpost: the supervisor grants it and a reason is given.
         f.CboEstatusConsulta.Text = "ACTUALIZAD"
-        Programa.Clic(f, "CmdRefrescar")
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        EligePT1(f)
         Programa.Responde("OK", "Yes", "OK")
         Programa.AlMostrar = Sub(d)
                                  If TypeOf d Is frmSupervisor Then
@@ -51,8 +53,7 @@ Public Class TallerTests
 
         ' Print: the report shows the order's lines and the order is marked printed.
         f.CboEstatusConsulta.Text = "CAPTURA"
-        Programa.Clic(f, "CmdRefrescar")
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        EligePT1(f)
         Programa.Responde("Yes")
         Programa.Clic(f, "CmdReporte")
         Dim Visor = Application.OpenForms.OfType(Of FrmReporte).Last().Visor
