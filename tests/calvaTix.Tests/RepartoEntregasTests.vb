@@ -45,6 +45,14 @@ Public Class RepartoEntregasTests
         Programa.Valor("UPDATE facturas SET Estatus_Reparto = 'PROCESO', iCliente = 0, Fecha_Entrega = NULL, OrdenReparto = NULL, iReparto = 0 WHERE Movimiento LIKE 'RE%'")
     End Sub
 
+    ''' <summary>The seed's invoices back to waiting (Reinicia), and the trips window opened from the menu.</summary>
+    Private Shared Function AbreSalidas() As frmSalidasPrincipal
+        Reinicia()
+        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
+        Espera()
+        Return principal
+    End Function
+
     ''' <summary>Opens the trips window on a new manual trip and saves its header.</summary>
     Private Function NuevaSalida(ByVal principal As frmSalidasPrincipal) As Integer
         principal.btnNuevaSalida.PerformClick()
@@ -76,9 +84,7 @@ Public Class RepartoEntregasTests
 
     <Fact>
     Public Sub SalidaManualConDosFacturasSaleYRegresa()
-        Reinicia()
-        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
-        Espera()
+        Dim principal = AbreSalidas()
         Dim id = NuevaSalida(principal)
         Assert.True(id > 0, String.Join(" | ", Mensajes))
         Assert.Equal(12, CInt(Programa.Valor("SELECT idVehiculo FROM regrep.Salidas WHERE idSalida = @p0", id)))
@@ -170,9 +176,7 @@ Public Class RepartoEntregasTests
 
     <Fact>
     Public Sub UnaSalidaSinFacturasNoSale()
-        Reinicia()
-        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
-        Espera()
+        Dim principal = AbreSalidas()
         Dim id = NuevaSalida(principal)
         Dim detalle = VerDetalle(principal, id)
         detalle.txtKmSalida.Text = "500"
@@ -184,9 +188,7 @@ Public Class RepartoEntregasTests
 
     <Fact>
     Public Sub ElRetornoConMenosKilometrosQueLaSalidaSeRechaza()
-        Reinicia()
-        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
-        Espera()
+        Dim principal = AbreSalidas()
         Dim id = NuevaSalida(principal)
         Programa.Valor("INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento) VALUES (@p0, 'RE0003')", id)
         Dim detalle = VerDetalle(principal, id)
@@ -203,9 +205,7 @@ Public Class RepartoEntregasTests
 
     <Fact>
     Public Sub UnaFacturaQueYaVaEnOtraSalidaNoSeAgrega()
-        Reinicia()
-        Dim principal = CType(Programa.AbreDesdeMenu("Reparto", "Salidas"), frmSalidasPrincipal)
-        Espera()
+        Dim principal = AbreSalidas()
         Dim otra = NuevaSalida(principal)
         Programa.Valor("INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento) VALUES (@p0, 'RE0004')", otra)
         Dim id = NuevaSalida(principal)
