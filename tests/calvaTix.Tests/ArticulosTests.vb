@@ -8,7 +8,7 @@ Public Class ArticulosTests
 
     ''' <summary>Runs the form's LostFocus handler of the control, as leaving it does.</summary>
     Private Shared Sub Pierde(ByVal f As Form, ByVal Control As String)
-        f.GetType.GetMethod(Control & "_LostFocus", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f.Controls.Find(Control, True)(0), EventArgs.Empty})
+        Programa.Invoca(f, Control & "_LostFocus", f.Controls.Find(Control, True)(0), EventArgs.Empty)
     End Sub
 
     Private Shared Function Articulos() As frmArticulos
@@ -212,9 +212,8 @@ Public Class ArticulosTests
         f.Show()
         f.txtFiltro.Text = "ELECTRODO"
         Programa.Clic(f, "cmdRefrescar")
-        f.Grid.CurrentCell = f.Grid.Rows(0).Cells("ColArticulo")
         ' A click on a text cell: under Mono it raises CellClick, not CellContentClick.
-        f.Grid.GetType.GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.Grid, {New DataGridViewCellEventArgs(f.Grid.CurrentCell.ColumnIndex, 0)})
+        Programa.ClicCelda(f.Grid, "CellClick", "ColArticulo", 0)
         Assert.Equal("000002", NetVariables.Glb_Articulo)
         f.Close()
     End Sub

@@ -1,12 +1,9 @@
-Imports System.Reflection
-
 Public Class CrmTests
 
     ' The board's grid clicks run the form's own handlers, as a click on the cell does.
     Private Shared Sub ClicCelda(ByVal Forma As Form, ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String)
         Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
-        Dim h = Forma.GetType.GetMethod(Grid.Name & "_CellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        h.Invoke(Forma, {Grid, New DataGridViewCellEventArgs(Grid.Columns(Columna).Index, Fila)})
+        Programa.Invoca(Forma, Grid.Name & "_CellContentClick", Grid, New DataGridViewCellEventArgs(Grid.Columns(Columna).Index, Fila))
     End Sub
 
     Private Shared Function Tablero() As frmActividadesUsuario
@@ -137,12 +134,7 @@ Public Class CrmTests
         Assert.Contains(Programa.Mensajes, Function(m) m.Contains("Permiso"))
         ' With the supervisor's key: the case typed changes, the customer's other case does not.
         Programa.Responde("OK", "OK")
-        Programa.AlMostrar = Sub(d)
-                                 Dim s = CType(d, frmSupervisor)
-                                 s.txtUsuario.Text = "SUPER"
-                                 s.txtPassword.Text = "super"
-                                 s.AcceptButton.PerformClick()
-                             End Sub
+        Programa.AlMostrar = AddressOf Programa.AutorizaSupervisor
         Programa.Clic(c, "cmdAceptar")
         Assert.Equal("CANCELADO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9002'"))
         Assert.Equal("ACTIVO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9001'"))

@@ -93,6 +93,54 @@ Public Module Programa
         Application.DoEvents()
     End Sub
 
+    ''' <summary>A control of a form by its name (the designers declare some of them Private).</summary>
+    Public Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
+        Return CType(F.Controls.Find(Nombre, True).Single(), T)
+    End Function
+
+    ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
+    Public Sub Invoca(ByVal Obj As Object, ByVal Metodo As String, ByVal ParamArray Args() As Object)
+        Obj.GetType().GetMethod(Metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.IgnoreCase).Invoke(Obj, Args)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises a control's event (LostFocus, KeyPress, CellClick, CellContentClick ...) as the user's action does.</summary>
+    Public Sub Dispara(ByVal Control As Control, ByVal Evento As String, ByVal e As EventArgs)
+        Control.GetType().GetMethod("On" & Evento, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(Control, {e})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A click on a grid's cell: it becomes the current cell, and its cell event is raised.</summary>
+    Public Sub ClicCelda(ByVal Grid As DataGridView, ByVal Evento As String, ByVal Columna As String, ByVal Fila As Integer)
+        ClicCelda(Grid, Evento, Grid.Columns(Columna).Index, Fila)
+    End Sub
+
+    Public Sub ClicCelda(ByVal Grid As DataGridView, ByVal Evento As String, ByVal Columna As Integer, ByVal Fila As Integer)
+        Grid.CurrentCell = Grid.Rows(Fila).Cells(Columna)
+        Dispara(Grid, Evento, New DataGridViewCellEventArgs(Columna, Fila))
+    End Sub
+
+    ''' <summary>The index of the grid's first row whose cell in the column holds the value (blanks trimmed).</summary>
+    Public Function Fila(ByVal Grid As DataGridView, ByVal Columna As String, ByVal Valor As String) As Integer
+        Return Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Trim(CStr(r.Cells(Columna).Value)) = Valor).Index
+    End Function
+
+    ''' <summary>For AlMostrar: the supervisor SUPER types his key in frmSupervisor and accepts.</summary>
+    Public Sub AutorizaSupervisor(ByVal d As Form)
+        Dim s = CType(d, frmSupervisor)
+        s.txtUsuario.Text = "SUPER"
+        s.txtPassword.Text = "super"
+        s.AcceptButton.PerformClick()
+    End Sub
+
+    ''' <summary>Ends a test of the windows it left open: no dialog is answered any more, the menu's windows are closed.</summary>
+    Public Sub CierraVentanas()
+        AlMostrar = Nothing
+        For Each f In Principal().MdiChildren
+            f.Close()
+        Next
+    End Sub
+
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
         Principal()

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Stock reports, kardex, stock maintenance, dashboards and purchasing (part Reportes), driven
 ''' through the forms as the main menu opens them, on the seed of db/40_reportes.sql.
@@ -12,18 +10,11 @@ Public Class ReportesTests
         Return f
     End Function
 
-    ''' <summary>Calls a form's own (private) handler, as its control's event would.</summary>
-    Private Shared Sub Llama(ByVal Obj As Object, ByVal Metodo As String, ParamArray Args() As Object)
-        Obj.GetType().GetMethod(Metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Obj, Args)
-    End Sub
-
-    ''' <summary>The named control of the form.</summary>
-    Private Shared Function Ctl(Of T As Control)(ByVal F As Control, ByVal Nombre As String) As T
-        Return CType(F.Controls.Find(Nombre, True).First, T)
-    End Function
-
-    ''' <summary>Chooses every region, zone and branch in a dashboard's lists (the hidden company list holds the session's).</summary>
-    Private Shared Sub EligeTodo(ByVal F As Form)
+    ''' <summary>
+    ''' Chooses every region, zone and branch in a dashboard's lists (the hidden company list holds the
+    ''' session's) and looks up March 2024 as a date range.
+    ''' </summary>
+    Private Shared Sub BuscaMarzo2024(ByVal F As Form)
         For Each n In {"lb3", "lb4", "lb2"}
             Dim lb = Ctl(Of ListBox)(F, n)
             For i = 0 To lb.Items.Count - 1
@@ -31,11 +22,25 @@ Public Class ReportesTests
             Next
             Application.DoEvents()
         Next
+        Ctl(Of RadioButton)(F, "rbRango").Checked = True
+        Ctl(Of DateTimePicker)(F, "DtInicicio").Value = New Date(2024, 3, 1)
+        Ctl(Of DateTimePicker)(F, "DTFin").Value = New Date(2024, 3, 31)
+        Clic(F, "btnBuscar")
     End Sub
 
     Private Shared Function Celda(ByVal Grid As DataGridView, ByVal Fila As Integer, ByVal Columna As String) As String
         Return Convert.ToString(Grid.Rows(Fila).Cells(Columna).Value).Trim
     End Function
+
+    ''' <summary>A kardex form on article 900001 at the branch, day by day through 2024, refreshed.</summary>
+    Private Shared Sub Kardex2024(ByVal F As Form, ByVal Sucursal As String)
+        Ctl(Of TextBox)(F, "txt_Articulo").Text = "900001"
+        Ctl(Of ComboBox)(F, "Cbo_Id_Sucursal").Text = Sucursal
+        Ctl(Of CheckBox)(F, "ChkMensual").Checked = False
+        Ctl(Of DateTimePicker)(F, "DpFechaIni").Value = New Date(2024, 1, 1)
+        Ctl(Of DateTimePicker)(F, "DpFechaFin").Value = New Date(2024, 12, 31)
+        Clic(F, "CmdRefrescar")
+    End Sub
 
     ''' <summary>Answers Yes to a form's Reporte and returns the rows of the report window it opens, closing it.</summary>
     Private Shared Function Reporte(ByVal F As Form) As DataTable
@@ -67,12 +72,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub KardexValorizadoLlevaExistenciaYCostoPromedio()
         Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
-        f.txt_Articulo.Text = "900001"
-        f.Cbo_Id_Sucursal.Text = "MATRIZ"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "MATRIZ")
         Dim g = f.GridKardex
         Assert.Equal("SALINI", Celda(g, 0, "ColTipoMovto"))
         Assert.Equal({"RECPED", "RECPED", "SALIDA", "TRAENV"}, Enumerable.Range(1, 4).Select(Function(i) Celda(g, i, "ColTipoMovto")))
@@ -97,19 +97,12 @@ Public Class ReportesTests
     Public Sub KardexValorizadoRecalculaElCostoEnTodasLasSucursales()
         Programa.Valor("UPDATE MovtosInventDet SET CostoProm = 0 WHERE Movimiento IN ('RPK0000003', 'RPK0000004')")
         Dim f = CType(Abre("Reportes", "Kardex valorizado del artículo"), frmKardexPorArticulo)
-        f.txt_Articulo.Text = "900001"
-        f.Cbo_Id_Sucursal.Text = "TODAS"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "TODAS")
         Dim g = f.GridKardex
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) Celda(g, i, "ColMovimiento") = "RPK0000002")
-        g.CurrentCell = g.Rows(fila).Cells("ColCostoProm")
         Programa.Responde("Yes")
         ' The user's double-click on the cell (Mono raises CellDoubleClick, never CellContentDoubleClick).
-        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(g, {New DataGridViewCellEventArgs(g.Columns("ColCostoProm").Index, fila)})
+        ClicCelda(g, "CellDoubleClick", "ColCostoProm", fila)
         Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000003'")))
         Assert.Equal(110D, CDec(Programa.Valor("SELECT CostoProm FROM MovtosInventDet WHERE Movimiento = 'RPK0000004'")))
         f.Close()
@@ -118,12 +111,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub KardexDelArticuloListaEntradasYSalidas()
         Dim f = CType(Abre("Reportes", "Kardex del artículo"), frmKardex)
-        f.txt_Articulo.Text = "900001"
-        f.Cbo_Id_Sucursal.Text = "MATRIZ"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "MATRIZ")
         Dim g = f.GridKardex
         Dim movs = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "Col_Movimiento")).Where(Function(m) m.StartsWith("RPK")).ToList
         Assert.Equal({"RPK0000001", "RPK0000002", "RPK0000003", "RPK0000004"}, movs)
@@ -137,15 +125,11 @@ Public Class ReportesTests
         Dim f = CType(Abre("Reportes", "Kardex por pedimento"), frmKardexPedimentoArticulo)
         f.txt_Articulo.Text = "900001"
         Programa.Responde()
-        Llama(f, "txtArticulo_LostFocus", f.txt_Articulo, EventArgs.Empty)
+        Invoca(f, "txtArticulo_LostFocus", f.txt_Articulo, EventArgs.Empty)
         Assert.Empty(Programa.Mensajes)
         Assert.Equal("ACEITE HIDRAULICO 19L", f.txtNombreArticulo.Text)
         f.txtPedimento.Text = "24-47-3001-4000123"
-        f.Cbo_Id_Sucursal.Text = "MATRIZ"
-        f.ChkMensual.Checked = False
-        f.DpFechaIni.Value = New Date(2024, 1, 1)
-        f.DpFechaFin.Value = New Date(2024, 12, 31)
-        Clic(f, "CmdRefrescar")
+        Kardex2024(f, "MATRIZ")
         Assert.Equal(5D, CDec(Celda(f.GridKardex, 2, "ColExistencia")))
         f.DpFechaIni.Value = New Date(2024, 2, 1)
         Dim r = Reporte(f)
@@ -273,16 +257,12 @@ Public Class ReportesTests
                                  Foto = Ctl(Of PictureBox)(m, "pBox").Image
                                  m.Close()
                              End Sub
-        Llama(f, "Grid_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("ColVerFoto").Index, fila))
+        Invoca(f, "Grid_CellContentClick", g, New DataGridViewCellEventArgs(g.Columns("ColVerFoto").Index, fila))
         Assert.Equal(8, Foto.Width)
         g.CurrentCell = g.Rows(fila).Cells(0)
         ' The supervisor SUPER (profile 2, ELIMINAR_BITACORAPIPAS) authorises the deletion.
         Programa.Responde("Yes")
-        Programa.AlMostrar = Sub(m)
-                                 Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
-                                 Ctl(Of TextBox)(m, "txtPassword").Text = "super"
-                                 Clic(m, "cmdAceptar")
-                             End Sub
+        Programa.AlMostrar = AddressOf AutorizaSupervisor
         Clic(f, "CmdEliminar")
         Programa.AlMostrar = Nothing
         Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
@@ -297,11 +277,7 @@ Public Class ReportesTests
         Dim g = Ctl(Of DataGridView)(f, "Grid")
         g.CurrentCell = g.Rows(Enumerable.Range(0, g.Rows.Count).First(Function(i) CInt(g.Rows(i).Cells(0).Value) = 1)).Cells(0)
         Programa.Responde()
-        Programa.AlMostrar = Sub(m)
-                                 Ctl(Of TextBox)(m, "txtUsuario").Text = "SUPER"
-                                 Ctl(Of TextBox)(m, "txtPassword").Text = "super"
-                                 Clic(m, "cmdAceptar")
-                             End Sub
+        Programa.AlMostrar = AddressOf AutorizaSupervisor
         Clic(f, "CmdModificar")
         Programa.AlMostrar = Nothing
         ' The record comes back as "30,000.00"; the physical litres are typed anew.
@@ -317,11 +293,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub DashboardGlobalDaNeSeFillRateYOtifDelSeed()
         Dim f = Abre("Servicio y compras", "Dashboard global")
-        EligeTodo(f)
-        Ctl(Of RadioButton)(f, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
-        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
-        Clic(f, "btnBuscar")
+        BuscaMarzo2024(f)
         ' 4 invoices: 3 on time, 3 complete, 2 both.
         Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_NeSe").Text)
         Assert.Equal((75).ToString("N2") & "%", Ctl(Of Label)(f, "lbl_FillRate").Text)
@@ -335,11 +307,7 @@ Public Class ReportesTests
     <Fact>
     Public Sub DashboardPorSucursalDaUnRenglonPorSucursal()
         Dim f = Abre("Servicio y compras", "Dashboard por sucursal")
-        EligeTodo(f)
-        Ctl(Of RadioButton)(f, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
-        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
-        Clic(f, "btnBuscar")
+        BuscaMarzo2024(f)
         Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
         Assert.Equal(2, g.Rows.Count)
         Assert.Equal("SALTILLO", Convert.ToString(g.Rows(1).Cells("Sucursal").Value))
@@ -351,14 +319,10 @@ Public Class ReportesTests
     <Fact>
     Public Sub SlaPorSucursalYSuDetalle()
         Dim f = Abre("Servicio y compras", "SLA de logística")
-        EligeTodo(f)
-        Ctl(Of RadioButton)(f, "rbRango").Checked = True
-        Ctl(Of DateTimePicker)(f, "DtInicicio").Value = New Date(2024, 3, 1)
-        Ctl(Of DateTimePicker)(f, "DTFin").Value = New Date(2024, 3, 31)
-        Clic(f, "btnBuscar")
+        BuscaMarzo2024(f)
         Dim g = Ctl(Of DataGridView)(f, "dgv_Cabecera")
         Assert.Equal(2, g.Rows.Count)
-        Llama(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
+        Invoca(f, "dgv_Cabecera_CellDoubleClick", g, New DataGridViewCellEventArgs(0, 1))
         Dim d = Ctl(Of DataGridView)(f, "Dgv_Detalle")
         Assert.Equal({"RPF0000004", "RPF0000005"}, Enumerable.Range(0, d.Rows.Count).Select(Function(i) Convert.ToString(d.Rows(i).Cells("Movimiento").Value)))
         ' The invoice's fill-rate modal: 8 of 10 served.
@@ -368,7 +332,7 @@ Public Class ReportesTests
                                  Surtida = Ctl(Of DataGridView)(m, "dgv_Detalle").Rows(0).Cells("Surtida").Value
                                  m.Close()
                              End Sub
-        Llama(f, "Dgv_Detalle_CellDoubleClick", d, New DataGridViewCellEventArgs(0, 0))
+        Invoca(f, "Dgv_Detalle_CellDoubleClick", d, New DataGridViewCellEventArgs(0, 0))
         Programa.AlMostrar = Nothing
         Assert.Equal(8D, CDec(Surtida))
         f.Close()

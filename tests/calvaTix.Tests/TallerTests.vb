@@ -1,14 +1,16 @@
-Imports System.Reflection
-
 Public Class TallerTests
 
     Private Shared Function Pedidos() As FrmPedidosServicioTaller
         Dim f = CType(Programa.AbreDesdeMenu("Taller", "Pedidos de servicio de taller"), FrmPedidosServicioTaller)
-        Programa.Clic(f, "CmdRefrescar")
-        Dim fila = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Index
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows(fila).Cells("ColPedido")
+        EligePT1(f)
         Return f
     End Function
+
+    ''' <summary>The list refreshed, with the seed's order PT-1 as its current row.</summary>
+    Private Shared Sub EligePT1(ByVal f As FrmPedidosServicioTaller)
+        Programa.Clic(f, "CmdRefrescar")
+        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+    End Sub
 
     Private Shared Function Estatus() As String
         Return CStr(Programa.Valor("SELECT Estatus FROM PedidosTaller WHERE Pedido = 'PT-1'"))
@@ -19,33 +21,27 @@ Public Class TallerTests
         Dim f = Pedidos()
         Programa.Clic(f, "CmdConsultar")
         ' The delivered quantities are typed in the lines' grid, as a user edits the cells.
-        Dim FinEdicion = f.GetType.GetMethod("GridArti_CellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each r In f.GridArti.Rows.Cast(Of DataGridViewRow).Where(Function(x) CStr(x.Cells("ColArticulo").Value) <> "").ToList
             r.Cells("ColRecibida").Value = 2
-            FinEdicion.Invoke(f, {f.GridArti, New DataGridViewCellEventArgs(f.GridArti.Columns("ColRecibida").Index, r.Index)})
+            Programa.Invoca(f, "GridArti_CellEndEdit", f.GridArti, New DataGridViewCellEventArgs(f.GridArti.Columns("ColRecibida").Index, r.Index))
         Next
         Programa.Responde("OK")
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal(0, CInt(Programa.Valor("SELECT COUNT(*) FROM PedidosTallerDet WHERE Pedido = 'PT-1' AND (Recibida <> 2 OR Pendiente <> 0)")))
 
         ' Post: asked and confirmed.
-        Programa.Clic(f, "CmdRefrescar")
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        EligePT1(f)
         Programa.Responde("Yes", "OK")
         Programa.Clic(f, "CmdActualizar")
         Assert.Equal("ACTUALIZAD", Estatus())
 
         ' Unpost: the supervisor grants it and a reason is given.
         f.CboEstatusConsulta.Text = "ACTUALIZAD"
-        Programa.Clic(f, "CmdRefrescar")
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        EligePT1(f)
         Programa.Responde("OK", "Yes", "OK")
         Programa.AlMostrar = Sub(d)
                                  If TypeOf d Is frmSupervisor Then
-                                     Dim s = CType(d, frmSupervisor)
-                                     s.txtUsuario.Text = "SUPER"
-                                     s.txtPassword.Text = "super"
-                                     s.AcceptButton.PerformClick()
+                                     Programa.AutorizaSupervisor(d)
                                  Else
                                      d.Controls.OfType(Of TextBox).First().Text = "Faltó cotizar una pieza"
                                      d.AcceptButton.PerformClick()
@@ -57,8 +53,7 @@ Public Class TallerTests
 
         ' Print: the report shows the order's lines and the order is marked printed.
         f.CboEstatusConsulta.Text = "CAPTURA"
-        Programa.Clic(f, "CmdRefrescar")
-        f.GridPedidos.CurrentCell = f.GridPedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("ColPedido").Value) = "PT-1").Cells("ColPedido")
+        EligePT1(f)
         Programa.Responde("Yes")
         Programa.Clic(f, "CmdReporte")
         Dim Visor = Application.OpenForms.OfType(Of FrmReporte).Last().Visor
@@ -80,7 +75,7 @@ Public Class TallerTests
                                  m.NupEntregado.Value = 3
                                  Programa.Clic(m, "CmdAceptar")
                              End Sub
-        f.GetType.GetMethod("dgv_Detalle_CellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.dgv_Detalle, New DataGridViewCellEventArgs(1, fila)})
+        Programa.Invoca(f, "dgv_Detalle_CellDoubleClick", f.dgv_Detalle, New DataGridViewCellEventArgs(1, fila))
         Assert.Equal(3, CInt(Programa.Valor("SELECT Entregada FROM alm.ArticulosRegalo WHERE Factura = 'FAC-500'")))
         Assert.Equal(0, CInt(Programa.Valor("SELECT Pendiente FROM alm.ArticulosRegalo WHERE Factura = 'FAC-500'")))
         f.Close()
