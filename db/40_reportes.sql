@@ -735,7 +735,7 @@ BEGIN
 END $$;
 
 -- Validation of an imported sheet (@Table: SUCURSAL, SKU, NUEVA ASIGNACION, ESTATUS ASIGNACION,
--- INV MINIMO, ESTATUS INV MIN) for one column (@opc 1..6): the rejected rows, with their reason
+-- INV MINIMO, ESTATUS INV MIN) for one column (@opc 1 SKU, 2 SUCURSAL, 3..6 the rest): the rejected rows, with their reason
 -- first; with none, one row holding 0.
 CREATE OR REPLACE FUNCTION alm.ValidarParametrosSKU("table" jsonb, opc integer DEFAULT 1, ierror integer DEFAULT 0, msg text DEFAULT '')
 RETURNS SETOF refcursor LANGUAGE plpgsql AS $$
@@ -746,13 +746,13 @@ BEGIN
                                                          InvMinimo text, EstatusInvMin citext) ON COMMIT DROP;
     DELETE FROM reportes_validacion;
     INSERT INTO reportes_validacion
-    SELECT CASE opc WHEN 1 THEN 'SUCURSAL NO EXISTE' WHEN 2 THEN 'SKU NO EXISTE' WHEN 3 THEN 'ASIGNACION DEBE SER A, B O C'
+    SELECT CASE opc WHEN 1 THEN 'SKU NO EXISTE' WHEN 2 THEN 'SUCURSAL NO EXISTE' WHEN 3 THEN 'ASIGNACION DEBE SER A, B O C'
                     WHEN 4 THEN 'ESTATUS DEBE SER ACTIVO O INACTIVO' WHEN 5 THEN 'INVENTARIO MINIMO NEGATIVO' ELSE 'ESTATUS DEBE SER ACTIVO O INACTIVO' END,
            r->>0, r->>1, r->>2, r->>3, r->>4, r->>5
     FROM jsonb_array_elements("table") r
     WHERE CASE opc
-            WHEN 1 THEN NOT EXISTS (SELECT 1 FROM Gob_Rel_DirEmpSuc S WHERE S.Id_Sucursal = (r->>0)::citext)
-            WHEN 2 THEN NOT EXISTS (SELECT 1 FROM alm.Articulos A WHERE A.Articulo = (r->>1)::citext)
+            WHEN 2 THEN NOT EXISTS (SELECT 1 FROM Gob_Rel_DirEmpSuc S WHERE S.Id_Sucursal = (r->>0)::citext)
+            WHEN 1 THEN NOT EXISTS (SELECT 1 FROM alm.Articulos A WHERE A.Articulo = (r->>1)::citext)
             WHEN 3 THEN COALESCE(upper(r->>2), '') NOT IN ('A', 'B', 'C')
             WHEN 4 THEN COALESCE(upper(r->>3), '') NOT IN ('ACTIVO', 'INACTIVO')
             WHEN 5 THEN COALESCE((r->>4)::numeric, 0) < 0

@@ -424,7 +424,8 @@ Public Class ReportesTests
                           Programa.AlMostrar = Nothing
                       End Sub
         Importa({New Object() {"SALTILLO", "900003", "B", "ACTIVO", 3, "ACTIVO"}, New Object() {"SALTILLO", "999999", "A", "ACTIVO", 1, "ACTIVO"}})
-        Assert.Contains(Rechazos, Function(m) TypeOf m Is FrmSKUIncorrectos)
+        Assert.Contains("Se encontraron ->SKU<- incorrectos.", Programa.Mensajes)
+        Assert.Equal("SKU NO EXISTE", CType(Rechazos.Single(), FrmSKUIncorrectos).DT.Rows(0)("Motivo"))
         Importa({New Object() {"SALTILLO", "900003", "B", "ACTIVO", 3, "ACTIVO"}})
         Programa.Responde()
         Clic(f, "CmdRevisar")
@@ -442,7 +443,7 @@ Public Class ReportesTests
         t.Rows.Add("MATRIZ", "900001", "A", "ACTIVO", "5", "ACTIVO")
         t.Rows.Add("CHIHUAHUA", "900003", "B", "ACTIVO", "2", "ACTIVO")
         Dim r = New GeneralNivelesInventario().GetConsultaSP(New Dictionary(Of String, Object) From {
-            {"nameProcedure", "alm.ValidarParametrosSKU"}, {"@Table", t}, {"@opc", 1}, {"@iError", 0}, {"@msg", ""}})
+            {"nameProcedure", "alm.ValidarParametrosSKU"}, {"@Table", t}, {"@opc", 2}, {"@iError", 0}, {"@msg", ""}})
         Assert.Equal(1, r.Rows.Count)
         Assert.Equal("CHIHUAHUA", Convert.ToString(r.Rows(0)("SUCURSAL")))
     End Sub
