@@ -402,8 +402,8 @@ ErrorLlenarGrid:
                 ReDim aFolioMovtoInv(12)
 
                 aFolioMovtoInv(0) = NetVariables.Glb_Id_Empresa.Trim()
-                aFolioMovtoInv(1) = cboOrigen.Text.Trim()
-                aFolioMovtoInv(2) = cboDestino.Text.Trim()
+                aFolioMovtoInv(1) = cboDestino.Text.Trim() 'the receipt belongs to the receiving branch
+                aFolioMovtoInv(2) = cboOrigen.Text.Trim() 'the sending branch, its second one
                 aFolioMovtoInv(3) = dpFechaStr
                 aFolioMovtoInv(4) = 0 'Folio
                 aFolioMovtoInv(5) = "TRAREC"

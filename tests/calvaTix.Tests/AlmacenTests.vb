@@ -227,6 +227,53 @@ Public Class AlmacenTests
         f.Close()
     End Sub
 
+    ''' <summary>
+    ''' A two-article transfer sent from MATRIZ to SALTILLO, received with Recepcionar on Traspasos
+    ''' Recibidos (picked in frmSelTraEnv), saved at SALTILLO, posted (its stock rises) and printed.
+    ''' </summary>
+    <Fact>
+    Public Sub RecepcionarUnTraspasoEnviadoSeGuardaYActualizaEnLaSucursalQueRecibe()
+        Dim f = Abre("Traspasos entre Almacenes")
+        Dim mov = ""
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim det = CType(d, FrmTraspasosDet)
+                        det.txtSucOrigen.Text = "MATRIZ" : det.txtSucDestino.Text = "SALTILLO" : det.txtConcepto.Text = "PRUEBA RECEPCIONAR"
+                        det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "2" : det.BtnAgregar.PerformClick()
+                        det.TxtArticulo.Text = "ALM-002" : det.TxtCantidad.Text = "1" : det.BtnAgregar.PerformClick()
+                        det.CmdAceptar.PerformClick()
+                        mov = det.txtMovimiento.Text
+                    End Sub
+        Clic(f, "cmdNuevo")
+        Dim env = SolicitaAceptaYEnvia(f, mov, "SALTILLO")
+        f.Close()
+        Dim s1 = Existencia("SALTILLO", "ALM-001"), s2 = Existencia("SALTILLO", "ALM-002")
+
+        Dim r = CType(Abre("Traspasos Recibidos"), FrmTraspasosRecibidos)
+        Clic(r, "btnRecepcionar")
+        r.cboOrigen.Text = "MATRIZ" : r.cboDestino.Text = "SALTILLO"
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim s = CType(d, frmSelTraEnv)
+                        ClicCelda(s.Grid, "CellClick", 0, Fila(s.Grid, "Movimiento", env))
+                        Clic(s, "cmdAceptar")
+                    End Sub
+        Clic(r, "btnBuscaOC")
+        Responde() : Clic(r, "CmdAceptar")
+        Dim rec = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", env)))
+        Assert.True(rec.StartsWith("SAL-TRAREC-"), rec & " / " & String.Join(" / ", Mensajes))
+
+        Dim gridRec = CType(C(r, "GridRecibidos"), DataGridView)
+        Clic(r, "cmdRefrescar")
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
+        Responde() : Clic(r, "BtnActualizar")
+        Assert.Equal(s1 + 2, Existencia("SALTILLO", "ALM-001"))
+        Assert.Equal(s2 + 1, Existencia("SALTILLO", "ALM-002"))
+        Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
+        Assert.Equal(2, Reporte(r).Rows.Count)
+        r.Close()
+    End Sub
+
     ''' <summary>The wrappers refuse what the statuses don't allow.</summary>
     <Fact>
     Public Sub UnMovimientoActualizadoNoSeEliminaNiSeVuelveAActualizar()
