@@ -420,7 +420,8 @@ Partial Module Conexiones
     ' ---------------------------------------------------------------- report SQL
 
     ''' <summary>
-    ''' Header of the movement report: type, folio, date, status, reference document, branches,
+    ''' Header of the movement report: type, folio, date, status, reference document, branches (origin
+    ''' and destination: a received transfer's origin is its second branch, the sender),
     ''' order, supplier, user; under the names both kinds of readers use (the transfer forms' and the
     ''' receipt, adjustment, return and exit forms').
     ''' </summary>
@@ -429,8 +430,9 @@ Partial Module Conexiones
         Return "SELECT M.Tipo AS TipoMovimiento, M.Tipo AS Tipo, M.Folio AS FolioAlmacen, M.Folio AS Folio, M.fecha AS Fecha, M.estatus AS Estatus, " &
                "COALESCE(M.TipoFactura, '') AS DoctoRef, COALESCE(M.TipoFactura, '') AS DoctoOrigen, COALESCE(M.NumeroFactura, '') AS FolioDoctoRef, " &
                "COALESCE(M.NumeroFactura, '') AS FolioDoctoOrigen, COALESCE(M.FechaFactura, M.fecha) AS FechaDoctoOrigen, COALESCE(M.coment1, '') AS Concepto, " &
-               "COALESCE(M.coment1, '') AS Coment1, COALESCE(M.coment2, '') AS Comentarios, COALESCE(M.coment2, '') AS Referencia, M.id_sucursal AS SucOrigen, " &
-               "M.id_sucursal AS id_sucursal, COALESCE(M.id_sucursal1, '') AS SucDestino, COALESCE(M.Pedido1, '') AS OC, COALESCE(O.Fecha, M.fecha) AS FechaOC, " &
+               "COALESCE(M.coment1, '') AS Coment1, COALESCE(M.coment2, '') AS Comentarios, COALESCE(M.coment2, '') AS Referencia, " &
+               "CASE WHEN M.Tipo = 'TRAREC' THEN COALESCE(M.id_sucursal1, '') ELSE M.id_sucursal END AS SucOrigen, M.id_sucursal AS id_sucursal, " &
+               "CASE WHEN M.Tipo = 'TRAREC' THEN M.id_sucursal ELSE COALESCE(M.id_sucursal1, '') END AS SucDestino, COALESCE(M.Pedido1, '') AS OC, COALESCE(O.Fecha, M.fecha) AS FechaOC, " &
                "'' AS SolicitaPedido, '' AS Comprador, COALESCE(M.movimiento1, '') AS MovimientoRecPed, COALESCE(M.proveedor, '') AS Proveedor, " &
                "COALESCE(P.nombre, '') AS NombreProveedor, COALESCE(P.Domicilio, '') AS DireccionProveedor, '' AS ColoniaProveedor, " &
                "COALESCE(P.Ciudad, '') AS CiudadProveedor, '' AS EstadoProveedor, '' AS PaisProveedor, M.id_usuario AS id_Usuario " &
