@@ -139,7 +139,7 @@ L0:     TraeDatosArticulo = False
     End Sub
     Private Sub CmdBuscArticuloConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscArticuloConsulta.Click
         On Error Resume Next
-        FrmSelArtTaldedex.ShowDialog()
+        frmSelArticulo.ShowDialog()
         Me.txt_Articulo.Text = Glb_Articulo
         Me.txtNombreArticulo.Text = TraeArticulo(txt_Articulo.Text)
         ' Runs the same validation as leaving the article box, using the code that came back in

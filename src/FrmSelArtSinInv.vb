@@ -1,4 +1,4 @@
-Public Class FrmSelArtTaldedex
+Public Class FrmSelArtSinInv
     Public Sub Limpiar()
         Glb_Articulo = ""
         Glb_NombreArticulo = ""

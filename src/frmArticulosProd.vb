@@ -537,7 +537,7 @@ L0:
         On Error Resume Next
         ' The selector dialog returns its choice through Glb_Articulo. Errors are ignored, so a
         ' failed lookup leaves the boxes as they ended up.
-        Call FrmSelArtTaldedex.ShowDialog()
+        Call frmSelArticulo.ShowDialog()
         TxtArticulo.Text = Glb_Articulo
         txtNomArticulo.Text = TraeArticulo(TxtArticulo.Text, "")
         TxtArticulo.Focus()
@@ -649,7 +649,7 @@ L0:
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles CmdArticuloFiltro.Click
         'SELECCIONA ARTICULO
         On Error Resume Next
-        Call FrmSelArtTaldedex.ShowDialog()
+        Call frmSelArticulo.ShowDialog()
         TxtArticuloFiltro.Text = Glb_Articulo
 
         TxtArticuloNombreFiltro.Text = TraeArticulo(TxtArticuloFiltro.Text, "")

@@ -180,7 +180,7 @@ L0:
 
     Private Sub BtnBuscArticuloConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscArticuloConsulta.Click
         On Error Resume Next
-        FrmSelArtTaldedex.ShowDialog()
+        frmSelArticulo.ShowDialog()
         txt_ArticuloConsulta.Text = Glb_Articulo
         txtNombreArticuloConsulta.Text = TraeArticulo(txt_ArticuloConsulta.Text, "")
     End Sub

@@ -428,7 +428,7 @@ L0:
     Private Sub CmdBuscArticuloConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscArticuloConsulta.Click
         On Error Resume Next
 
-        FrmSelArtTaldedex.ShowDialog()
+        frmSelArticulo.ShowDialog()
         txt_Articulo.Text = Glb_Articulo
         txtNombreArticulo.Text = TraeArticulo(txt_Articulo.Text, "")
         txtArticulo_LostFocus(sender, e)

@@ -591,7 +591,7 @@ L0:
     ''' </summary>
     Private Sub CmdBuscArticuloConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscArticuloConsulta.Click
         On Error Resume Next
-        Call FrmSelArtTaldedex.ShowDialog()
+        Call frmSelArticulo.ShowDialog()
         txt_Articulo.Text = Glb_Articulo
         txtNombreArticulo.Text = TraeArticulo(txt_Articulo.Text, "")
         Call txtArticulo_LostFocus(sender, e)

@@ -257,7 +257,7 @@ L0:
 
         ' Glb_Articulo is read after the dialog closes, so the selection dialog must set it before
         ' returning.
-        FrmSelArtTaldedex.ShowDialog()
+        frmSelArticulo.ShowDialog()
         txt_Articulo.Text = Glb_Articulo
         txtNombreArticulo.Text = TraeArticulo(txt_Articulo.Text, "")
         ' Calls the LostFocus handler directly, so an article picked in the dialog gets the same
