@@ -338,22 +338,39 @@ Public Class AlmacenTests
         d2.Close() : f.Close()
     End Sub
 
-    ''' <summary>The picker of articles without stock (FrmSelArtSinInv) opens from Articulos de Produccion, lists them and hands back the one picked.</summary>
+    ''' <summary>In Articulos de Produccion a bill of materials is made for a stock article picked in the stock articles' search, two components are added (select it, Modificar, Agregar), and it is listed with them.</summary>
     <Fact>
-    Public Sub ElSelectorDeArticulosSinInventarioEntregaElElegido()
-        Programa.Principal()
+    Public Sub ArticulosDeProduccionListaLaListaDeMaterialesConSusComponentes()
+        Programa.Valor("DELETE FROM articulos_prod_det WHERE id_artprod IN (SELECT id_artprod FROM articulos_prod WHERE articulo_final = 'SOLD-100')")
+        Programa.Valor("DELETE FROM articulos_prod WHERE articulo_final = 'SOLD-100'")
         Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos de Produccion")
-        NetVariables.Glb_Articulo = ""
         Responde()
-        AlMostrar = Sub(d)
-                        CType(C(d, "TxtArticulo"), TextBox).Text = "TAC"
-                        Clic(d, "cmdRefrescar")
-                        Dim g = CType(C(d, "Grid"), DataGridView)
-                        g.CurrentCell = g.Rows(0).Cells(1)
-                        Clic(d, "cmdAceptar")
+        Dim Busca = Sub(Boton As String, Articulo As String)
+                        AlMostrar = Sub(d)
+                                        CType(C(d, "txtFiltro"), TextBox).Text = Articulo
+                                        Clic(d, "cmdRefrescar")
+                                        Dim s = CType(C(d, "Grid"), DataGridView)
+                                        ClicCelda(s, "CellClick", "ColArticulo", Fila(s, "ColArticulo", Articulo))
+                                        Clic(d, "cmdAceptar")
+                                    End Sub
+                        Clic(f, Boton)
                     End Sub
-        Clic(f, "CmdArticuloFiltro")
-        Assert.True(CType(C(f, "TxtArticuloFiltro"), TextBox).Text = "TAC000001", String.Join(" / ", Mensajes))
+        Busca("CmdArticuloFiltro", "SOLD-100")
+        Clic(f, "CmdAgregarArtProd")
+        Dim g = CType(C(f, "Grid"), DataGridView)
+        Assert.True(Selecciona(g, "articulofinal", "SOLD-100"), String.Join(" / ", Mensajes))
+        Clic(f, "cmdModificar")
+        For Each a In {"CAB-10", "ELEC-1"}
+            Busca("cmdBuscaArtiConsulta", a)
+            CType(C(f, "TxtCantidad"), TextBox).Text = "2"
+            Clic(f, "BtnAgregar")
+        Next
+        Clic(f, "BtnRegresar")
+        Clic(f, "cmdRefrescar")
+        Assert.True(Selecciona(g, "articulofinal", "SOLD-100"), String.Join(" / ", Mensajes))
+        Clic(f, "cmdConsultar")
+        Dim d2 = CType(C(f, "GridArticulos"), DataGridView)
+        Assert.Equal({"CAB-10", "ELEC-1"}, d2.Rows.Cast(Of DataGridViewRow).Select(Function(r) Trim(CStr(r.Cells("Col_Id_R").Value))).OrderBy(Function(x) x))
         f.Close()
     End Sub
 

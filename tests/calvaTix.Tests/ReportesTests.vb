@@ -111,6 +111,17 @@ Public Class ReportesTests
     <Fact>
     Public Sub KardexDelArticuloListaEntradasYSalidas()
         Dim f = CType(Abre("Reportes", "Kardex del artículo"), frmKardex)
+        ' The article is searched among the stock articles and picked with a click.
+        Programa.Responde()
+        Programa.AlMostrar = Sub(d)
+                                 Ctl(Of TextBox)(d, "txtFiltro").Text = "ACEITE"
+                                 Clic(d, "cmdRefrescar")
+                                 Dim s = Ctl(Of DataGridView)(d, "Grid")
+                                 ClicCelda(s, "CellClick", "ColArticulo", Fila(s, "ColArticulo", "900001"))
+                                 Clic(d, "cmdAceptar")
+                             End Sub
+        Clic(f, "BtnBuscArticuloConsulta")
+        Assert.True(f.txtNombreArticulo.Text = "ACEITE HIDRAULICO 19L", String.Join(" / ", Programa.Mensajes))
         Kardex2024(f, "MATRIZ")
         Dim g = f.GridKardex
         Dim movs = Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "Col_Movimiento")).Where(Function(m) m.StartsWith("RPK")).ToList
