@@ -149,15 +149,15 @@ Partial Public Module Conexiones
         End Try
     End Function
 
-    ''' <summary>A new active brand shown for the kind of item (ARTICULOS, MAQUINARIA, ...).</summary>
-    Public Function InsertaMarca(ByVal Nombre As String, ByVal Tipo As String) As Boolean
+    ''' <summary>A new active brand shown for the kind of item (ARTICULOS, MAQUINARIA, ...); Id_Marca gets its id.</summary>
+    Public Function InsertaMarca(ByVal Nombre As String, ByVal Tipo As String, Optional ByRef Id_Marca As String = "") As Boolean
         Dim Columna = ColumnaMarca(Tipo)
         Try
-            Using Cmd As New SqlCommand("INSERT INTO Marcas (Marca, " & Columna & ", Estatus, Fum, Id_Usuario) VALUES (@Marca, 1, 1, @Fum, @Usuario)", Glb_cnnServer())
+            Using Cmd As New SqlCommand("INSERT INTO Marcas (Marca, " & Columna & ", Estatus, Fum, Id_Usuario) VALUES (@Marca, 1, 1, @Fum, @Usuario); SELECT SCOPE_IDENTITY()", Glb_cnnServer())
                 Cmd.Parameters.AddWithValue("@Marca", Trim(Nombre))
                 Cmd.Parameters.AddWithValue("@Fum", Date.Now)
                 Cmd.Parameters.AddWithValue("@Usuario", Glb_Id_Usuario)
-                Cmd.ExecuteNonQuery()
+                Id_Marca = CStr(Cmd.ExecuteScalar())
             End Using
             Return True
         Catch ex As Exception

@@ -28,7 +28,7 @@ Public Class frmNuevaMarca
         If ExisteMarca(Trim(TxtNombre.Text)) >= 1 Then
             MsgBox("La MArca : " & Trim(TxtNombre.Text) & " ya existe en la Base de Datos, Verifica ", MsgBoxStyle.Critical, "La Marca ya Existe en el Sistema")
         Else
-            If InsertaMarca(Trim(TxtNombre.Text), Trim(txtTipo.Text)) Then
+            If InsertaMarca(Trim(TxtNombre.Text), Trim(txtTipo.Text), txtId_Marca.Text) Then
                 Dim respuesta As Integer
                 respuesta = MsgBox("La Marca : " & Trim(txtId_Marca.Text) & " Se Registro CorrectamenteDeseas registrar otra Marca en el Sistema ?", vbYesNo + vbInformation, "Marca Registrada Correctamente")
                 ' Yes clears the fields and keeps the window open; No closes it.
@@ -38,7 +38,7 @@ Public Class frmNuevaMarca
                     TxtNombre.Text = ""
                     txtId_Marca.Focus()
                 Else
-                    aDivision = Trim(txtId_Marca.Text)
+                    aMarca = Trim(txtId_Marca.Text)
                     txtId_Marca.Text = ""
                     TxtNombre.Text = ""
                     Me.Close()

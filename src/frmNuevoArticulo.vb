@@ -189,7 +189,8 @@ Public Class frmNuevoArticulo
         Dim lcArticuloFinal As String = ""
 
         ' The saved code is fetched again here from SiguienteArticulo, not read from TxtArticulo,
-        ' and padded to six digits (42 becomes "000042").
+        ' and padded to six digits (42 becomes "000042"); its number is stored as Codigo, from
+        ' which SiguienteArticulo counts on.
         lcArticuloFinal = String.Format("{0:000000}", SiguienteArticulo(Nothing))
 
         ' Stock limits are normalised before binding: non-numeric text such as "abc" and negative
@@ -223,7 +224,7 @@ Public Class frmNuevoArticulo
         cmd = New SqlClient.SqlCommand(lcSql, Glb_cnnServer, oTrans)
         cmd.Parameters.AddWithValue("@Articulo", Trim(lcArticuloFinal))
         cmd.Parameters.AddWithValue("@nombre", Trim(TxtNombreArticulo.Text))
-        cmd.Parameters.AddWithValue("@Codigo", Trim(TxtCodigo.Text))
+        cmd.Parameters.AddWithValue("@Codigo", CInt(lcArticuloFinal))
         cmd.Parameters.AddWithValue("@codbarra_a1", Trim(txtCodigoBarra.Text))
 
 
@@ -353,6 +354,7 @@ Err_InsertaXmlArticuloOri:
         frmNuevaMarca.txtTipo.Text = "ARTICULOS"
         frmNuevaMarca.ShowDialog()
         CargaMarcas(CmbMarca, "ARTICULOS", False)
-        CmbMarca.Text = Trim(aMarca)
+        ' aMarca is the new brand's id; after Cancel it is empty and the list stays as reloaded.
+        If Val(aMarca) > 0 Then CmbMarca.SelectedValue = CInt(Val(aMarca))
     End Sub
 End Class

@@ -82,16 +82,26 @@ Public Class ArticulosTests
 
     <Fact>
     Public Sub DosArticulosRapidosSeRegistranYSeListan()
-        ' The user types the name and the consecutive (the code's number), picks department,
-        ' division and family, registers, answers Yes for another, then No.
+        ' The user makes a brand with Nueva Marca (No: no other), types the name, picks
+        ' department, division and family, registers, answers Yes for another, then No.
         Dim Codigos As New List(Of String)
-        Programa.Responde("Yes", "No")
+        Dim Marca = "RAPIDA " & Now.Ticks, Elegida = ""
+        ' Each dialog is answered once: the open quick form is offered again while Nueva Marca is up.
+        Dim Atendidos As New HashSet(Of Type)
+        Programa.Responde("No", "Yes", "No")
         Programa.AlMostrar = Sub(d)
+                                 If Not Atendidos.Add(d.GetType) Then Return
+                                 If TypeOf d Is frmNuevaMarca Then
+                                     CType(d, frmNuevaMarca).TxtNombre.Text = Marca
+                                     Programa.Clic(d, "CmdAceptar")
+                                     Return
+                                 End If
                                  Dim q = CType(d, frmNuevoArticulo)
+                                 Programa.Clic(q, "BtnNuevaMarca")
+                                 Elegida = q.CmbMarca.Text
                                  For Each Nombre In {"TORNILLO RAPIDO", "TUERCA RAPIDA"}
                                      Codigos.Add(q.TxtArticulo.Text)
                                      q.TxtNombreArticulo.Text = Nombre
-                                     q.TxtCodigo.Text = CStr(CInt(q.TxtArticulo.Text))
                                      q.CmbDepartamento.SelectedValue = "01"
                                      q.CmbDivision.SelectedValue = "01"
                                      Pierde(q, "CmbDivision")
@@ -101,8 +111,10 @@ Public Class ArticulosTests
                                  If q.Visible Then q.Close()
                              End Sub
         Programa.AbreDesdeMenu("Catálogos", "Nuevo Articulo Rapido")
-        Assert.Equal(2, Programa.Mensajes.Where(Function(x) x.Contains("Se Registro Correctamente")).Count)
+        Assert.Equal(Marca, Elegida)
+        Assert.Equal(2, Programa.Mensajes.Where(Function(x) x.Contains("Articulo en el Sistema")).Count)
         Assert.Equal(Codigos(1), CStr(Programa.Valor("SELECT codbarra_a1 FROM alm.Articulos WHERE Articulo = @p0", Codigos(1))))
+        Assert.Equal(Marca, CStr(Programa.Valor("SELECT M.Marca FROM alm.Articulos A JOIN Marcas M ON M.Id_Marca = A.Marca WHERE A.Articulo = @p0", Codigos(0))))
         Dim f = Articulos()
         Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigos(0))
         Assert.Contains(f.Grid.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells("ColArticulo").Value) = Codigos(1))
@@ -196,12 +208,13 @@ Public Class ArticulosTests
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal("ESCOBILLA PRUEBA", CStr(Programa.Valor("SELECT Nombre FROM ArticulosSinInv WHERE Articulo = @p0 AND Id_Empresa = 'EAGLE'", Codigo)))
 
-        ' Modify: the user who changed it is the session's.
-        Elige(f.Grid, Codigo)
+        ' Modify the seed's article, its brand as it came: the user who changed it is the session's.
+        Elige(f.Grid, "TAC000001")
         Programa.Clic(f, "cmdModificar")
-        f.txtComentarios.Text = "REVISADO"
+        Dim Nota = "REVISADO " & Now.Ticks
+        f.txtComentarios.Text = Nota
         Programa.Clic(f, "CmdAceptar")
-        Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM ArticulosSinInv WHERE Articulo = @p0 AND Comentarios = 'REVISADO'", Codigo)))
+        Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM ArticulosSinInv WHERE Articulo = 'TAC000001' AND Comentarios = @p0", Nota)))
         f.Close()
     End Sub
 
