@@ -356,7 +356,7 @@ INSERT INTO ExistenciasxPedimento (Pedimento, Articulo, Id_Empresa, Id_Sucursal,
 
 -- Non-inventory article with its stock and an entry.
 INSERT INTO ArticulosSinInv (Articulo, Codigo, Nombre, Division, Depto, Familia, Marca, Arancel, Estatus, UnidadVta, Unidad_Operacion, Capacidad_Operacion) VALUES
- ('SI0001', 901, 'GUANTES DE CARNAZA', 'D90', 'P90', 'F90', 0, 'C-01', 'ACTIVO', 'PAR', 'PAR', 1) ON CONFLICT DO NOTHING;
+ ('SI0001', 901, 'GUANTES DE CARNAZA', 'D90', 'P90', 'F90', (SELECT MIN(Id_Marca) FROM Marcas WHERE Marca = 'HIDROLUB'), 'C-01', 'ACTIVO', 'PAR', 'PAR', 1) ON CONFLICT DO NOTHING;
 INSERT INTO ExistenciasSinInv (Id_Empresa, Id_Sucursal, Articulo, Existencia, CostoUltimo, CostoProm, Arancel) VALUES ('EAGLE', 'MATRIZ', 'SI0001', 25, 40, 38, 'C-01');
 INSERT INTO MovtosSinInv (Movimiento, Id_Empresa, Id_Sucursal, Tipo, Folio, Estatus, Fecha) VALUES
  ('RPS0000001', 'EAGLE', 'MATRIZ', 'RECPED', 1, 'Actualizad', '2024-01-15'),

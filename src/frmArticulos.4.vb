@@ -412,7 +412,8 @@ L0:
         frmNuevaMarca.ShowDialog()
 
         CargaMarcas(Me.CmbMarca, "ARTICULOS", False)
-        Me.CmbDivision.Text = Trim(aDivision)
+        ' aMarca is the new brand's id (empty after Cancel, which leaves the list as reloaded).
+        If Val(aMarca) > 0 Then CmbMarca.SelectedValue = CInt(Val(aMarca))
     End Sub
 
     Private Sub chkCodigoAut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCodigoAut.Click

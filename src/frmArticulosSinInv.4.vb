@@ -337,7 +337,8 @@ Errores:
     Private Sub btnNvaMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNvaMarca.Click
         frmNuevaMarca.txtTipo.Text = "ARTICULOS" : frmNuevaMarca.ShowDialog()
         CargaMarcas(CmbMarca, "ARTICULOS", False)
-        CmbDivision.Text = Trim(ADivision)
+        ' aMarca is the new brand's id (empty after Cancel, which leaves the list as reloaded).
+        If Val(aMarca) > 0 Then CmbMarca.SelectedValue = CInt(Val(aMarca))
     End Sub
 
     Private Sub chkCodigoAut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCodigoAut.Click
