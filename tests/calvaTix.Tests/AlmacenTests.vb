@@ -73,6 +73,26 @@ Public Class AlmacenTests
     ' ---------------------------------------------------------------- transfers (issue 6)
 
     ''' <summary>
+    ''' A new transfer request captured in the transfer form's detail dialog (origin MATRIZ, the
+    ''' articles and quantities in pairs): gives its key.
+    ''' </summary>
+    Private Shared Function Solicitud(ByVal f As Form, ByVal Destino As String, ByVal Concepto As String, ByVal ParamArray Lineas() As String) As String
+        Dim mov = ""
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim det = CType(d, FrmTraspasosDet)
+                        det.txtSucOrigen.Text = "MATRIZ" : det.txtSucDestino.Text = Destino : det.txtConcepto.Text = Concepto
+                        For i = 0 To Lineas.Length - 1 Step 2
+                            det.TxtArticulo.Text = Lineas(i) : det.TxtCantidad.Text = Lineas(i + 1) : det.BtnAgregar.PerformClick()
+                        Next
+                        det.CmdAceptar.PerformClick()
+                        mov = det.txtMovimiento.Text
+                    End Sub
+        Clic(f, "cmdNuevo")
+        Return mov
+    End Function
+
+    ''' <summary>
     ''' The transfer form's captured request, requested from the list, accepted on the sent tab
     ''' (receiving branch Destino) as its detail dialog gives it, and sent: gives the posted TRAENV.
     ''' </summary>
@@ -122,19 +142,7 @@ Public Class AlmacenTests
         Dim s1 = Existencia("SALTILLO", "ALM-001"), s2 = Existencia("SALTILLO", "ALM-002")
 
         ' New request in the detail dialog.
-        Dim mov = ""
-        Responde()
-        AlMostrar = Sub(d)
-                        Dim det = CType(d, FrmTraspasosDet)
-                        det.txtSucOrigen.Text = "MATRIZ"
-                        det.txtSucDestino.Text = "SALTILLO"
-                        det.txtConcepto.Text = "PRUEBA TRASPASO"
-                        det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "5" : det.BtnAgregar.PerformClick()
-                        det.TxtArticulo.Text = "ALM-002" : det.TxtCantidad.Text = "3" : det.BtnAgregar.PerformClick()
-                        det.CmdAceptar.PerformClick()
-                        mov = det.txtMovimiento.Text
-                    End Sub
-        Clic(f, "cmdNuevo")
+        Dim mov = Solicitud(f, "SALTILLO", "PRUEBA TRASPASO", "ALM-001", "5", "ALM-002", "3")
         Assert.NotEqual("", mov)
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", mov))))
 
@@ -204,18 +212,7 @@ Public Class AlmacenTests
         Dim f = Abre("Traspasos (Todo Tipo de Sucursal)")
         Assert.IsType(Of FrmTraspasosTodoTipoSuc)(f)
         Dim m1 = Existencia("MATRIZ", "ALM-001")
-        Dim mov = ""
-        Responde()
-        AlMostrar = Sub(d)
-                        Dim det = CType(d, FrmTraspasosDet)
-                        det.txtSucOrigen.Text = "MATRIZ"
-                        det.txtSucDestino.Text = "TIENDA"
-                        det.txtConcepto.Text = "PRUEBA TODO TIPO"
-                        det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "4" : det.BtnAgregar.PerformClick()
-                        det.CmdAceptar.PerformClick()
-                        mov = det.txtMovimiento.Text
-                    End Sub
-        Clic(f, "cmdNuevo")
+        Dim mov = Solicitud(f, "TIENDA", "PRUEBA TODO TIPO", "ALM-001", "4")
         Assert.True(mov <> "", String.Join(" / ", Mensajes))
 
         Dim env = SolicitaAceptaYEnvia(f, mov, "TIENDA")
@@ -234,17 +231,7 @@ Public Class AlmacenTests
     <Fact>
     Public Sub RecepcionarUnTraspasoEnviadoSeGuardaYActualizaEnLaSucursalQueRecibe()
         Dim f = Abre("Traspasos entre Almacenes")
-        Dim mov = ""
-        Responde()
-        AlMostrar = Sub(d)
-                        Dim det = CType(d, FrmTraspasosDet)
-                        det.txtSucOrigen.Text = "MATRIZ" : det.txtSucDestino.Text = "SALTILLO" : det.txtConcepto.Text = "PRUEBA RECEPCIONAR"
-                        det.TxtArticulo.Text = "ALM-001" : det.TxtCantidad.Text = "2" : det.BtnAgregar.PerformClick()
-                        det.TxtArticulo.Text = "ALM-002" : det.TxtCantidad.Text = "1" : det.BtnAgregar.PerformClick()
-                        det.CmdAceptar.PerformClick()
-                        mov = det.txtMovimiento.Text
-                    End Sub
-        Clic(f, "cmdNuevo")
+        Dim mov = Solicitud(f, "SALTILLO", "PRUEBA RECEPCIONAR", "ALM-001", "2", "ALM-002", "1")
         Dim env = SolicitaAceptaYEnvia(f, mov, "SALTILLO")
         f.Close()
         Dim s1 = Existencia("SALTILLO", "ALM-001"), s2 = Existencia("SALTILLO", "ALM-002")
