@@ -265,6 +265,11 @@ Public Module Conexiones
         LlenaCombo(Cbo, Dt, "Nombre", "Valor")
     End Sub
 
+    ''' <summary>After frmNuevaMarca: selects the brand it made (aMarca, its id; empty after Cancel, which leaves the list as reloaded).</summary>
+    Public Sub SeleccionaMarcaNueva(ByVal Cbo As ComboBox)
+        If Val(aMarca) > 0 Then Cbo.SelectedValue = CInt(Val(aMarca))
+    End Sub
+
     ' ---- Look-ups.
 
     ''' <summary>

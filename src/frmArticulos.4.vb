@@ -412,8 +412,7 @@ L0:
         frmNuevaMarca.ShowDialog()
 
         CargaMarcas(Me.CmbMarca, "ARTICULOS", False)
-        ' aMarca is the new brand's id (empty after Cancel, which leaves the list as reloaded).
-        If Val(aMarca) > 0 Then CmbMarca.SelectedValue = CInt(Val(aMarca))
+        SeleccionaMarcaNueva(CmbMarca)
     End Sub
 
     Private Sub chkCodigoAut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCodigoAut.Click

@@ -337,8 +337,7 @@ Errores:
     Private Sub btnNvaMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNvaMarca.Click
         frmNuevaMarca.txtTipo.Text = "ARTICULOS" : frmNuevaMarca.ShowDialog()
         CargaMarcas(CmbMarca, "ARTICULOS", False)
-        ' aMarca is the new brand's id (empty after Cancel, which leaves the list as reloaded).
-        If Val(aMarca) > 0 Then CmbMarca.SelectedValue = CInt(Val(aMarca))
+        SeleccionaMarcaNueva(CmbMarca)
     End Sub
 
     Private Sub chkCodigoAut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCodigoAut.Click

@@ -354,7 +354,6 @@ Err_InsertaXmlArticuloOri:
         frmNuevaMarca.txtTipo.Text = "ARTICULOS"
         frmNuevaMarca.ShowDialog()
         CargaMarcas(CmbMarca, "ARTICULOS", False)
-        ' aMarca is the new brand's id; after Cancel it is empty and the list stays as reloaded.
-        If Val(aMarca) > 0 Then CmbMarca.SelectedValue = CInt(Val(aMarca))
+        SeleccionaMarcaNueva(CmbMarca)
     End Sub
 End Class
