@@ -246,6 +246,7 @@ Public Class AlmacenTests
                         Clic(s, "cmdAceptar")
                     End Sub
         Clic(r, "btnBuscaOC")
+        Assert.Equal(env, r.txtMovTraEnv.Text)
         Responde() : Clic(r, "CmdAceptar")
         Dim rec = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", env)))
         Assert.True(rec.StartsWith("SAL-TRAREC-"), rec & " / " & String.Join(" / ", Mensajes))

@@ -109,34 +109,6 @@ Public Class CompartidoTests
     End Sub
 
     ''' <summary>
-    ''' Traspasos Recibidos, Recepcionar: the picker of sent transfers sends the receiving branch
-    ''' with a blank after it, which SQL Server's comparison ignores, so a transfer sent from
-    ''' MATRIZ to SALTILLO with pieces to receive is listed, and the row clicked fills the receipt.
-    ''' </summary>
-    <Fact>
-    Public Sub ElSelectorDeTraspasosEnviadosListaLosDeLaSucursalQueRecibe()
-        Programa.Principal()
-        Dim dt As New DataTable
-        dt.Columns.Add("Articulo") : dt.Columns.Add("cantidad", GetType(Decimal))
-        dt.Rows.Add("ALM-001", 1D)
-        Dim Enviado = Conexiones.ALM_SP_Insertar_MovtosInvent({"EAGLE", "MATRIZ", "SALTILLO", Pub_FechayHora_Str(Now, 0), "", "TRAENV", "ENVIO PRUEBA", "", "", "", "", ""}, dt)(0)
-        Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "MATRIZ", Enviado))
-        Dim f = CType(Programa.AbreDesdeMenu("Almacén", "Traspasos Recibidos"), FrmTraspasosRecibidos)
-        Programa.Clic(f, "btnRecepcionar")
-        Programa.AlMostrar = Sub(d)
-                                 Programa.AlMostrar = Nothing
-                                 Dim s = CType(d, frmSelTraEnv)
-                                 Dim Fila = s.Grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Movimiento").Value) = Enviado)
-                                 ' The user's click on the row (Mono raises CellClick, not CellContentClick).
-                                 Programa.ClicCelda(s.Grid, "CellClick", 0, Fila.Index)
-                                 Programa.Clic(s, "cmdAceptar")
-                             End Sub
-        Programa.Clic(f, "btnBuscaOC")
-        Assert.Equal(Enviado, f.txtMovTraEnv.Text)
-        f.Close()
-    End Sub
-
-    ''' <summary>
     ''' Carta Porte, Crear: the location search ("Buscar ubicacion") and the operator tab's search
     ''' read the result columns by the names that the procedures' result lists spell ("rfc",
     ''' "RFC"), and the row picked fills the tab.
