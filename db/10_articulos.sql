@@ -222,8 +222,8 @@ INSERT INTO Maquinaria (Id_Maquinaria, Serie, Id_Marca, Id_Modelo, Id_Cliente)
 SELECT setval(pg_get_serial_sequence('tipomaquinaria', 'id_tipomaquinaria'), 10);
 SELECT setval(pg_get_serial_sequence('modelomaquinaria', 'id_modelo'), 10);
 SELECT setval(pg_get_serial_sequence('maquinaria', 'id_maquinaria'), 10);
-INSERT INTO ArticulosSinInv (Id_Empresa, Articulo, Codigo, Nombre, Division, Depto, Familia, Marca, Unidad_Operacion, Id_Maquinaria, Estatus)
- SELECT 'EAGLE', 'TAC000001', 1, 'CARBON PARA GENERADOR', '01', '01', '01-01-01', Id_Marca, 'PIEZA', 1, 'ACTIVO' FROM Marcas WHERE Marca = 'LINCOLN' ON CONFLICT DO NOTHING;
+INSERT INTO ArticulosSinInv (Id_Empresa, Articulo, Codigo, Nombre, Division, Depto, Familia, Marca, Unidad_Operacion, Id_Maquinaria, Estatus) VALUES
+ ('EAGLE', 'TAC000001', 1, 'CARBON PARA GENERADOR', '01', '01', '01-01-01', (SELECT MIN(Id_Marca) FROM Marcas WHERE Marca = 'LINCOLN'), 'PIEZA', 1, 'ACTIVO') ON CONFLICT DO NOTHING;
 INSERT INTO Clientes (Id_Cliente, Nombre, Rfc, Telefono, Email, Estatus) VALUES
  ('1002', 'Metalmecanica del Norte SA', 'MNO960202DD4', '8184000000', 'ventas@mnorte.mx', 'NORMAL') ON CONFLICT DO NOTHING;
 INSERT INTO ExistenciasxPedimento (Id_Empresa, Id_Sucursal, Pedimento, Articulo, Existencia) VALUES

@@ -751,8 +751,8 @@ BEGIN
            r->>0, r->>1, r->>2, r->>3, r->>4, r->>5
     FROM jsonb_array_elements("table") r
     WHERE CASE opc
-            WHEN 2 THEN NOT EXISTS (SELECT 1 FROM Gob_Rel_DirEmpSuc S WHERE S.Id_Sucursal = (r->>0)::citext)
             WHEN 1 THEN NOT EXISTS (SELECT 1 FROM alm.Articulos A WHERE A.Articulo = (r->>1)::citext)
+            WHEN 2 THEN NOT EXISTS (SELECT 1 FROM Gob_Rel_DirEmpSuc S WHERE S.Id_Sucursal = (r->>0)::citext)
             WHEN 3 THEN COALESCE(upper(r->>2), '') NOT IN ('A', 'B', 'C')
             WHEN 4 THEN COALESCE(upper(r->>3), '') NOT IN ('ACTIVO', 'INACTIVO')
             WHEN 5 THEN COALESCE((r->>4)::numeric, 0) < 0
