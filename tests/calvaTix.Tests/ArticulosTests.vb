@@ -86,11 +86,8 @@ Public Class ArticulosTests
         ' department, division and family, registers, answers Yes for another, then No.
         Dim Codigos As New List(Of String)
         Dim Marca = "RAPIDA " & Now.Ticks, Elegida = ""
-        ' Each dialog is answered once: the open quick form is offered again while Nueva Marca is up.
-        Dim Atendidos As New HashSet(Of Type)
         Programa.Responde("No", "Yes", "No")
         Programa.AlMostrar = Sub(d)
-                                 If Not Atendidos.Add(d.GetType) Then Return
                                  If TypeOf d Is frmNuevaMarca Then
                                      CType(d, frmNuevaMarca).TxtNombre.Text = Marca
                                      Programa.Clic(d, "CmdAceptar")

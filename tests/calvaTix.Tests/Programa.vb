@@ -37,7 +37,8 @@ Public Module Programa
     Public Mensajes As New List(Of String)
     ''' <summary>Called for every other modal dialog the program opens while a test runs; it must close it.</summary>
     Public AlMostrar As Action(Of Form)
-    Private Atendida As Form
+    ''' <summary>The dialogs being answered: one opened from another (nested) leaves its parent to its own answer.</summary>
+    Private Atendidas As New HashSet(Of Form)
 
     ''' <summary>
     ''' Answers the program's message boxes as a user would: each with the next of the given
@@ -68,12 +69,12 @@ Public Module Programa
                 Dim b = botonesForma.FirstOrDefault(Function(x) String.Equals(x.Text.Replace("&", ""), quiero, StringComparison.OrdinalIgnoreCase))
                 If b Is Nothing Then b = If(TryCast(f.AcceptButton, Button), botonesForma.FirstOrDefault())
                 If b IsNot Nothing Then b.PerformClick() Else f.Close()
-            ElseIf AlMostrar IsNot Nothing AndAlso f IsNot Atendida Then
+            ElseIf AlMostrar IsNot Nothing AndAlso Not Atendidas.Contains(f) Then
                 ' Run outside the timer's tick, so that the message boxes the dialog opens are
                 ' answered too.
-                Atendida = f
+                Atendidas.Add(f)
                 ' A dialog closed from ShowDialog is only hidden: shown again (a default instance), it is answered again.
-                AddHandler f.VisibleChanged, Sub() If Not f.Visible AndAlso Atendida Is f Then Atendida = Nothing
+                AddHandler f.VisibleChanged, Sub() If Not f.Visible Then Atendidas.Remove(f)
                 Dim Accion = AlMostrar
                 f.BeginInvoke(Sub()
                                   Try
