@@ -462,14 +462,15 @@ L0:
         sSql += " @articulo_final,"
         sSql += " @id_usuario,"
         ' fum comes from the server clock, not the client.
-        sSql += " GETDATE()) "
+        sSql += " GETDATE()); SELECT SCOPE_IDENTITY() "
 
         cmd = New SqlCommand(sSql, Glb_cnnServer())
         ' The finished article is read from TxtArticuloFiltro on the query tab, not from the
         ' capture tab. That box must be filled through CmdArticuloFiltro before inserting.
         cmd.Parameters.AddWithValue("@articulo_final", TxtArticuloFiltro.Text)
         cmd.Parameters.AddWithValue("@id_usuario", NetVariables.Glb_Usuario)
-        cmd.ExecuteNonQuery()
+        ' The new header becomes the one being edited, so Agregar attaches its components to it.
+        iArticuloProd = cmd.ExecuteScalar()
 
         cmd = Nothing
         Return True
