@@ -190,6 +190,7 @@ Err_RellenaGrid:
         StrSql = StrSql & " capacidad_operacion,       "
         StrSql = StrSql & " coalesce(Imagen,'') as Imagen,      "
         StrSql = StrSql & " Estatus,         "
+        StrSql = StrSql & " Id_Maquinaria,   "
         StrSql = StrSql & " Fum,             "
         StrSql = StrSql & " id_Usuario       "
         StrSql = StrSql & " From ArticulosSinInv "
@@ -216,6 +217,8 @@ Err_RellenaGrid:
                 txtCapacidad.Text = Dr("Capacidad_Operacion")
                 txtComentarios.Text = Trim(Dr("Comentarios"))
                 CmbEstatus.Text = Trim(UCase(Dr("Estatus")))
+                ' Machine 0 means none, and it shows as blank, as the machine search leaves it.
+                TxtId_Maquinaria_R.Text = If(CInt(Dr("Id_Maquinaria")) = 0, "", Dr("Id_Maquinaria").ToString)
                 ' Imagen is coalesced to '' in the query, so a zero length after trimming is how a
                 ' missing picture shows up.
                 If Dr("Imagen").ToString.Trim.Length > 0 Then
@@ -230,6 +233,18 @@ Err_RellenaGrid:
         End If
         Dr.Close() : Dr = Nothing
         Cmd = Nothing
+        ' The machine's brand, model, series and type, as the machine search fills them.
+        Dim CmdMaq As New SqlClient.SqlCommand("Select M2.Marca, M3.Modelo, M1.Serie, M4.TipoMaquinaria From Maquinaria M1 " &
+            "inner join Marcas M2 on M1.Id_Marca = M2.Id_Marca inner join ModeloMaquinaria M3 on M1.Id_Modelo = M3.Id_Modelo " &
+            "inner join TipoMaquinaria M4 on M3.Id_TipoMaquinaria = M4.Id_TipoMaquinaria Where M1.Id_Maquinaria = @Id_Maquinaria", Glb_cnnServer)
+        CmdMaq.Parameters.AddWithValue("@Id_Maquinaria", Val(TxtId_Maquinaria_R.Text))
+        Using DrMaq = CmdMaq.ExecuteReader
+            Dim Hay As Boolean = DrMaq.Read
+            TxtMarca_R.Text = If(Hay, Trim(DrMaq("Marca")), "")
+            TxtModelo_R.Text = If(Hay, Trim(DrMaq("Modelo")), "")
+            TxtSerie_R.Text = If(Hay, Trim(DrMaq("Serie")), "")
+            TxtTipoMaquinaria_R.Text = If(Hay, Trim(DrMaq("TipoMaquinaria")), "")
+        End Using
     End Function
 
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click

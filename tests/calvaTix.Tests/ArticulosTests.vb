@@ -205,13 +205,14 @@ Public Class ArticulosTests
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal("ESCOBILLA PRUEBA", CStr(Programa.Valor("SELECT Nombre FROM ArticulosSinInv WHERE Articulo = @p0 AND Id_Empresa = 'EAGLE'", Codigo)))
 
-        ' Modify the seed's article, its brand as it came: the user who changed it is the session's.
+        ' Modify the seed's article, its brand and machine as they came: the user who changed it is the session's.
         Elige(f.Grid, "TAC000001")
         Programa.Clic(f, "cmdModificar")
+        Assert.Equal({"1", "LINCOLN", "RANGER 250", "U1234567", "SOLDADORA"}, {f.TxtId_Maquinaria_R.Text, f.TxtMarca_R.Text, f.TxtModelo_R.Text, f.TxtSerie_R.Text, f.TxtTipoMaquinaria_R.Text})
         Dim Nota = "REVISADO " & Now.Ticks
         f.txtComentarios.Text = Nota
         Programa.Clic(f, "CmdAceptar")
-        Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM ArticulosSinInv WHERE Articulo = 'TAC000001' AND Comentarios = @p0", Nota)))
+        Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM ArticulosSinInv WHERE Articulo = 'TAC000001' AND Comentarios = @p0 AND Id_Maquinaria = 1", Nota)))
         f.Close()
     End Sub
 
