@@ -144,6 +144,11 @@ Partial Module Conexiones
                 AlmEjecuta("UPDATE PedidosDet SET CantPendiente = CantPendiente - @Q, Recibida = Recibida + @Q WHERE Pedido = @P AND id_empresa = @E AND articulo = @A", Tr,
                            "@Q", Factor * q, "@P", Trim(CStr(M("Pedido1"))), "@E", empresa, "@A", Trim(CStr(l("articulo"))))
             End If
+            ' A received transfer lowers what its sent transfer (movimiento1) still has pending, so it leaves the receiving list.
+            If UCase(tipo) = "TRAREC" AndAlso Trim(CStr(If(M("movimiento1"), ""))) <> "" Then
+                AlmEjecuta("UPDATE movtosinventdet SET pendiente = pendiente - @Q WHERE movimiento = @M AND articulo = @A", Tr,
+                           "@Q", Factor * q, "@M", Trim(CStr(M("movimiento1"))), "@A", Trim(CStr(l("articulo"))))
+            End If
         Next
     End Sub
 

@@ -180,6 +180,7 @@ Public Class AlmacenTests
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1 + 5, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2 + 2, Existencia("SALTILLO", "ALM-002"))
+        Assert.Equal(1D, CDec(Programa.Valor("SELECT SUM(pendiente) FROM movtosinventdet WHERE movimiento = @p0", env)))
 
         ' Its report lists the received lines (the key fits the report's table; the lines carry the discount columns).
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
@@ -199,6 +200,7 @@ Public Class AlmacenTests
         Assert.Equal("CAPTURA", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", rec))))
         Assert.Equal(s1, Existencia("SALTILLO", "ALM-001"))
         Assert.Equal(s2, Existencia("SALTILLO", "ALM-002"))
+        Assert.Equal(8D, CDec(Programa.Valor("SELECT SUM(pendiente) FROM movtosinventdet WHERE movimiento = @p0", env)))
         r.Close() : f.Close()
     End Sub
 
@@ -259,6 +261,19 @@ Public Class AlmacenTests
         Assert.Equal(s2 + 1, Existencia("SALTILLO", "ALM-002"))
         Assert.True(Selecciona(gridRec, "ColRMovimiento1", rec), String.Join(" / ", Mensajes))
         Assert.Equal(2, Reporte(r).Rows.Count)
+
+        ' Received and posted, it is no longer offered to receive.
+        Clic(r, "btnRecepcionar")
+        r.cboOrigen.Text = "MATRIZ" : r.cboDestino.Text = "SALTILLO"
+        Dim Listados As String() = Nothing
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim s = CType(d, frmSelTraEnv)
+                        Listados = s.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(x) Trim(CStr(x.Cells("Movimiento").Value))).ToArray()
+                        Clic(s, "cmdCancelar")
+                    End Sub
+        Clic(r, "btnBuscaOC")
+        Assert.DoesNotContain(env, Listados)
         r.Close()
     End Sub
 
@@ -373,7 +388,7 @@ Public Class AlmacenTests
         d2.Close() : f.Close()
     End Sub
 
-    ''' <summary>In Articulos de Produccion a bill of materials is made for a stock article picked in the stock articles' search, two components are added (select it, Modificar, Agregar), and it is listed with them.</summary>
+    ''' <summary>In Articulos de Produccion a bill of materials is made for a stock article picked in the stock articles' search (Nuevo, Aceptar), a component is added to it there and another after Modificar, and it is listed with both.</summary>
     <Fact>
     Public Sub ArticulosDeProduccionListaLaListaDeMaterialesConSusComponentes()
         Programa.Valor("DELETE FROM articulos_prod_det WHERE id_artprod IN (SELECT id_artprod FROM articulos_prod WHERE articulo_final = 'SOLD-100')")
@@ -390,18 +405,21 @@ Public Class AlmacenTests
                                     End Sub
                         Clic(f, Boton)
                     End Sub
+        Dim Agrega = Sub(Articulo As String)
+                         Busca("cmdBuscaArtiConsulta", Articulo)
+                         CType(C(f, "TxtCantidad"), TextBox).Text = "2"
+                         Clic(f, "BtnAgregar")
+                         Clic(f, "BtnRegresar")
+                         Clic(f, "cmdRefrescar")
+                     End Sub
         Busca("CmdArticuloFiltro", "SOLD-100")
-        Clic(f, "CmdAgregarArtProd")
+        Clic(f, "cmdNuevo")
+        Clic(f, "CmdAceptar")
+        Agrega("CAB-10")
         Dim g = CType(C(f, "Grid"), DataGridView)
         Assert.True(Selecciona(g, "articulofinal", "SOLD-100"), String.Join(" / ", Mensajes))
         Clic(f, "cmdModificar")
-        For Each a In {"CAB-10", "ELEC-1"}
-            Busca("cmdBuscaArtiConsulta", a)
-            CType(C(f, "TxtCantidad"), TextBox).Text = "2"
-            Clic(f, "BtnAgregar")
-        Next
-        Clic(f, "BtnRegresar")
-        Clic(f, "cmdRefrescar")
+        Agrega("ELEC-1")
         Assert.True(Selecciona(g, "articulofinal", "SOLD-100"), String.Join(" / ", Mensajes))
         Clic(f, "cmdConsultar")
         Dim d2 = CType(C(f, "GridArticulos"), DataGridView)
