@@ -189,6 +189,7 @@ Partial Public Class CFDI_x4
                 If IO.File.Exists(xmlNodoDonatarias) Then IO.File.Delete(xmlNodoDonatarias)
             End With
         Catch ex As Exception
+            Throw
 
         End Try
         ' This removes the element's own xmlns:donat declaration, so the donat prefix has to be
@@ -206,6 +207,7 @@ Partial Public Class CFDI_x4
             xmlDoc.Load(xmlNodoDonatarias)
             If IO.File.Exists(xmlNodoDonatarias) Then IO.File.Delete(xmlNodoDonatarias)
         Catch ex As Exception
+            Throw
 
         End Try
         xmlDoc.GetElementsByTagName("donat:Donatarias")(0).Attributes.RemoveNamedItem("xmlns:donat")
@@ -225,7 +227,7 @@ Partial Public Class CFDI_x4
         ' This maps the donat prefix to its namespace in the serialized output.
         ns.Add("donat", "http://www.sat.gob.mx/donat")
         xmlSerializer = New XmlSerializer(GetType(Donatarias))
-        xmlSerializer.Serialize(xmlWriter, donataria, ns)
+        SerializaEnTemporal(xmlSerializer, xmlWriter, donataria, ns, tempFileName)
         xmlWriter.Close()
 
         xmlSerializer = Nothing
@@ -233,6 +235,19 @@ Partial Public Class CFDI_x4
         ns = Nothing
         Return tempFileName
     End Function
+    ''' <summary>
+    ''' Serializes o through w into the temporary file archivo. If serializing fails, the writer is
+    ''' closed and the file deleted before the error is passed on to the caller.
+    ''' </summary>
+    Private Sub SerializaEnTemporal(s As XmlSerializer, w As XmlWriter, o As Object, ns As XmlSerializerNamespaces, archivo As String)
+        Try
+            s.Serialize(w, o, ns)
+        Catch
+            w.Close()
+            If IO.File.Exists(archivo) Then IO.File.Delete(archivo)
+            Throw
+        End Try
+    End Sub
     ''' <summary>
     ''' Appends the donat namespace and XSD pair to the root's existing schemaLocation. The root
     ''' must already have that attribute, and calling twice repeats the pair.
