@@ -55,6 +55,8 @@ Partial Public Class CFDI_x4
                 cPercepcionesNomina.TotalJubilacionPensionRetiroSpecified = True
             Else
                 cPercepcionesNomina.JubilacionPensionRetiro = Nothing
+                cPercepcionesNomina.TotalJubilacionPensionRetiro = 0
+                cPercepcionesNomina.TotalJubilacionPensionRetiroSpecified = False
             End If
         End If
     End Sub
@@ -82,11 +84,13 @@ Partial Public Class CFDI_x4
                 .SeparacionIndemnizacion.IngresoNoAcumulable = Format(IngresoNoAcumulable, "0.00")
             End With
             ' The total is stored unformatted for use in TotalPercepciones. If TotalPagado is not
-            ' positive, the previously stored total is left as it was.
+            ' positive, the previously stored total is cleared.
             cPercepcionesNomina.TotalSeparacionIndemnizacion = TotalPagado
             cPercepcionesNomina.TotalSeparacionIndemnizacionSpecified = True
         Else
             cPercepcionesNomina.SeparacionIndemnizacion = Nothing
+            cPercepcionesNomina.TotalSeparacionIndemnizacion = 0
+            cPercepcionesNomina.TotalSeparacionIndemnizacionSpecified = False
         End If
     End Sub
 
@@ -509,8 +513,7 @@ Partial Public Class CFDI_x4
         Dim doc As New XmlDocument
         Dim ArregloNodos As List(Of XmlElement)
 
-        ' If serialization or loading fails, the exception is swallowed and doc stays empty. The
-        ' lookup below then finds no element and throws.
+        ' If serialization or loading fails, the exception is passed on to the caller.
         Try
             Dim archivo As String = SerializarNomina12(nom)
             doc.Load(archivo)
@@ -518,7 +521,7 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(archivo)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
         ' This removes the nomina12 declaration attribute that the serializer wrote. The element
         ' still carries its namespace through its qualified name.
@@ -547,6 +550,7 @@ Partial Public Class CFDI_x4
             End If
         Catch ex As Exception
             Dim MensajeError As String = ex.Message
+            Throw
         End Try
 
         doc.GetElementsByTagName("nomina12:Nomina")(0).Attributes.RemoveNamedItem("xmlns:nomina12")
@@ -577,7 +581,7 @@ Partial Public Class CFDI_x4
         namespces.Add("nomina12", "http://www.sat.gob.mx/nomina12")
 
         serializer = New System.Xml.Serialization.XmlSerializer(GetType(Nomina))
-        serializer.Serialize(writer, nomina, namespces)
+        SerializaEnTemporal(serializer, writer, nomina, namespces, nombretemp)
 
         ' The writer must be closed before the file is returned. Otherwise the content may not be
         ' flushed and the file stays open when the callers load it.
