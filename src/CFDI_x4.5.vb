@@ -138,7 +138,10 @@ Partial Public Class CFDI_x4
                 PagosImpuestosDRRetencionDR.Clear()
             End With
         Catch ex As Exception
-
+            If PagosImpuestosDR Is Nothing Then
+                PagosImpuestosDR = New PagosPagoDoctoRelacionadoImpuestosDR
+            End If
+            Throw
         End Try
 
     End Sub
@@ -236,7 +239,10 @@ Partial Public Class CFDI_x4
             End With
 
         Catch ex As Exception
-
+            If PagosImpuestosP Is Nothing Then
+                PagosImpuestosP = New PagosPagoImpuestosP
+            End If
+            Throw
         End Try
     End Sub
 
@@ -262,21 +268,23 @@ Partial Public Class CFDI_x4
 
     Private Function AgregaNodoComplementoPago()
         Dim xdoc As New XmlDocument
+        Dim ArchivoComplemento As String = Nothing
         Try
             ' Serialize to a temporary file, load it, then delete the file so temp files do not
             ' accumulate.
-            Dim ArchivoComplemento = SerializarComplementoPago(cPagos)
+            ArchivoComplemento = SerializarComplementoPago(cPagos)
             xdoc.Load(ArchivoComplemento)
-            If File.Exists(ArchivoComplemento) Then
+        Catch ex As Exception
+            Throw
+        Finally
+            If ArchivoComplemento IsNot Nothing AndAlso File.Exists(ArchivoComplemento) Then
                 File.Delete(ArchivoComplemento)
             End If
-        Catch ex As Exception
-
         End Try
 
         ' Only the xmlns:pago20 declaration attribute is dropped. The element keeps its namespace,
         ' so the prefix is expected to be declared on the comprobante root once the node is placed
-        ' there. If serialization failed, the document is empty and this lookup throws.
+        ' there. If serialization fails, its exception is passed on to the caller.
         xdoc.GetElementsByTagName("pago20:Pagos")(0).Attributes.RemoveNamedItem("xmlns:pago20")
 
         'Comprobante con Leyendas de estados
@@ -302,7 +310,7 @@ Partial Public Class CFDI_x4
                 File.Delete(ArchivoComplemento)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
 
         xdoc.GetElementsByTagName("pago20:Pagos")(0).Attributes.RemoveNamedItem("xmlns:pago20")
@@ -328,7 +336,7 @@ Partial Public Class CFDI_x4
 
         x = New XmlSerializer(GetType(Pagos))
 
-        x.Serialize(Serializador, pago, Namespaces)
+        SerializaEnTemporal(x, Serializador, pago, Namespaces, nombreArchivo)
         Serializador.Close()
         x = Nothing
         Serializador = Nothing
@@ -353,7 +361,7 @@ Partial Public Class CFDI_x4
 
         x = New XmlSerializer(GetType(ImpuestosLocales))
 
-        x.Serialize(Serializador, _ImpLocal, Namespaces)
+        SerializaEnTemporal(x, Serializador, _ImpLocal, Namespaces, nombreArchivo)
         Serializador.Close()
         x = Nothing
         Serializador = Nothing
@@ -445,7 +453,7 @@ Partial Public Class CFDI_x4
                 File.Delete(ArchivoComplemento)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
 
         xdoc.GetElementsByTagName("implocal:ImpuestosLocales")(0).Attributes.RemoveNamedItem("xmlns:implocal")
