@@ -72,7 +72,7 @@ Partial Public Class CFDI_x4
     ''' <summary>
     ''' Returns Nothing when there is no permit number. Otherwise it returns the permit element,
     ''' followed by the legend node when mTieneLeyenda is set. Errors from serializing or loading
-    ''' are swallowed.
+    ''' are passed to the caller.
     ''' </summary>
     Private Function AgregaNodoServicioParcial()
         Dim xml As New XmlDocument
@@ -91,6 +91,7 @@ Partial Public Class CFDI_x4
                 End If
             End With
         Catch ex As Exception
+            Throw
         End Try
         ' This removes the namespace declaration that the serializer wrote on the root. The
         ' element keeps its prefix and namespace name.
@@ -113,6 +114,7 @@ Partial Public Class CFDI_x4
                 File.Delete(NuevoCP)
             End If
         Catch ex As Exception
+            Throw
         End Try
 
         xml.GetElementsByTagName("servicioparcial:parcialesconstruccion")(0).Attributes.RemoveNamedItem("xmlns:servicioparcial")
@@ -175,7 +177,7 @@ Partial Public Class CFDI_x4
         MyXml = New XmlSerializer(GetType(parcialesconstruccion))
 
         'GENERA EL ARCHIVO TEMPORAL CON LA INFO NUEVA
-        MyXml.Serialize(_Tw, ServicioParcial, Sr)
+        SerializaEnTemporal(MyXml, _Tw, ServicioParcial, Sr, NomArchivo)
         _Tw.Close()
         MyXml = Nothing
         _Tw = Nothing
@@ -221,6 +223,7 @@ Partial Public Class CFDI_x4
                 End If
             End If
         Catch ex As Exception
+            Throw
         End Try
         If Not (Len(Trim(CfdiTimbrar.Glb_CartaPorte_Jkr)) > 0) Then
             ' This looks the element up by its qualified name, so the prefix must stay the same as
@@ -249,10 +252,10 @@ Partial Public Class CFDI_x4
         Sr = New XmlSerializerNamespaces()
 
         Sr.Add("cartaporte20", "http://www.sat.gob.mx/CartaPorte20")
-        MyXml = New XmlSerializer(GetType(CartaPorte))
+        MyXml = New XmlSerializer(GetType(XmlDocument))
 
         'GENERA EL ARCHIVO TEMPORAL CON LA INFO NUEVA
-        MyXml.Serialize(_Tw, Carta, Sr)
+        SerializaEnTemporal(MyXml, _Tw, Carta, Sr, NomArchivo)
         _Tw.Close()
         MyXml = Nothing
         _Tw = Nothing
@@ -286,7 +289,7 @@ Partial Public Class CFDI_x4
         MyXml = New XmlSerializer(GetType(CartaPorte))
 
         'GENERA EL ARCHIVO TEMPORAL CON LA INFO NUEVA
-        MyXml.Serialize(_Tw, Carta, Sr)
+        SerializaEnTemporal(MyXml, _Tw, Carta, Sr, NomArchivo)
         _Tw.Close()
         MyXml = Nothing
         _Tw = Nothing
