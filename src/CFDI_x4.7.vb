@@ -366,7 +366,7 @@ Partial Public Class CFDI_x4
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
         ' Removes only the local namespace declaration attribute. The element keeps its prefix and
@@ -404,7 +404,7 @@ Partial Public Class CFDI_x4
             End With
 
         Catch ex As Exception
-
+            Throw
         End Try
 
         _doc.GetElementsByTagName("notariospublicos:NotariosPublicos")(0).Attributes.RemoveNamedItem("xmlns:notariospublicos")
@@ -434,7 +434,7 @@ Partial Public Class CFDI_x4
         s_NS.Add("notariospublicos", "http://www.sat.gob.mx/notariospublicos")
         s = New XmlSerializer(GetType(NotariosPublicos))
 
-        s.Serialize(w, notario, s_NS)
+        SerializaEnTemporal(s, w, notario, s_NS, doc_dir)
         w.Close()
 
         s = Nothing
@@ -553,7 +553,7 @@ Partial Public Class CFDI_x4
         s_NS.Add("iedu", "http://www.sat.gob.mx/iedu")
         s = New XmlSerializer(GetType(instEducativas))
 
-        s.Serialize(w, Escuela, s_NS)
+        SerializaEnTemporal(s, w, Escuela, s_NS, doc_dir)
         w.Close()
 
         s = Nothing
@@ -568,17 +568,16 @@ Partial Public Class CFDI_x4
 
         Dim _doc As New XmlDocument
         Try
-            ' The flag is set before serializing and stays True even if serialization fails.
-            mTieneEscuela = True
+            ' The flag is set only after the serialized complement loads.
             Dim xmlAgregar As String = SerializarIEDU(Escuela)
             _doc.Load(xmlAgregar)
+            mTieneEscuela = True
             If System.IO.File.Exists(xmlAgregar) Then System.IO.File.Delete(xmlAgregar)
 
         Catch ex As Exception
-
+            Throw
         End Try
-        ' On failure this lookup finds no element and throws, because the exception above was
-        ' swallowed.
+        ' Failures are rethrown above, so this lookup runs only on a loaded document.
         _doc.GetElementsByTagName("iedu:instEducativas")(0).Attributes.RemoveNamedItem("xmlns:iedu")
         Dim tmpArr As New List(Of XmlElement)
         tmpArr.Add(_doc.DocumentElement)
@@ -648,7 +647,7 @@ Partial Public Class CFDI_x4
         s_NS.Add("terceros", "http://www.sat.gob.mx/terceros")
         s = New XmlSerializer(GetType(PorCuentadeTerceros))
 
-        s.Serialize(w, PorTerceros, s_NS)
+        SerializaEnTemporal(s, w, PorTerceros, s_NS, doc_dir)
         w.Close()
 
         s = Nothing
@@ -662,16 +661,16 @@ Partial Public Class CFDI_x4
 
         Dim _doc As New XmlDocument
         Try
-            ' Set before serializing, so it stays True even if serialization fails.
-            mTienePorTerceros = True
+            ' Set only after the serialized complement loads.
             Dim xmlAgregar As String = SerializarPorTerceros(PorTerceros)
             _doc.Load(xmlAgregar)
+            mTienePorTerceros = True
             If System.IO.File.Exists(xmlAgregar) Then System.IO.File.Delete(xmlAgregar)
 
         Catch ex As Exception
-
+            Throw
         End Try
-        ' Throws if serialization failed, since _doc would then be empty.
+        ' Failures are rethrown above, so this lookup runs only on a loaded document.
         _doc.GetElementsByTagName("terceros:PorCuentadeTerceros")(0).Attributes.RemoveNamedItem("xmlns:terceros")
         Dim tmpArr As New List(Of XmlElement)
         tmpArr.Add(_doc.DocumentElement)
