@@ -37,11 +37,11 @@ Partial Public Class CFDI_x4
                 IO.File.Delete(archivoXML)
             End If
         Catch ex As Exception
+            Throw
         End Try
         ' This line only works because SerializarDivisas registers the "divisas" prefix. Only the
         ' declaration attribute is removed; the element keeps its namespace URI. If the serialize
-        ' or load above failed, the document is empty, the lookup finds nothing and this line
-        ' throws.
+        ' or load above fails, its exception is passed on to the caller.
         xmldocument.GetElementsByTagName("divisas:Divisas")(0).Attributes.RemoveNamedItem("xmlns:divisas")
         Dim nodos As New List(Of XmlElement)
         nodos.Add(xmldocument.DocumentElement)
@@ -59,6 +59,7 @@ Partial Public Class CFDI_x4
                 IO.File.Delete(archivoXML)
             End If
         Catch ex As Exception
+            Throw
         End Try
         ' This tag name is tied to the "divisas" prefix registered in SerializarDivisas. Change
         ' both together.
@@ -78,7 +79,7 @@ Partial Public Class CFDI_x4
         Dim serializaDivisas As XmlSerializer = Nothing
         xmlNS.Add("divisas", "http://www.sat.gob.mx/divisas")
         serializaDivisas = New XmlSerializer(GetType(Divisas))
-        serializaDivisas.Serialize(xmlWrite, divisa, xmlNS)
+        SerializaEnTemporal(serializaDivisas, xmlWrite, divisa, xmlNS, archivoXML)
         ' The writer must be closed before the caller loads the path; otherwise buffered output
         ' may not be in the file yet.
         xmlWrite.Close()
@@ -319,9 +320,10 @@ Partial Public Class CFDI_x4
                 IO.File.Delete(archivoXML)
             End If
         Catch ex As Exception
+            Throw
         End Try
         ' This tag name is tied to the "cce11" prefix registered in SerializarComercioExterior. If
-        ' serialization failed above, nothing is found and this line throws.
+        ' serialization fails above, its exception is passed on to the caller.
         xmldocument.GetElementsByTagName("cce11:ComercioExterior")(0).Attributes.RemoveNamedItem("xmlns:cce11")
         Dim nodos As New List(Of XmlElement)
         nodos.Add(xmldocument.DocumentElement)
@@ -340,6 +342,7 @@ Partial Public Class CFDI_x4
                 IO.File.Delete(archivoXML)
             End If
         Catch ex As Exception
+            Throw
         End Try
         ' Same prefix coupling as in AgregaNodoComercioExterior; only the xmlns:cce11 declaration
         ' is dropped, not the namespace.
@@ -355,7 +358,7 @@ Partial Public Class CFDI_x4
         Dim IngUniversitario As XmlSerializer = Nothing
         xmlNS.Add("cce11", "http://www.sat.gob.mx/ComercioExterior11")
         IngUniversitario = New XmlSerializer(GetType(ComercioExterior))
-        IngUniversitario.Serialize(xmlWrite, ine, xmlNS)
+        SerializaEnTemporal(IngUniversitario, xmlWrite, ine, xmlNS, archivoXML)
         xmlWrite.Close()
         IngUniversitario = Nothing
         xmlWrite = Nothing
