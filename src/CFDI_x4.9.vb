@@ -130,12 +130,11 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
         ' Removes only the xmlns:detallista declaration attribute. The element keeps its namespace
         ' URI, so once it is imported into another document the prefix must be declared in scope
-        ' there. If serialization failed above, the document is empty, Item(0) is Nothing and this
-        ' line throws NullReferenceException.
+        ' there. If serialization fails above, its exception is passed on to the caller.
         xmlDoc.GetElementsByTagName("detallista:detallista").Item(0).Attributes.RemoveNamedItem("xmlns:detallista")
         Dim cNodo As New List(Of XmlElement)
         cNodo.Add(xmlDoc.DocumentElement)
@@ -158,10 +157,9 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
-        ' Same rule as in AgregaNodoDETALLISTA: only the declaration goes, and an empty document
-        ' makes this throw NullReferenceException.
+        ' Same rule as in AgregaNodoDETALLISTA: only the declaration goes.
         xmlDoc.GetElementsByTagName("detallista:detallista").Item(0).Attributes.RemoveNamedItem("xmlns:detallista")
         Return xmlDoc.DocumentElement
     End Function
@@ -189,7 +187,7 @@ Partial Public Class CFDI_x4
         serializador = New XmlSerializer(GetType(detallista))
         ' Serializar el objeto en la ruta del archivo en donde se va a 
         ' guardar el archivo XML. 
-        serializador.Serialize(xmlWrite, _detallista, nameSp)
+        SerializaEnTemporal(serializador, xmlWrite, _detallista, nameSp, Fichero)
         xmlWrite.Close()
         serializador = Nothing
         xmlWrite = Nothing
@@ -265,10 +263,10 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
-        ' Removes the xmlns:ine declaration but keeps the namespace URI. If serialization failed,
-        ' Item(0) is Nothing and this throws.
+        ' Removes the xmlns:ine declaration but keeps the namespace URI. If serialization fails,
+        ' its exception is passed on to the caller.
         xmlDoc.GetElementsByTagName("ine:INE").Item(0).Attributes.RemoveNamedItem("xmlns:ine")
         Dim cNodo As New List(Of XmlElement)
         cNodo.Add(xmlDoc.DocumentElement)
@@ -289,9 +287,9 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
-        ' Same as AgregaNodoINE: an empty document after a failed serialization makes this throw.
+        ' Same as AgregaNodoINE: a failed serialization is passed on to the caller.
         xmlDoc.GetElementsByTagName("ine:INE").Item(0).Attributes.RemoveNamedItem("xmlns:ine")
         Return xmlDoc.DocumentElement
     End Function
@@ -316,7 +314,7 @@ Partial Public Class CFDI_x4
         serializador = New XmlSerializer(GetType(INE))
         ' Serializar el objeto en la ruta del archivo en donde se va a 
         ' guardar el archivo XML. 
-        serializador.Serialize(xmlWrite, datosINE, nameSp)
+        SerializaEnTemporal(serializador, xmlWrite, datosINE, nameSp, Fichero)
         xmlWrite.Close()
         serializador = Nothing
         xmlWrite = Nothing
@@ -369,7 +367,7 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
         ' The qualified name searched here depends on the "leyendasFisc" prefix registered in
         ' SerializarLeyenda.
@@ -398,7 +396,7 @@ Partial Public Class CFDI_x4
         serializador = New XmlSerializer(GetType(LeyendasFiscales))
         ' Serializar el objeto en la ruta del archivo en donde se va a 
         ' guardar el archivo XML. 
-        serializador.Serialize(xmlWrite, leyendaFiscal, nameSp)
+        SerializaEnTemporal(serializador, xmlWrite, leyendaFiscal, nameSp, Fichero)
         xmlWrite.Close()
         serializador = Nothing
         xmlWrite = Nothing
@@ -474,7 +472,7 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
         ' The qualified name searched here depends on the "vehiculousado" prefix registered in
         ' SerializarComplementoVehiculoUsuado.
@@ -503,7 +501,7 @@ Partial Public Class CFDI_x4
         serializador = New XmlSerializer(GetType(VehiculoUsado))
         ' Serializar el objeto en la ruta del archivo en donde se va a 
         ' guardar el archivo XML. 
-        serializador.Serialize(xmlWrite, vehiculo, nameSp)
+        SerializaEnTemporal(serializador, xmlWrite, vehiculo, nameSp, Fichero)
         xmlWrite.Close()
         serializador = Nothing
         xmlWrite = Nothing
@@ -538,7 +536,7 @@ Partial Public Class CFDI_x4
                 System.IO.File.Delete(CFDXML)
             End If
         Catch ex As Exception
-
+            Throw
         End Try
         ' The qualified name searched here depends on the "ventavehiculos" prefix registered in
         ' SerializarVentaVehiculo.
@@ -571,7 +569,7 @@ Partial Public Class CFDI_x4
         serializador = New XmlSerializer(GetType(VentaVehiculos))
         ' Serializar el objeto en la ruta del archivo en donde se va a 
         ' guardar el archivo XML. 
-        serializador.Serialize(xmlWrite, vehiculo, nameSp)
+        SerializaEnTemporal(serializador, xmlWrite, vehiculo, nameSp, Fichero)
         xmlWrite.Close()
         serializador = Nothing
         xmlWrite = Nothing
@@ -597,7 +595,12 @@ Partial Public Class CFDI_x4
         Dim cert As System.IO.Stream = System.IO.File.OpenRead(sFileFrom) 'archivo cer
         Dim certX509 As New Org.BouncyCastle.X509.X509CertificateParser()
         ' X509CertificateParser reads the certificate in DER or PEM form.
-        Dim crt As Object = certX509.ReadCertificate(cert)
+        Dim crt As Object
+        Try
+            crt = certX509.ReadCertificate(cert)
+        Finally
+            cert.Close()
+        End Try
         Dim Llave_Publica As Object = CType(crt, Object).GetPublicKey
         CType(crt, Object).GetPublicKey()
 
