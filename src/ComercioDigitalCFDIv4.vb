@@ -199,6 +199,7 @@ Public Class ComercioDigitalCFDIv4
             codigo = toi(s1)
 
         Catch ex As Exception
+            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
             codigo = 833
             errMsg = "833 Error TXM " & link & "   err=" & ex.Message
         End Try
@@ -314,6 +315,7 @@ FIN:
             If toi(codigo) = 0 Then Return True
             Return False
         Catch ex As System.Exception
+            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
             codigo = "003"
             errMsg = "Error CANC TXM " & url1 & "   err=" & ex.Message
             acuse = ""
@@ -420,6 +422,7 @@ FIN:
             codigo = toi(ctx)
 
         Catch ex As Exception
+            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
             codigo = 3
             mensaje = "Error CANC TXM " & link & "   err=" & ex.Message
         End Try
@@ -511,6 +514,7 @@ FIN:
             codigo = toi(ctx)
 
         Catch ex As Exception
+            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
             codigo = 3
             mensaje = "Error CANC TXM " & link & "   err=" & ex.Message
         End Try
@@ -627,6 +631,7 @@ FIN:
             Return False
 
         Catch ex As Exception
+            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
             codigo = "003"
             desc_err = "Error TXM " & link & "   err=" & ex.Message
             Return False
