@@ -29,6 +29,7 @@ Namespace CreacionCartaPorte
             cb.ValueMember = "Key"
             ' "-01" is the same value ObtenValorCombobox returns when nothing is selected.
             cb.Items.Add(New System.Collections.DictionaryEntry("-01", "-SELECCIONE-"))
+            cb.Enabled = False
         End Sub
 
         Public Sub BindCombobox(ByRef cb As ComboBox, ByRef dt As DataTable)
@@ -71,7 +72,7 @@ Namespace CreacionCartaPorte
             ConfiguraGrid(dgv, False)
         End Sub
         Public Function ObtenPath(ByRef filtro As String) As String
-            Dim diagSave As New SaveFileDialog
+            Using diagSave As New SaveFileDialog
 
             diagSave.Filter = filtro
             diagSave.FilterIndex = 0
@@ -83,6 +84,7 @@ Namespace CreacionCartaPorte
             Else
                 Return String.Empty
             End If
+            End Using
         End Function
     End Class
 
