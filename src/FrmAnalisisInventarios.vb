@@ -12,6 +12,7 @@ Public Class FrmAnalisisInventarios
     ''' </summary>
     Private Sub FrmAnalisisInventarios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        BtnCancelar = False
         FormateaGrid1()
         'Cargando Sucursales
         pubRellenarCboSucursales(CmbSucursal, True, New String() {})
@@ -85,10 +86,10 @@ Public Class FrmAnalisisInventarios
                        " INNER JOIN movtosinventdet D ON M.movimiento =D.movimiento " & _
                        " WHERE M.TIPO='SALIDA' AND M.tipofactura='FACTURA' AND M.estatus='ACTUALIZAD'"
         ' With the box cleared, sales are summed over all dates. With it checked, the bounds run
-        ' from 00:00:01 on the start day to 23:59:59 on the end day, sent as yyyy/MM/dd text.
+        ' from midnight on the start day up to, but not including, midnight after the end day, sent as yyyy/MM/dd text.
         If chkPorRangodeFechas.Checked Then
-            EstableceSql = EstableceSql & " And M.Fecha  >= '" & Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:01'"
-            EstableceSql = EstableceSql & " And M.Fecha  <= '" & Format(DpFechaFin.Value, "yyyy/MM/dd") & " 23:59:59'"
+            EstableceSql = EstableceSql & " And M.Fecha  >= '" & Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00'"
+            EstableceSql = EstableceSql & " And M.Fecha  < '" & Format(DpFechaFin.Value.AddDays(1), "yyyy/MM/dd") & " 00:00:00'"
         End If
         ' One row per company, branch, article and invoice type; invoice type is always FACTURA
         ' here.
@@ -224,6 +225,7 @@ L0:
         Me.Cursor = Cursors.Default
         cmd = Nothing
 
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid1 )")
     End Sub
@@ -319,6 +321,7 @@ L0:
             Exit Function
         End If
 L0:
+        If Not dr Is Nothing Then dr.Close()
         TraeDatosArticulo = False
         MsgBox(Err.Description, vbOKOnly, "Error ( TraeDatosArticulo )")
     End Function
