@@ -154,7 +154,7 @@ Public Class FrmArticulosEnTransito
                               FormatCurrency(ReaderGrid.Item("Total")),
                               Trim(ReaderGrid.Item("Concepto")),
                               Trim(ReaderGrid.Item("Poliza")),
-                              Format(ReaderGrid.Item("Fum"), "dd/MM/yyyy hh:mm:ss"),
+                              Format(ReaderGrid.Item("Fum"), "dd/MM/yyyy HH:mm:ss"),
                               Trim(ReaderGrid.Item("id_Usuario")))
 
                 ' The grand total is recomputed from the raw values as Costo times Cantidad, e.g.
@@ -200,6 +200,7 @@ Public Class FrmArticulosEnTransito
         Exit Sub
 L0:
         Cursor = Cursors.Default
+        If Not ReaderGrid Is Nothing Then ReaderGrid.Close()
         ReaderGrid = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub
