@@ -58,9 +58,9 @@ Public Class FrmArticulosLentoMvto
         Dim FechaAFiltro = Pub_FechayHora_Str(DpFechaUltSal.Value, 2)
         ' A branch text of "0" forces the days filter to zero before it is read.
         If Trim(UCase(CmbSucursal.Text)) = "0" Then txtDiasAlm.Text = 0
-        ' An empty days box makes CInt fail. Control then jumps to L0, which shows the error, and
-        ' nothing is queried.
-        Dim Diasalm As Integer = CInt(txtDiasAlm.Text)
+        ' On the first tab an empty days box makes CInt fail. Control then jumps to L0, which shows
+        ' the error, and nothing is queried.
+        Dim Diasalm As Integer = If(iOptRpt = 1, CInt(txtDiasAlm.Text), 0)
 
         If Trim(UCase(CmbSucursal.Text)) = ("TODOS") Or Trim(UCase(CmbSucursal.Text)) = ("TODAS") Or Trim(UCase(CmbSucursal.Text)) = "0" Then SucursalSel = "0" Else SucursalSel = CmbSucursal.Text
         If Trim(UCase(CboDivisionConsulta.Text)) = ("TODOS") Or Trim(UCase(CboDivisionConsulta.Text)) = ("TODAS") Or Len(Trim(CboDivisionConsulta.Text)) <= 0 Then DivisionSel = "0" Else DivisionSel = CboDivisionConsulta.Text
@@ -166,6 +166,7 @@ Public Class FrmArticulosLentoMvto
 ' added stay in the grid.
 L0:     Cursor = Cursors.Default
         Barra.Value = Barra.Maximum
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
@@ -189,10 +190,10 @@ L0:     Cursor = Cursors.Default
                 Dim frm As New FrmReporte
                 ' The report file is looked up under the reports folder, then the module folder.
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
-                ' Values are wrapped in single quotes so Crystal reads them as string literals, so
-                ' they must not contain a single quote themselves.
+                ' Values are wrapped in single quotes so Crystal reads them as string literals, so a
+                ' single quote in the address is doubled.
                 Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields.Item("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields.Item("Filtro").Text = "'" & Trim("Reporte de Existencias Con Costos") & "'"
                 frm.Text = "Reporte de Existencias Con Costos"
                 frm.Visor.ReportSource = Reporte
@@ -237,6 +238,7 @@ L0:     Cursor = Cursors.Default
         Exit Function
 L0:
         Cursor = Cursors.Default
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         GeneraReporteExistencias = False
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteExistencias )")
@@ -244,8 +246,8 @@ L0:
     Private Sub BtnExportarAExcel_Click_1(sender As Object, e As EventArgs) Handles BtnExportarAExcel.Click
         If MsgBox("Deseas exportar la informacion mostrada en el Grid a Microsoft Excel", vbQuestion + vbYesNo, "Exportar a Excel") = vbYes Then
             Cursor = Cursors.WaitCursor
-            ' This always exports Grid, the pivot-date list, whichever tab is showing.
-            Exporta_a_Excel(Grid)
+            ' This exports the grid of the tab that is showing.
+            Exporta_a_Excel(If(iOptRpt = 1, Grid, Grid2))
             Cursor = Cursors.Default
         End If
     End Sub
