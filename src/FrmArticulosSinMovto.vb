@@ -101,7 +101,7 @@ Public Class FrmArticulosSinMovto
         Temp = Temp & " inner join Gob_Rel_DirEmpSuc S on S.id_empresa=E.id_empresa and S.clave=E.tienda "
         ' The company comes from the main form's company combo text. Only rows with existencia
         ' above zero are returned.
-        Temp = Temp & " Where E.id_empresa = @Empresa  and E.existencia>0 AND A.INVENTARIABLE =1 And  A.Estatus ='ACTIVO' "
+        Temp = Temp & " Where E.id_empresa = @Empresa  and E.existencia>0 AND A.INVENTARIABLE =1 "
         Parametros.Add(New SqlParameter("@Empresa", MdiPrincipal.CboEmpresas.Text.Trim()))
 
         '-- //Articulos Sin Movimientos Desde su Ingreso
@@ -119,8 +119,6 @@ Public Class FrmArticulosSinMovto
         If Trim(CboEstatusConsulta.Text) <> "TODOS" And Trim(CboEstatusConsulta.Text).Length > 0 Then
             Temp = Temp & " And  A.Estatus =@Estatus"
             Parametros.Add(New SqlParameter("@Estatus", Trim(CboEstatusConsulta.Text)))
-        Else
-            Temp = Temp & " And A.Estatus ='ACTIVO' "
         End If
 
 
@@ -269,6 +267,7 @@ Public Class FrmArticulosSinMovto
         Exit Sub
 L0:
         Cursor = Cursors.Default
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Cmd = Nothing
         Dr = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
@@ -297,9 +296,10 @@ L0:
                 Dim Frm As New FrmReporte
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
                 ' Formula values are wrapped in single quotes so Crystal reads them as string
-                ' literals. A quote inside the value would end the literal early.
+                ' literals. A quote inside the value would end the literal early, so the address has
+                ' its quotes doubled.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("Filtro").Text = "'" & Trim("Reporte de Existencias Con Costos") & "'"
                 Frm.Text = "Reporte de Existencias Con Costos"
                 Frm.Visor.ReportSource = Reporte
@@ -335,6 +335,7 @@ L0:
         Exit Function
 L0:
         Cursor = Cursors.Default
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         cmd = Nothing
         Dr = Nothing
         GeneraReporteExistencias = False
