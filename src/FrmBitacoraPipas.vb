@@ -100,6 +100,7 @@ Public Class FrmBitacoraPipas
         txtDifCalcvdFact.Text = FormatNumber("0", 3)
         txtDifCalcvdFis.Text = FormatNumber("0", 3)
         txtTransporte.Text = ""
+        pictureBox1.Image = Nothing
 
     End Sub
 
@@ -253,7 +254,7 @@ Public Class FrmBitacoraPipas
         End If
 
         da.Parameters.AddWithValue("@Id_usuario", Trim(Glb_Id_Usuario))
-        da.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+        da.Parameters.AddWithValue("@fum", Date.Now)
         da.Parameters.AddWithValue("@Id_Empresa", Trim(Glb_Id_Empresa))
         da.Parameters.AddWithValue("@Id_Bitacora", Trim(TxtId_Bitacora.Text))
 
@@ -399,7 +400,7 @@ L0:
                     FormatNumber(DtR("DifCalvsFis"), 3, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), _
                     Trim(DtR("Transporte")), _
                     Trim(DtR("Id_Usuario")), _
-                    Format(DtR("fum"), "dd/MM/yyyy hh:mm:ss"))
+                    Format(DtR("fum"), "dd/MM/yyyy HH:mm:ss"))
 
                 ' Counts loaded rows for the window title.
                 iReg = iReg + 1
@@ -416,6 +417,7 @@ L0:
         Exit Sub
 L0:
 
+        If DtR IsNot Nothing Then DtR.Close()
         DtR = Nothing
         cmd = Nothing
         Me.Cursor = Cursors.Default
@@ -437,7 +439,7 @@ L0:
 
         SSTab.SelectedTab = TabDatos
 
-        DpFecha.Value = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        DpFecha.Value = Date.Now
         Me.Text = My.Application.Info.ProductName & " ( Nuevo Regsitro  )"
         TxtArticulo.Focus()
 
@@ -480,6 +482,7 @@ L0:
     ''' filters only by Id, with no Estatus or Id_Empresa condition.
     ''' </summary>
     Private Function TraerDatos(ByVal IdBitacora As Integer) As Boolean
+        On Error GoTo L0
         Dim sSql As String
         Dim iReg As Integer
 
@@ -521,7 +524,7 @@ L0:
                 iReg = iReg + 1
                 ' Only the day part of Fecha is shown. Modificar writes DpFecha.Value back, so the
                 ' saved Fecha carries the time the picker holds.
-                DpFecha.Value = Format(DtR("Fecha"), "dd/MM/yyyy")
+                DpFecha.Value = CDate(DtR("Fecha")).Date
                 TxtArticulo.Text = Trim(DtR("Articulo"))
                 TxtNomArticulo.Text = Trim(DtR("Descripcion"))
                 txtRecPed.Text = Trim(DtR("Recped"))
@@ -553,6 +556,13 @@ L0:
         DtR.Close()
         da = Nothing
         DtR = Nothing
+        Exit Function
+L0:
+        If DtR IsNot Nothing Then DtR.Close()
+        da = Nothing
+        DtR = Nothing
+        TraerDatos = False
+        MsgBox(Err.Description, vbOKOnly, "Error ( TraerDatos )")
 
     End Function
 
@@ -656,7 +666,7 @@ L0:
         End If
 
         da.Parameters.AddWithValue("@Id_usuario", Trim(Glb_Id_Usuario))
-        da.Parameters.AddWithValue("@fum", Format(Date.Now, "yyyy/MM/dd hh:mm:ss"))
+        da.Parameters.AddWithValue("@fum", Date.Now)
 
         iReg = da.ExecuteNonQuery
 
@@ -819,7 +829,7 @@ L0:
                 Supervisor = "NO"
 
                 If Eliminar(il_Id_Bitacora) = True Then
-                    MsgBox("El Registro Bitacora con ID : " & TxtId_Bitacora.Text & " Ha Sido Eliminado Correctamente", _
+                    MsgBox("El Registro Bitacora con ID : " & il_Id_Bitacora & " Ha Sido Eliminado Correctamente", _
                            MsgBoxStyle.Information, "Registro Eliminado")
                     Reset()
                     SSTab.SelectedTab = TabGeneral
@@ -956,6 +966,7 @@ L0:
             pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
 
         End If
+        et.Dispose()
     End Sub
 
     Private Sub btnBorrarImg_Click(sender As System.Object, e As System.EventArgs) Handles btnBorrarImg.Click
@@ -1001,11 +1012,10 @@ L0:
         Dim dLtsCalvsFac As Double
         Dim dLtsCalvsFis As Double
 
-        ' Blank text counts as 0. Text that isn't a number raises a conversion error when it is
-        ' assigned to the Double.
-        Dim dLtsFactura As Double = IIf(Len(Trim(txtLtsFactura.Text)) <= 0, 0, txtLtsFactura.Text)
-        Dim dLtsCalculados As Double = IIf(Len(Trim(txtLtsCalculados.Text)) <= 0, 0, txtLtsCalculados.Text)
-        Dim dLtosFisicos As Double = IIf(Len(Trim(txtLtosFisicos.Text)) <= 0, 0, txtLtosFisicos.Text)
+        ' Blank text, or text that isn't a number, counts as 0.
+        Dim dLtsFactura As Double = IIf(Not IsNumeric(txtLtsFactura.Text), 0, txtLtsFactura.Text)
+        Dim dLtsCalculados As Double = IIf(Not IsNumeric(txtLtsCalculados.Text), 0, txtLtsCalculados.Text)
+        Dim dLtosFisicos As Double = IIf(Not IsNumeric(txtLtosFisicos.Text), 0, txtLtosFisicos.Text)
 
         dLtsCalvsFac = dLtsCalculados - dLtsFactura
         dLtsCalvsFis = dLtosFisicos - dLtsCalculados

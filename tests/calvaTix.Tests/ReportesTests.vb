@@ -277,6 +277,13 @@ Public Class ReportesTests
         Clic(f, "CmdEliminar")
         Programa.AlMostrar = Nothing
         Assert.Equal(0, CInt(Programa.Valor("SELECT Estatus FROM BitacoraPipas WHERE Id_Bitacora = @p0", id)))
+        ' The next new record, saved without a photo, does not take the last one's.
+        Clic(f, "CmdNuevo")
+        Ctl(Of TextBox)(f, "TxtArticulo").Text = "900001"
+        Ctl(Of TextBox)(f, "txtRecPed").Text = "RPK0000002"
+        Programa.Responde()
+        Clic(f, "CmdAceptar")
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM BitacoraPipas WHERE Id_Bitacora = (SELECT MAX(Id_Bitacora) FROM BitacoraPipas) AND Imagen IS NULL")))
         f.Close()
     End Sub
 
