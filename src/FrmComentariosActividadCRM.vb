@@ -42,7 +42,7 @@ Public Class FrmComentariosActividadCRM
             Do While dr.Read
 
                 txtTarea.Text = Trim(dr("DescripcionActividad"))
-                DpFecha.Value = Format(dr("FechaActividad"), "dd/MM/yyyy")
+                DpFecha.Value = CDate(dr("FechaActividad")).Date
                 CmbEstatusTarea.Text = Trim(dr("Estatus"))
                 TxtFum.Text = Trim(dr("Fum"))
                 TxtIdUsuario.Text = Trim(dr("id_Usuario"))
@@ -73,10 +73,12 @@ Public Class FrmComentariosActividadCRM
             Me.Close()
             MsgBox("La Actividad Con el Id : " & Trim(TxtIdActividad.Text) & " No Se Localizo en la Base de Datos", MsgBoxStyle.Critical, "Actividad No Localizada")
         End If
+        dr.Close()
         cmd = Nothing
         dr = Nothing
         Exit Sub
 Error1:
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         cmd = Nothing
         dr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosComentario )")
@@ -86,7 +88,7 @@ Error1:
     ''' </summary>
     Private Sub Reset()
         txtTarea.Text = ""
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFecha.Value = Date.Today
         CmbEstatusTarea.Text = ""
         TxtFum.Text = ""
         TxtIdUsuario.Text = ""
@@ -126,9 +128,8 @@ Error1:
         Grid.Rows.Clear()
         If dr.HasRows Then
             Do While dr.Read
-                ' The Fum column shows only the time of day on a 12-hour clock, so 15:04:05
-                ' appears as 03:04:05.
-                Grid.Rows.Add(Trim(dr("id_usuario")), Format(dr("Fecha"), "dd/MM/yyyy"), Trim(dr("Comentario")), Format(dr("Fum"), "hh:mm:ss"), Trim(dr("Estatus")))
+                ' The Fum column shows only the time of day, on a 24-hour clock.
+                Grid.Rows.Add(Trim(dr("id_usuario")), Format(dr("Fecha"), "dd/MM/yyyy"), Trim(dr("Comentario")), Format(dr("Fum"), "HH:mm:ss"), Trim(dr("Estatus")))
                 Filas = Filas + 1
                 ' Only other users' PENDIENTE comments are highlighted and counted as unread. The
                 ' user's own comments never count, whatever their status.
@@ -154,6 +155,7 @@ Error1:
         Grid.Rows(Grid.RowCount - 1).Selected = True
         Exit Sub
 Err_Renamed:
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         cmd = Nothing
         dr = Nothing
         Me.Cursor = Cursors.Default
@@ -189,11 +191,10 @@ Err_Renamed:
 
         Cmd = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@id_Actividad", Trim(TxtIdActividad.Text))
-        Cmd.Parameters.AddWithValue("@Fecha", Format(Now.Date, "yyyy/MM/dd"))
+        Cmd.Parameters.AddWithValue("@Fecha", Now.Date)
         Cmd.Parameters.AddWithValue("@Comentario", Trim(TxtNuevoComentario.Text))
-        ' HH gives 24-hour time, so 2:05 PM is stored as 14:05:00. RellenaGrid orders by Fum, so
-        ' the stored value must carry both date and time.
-        Cmd.Parameters.AddWithValue("@Fum", Format(System.DateTime.Now, "yyyy/MM/dd HH:mm:ss"))
+        ' RellenaGrid orders by Fum, so the stored value must carry both date and time.
+        Cmd.Parameters.AddWithValue("@Fum", System.DateTime.Now)
         Cmd.Parameters.AddWithValue("@Id_Usuario", Trim(Glb_Usuario))
         Cmd.ExecuteNonQuery()
         Cmd = Nothing
@@ -216,14 +217,14 @@ Err_Renamed:
             ' Removes the blank end-marker row so the new comment lands above it. The marker is
             ' added back below.
             Grid.Rows.RemoveAt(Grid.Rows.Count - 1)
-            Grid.Rows.Add(Trim(Glb_Usuario), Format(DpFecha.Value, "dd/MM/yyyy"), Trim(TxtNuevoComentario.Text), Format(Date.Now(), "hh:mm:ss"), "PENDIENTE")
+            Grid.Rows.Add(Trim(Glb_Usuario), Format(Date.Now(), "dd/MM/yyyy"), Trim(TxtNuevoComentario.Text), Format(Date.Now(), "HH:mm:ss"), "PENDIENTE")
             TxtNuevoComentario.Text = ""
 
             Grid.Rows.Add("")
             Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGreen
 
 
-            Grid.CurrentRow.Selected = Grid.Rows.Count - 1
+            Grid.Rows(Grid.Rows.Count - 1).Selected = True
 
             MsgBox("El Comentario Sobre la Actividad se Registro Correctamente", MsgBoxStyle.Information, "Comentario Registrado")
 
