@@ -87,8 +87,9 @@ Public Class FrmDashboardGlobal
         End If
     End Sub
     Private Sub BtnBuscaClienteConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscaClienteConsulta.Click
-        Dim Clientes = New frmSelCliente
-        Clientes.ShowDialog()
+        Using Clientes = New frmSelCliente
+            Clientes.ShowDialog()
+        End Using
         ' The client picker hands its choice back through NetVariables, so these values are read
         ' only after ShowDialog returns.
         txtCiiId.Text = NetVariables.Glb_IdCliente
@@ -254,7 +255,7 @@ Public Class FrmDashboardGlobal
                     itm_FillRate.ForeColor = ColorTranslator.FromHtml("#340000")
                 ElseIf vFillRate >= 50 AndAlso vFillRate <= 65 Then
                     itm_FillRate.ForeColor = ColorTranslator.FromHtml("#680000")
-                ElseIf vFillRate >= 66 AndAlso vFillRate <= 75 Then
+                ElseIf vFillRate >= 65 AndAlso vFillRate <= 75 Then
                     itm_FillRate.ForeColor = ColorTranslator.FromHtml("#c00000")
                 ElseIf vFillRate >= 75 AndAlso vFillRate <= 85 Then
                     itm_FillRate.ForeColor = ColorTranslator.FromHtml("#ffc000")
@@ -521,6 +522,10 @@ Public Class FrmDashboardGlobal
     End Sub
 
     Private Sub ExportarTodos_Click(sender As Object, e As EventArgs) Handles ExportarTodos.Click
+        If lb1.SelectedValue Is Nothing Then
+            MsgBox("Selecciona una empresa.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Dim dt As New DataTable()
         dt.Columns.Add("Campo1")
         dt.Columns.Add("Campo2")
@@ -561,6 +566,10 @@ Public Class FrmDashboardGlobal
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If lb1.SelectedValue Is Nothing Then
+            MsgBox("Selecciona una empresa.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         Dim dt As New DataTable()
         dt.Columns.Add("Campo1")
         dt.Columns.Add("Campo2")
