@@ -90,8 +90,9 @@ Public Class FrmDashboardxSucursal
 
     Private Sub BtnBuscaClienteConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscaClienteConsulta.Click
 
-        Dim vista_previa As New frmSelCliente
-        vista_previa.ShowDialog()
+        Using vista_previa As New frmSelCliente
+            vista_previa.ShowDialog()
+        End Using
         'obtine el codigo y nombre cliente
         txtCiiId.Text = Glb_IdCliente
         txtCiNombre.Text = Glb_NombreCliente
@@ -178,7 +179,7 @@ Public Class FrmDashboardxSucursal
             _paramatros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
             _paramatros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
             ' Requires a selected company in lb1. Here a missing one is caught and shown as an
-            ' error, but the detail buttons have no Try.
+            ' error; the detail buttons check for it before opening.
             _paramatros.Add("@idEmpresa", lb1.SelectedValue.ToString)
             _paramatros.Add("@Sucursales", dtCliente)
             ' opc 3 fills the grid. The detail buttons send the same parameters with opc 2 (order)
@@ -282,6 +283,10 @@ Public Class FrmDashboardxSucursal
         _paramatros.Add("@Sucursales", dtCliente)
         _paramatros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
         _paramatros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
+        If lb1.SelectedValue Is Nothing Then
+            MsgBox("Selecciona una empresa.")
+            Exit Sub
+        End If
         _paramatros.Add("@idEmpresa", lb1.SelectedValue.ToString)
         _paramatros.Add("@opc", 2)
         _paramatros.Add("@iError", 0)
@@ -327,6 +332,10 @@ Public Class FrmDashboardxSucursal
         _paramatros.Add("@Sucursales", dtCliente)
         _paramatros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
         _paramatros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
+        If lb1.SelectedValue Is Nothing Then
+            MsgBox("Selecciona una empresa.")
+            Exit Sub
+        End If
         _paramatros.Add("@idEmpresa", lb1.SelectedValue.ToString)
         _paramatros.Add("@opc", 1)
         _paramatros.Add("@iError", 0)
