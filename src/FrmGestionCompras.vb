@@ -91,6 +91,7 @@ Public Class FrmGestionCompras
         frmDias.Dias = 0
         frmDias.Descripcion = ""
         frmDias.ShowDialog()
+        frmDias.Dispose()
     End Sub
 
     Private Sub dgv_Info_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_Info.CellClick
@@ -111,29 +112,33 @@ Public Class FrmGestionCompras
                     Dim frmAgrupados As New FrmArticulosAgrupados
                     frmAgrupados.SKU = SKU
                     frmAgrupados.ShowDialog()
+                    frmAgrupados.Dispose()
                 Case 13
                     Dim frmSuministro As New FrmForzarSuministro
                     frmSuministro.Descripcion = descripcionArticulo
                     frmSuministro.Suministro = suministro
                     frmSuministro.SKU = SKU
                     frmSuministro.ShowDialog()
+                    frmSuministro.Dispose()
                 Case 25
                     Dim frmDias As New FrmDiasTransitoMod2
                     frmDias.opcMod = 1
                     frmDias.SKU = SKU
-                    ' The LT cell must hold a whole number here, because CInt throws on an empty
-                    ' or non-numeric value.
-                    frmDias.Dias = CInt(dias)
+                    ' An empty or non-numeric LT cell is passed as 0, because CInt throws on such
+                    ' a value.
+                    frmDias.Dias = If(IsNumeric(dias), CInt(dias), 0)
                     frmDias.Descripcion = descripcionArticulo
                     frmDias.ShowDialog()
+                    frmDias.Dispose()
                 Case 27
                     Dim frmDias As New FrmDiasTransitoMod2
                     frmDias.opcMod = 3
                     frmDias.SKU = SKU
                     ' The same numeric rule applies to the REV EXTRA cell.
-                    frmDias.Dias = CInt(diasMod3)
+                    frmDias.Dias = If(IsNumeric(diasMod3), CInt(diasMod3), 0)
                     frmDias.Descripcion = descripcionArticulo
                     frmDias.ShowDialog()
+                    frmDias.Dispose()
             End Select
 
         End If
