@@ -15,6 +15,7 @@ L0:     MsgBox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Erro
     End Sub
 
     Private Sub frmKardex_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        BtnCancelar = False
         FormateaGrid()
         pubRellenarCboEmpresas(Me.Cbo_Id_Empresa, True)
 
@@ -120,12 +121,14 @@ L0:     MsgBox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Erro
             TxtEstatus.Text = ""
             TxtDepto.Text = ""
             TxtDivision.Text = ""
+            txtFamilia.Text = ""
             txtNombreArticulo.Text = ""
             DatosReader.Close() : Datos = Nothing : DatosReader = Nothing
             Exit Function
         End If
         Exit Function
 L0:     TraeDatosArticulo = False
+        If Not DatosReader Is Nothing AndAlso Not DatosReader.IsClosed Then DatosReader.Close()
         MsgBox(Err.Description, vbOKOnly + vbCritical, "Error ( TraeDatosArticulo )")
     End Function
     Private Sub CmdSalir_MouseEnter(sender As Object, e As EventArgs) Handles CmdSalir.MouseEnter
@@ -182,13 +185,14 @@ L0:     TraeDatosArticulo = False
             Dim row = GridKardex.Rows(e.RowIndex)
             ' These column names must match the columns returned by Prov.KardexTransito. A missing
             ' name makes Columns() return Nothing and the lookup fails.
-            Dim articulos As New FrmArticulosEnFactruas With {
+            Using articulos As New FrmArticulosEnFactruas With {
                 .CodigoArticulo = row.Cells(GridKardex.Columns("Articulo").Index).Value.ToString(),
                 .Pedido = row.Cells(GridKardex.Columns("Pedido").Index).Value.ToString(),
                 .Rastreo = row.Cells(GridKardex.Columns("Id Rastreo").Index).Value.ToString(),
                 .NombreArticulo = row.Cells(GridKardex.Columns("Nombre articulo").Index).Value.ToString()
             }
-            articulos.ShowDialog()
+                articulos.ShowDialog()
+            End Using
         End If
 
     End Sub
