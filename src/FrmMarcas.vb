@@ -135,10 +135,13 @@ L0:
             Cmd_Datos = Nothing
             ' The title shows how many rows matched the Id.
             Me.Text = My.Application.Info.ProductName + " (" + CStr(Contador) + ")" + " Marcas Encontradas "
+        Else
+            Rs_Datos.Close()
         End If
 
         Exit Function
 L0:
+        If Rs_Datos IsNot Nothing Then Rs_Datos.Close()
         Rs_Datos = Nothing
         Cmd_Datos = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error (RellenaGrid)")
@@ -277,6 +280,7 @@ L0:
 
         Exit Sub
 L0:
+        If Rs_Datos IsNot Nothing Then Rs_Datos.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
@@ -313,10 +317,11 @@ L0:
         ' New brands are always stored with Estatus 1.
         Sql = Sql & "1,"
         ' Fum takes the client clock with date and time.
-        Sql = Sql & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
+        Sql = Sql & "@Fum, "
         Sql = Sql & "" & Trim(Glb_Id_Usuario) & ") "
         Cmd = New SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Marca", TxtTipoMaquinaria.Text)
+        Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.ExecuteNonQuery()
         Cmd = Nothing
         Return True
@@ -327,10 +332,11 @@ L0:
     End Function
 
     ''' <summary>
-    ''' Has no error handler, so any database error is raised to cmdAceptar_Click. The name is
+    ''' On error it shows a message and returns False. The name is
     ''' trimmed before saving, and Fum gets the date only.
     ''' </summary>
     Private Function Modificar(Id As Integer) As Boolean
+        On Error GoTo L0
         Dim Sql As String
         Sql = ""
         Sql = Sql & "Update Marcas  "
@@ -342,16 +348,20 @@ L0:
         Sql = Sql & " Ver_Vehiculos   =" & IIf(chkVehiculos.Checked, 1, 0) & ","
         Sql = Sql & " Ver_EqComputo   =" & IIf(chkEqComputo.Checked, 1, 0) & ","
         Sql = Sql & " Ver_Mobiliario  =" & IIf(chkMobiliario.Checked, 1, 0) & ","
-        Sql = Sql & " Fum          = '" & Format(Date.Today, "yyyy/MM/dd") & "',"
+        Sql = Sql & " Fum          = @Fum,"
         Sql = Sql & " Id_usuario   = '" & Glb_Id_Usuario & "'                           "
         Sql = Sql & " Where Id_Marca = @Id_Marca"
 
         Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Marca", Trim(TxtTipoMaquinaria.Text))
         Cmd.Parameters.AddWithValue("@Id_Marca", Id)
+        Cmd.Parameters.AddWithValue("@Fum", Date.Today)
         Cmd.ExecuteNonQuery()
         Cmd = Nothing
         Return True
+L0:
+        Modificar = False
+        MsgBox(Err.Description, vbCritical, "Error ( Modificar Marca )")
     End Function
 
     Private Function EliminarMarca(Id As Integer) As Boolean
