@@ -99,9 +99,9 @@ Public Class FrmMaxMin
         ' Both day counts go to the server as text and are converted there, so non-numeric text
         ' fails the whole query and ends in the error box of the caller.
         ParametrosSql.Add(New SqlClient.SqlParameter("@DiasRecepcion", txtDiasRecepcion.Text))
-        ' Maximo multiplies daily sales by a fixed 30 and then adds the grace days as units. With
-        ' the numbers above and 15 grace days, it is 0.6667 * 30 + 15 = 35.
-        Sql += " ((((X.CANTIDAD/CASE WHEN X.MESES<=0 THEN 1 ELSE X.MESES END))/30)*30) + CONVERT(DECIMAL(18,4), @DiasGracia) AS Maximo, "
+        ' Maximo multiplies daily sales by the receiving days plus the grace days. With
+        ' the numbers above and 15 grace days, it is 0.6667 * (30 + 15) = 30.
+        Sql += " ((((X.CANTIDAD/CASE WHEN X.MESES<=0 THEN 1 ELSE X.MESES END))/30)*(CONVERT(DECIMAL(18,4), @DiasRecepcion) + CONVERT(DECIMAL(18,4), @DiasGracia))) AS Maximo, "
         ParametrosSql.Add(New SqlClient.SqlParameter("@DiasGracia", txtDiasGracia.Text))
         Sql += " (select COALESCE(SUM(PEDIDA),0)  from PedidosTallerdet d inner join PedidosTaller p on d.pedido=p.pedido   "
         Sql += " where tipo in('COTIZACION','ACOND','TALLER') AND P.estatus ='Captura' AND  d.Articulo=a.articulo  "
@@ -152,7 +152,7 @@ Public Class FrmMaxMin
         If Trim(CboEstatusConsulta.Text) <> "TODOS" And Trim(CboEstatusConsulta.Text).Length > 0 Then
             Sql += " And  A.Estatus = @Estatus"
             ParametrosSql.Add(New SqlClient.SqlParameter("@Estatus", Trim(CboEstatusConsulta.Text)))
-        Else
+        ElseIf Trim(CboEstatusConsulta.Text) <> "TODOS" Then
             Sql += " And A.Estatus ='ACTIVO' "
         End If
         If Len(Trim(txtFiltro.Text)) >= 1 Then
@@ -295,6 +295,7 @@ Public Class FrmMaxMin
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If RsSql IsNot Nothing AndAlso Not RsSql.IsClosed Then RsSql.Close()
         cmdsql = Nothing
         RsSql = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
@@ -324,7 +325,7 @@ L0:
                 ' The values are wrapped in single quotes so that Crystal reads them as string
                 ' literals.
                 Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields.Item("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields.Item("Filtro").Text = "'" & Trim("Reporte de Existencias Con Costos") & "'"
                 ChildForm.Text = "Reporte de Existencias Con Costos"
                 ChildForm.Visor.ReportSource = Reporte
@@ -368,6 +369,7 @@ L0:
         Exit Function
 L0:
         Me.Cursor = Cursors.Default
+        If RsSql IsNot Nothing AndAlso Not RsSql.IsClosed Then RsSql.Close()
         cmdsql = Nothing
         RsSql = Nothing
         GeneraReporteExistencias = False

@@ -194,9 +194,12 @@ Public Class ReportesTests
         f.CmbSucursal.Text = "MATRIZ"
         ' The division combo has no TODOS here: the seeded articles are in division D90.
         Ctl(Of ComboBox)(f, "CboDivisionConsulta").SelectedValue = "D90"
+        f.txtDiasGracia.Text = "30"
         Clic(f, "CmdRefrescar")
         Dim fila = Enumerable.Range(0, f.Grid.Rows.Count).First(Function(i) Celda(f.Grid, i, "ColArticulo") = "900001")
         Assert.Equal(5D, CDec(Celda(f.Grid, fila, "ColVentas")))
+        ' Maximo is the daily sale (5 / 12 / 30) times 30 receiving days plus 30 grace days.
+        Assert.Equal(0.83D, CDec(Celda(f.Grid, fila, "ColMax")))
         f.Close()
     End Sub
 
