@@ -117,16 +117,16 @@ Partial Public Class FrmPedidosServicioTaller
 
 
     Private Sub ActivaControles(ByVal Opcion As String)
-        CmbEmpresa.Enabled = False
-        CmbSucursalAlmacen.Enabled = False
-        TxtCliente1.Enabled = False
-        TxtIdCliente1.Enabled = False
-        TxtServicioTaller.Enabled = False
-        TxtId_Maquinaria1.Enabled = False
-        TxtMarca1.Enabled = False
-        TxtModelo1.Enabled = False
-        TxtTipoMaquinaria1.Enabled = False
-        TxtSerie1.Enabled = False
+        CmbEmpresa.Enabled = True
+        CmbSucursalAlmacen.Enabled = True
+        TxtCliente1.Enabled = True
+        TxtIdCliente1.Enabled = True
+        TxtServicioTaller.Enabled = True
+        TxtId_Maquinaria1.Enabled = True
+        TxtMarca1.Enabled = True
+        TxtModelo1.Enabled = True
+        TxtTipoMaquinaria1.Enabled = True
+        TxtSerie1.Enabled = True
     End Sub
 
     Private Sub DesActivaControles()
