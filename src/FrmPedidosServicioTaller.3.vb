@@ -81,8 +81,8 @@ Partial Public Class FrmPedidosServicioTaller
             cmd.Parameters.AddWithValue("@Recibida", CDec(nRecibida))
             cmd.Parameters.AddWithValue("@Pendiente", CDec(nPendiente))
             cmd.Parameters.AddWithValue("@Devuelta", CDec(nDevuelta))
-            ' Fum is sent as text in 24-hour yyyy/MM/dd HH:mm:ss form.
-            cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
+            ' Fum is sent as a date and time value.
+            cmd.Parameters.AddWithValue("@Fum", Date.Now)
             cmd.Parameters.AddWithValue("@Usuario", Trim(Glb_Usuario))
             cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
             cmd.Parameters.AddWithValue("@Articulo", If(row.Cells("ColArticulo").Value, ""))
@@ -279,7 +279,7 @@ inf:
                  Trim(rs.Item("Concepto")),
                  Trim(rs.Item("Mecanico")),
                  Trim(rs.Item("Solicita")),
-                 Format(rs.Item("fum"), "dd/MM/yyyy hh:mm:ss"),
+                 Format(rs.Item("fum"), "dd/MM/yyyy HH:mm:ss"),
                  Trim(rs.Item("Id_Usuario")))
 
                 ' TotalArti holds the sum of Cantidad, TotalCant of TotalCosto and TotalCost of
@@ -366,6 +366,7 @@ inf:
         cmd = Nothing
         Exit Sub
 inff:
+        If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
         rs = Nothing
         cmd = Nothing
         Me.Cursor = Cursors.Default
