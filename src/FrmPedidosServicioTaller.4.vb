@@ -173,10 +173,11 @@ Partial Public Class FrmPedidosServicioTaller
         ' The totals row is always added, so an order with no lines shows a row of zeros.
         GridArti.Rows.Add("", "", "", "", "",
                           TotalPedida,
+                          "", "",
                           TotalRecibida,
                           TotalPendiente,
                           TotalDevuelta,
-                          "", "", "", "", "", "", "",
+                          "", "", "", "", "",
                           FormatNumber(TotalCosto, 2),
                           FormatNumber(TotalPrecioVenta, 2))
         ' This assumes the totals row just added is the last row in the grid.
@@ -275,7 +276,7 @@ OcurrioError:
         Actualiza()
     End Sub
     Private Sub Actualiza()
-        If GridPedidos.Rows.Count < 1 Then
+        If GridPedidos.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbInformation, "Celda Invalida")
             Exit Sub
         End If

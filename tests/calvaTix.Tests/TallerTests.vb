@@ -20,6 +20,9 @@ Public Class TallerTests
     Public Sub UnPedidoDeTallerSeConsultaSeEntregaSeActualizaSeDesactualizaYSeImprime()
         Dim f = Pedidos()
         Programa.Clic(f, "CmdConsultar")
+        ' The totals row sums each quantity under its own column.
+        Dim Totales = f.GridArti.Rows(f.GridArti.Rows.Count - 1)
+        Assert.Equal(CDec(Programa.Valor("SELECT SUM(Pendiente) FROM PedidosTallerDet WHERE Pedido = 'PT-1'")), CDec(Totales.Cells("ColPendiente").Value))
         ' The delivered quantities are typed in the lines' grid, as a user edits the cells.
         For Each r In f.GridArti.Rows.Cast(Of DataGridViewRow).Where(Function(x) CStr(x.Cells("ColArticulo").Value) <> "").ToList
             r.Cells("ColRecibida").Value = 2
