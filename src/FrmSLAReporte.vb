@@ -107,8 +107,9 @@ Public Class FrmSLAReporte
     End Sub
 
     Private Sub BtnBuscaClienteConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscaClienteConsulta.Click
-        Dim frmCli As New frmSelCliente
-        frmCli.ShowDialog()
+        Using frmCli As New frmSelCliente
+            frmCli.ShowDialog()
+        End Using
         ' Both customer boxes are read-only, so only this dialog and Button1 change the customer
         ' filter.
         txtCiiId.Text = Glb_IdCliente
