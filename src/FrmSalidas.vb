@@ -62,7 +62,7 @@ Public Class FrmSalidas
     ''' </summary>
     Private Sub Reset()
 
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFecha.Value = Date.Today
         TxtConcepto.Text = ""
         Me.CmbTipoMovimiento.Text = ""
         Me.TxtTotArticulos.Text = 0
@@ -291,7 +291,7 @@ Public Class FrmSalidas
                       FormatNumber(Reader.Item("ImpIva"), 2),
                       FormatNumber(Reader.Item("Descuento"), 2),
                       FormatNumber(Reader.Item("Importe"), 2),
-                       Format(Reader.Item("Fum"), "dd/MM/yyyy hh:mm:ss"), Trim(CStr(Reader.Item("id_Usuario"))))
+                       Format(Reader.Item("Fum"), "dd/MM/yyyy HH:mm:ss"), Trim(CStr(Reader.Item("id_Usuario"))))
 
                 ' Row colour by status, compared without surrounding spaces and in upper case. A
                 ' status outside these four keeps the default style.
@@ -353,6 +353,7 @@ L0:
         Cursor = Cursors.Default
         Cmd = Nothing
 
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         Reader = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
 
@@ -442,9 +443,11 @@ L0:
         Sql = Sql & " inner join  operacionesinv O on M.tipo=O.Tipo and M.id_empresa=O.id_Empresa and M.id_sucursal=O.id_sucursal "
         Sql = Sql & " Where "
         Sql = Sql & " M.movimiento = @Movimiento   "
+        Sql = Sql & " And M.Id_Empresa = @Id_Empresa "
 
         Dim Cmd As New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
+        Cmd.Parameters.AddWithValue("@Id_Empresa", NetVariables.Glb_Id_Empresa.Trim)
         Dim Reader As SqlClient.SqlDataReader = Cmd.ExecuteReader()
         Dim cnt As Integer = 0
 
@@ -494,6 +497,7 @@ L0:
 L0:
         Cmd = Nothing
 
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         Reader = Nothing
         TraerDatosMovimientoInv = False
         MsgBox(Err.Description, vbOKOnly, "Error ( TraerDatosMovimientoInv )")
@@ -765,9 +769,9 @@ L0:
 
                 ' Each value is wrapped in single quotes, since the formula text must be a Crystal
                 ' string literal.
-                Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-                Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Trim(NetVariables.Glb_CiudadEdoPaisEmpresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Trim(NetVariables.Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(NetVariables.Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Replace(Trim(NetVariables.Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("RFCEmpresa").Text = "'" & Trim(NetVariables.Glb_Rfc_Empresa) & "'"
                 Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(NetVariables.Glb_TelefonoEmpresa) & "'"
 
@@ -787,8 +791,8 @@ L0:
                         Reporte.DataDefinition.FormulaFields("FolioMovto").Text = "'" & Trim(CStr(Reader.Item("FolioAlmacen"))) & "'"
                         Reporte.DataDefinition.FormulaFields("FechaMovto").Text = "'" & Format(Reader.Item("Fecha"), "dd/MM/yyyy") & "'"
                         Reporte.DataDefinition.FormulaFields("Estatus").Text = "'" & Trim(CStr(Reader.Item("Estatus"))) & "'"
-                        Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Trim(CStr(Reader.Item("Comentarios"))) & "'"
-                        Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Trim(CStr(Reader.Item("Concepto"))) & "'"
+                        Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Replace(Trim(CStr(Reader.Item("Comentarios"))), "'", "''") & "'"
+                        Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Replace(Trim(CStr(Reader.Item("Concepto"))), "'", "''") & "'"
                         Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Trim(CStr(Reader.Item("id_Usuario"))) & "'"
                         Reporte.DataDefinition.FormulaFields("Sucursal").Text = "'" & Trim(CStr(Reader.Item("id_sucursal"))) & "'"
 
@@ -880,6 +884,7 @@ L0:
 L0:
         Cmd = Nothing
 
+        If Reader IsNot Nothing AndAlso Not Reader.IsClosed Then Reader.Close()
         Reader = Nothing
 
         GeneraReporteMovtoAlmacen.Rows.Clear()
@@ -892,7 +897,7 @@ L0:
 
         ' Skipped while Load is still filling the combos (iOpcCbos = 0).
         If iOpcCbos = 1 Then
-            Call CargaTipoMovimientosAlmacen(CmbTipoMovimiento, MdiPrincipal.CboEmpresas.Text, CboSucursalConsulta.Text, "S", False, "SI")
+            Call CargaTipoMovimientosAlmacen(CmbTipoMovimiento, MdiPrincipal.CboEmpresas.Text, cboSucursal.Text, "S", False, "SI")
 
         End If
 
