@@ -56,6 +56,12 @@ Public Class FrmSeguimiento_Pedidos
         Dim fechaFin As Date = dtp_Fin.Value
         Dim fechaFinCompleta As New Date(fechaFin.Year, fechaFin.Month, fechaFin.Day, 23, 59, 59)
 
+        Dim proveedor As Integer = 0
+        If Not String.IsNullOrWhiteSpace(txtProveedorConsulta.Text) AndAlso Not Integer.TryParse(txtProveedorConsulta.Text, proveedor) Then
+            MessageBox.Show("Proveedor no válido.")
+            Exit Sub
+        End If
+
         ' A blank tracking or article box is sent as "0" and a blank supplier as 0.
         Dim spParams = New Dictionary(Of String, Object) From {
             {"nameProcedure", "Prov.RastreoPedidos"},
@@ -67,7 +73,7 @@ Public Class FrmSeguimiento_Pedidos
             {"@Estatus", cmbEstatus.Text},
             {"@FechaInicio", fechaInicioCompleta},
             {"@FechaFin", fechaFinCompleta},
-            {"@Proveedor", If(String.IsNullOrWhiteSpace(txtProveedorConsulta.Text), 0, CInt(txtProveedorConsulta.Text))},
+            {"@Proveedor", proveedor},
             {"@Empresa", Glb_Id_Empresa},
             {"@iError", 0},
             {"@msg", ""}
@@ -138,7 +144,7 @@ Public Class FrmSeguimiento_Pedidos
             Dim fechaFinalD, fechaInicialD As Date
             Dim kpiInic, kpiEstim As Integer
             If fechaRecepcion = "-" Then fechaFinal = fechaLEstimada
-            If fechaLEstimada <> "-" Then
+            If fechaFinal <> "-" Then
                 ' The order, reception and estimate cells must read exactly "yyyy-MM-dd", and "-"
                 ' means no date; any other text makes ParseExact throw here.
                 fechaInicialD = DateTime.ParseExact(fechaPedido, "yyyy-MM-dd", Nothing)
@@ -219,6 +225,7 @@ Public Class FrmSeguimiento_Pedidos
         On Error Resume Next
 
         frmSelProveedor.ShowDialog()
+        txtNomProveedorConsulta.Clear()
         txtProveedorConsulta.Text = Glb_Proveedor
         txtNomProveedorConsulta.Text = TraeProveedor(Trim(txtProveedorConsulta.Text), "", "PROVEEDOR")
 

@@ -409,6 +409,12 @@ Public Class ReportesTests
         Clic(s, "CmdRefrescar")
         Dim p = Ctl(Of DataGridView)(s, "dgv_TPedidos")
         Assert.Equal({"TRK-001", "TRK-002"}, Enumerable.Range(0, p.Rows.Count).Select(Function(i) Convert.ToString(p.Rows(i).Cells(0).Value)))
+        ' Received with no estimated arrival: the bar runs the 5 days from order to reception.
+        Programa.Valor("UPDATE Pedidos SET FechaEstimada = NULL WHERE Rastreo = 'TRK-001'")
+        Clic(s, "CmdRefrescar")
+        Invoca(s, "dgv_TPedidos_CellClick", p, New DataGridViewCellEventArgs(0, 0))
+        Programa.Valor("UPDATE Pedidos SET FechaEstimada = '2024-01-08' WHERE Rastreo = 'TRK-001'")
+        Assert.Equal(5, Ctl(Of ProgressBar)(s, "pgbar_llegada").Value)
         s.Close()
     End Sub
 
