@@ -85,6 +85,7 @@ Public Class FrmSelArtSinInv
         Dim rs As SqlClient.SqlDataReader
 
         rs = cmd.ExecuteReader
+        Try
 
         If rs.HasRows Then
             Me.Cursor = Cursors.WaitCursor
@@ -105,6 +106,9 @@ Public Class FrmSelArtSinInv
                 i = i + 1
             Loop
         End If
+        Finally
+            rs.Close()
+        End Try
 
         Barra.Value = 100
 
@@ -169,7 +173,13 @@ Public Class FrmSelArtSinInv
         If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving between cells, by mouse or keyboard, keeps Glb_Articulo on the current row, so
         ' Enter and double-click accept that row.
-        Grid_CellContentClick(sender, e)
+        If e.RowIndex < 0 Then
+            Glb_Articulo = ""
+            Glb_NombreArticulo = ""
+        Else
+            Glb_Articulo = Grid.Rows(e.RowIndex).Cells("ColArticulo").Value
+            Glb_NombreArticulo = Grid.Rows(e.RowIndex).Cells("ColNombre").Value
+        End If
     End Sub
     Private Sub Grid_KeyDown(sender As Object, e As KeyEventArgs) Handles Grid.KeyDown
         If e.KeyCode = Keys.Enter And Grid.Focused Then
