@@ -15,7 +15,7 @@ Public Class FrmTraspasaSaldos
 
         ' The list holds only 1990–2030, so a year outside that range selects nothing.
         Msk_Ejercicio_Ant.Text = Year(Today)
-        Msk_Ejercicio_Ant.Text = Year(Today)
+        Msk_Ejercicio_Sig.Text = Year(Today) + 1
 
     End Sub
 
