@@ -51,8 +51,8 @@ Partial Public Class FrmTraspasos
         DpFechaIni.Format = DateTimePickerFormat.Custom
         DpFechaFin.Format = DateTimePickerFormat.Custom
 
-        DpFechaIni.CustomFormat = "dd/MM/yyyy hh:mm:ss:mmm"
-        DpFechaFin.CustomFormat = "dd/MM/yyyy hh:mm:ss:mmm"
+        DpFechaIni.CustomFormat = "dd/MM/yyyy HH:mm:ss"
+        DpFechaFin.CustomFormat = "dd/MM/yyyy HH:mm:ss"
 
         pubRellenarCboSucursalesTrapasos(cboSucursalDesConsultaE, Glb_Id_Empresa, Glb_GrupoUsuario, 1, True, "")
         pubRellenarCboSucursalesTrapasos(CboSucursalOriConsultaE, Glb_Id_Empresa, Glb_GrupoUsuario, 2, False, "")
@@ -144,8 +144,8 @@ Partial Public Class FrmTraspasos
             If cboSucursalDesConsultaE.SelectedValue <> 0 Then Sql = Sql + " And SOL.Id_sucursal1   = '" + Replace(Trim(cboSucursalDesConsultaE.Text), "'", "''") + "'"
         End If
 
-        ' BETWEEN includes both bounds.
-        Sql = Sql + " And SOL.Fecha BETWEEN '" & Pub_FechayHora_Str(DpFechaIni.Value, 1) & "' AND '" & Pub_FechayHora_Str(DpFechaFin.Value, 2) & "' "
+        ' From midnight of the start day up to, not including, midnight after the end day.
+        Sql = Sql + " And SOL.Fecha >= '" & Pub_FechayHora_Str(DpFechaIni.Value, 1) & "' AND SOL.Fecha < '" & Pub_FechayHora_Str(DpFechaFin.Value.AddDays(1), 1) & "' "
 
         If UCase(Trim(CboEstatusConsulta.Text)) <> "TODOS" And UCase(Trim(CboEstatusConsulta.Text)) <> "TODAS" Then
             Sql = Sql + " And SOL.Estatus = '" + Replace(Trim(CboEstatusConsulta.Text), "'", "''") + "'"
