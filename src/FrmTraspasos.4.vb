@@ -76,9 +76,9 @@ Partial Public Class FrmTraspasos
                 While Dr.Read()
                     ' The array is positional: its order must match the grid's column order, with
                     ' one element per column. FormatNumber with 2 decimals turns 1234.5 into
-                    ' "1,234.50", with grouping taken from the current culture. "hh" is the
-                    ' 12-hour clock, so 14:05:09 shows as "02:05:09".
-                    Grid.Rows.Add({Trim((Dr.Item("Movimiento"))), Trim((Dr.Item("TipoMovimiento"))), Trim((Dr.Item("FolioAlmacen"))), Trim((Dr.Item("SucDestino"))), Trim((Dr.Item("SucOrigen"))), Trim((Dr.Item("Estatus"))), Trim((Dr.Item("TraEnv"))), Trim((Dr.Item("TraRec"))), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Format(Dr.Item("FechaEnvio"), "dd/MM/yyyy"), Format(Dr.Item("FechaRecepcion"), "dd/MM/yyyy"), Trim((Dr.Item("Comentarios"))), Trim((Dr.Item("Renglones"))), Trim((Dr.Item("CantArt"))), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss"), Trim(Dr.Item("id_Usuario"))})
+                    ' "1,234.50", with grouping taken from the current culture. "HH" is the
+                    ' 24-hour clock, so 14:05:09 shows as "14:05:09".
+                    Grid.Rows.Add({Trim((Dr.Item("Movimiento"))), Trim((Dr.Item("TipoMovimiento"))), Trim((Dr.Item("FolioAlmacen"))), Trim((Dr.Item("SucDestino"))), Trim((Dr.Item("SucOrigen"))), Trim((Dr.Item("Estatus"))), Trim((Dr.Item("TraEnv"))), Trim((Dr.Item("TraRec"))), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Format(Dr.Item("FechaEnvio"), "dd/MM/yyyy"), Format(Dr.Item("FechaRecepcion"), "dd/MM/yyyy"), Trim((Dr.Item("Comentarios"))), Trim((Dr.Item("Renglones"))), Trim((Dr.Item("CantArt"))), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss"), Trim(Dr.Item("id_Usuario"))})
                     ' Status is compared after trimming and upper-casing. A status not listed here
                     ' keeps the grid's default colours. Every style line below addresses the row
                     ' as Rows.Count - 1. That assumes Rows.Add put the new row last, which holds
@@ -185,8 +185,8 @@ Partial Public Class FrmTraspasos
                     ' The empty string keeps a column slot free, so XML_Traslado lands in the
                     ' column after it. CFDI_Traslado and XML_Traslado go through ToString, so a
                     ' DBNull there becomes an empty string instead of raising an error.
-                    GridEnviados.Rows.Add({Trim(Dr.Item("SucOrigen")), Trim(Dr.Item("Movimiento")), Trim(Dr.Item("TipoMovimiento")), Trim(Dr.Item("FolioAlmacen")), Trim(Dr.Item("SucDestino")), Trim(Dr.Item("Movimiento1")), Trim(Dr.Item("TipoMovimiento1")), Trim(Dr.Item("FolioAlmacen1")), Trim(Dr.Item("Estatus")), Trim(Dr.Item("Poliza")), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Trim(Dr.Item("Concepto")), Trim(Dr.Item("Renglones")), Trim(Dr.Item("CantArt")), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss"), Trim(Dr.Item("id_Usuario")), Trim(Dr.Item("Entrada_Salida")), Trim(Dr.Item("CFDI_Traslado").ToString), "", Trim(Dr.Item("XML_Traslado").ToString)})
-                    If Trim(Dr.Item("CFDI_Traslado")) <> "" Then
+                    GridEnviados.Rows.Add({Trim(Dr.Item("SucOrigen")), Trim(Dr.Item("Movimiento")), Trim(Dr.Item("TipoMovimiento")), Trim(Dr.Item("FolioAlmacen")), Trim(Dr.Item("SucDestino")), Trim(Dr.Item("Movimiento1")), Trim(Dr.Item("TipoMovimiento1")), Trim(Dr.Item("FolioAlmacen1")), Trim(Dr.Item("Estatus")), Trim(Dr.Item("Poliza")), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Trim(Dr.Item("Concepto")), Trim(Dr.Item("Renglones")), Trim(Dr.Item("CantArt")), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss"), Trim(Dr.Item("id_Usuario")), Trim(Dr.Item("Entrada_Salida")), Trim(Dr.Item("CFDI_Traslado").ToString), "", Trim(Dr.Item("XML_Traslado").ToString)})
+                    If Trim(Dr.Item("CFDI_Traslado").ToString) <> "" Then
                         Xx = Trim(Dr.Item("CFDI_Traslado").ToString)
                     End If
                     ' This tab's statuses are CAPTURA, ACTUALIZAD and CANCELADO. Any other value,
@@ -344,7 +344,7 @@ Partial Public Class FrmTraspasos
                 While Dr.Read()
                     ' The row takes the "ES" column, but the colouring below reads
                     ' "Entrada_Salida". The result set must return both, as well as "X".
-                    GridRecibidos.Rows.Add({Trim(Dr.Item("SucOrigen")), Trim(Dr.Item("Movimiento")), Trim(Dr.Item("TipoMovimiento")), Trim(Dr.Item("FolioAlmacen")), Trim(Dr.Item("SucDestino")), Trim(Dr.Item("Movimiento1")), Trim(Dr.Item("TipoMovimiento1")), Trim(Dr.Item("FolioAlmacen1")), Trim(Dr.Item("Estatus")), Trim(Dr.Item("Poliza")), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Trim(Dr.Item("Concepto")), Trim(Dr.Item("Renglones")), Trim(Dr.Item("CantArt")), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss"), Trim(Dr.Item("id_Usuario")), Trim(Dr.Item("ES"))})
+                    GridRecibidos.Rows.Add({Trim(Dr.Item("SucOrigen")), Trim(Dr.Item("Movimiento")), Trim(Dr.Item("TipoMovimiento")), Trim(Dr.Item("FolioAlmacen")), Trim(Dr.Item("SucDestino")), Trim(Dr.Item("Movimiento1")), Trim(Dr.Item("TipoMovimiento1")), Trim(Dr.Item("FolioAlmacen1")), Trim(Dr.Item("Estatus")), Trim(Dr.Item("Poliza")), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Trim(Dr.Item("Concepto")), Trim(Dr.Item("Renglones")), Trim(Dr.Item("CantArt")), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss"), Trim(Dr.Item("id_Usuario")), Trim(Dr.Item("ES"))})
                     If Trim(Dr.Item("Estatus")).ToString.ToUpper = "CAPTURA" Then
                         GridRecibidos.Rows(GridRecibidos.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                         GridRecibidos.Rows(GridRecibidos.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.DarkGoldenrod
@@ -473,6 +473,7 @@ Partial Public Class FrmTraspasos
 ' title. Rows added before the error are left in the grid.
 Falla:
         Me.Cursor = Cursors.Default
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, vbOKOnly + vbInformation, "Error ( RellenaGrid )")
         Exit Sub
