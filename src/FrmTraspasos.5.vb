@@ -43,6 +43,10 @@ Partial Public Class FrmTraspasos
     End Sub
 
     Private Sub cmdModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdModificar.Click
+        If Grid.Rows.Count < 1 OrElse Grid.CurrentCell Is Nothing Then
+            MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
+            Exit Sub
+        End If
         glb_iAccionTraspasos = 2
         MovimientoInv = Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("ColMovimiento").Value.ToString()
         sOrigen = Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("ColSucursalori").Value.ToString()
@@ -144,10 +148,12 @@ Err_Eliminar:
         sSucursal = Me.Grid.Rows.Item(Me.Grid.CurrentCell.RowIndex).Cells("ColSucursalOri").Value.ToString
         sTipo = Grid.Rows(iRenglon).Cells("ColTipoMovimiento").Value
         EstatusMovimientoInv = DameValorMovtoAlmacen(Glb_Id_Empresa, sSucursal, sMovto, "Estatus")
-        ' Submission goes ahead only when the status is exactly "CAPTURA", with no trimming or
-        ' case change.
-        If EstatusMovimientoInv = "CAPTURA" Then
+        ' Submission goes ahead only when the status is "CAPTURA", compared trimmed and
+        ' upper-cased.
+        If UCase(Trim(EstatusMovimientoInv)) = "CAPTURA" Then
             Solicitar(sTipo, sMovto, sSucursal)
+        Else
+            MsgBox("El Movimiento no cuenta con un estatus CAPTURA", MsgBoxStyle.Exclamation, "Estatus Incorrecto")
         End If
     End Sub
 
@@ -223,9 +229,9 @@ Err_Eliminar:
             DatosEmpresa(Glb_Id_Empresa)
             ' Crystal formula text must be a string literal, so each value is wrapped in single
             ' quotes.
-            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Trim(Glb_CiudadEdoPaisEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
             Reporte.DataDefinition.FormulaFields("RFCEmpresa").Text = "'" & Trim(Glb_Rfc_Empresa) & "'"
             Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(Glb_TelefonoEmpresa) & "'"
             Dim sSQL_Cab As String
@@ -234,6 +240,7 @@ Err_Eliminar:
             sSQL_Cab = EstableceSqlReporteMovtosAlmacen(Trim(sMovto), sTipo)
             paSQLCab = New SqlCommand(sSQL_Cab, Glb_cnnServer())
             drSQLCab = paSQLCab.ExecuteReader()
+            Try
             If drSQLCab.HasRows Then
                 Do While drSQLCab.Read()
                     ' If the header query returns several rows, each pass overwrites the fields,
@@ -259,15 +266,17 @@ Err_Eliminar:
                     Reporte.DataDefinition.FormulaFields("FolioMovto").Text = "'" & Trim(drSQLCab("FolioAlmacen")) & "'"
                     Reporte.DataDefinition.FormulaFields("FechaMovto").Text = "'" & Format(drSQLCab("Fecha"), "dd/MM/yyyy") & "'"
                     Reporte.DataDefinition.FormulaFields("Estatus").Text = "'" & Trim(drSQLCab("Estatus")) & "'"
-                    Reporte.DataDefinition.FormulaFields("DoctoOrigen").Text = "'" & Trim(drSQLCab("DoctoRef")) & "'"
-                    Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Trim(drSQLCab("FolioDoctoRef")) & "'"
-                    Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Trim(drSQLCab("FechaDoctoOrigen")) & "'"
-                    Reporte.DataDefinition.FormulaFields("Comentarios").Text = "'" & Trim(drSQLCab("Comentarios")) & "'"
-                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Trim(drSQLCab("Concepto")) & "'"
+                    Reporte.DataDefinition.FormulaFields("DoctoOrigen").Text = "'" & Replace(Trim(drSQLCab("DoctoRef")), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Replace(Trim(drSQLCab("FolioDoctoRef")), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Replace(Trim(drSQLCab("FechaDoctoOrigen")), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("Comentarios").Text = "'" & Replace(Trim(drSQLCab("Comentarios")), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Replace(Trim(drSQLCab("Concepto")), "'", "''") & "'"
                     Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Trim(drSQLCab("id_Usuario")) & "'"
                 Loop
             End If
-            drSQLCab.Close()
+            Finally
+                drSQLCab.Close()
+            End Try
             paSQLCab = Nothing
             drSQLCab = Nothing
             DtMovtoAlmacen = GeneraReporteMovtoAlmacen(Glb_Id_Empresa, Trim(sMovto))
@@ -325,6 +334,7 @@ Err_Eliminar:
 ' On failure the table is emptied and still returned, so the caller always gets a table to bind,
 ' even if it is empty.
 Err_GeneraReporte:
+        If drSQL IsNot Nothing Then drSQL.Close()
         paSQL = Nothing
         drSQL = Nothing
         dtComandoReporte.Rows.Clear()
@@ -371,7 +381,7 @@ Err_GeneraReporte:
             Exit Sub
         End If
         If GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLEPOLIZA" Or
-            GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLCPOLIZA" Then
+            GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLECPOLIZA" Then
             Dim StrPoliza As String
             If GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLEPOLIZA" Then
                 StrPoliza = Trim(GridEnviados.Rows.Item(Me.GridEnviados.CurrentCell.RowIndex).Cells("ColEPoliza").Value.ToString)

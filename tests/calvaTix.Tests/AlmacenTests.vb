@@ -204,6 +204,17 @@ Public Class AlmacenTests
         r.Close() : f.Close()
     End Sub
 
+    ''' <summary>Modificar with the request list empty asks for a row instead of failing.</summary>
+    <Fact>
+    Public Sub ModificarConLaListaDeSolicitudesVaciaPideUnRenglon()
+        Dim f = Abre("Traspasos entre Almacenes")
+        CType(C(f, "txtMovimientoConsulta"), TextBox).Text = "NO-EXISTE"
+        Clic(f, "cmdRefrescar")
+        Responde() : Clic(f, "cmdModificar")
+        Assert.Contains(Mensajes, Function(m) m.StartsWith("Selecciona Una Celda"))
+        f.Close()
+    End Sub
+
     ''' <summary>
     ''' The all-branch form: a request of 4 ALM-001 from MATRIZ to TIENDA (a customers' branch, which
     ''' the other transfer form does not list) requested, accepted, sent (posted: the stock leaves MATRIZ)
