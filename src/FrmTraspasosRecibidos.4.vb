@@ -55,7 +55,7 @@ Partial Public Class FrmTraspasosRecibidos
                                                            FormatNumber(Reader.Item("SubTotal"), 2),
                                                            FormatNumber(Reader.Item("ImpIva"), 2),
                                                            FormatNumber(Reader.Item("Importe"), 2),
-                                                           Format(Reader.Item("Fum"), "dd/MM/yyyy hh:mm:ss"),
+                                                           Format(Reader.Item("Fum"), "dd/MM/yyyy HH:mm:ss"),
                                           LTrim(RTrim(CStr(Reader.Item("id_Usuario")))),
                                           LTrim(RTrim(CStr(Reader.Item("Entrada_Salida")))))
 
@@ -186,6 +186,7 @@ Partial Public Class FrmTraspasosRecibidos
 Err_Renamed:
         Me.Cursor = Cursors.Default
         Cmd = Nothing
+        If Reader IsNot Nothing Then Reader.Close()
         Reader = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub
