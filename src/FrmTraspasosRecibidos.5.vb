@@ -52,11 +52,13 @@ Partial Public Class FrmTraspasosRecibidos
         sSQL = sSQL & " left join movtosinvent M1 on M1.movimiento=M.movimiento1 "
         sSQL = sSQL & " Where "
         sSQL = sSQL & " M.movimiento = @Movimiento   "
+        sSQL = sSQL & " And M.Id_Empresa = @Id_Empresa "
 
 
         Dim comando As SqlCommand
         comando = New SqlCommand(sSQL, Glb_cnnServer)
         comando.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
+        comando.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
 
         Dim lector As SqlDataReader = comando.ExecuteReader()
 
@@ -158,6 +160,7 @@ Partial Public Class FrmTraspasosRecibidos
 
 ErrorTraerDatos:
 
+        If lector IsNot Nothing AndAlso Not lector.IsClosed Then lector.Close()
         comando = Nothing
         lector = Nothing
         TraerDatosMovimientoInv = False
@@ -294,6 +297,7 @@ ErrorTraerDatos:
 
 ErrorLlenarGrid:
         Me.Cursor = Cursors.Default
+        If lector IsNot Nothing AndAlso Not lector.IsClosed Then lector.Close()
         comando = Nothing
         lector = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridDetalle )")
