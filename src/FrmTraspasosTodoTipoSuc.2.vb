@@ -57,8 +57,8 @@ Partial Public Class FrmTraspasosTodoTipoSuc
         iOpcCbos = 0
         DpFechaIni.Format = DateTimePickerFormat.Custom
         DpFechaFin.Format = DateTimePickerFormat.Custom
-        DpFechaIni.CustomFormat = "dd/MM/yyyy hh:mm:ss:mmm"
-        DpFechaFin.CustomFormat = "dd/MM/yyyy hh:mm:ss:mmm"
+        DpFechaIni.CustomFormat = "dd/MM/yyyy HH:mm:ss"
+        DpFechaFin.CustomFormat = "dd/MM/yyyy HH:mm:ss"
         Conexiones.pubRellenarCboSucursalesTodas(cboSucursalDesConsultaE, "")
         Conexiones.pubRellenarCboSucursalesTodas(CboSucursalOriConsultaE, "")
         ' Index 0 needs the status combo to already hold items, or this assignment throws.
@@ -144,7 +144,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
             End If
 
             Sql = Sql & " And SOL.Fecha >= '" & Conexiones.Pub_FechayHora_Str(DpFechaIni.Value, 1) & "'"
-        Sql = Sql & " And SOL.Fecha <= '" & Conexiones.Pub_FechayHora_Str(DpFechaFin.Value, 2) & "'"
+        Sql = Sql & " And SOL.Fecha < '" & Conexiones.Pub_FechayHora_Str(DpFechaFin.Value.AddDays(1), 1) & "'"
 
         If CboEstatusConsulta.Text.Trim().ToUpper() <> "TODOS" And CboEstatusConsulta.Text.Trim().ToUpper() <> "TODAS" Then Sql = Sql & " And SOL.Estatus = '" & CboEstatusConsulta.Text.Trim().Replace("'", "''") & "'"
 
