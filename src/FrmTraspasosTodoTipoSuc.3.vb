@@ -47,7 +47,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
                     ' order. Trim converts each value to a string, so a NULL in any trimmed column
                     ' raises an error and ends up in MError. FormatNumber gives two decimals with
                     ' the current culture's grouping, e.g. 1234.5 shows as "1,234.50" under en-US.
-                    Grid.Rows.Add(Trim(RTra!Movimiento), Trim(RTra!TipoMovimiento), Trim(RTra!FolioAlmacen), Trim(RTra!SucDestino), Trim(RTra!SucOrigen), Trim(RTra!Estatus), Trim(RTra!TraEnv), Trim(RTra!TraRec), Format(RTra!Fecha, "dd/MM/yyyy"), Format(RTra!FechaEnvio, "dd/MM/yyyy"), Format(RTra!FechaRecepcion, "dd/MM/yyyy"), Trim(RTra!Comentarios), Trim(RTra!Renglones), Trim(RTra!CantArt), FormatNumber(RTra!SubTotal, 2), FormatNumber(RTra!ImpIva, 2), FormatNumber(RTra!Importe, 2), Format(RTra!Fum, "dd/MM/yyyy hh:mm:ss"), Trim(RTra!id_Usuario))
+                    Grid.Rows.Add(Trim(RTra!Movimiento), Trim(RTra!TipoMovimiento), Trim(RTra!FolioAlmacen), Trim(RTra!SucDestino), Trim(RTra!SucOrigen), Trim(RTra!Estatus), Trim(RTra!TraEnv), Trim(RTra!TraRec), Format(RTra!Fecha, "dd/MM/yyyy"), Format(RTra!FechaEnvio, "dd/MM/yyyy"), Format(RTra!FechaRecepcion, "dd/MM/yyyy"), Trim(RTra!Comentarios), Trim(RTra!Renglones), Trim(RTra!CantArt), FormatNumber(RTra!SubTotal, 2), FormatNumber(RTra!ImpIva, 2), FormatNumber(RTra!Importe, 2), Format(RTra!Fum, "dd/MM/yyyy HH:mm:ss"), Trim(RTra!id_Usuario))
 
 
                     ' The status match ignores case and surrounding spaces. A status not listed
@@ -122,7 +122,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
                     End If
                 Loop
             End If
-            ' The reader is closed here only on the normal path. MError just drops the reference.
+            ' The reader is closed here on the normal path. MError closes it after a failure.
             RTra.Close()
             RTra = Nothing
 
@@ -143,7 +143,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
                 Do While RTra.Read()
                     ' The last column comes from Entrada_Salida, which is also the field the
                     ' colouring below reads.
-                    GridEnviados.Rows.Add(Trim(RTra!SucOrigen), Trim(RTra!Movimiento), Trim(RTra!TipoMovimiento), Trim(RTra!FolioAlmacen), Trim(RTra!SucDestino), Trim(RTra!Movimiento1), Trim(RTra!TipoMovimiento1), Trim(RTra!FolioAlmacen1), Trim(RTra!Estatus), Trim(RTra!Poliza), Format(RTra!Fecha, "dd/MM/yyyy"), Trim(RTra!Concepto), Trim(RTra!Renglones), Trim(RTra!CantArt), FormatNumber(RTra!SubTotal, 2), FormatNumber(RTra!ImpIva, 2), FormatNumber(RTra!Importe, 2), Format(RTra!Fum, "dd/MM/yyyy hh:mm:ss"), Trim(RTra!id_Usuario), Trim(RTra!Entrada_Salida))
+                    GridEnviados.Rows.Add(Trim(RTra!SucOrigen), Trim(RTra!Movimiento), Trim(RTra!TipoMovimiento), Trim(RTra!FolioAlmacen), Trim(RTra!SucDestino), Trim(RTra!Movimiento1), Trim(RTra!TipoMovimiento1), Trim(RTra!FolioAlmacen1), Trim(RTra!Estatus), Trim(RTra!Poliza), Format(RTra!Fecha, "dd/MM/yyyy"), Trim(RTra!Concepto), Trim(RTra!Renglones), Trim(RTra!CantArt), FormatNumber(RTra!SubTotal, 2), FormatNumber(RTra!ImpIva, 2), FormatNumber(RTra!Importe, 2), Format(RTra!Fum, "dd/MM/yyyy HH:mm:ss"), Trim(RTra!id_Usuario), Trim(RTra!Entrada_Salida))
 
                     ' In CAPTURA, ACTUALIZAD and CANCELADO, the Entrada_Salida value picks which
                     ' side gets coloured. TS colours the origin columns and TE colours the
@@ -263,7 +263,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
                     End If
                 Loop
             End If
-            ' Closed here only on the normal path.
+            ' Closed here on the normal path.
             RTra.Close()
             RTra = Nothing
 
@@ -281,7 +281,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
                     ' The last column shows ES, but the colouring below reads Entrada_Salida. The
                     ' result must carry both fields, or the read raises an error and goes to
                     ' MError.
-                    GridRecibidos.Rows.Add(Trim(RTra!SucOrigen), Trim(RTra!Movimiento), Trim(RTra!TipoMovimiento), Trim(RTra!FolioAlmacen), Trim(RTra!SucDestino), Trim(RTra!Movimiento1), Trim(RTra!TipoMovimiento1), Trim(RTra!FolioAlmacen1), Trim(RTra!Estatus), Trim(RTra!Poliza), Format(RTra!Fecha, "dd/MM/yyyy"), Trim(RTra!Concepto), Trim(RTra!Renglones), Trim(RTra!CantArt), FormatNumber(RTra!SubTotal, 2), FormatNumber(RTra!ImpIva, 2), FormatNumber(RTra!Importe, 2), Format(RTra!Fum, "dd/MM/yyyy hh:mm:ss"), Trim(RTra!id_Usuario), Trim(RTra!ES))
+                    GridRecibidos.Rows.Add(Trim(RTra!SucOrigen), Trim(RTra!Movimiento), Trim(RTra!TipoMovimiento), Trim(RTra!FolioAlmacen), Trim(RTra!SucDestino), Trim(RTra!Movimiento1), Trim(RTra!TipoMovimiento1), Trim(RTra!FolioAlmacen1), Trim(RTra!Estatus), Trim(RTra!Poliza), Format(RTra!Fecha, "dd/MM/yyyy"), Trim(RTra!Concepto), Trim(RTra!Renglones), Trim(RTra!CantArt), FormatNumber(RTra!SubTotal, 2), FormatNumber(RTra!ImpIva, 2), FormatNumber(RTra!Importe, 2), Format(RTra!Fum, "dd/MM/yyyy HH:mm:ss"), Trim(RTra!id_Usuario), Trim(RTra!ES))
 
                     If Trim(RTra!Estatus).ToString.ToUpper = "CAPTURA" Then
                         GridRecibidos.Rows(GridRecibidos.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
@@ -394,6 +394,7 @@ Partial Public Class FrmTraspasosTodoTipoSuc
 ' name. The grid keeps the rows added before the failure.
 MError:
         Me.Cursor = Cursors.Default
+        If Not RTra Is Nothing Then RTra.Close()
         RTra = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub
