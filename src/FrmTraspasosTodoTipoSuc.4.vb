@@ -33,6 +33,11 @@ Partial Public Class FrmTraspasosTodoTipoSuc
 
     Private Sub cmdModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdModificar.Click
 
+        If Grid.Rows.Count < 1 Then
+            MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbInformation, "Celda Invalida")
+            Exit Sub
+        End If
+
         glb_iAccionTraspasos = 2
         MovimientoInv = Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColMovimiento").Value.ToString
 
@@ -162,7 +167,10 @@ Err_Renamed:
         EstatusMovimientoInv = DameValorMovtoAlmacen(Glb_Id_Empresa, sSucursal, sMovimiento, "Estatus")
 
         'Valida Estatus del Movimiento
-        If EstatusMovimientoInv <> "CAPTURA" Then Exit Sub
+        If UCase(Trim(EstatusMovimientoInv)) <> "CAPTURA" Then
+            MsgBox("El Movimiento no cuenta con un estatus CAPTURA", MsgBoxStyle.Exclamation, "Estatus Incorrecto")
+            Exit Sub
+        End If
 
         Solicitar(sTipoMovtoInv, sMovimiento, sSucursal)
 
@@ -264,9 +272,9 @@ Err_Renamed:
 
             ' Each value is wrapped in single quotes so Crystal reads it as a string literal
             ' rather than as formula code.
-            Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields.Item("CiudadEdoPaisEmpresa").Text = "'" & Trim(Glb_CiudadEdoPaisEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields.Item("DireccionEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+            Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields.Item("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields.Item("DireccionEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
             Reporte.DataDefinition.FormulaFields.Item("RFCEmpresa").Text = "'" & Trim(Glb_Rfc_Empresa) & "'"
             Reporte.DataDefinition.FormulaFields.Item("TelefonoEmpresa").Text = "'" & Trim(Glb_TelefonoEmpresa) & "'"
 
@@ -274,6 +282,7 @@ Err_Renamed:
             ' The shared connection can only have one open reader. This one must be closed before
             ' GeneraReporteMovtoAlmacen opens its own reader on the same connection.
             Dim lector As SqlClient.SqlDataReader = New SqlClient.SqlCommand(sql, Glb_cnnServer).ExecuteReader
+            Try
             If lector.HasRows Then
                 ' The header formulas are written again for each row, so with several rows the
                 ' last row's values are the ones printed.
@@ -287,8 +296,8 @@ Err_Renamed:
                     Reporte.DataDefinition.FormulaFields.Item("DoctoOrigen").Text = "'" & Trim(lector("DoctoRef")) & "'"
                     Reporte.DataDefinition.FormulaFields.Item("FolioDoctoOrigen").Text = "'" & Trim(lector("FolioDoctoRef")) & "'"
                     Reporte.DataDefinition.FormulaFields.Item("FechaDoctoOrigen").Text = "'" & Trim(lector("FechaDoctoOrigen")) & "'"
-                    Reporte.DataDefinition.FormulaFields.Item("Comentarios").Text = "'" & Trim(lector("Comentarios")) & "'"
-                    Reporte.DataDefinition.FormulaFields.Item("ConceptoMovto").Text = "'" & Trim(lector("Concepto")) & "'"
+                    Reporte.DataDefinition.FormulaFields.Item("Comentarios").Text = "'" & Replace(Trim(lector("Comentarios")), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields.Item("ConceptoMovto").Text = "'" & Replace(Trim(lector("Concepto")), "'", "''") & "'"
                     Reporte.DataDefinition.FormulaFields.Item("id_Usuario").Text = "'" & Trim(lector("id_Usuario")) & "'"
 
                     ' SOLTRA and TRAENV print origin first and destination second. Any other type
@@ -318,6 +327,9 @@ Err_Renamed:
                 End While
 
             End If
+            Finally
+                lector.Close()
+            End Try
 
             ' Closing here, before the detail query below, is required because both queries run on
             ' Glb_cnnServer.
@@ -397,6 +409,7 @@ Err_Renamed:
 ' The error path returns an emptied table, not Nothing, so the caller still has a table to pass to
 ' SetDataSource.
 Err_Renamed:
+        If lector IsNot Nothing Then lector.Close()
         lector = Nothing
         DtMovtoAlmacen.Rows.Clear()
 
@@ -455,7 +468,7 @@ Err_Renamed:
         If iRow < 0 Then Exit Sub
 
         ' Same voucher lookup as the requests grid, using the sent-tab column names.
-        If GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLEPOLIZA" Or GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLCPOLIZA" Then
+        If GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLEPOLIZA" Or GridEnviados.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLECPOLIZA" Then
 
             Dim sPoliza As String
 
