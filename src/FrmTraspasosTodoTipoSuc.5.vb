@@ -5,7 +5,7 @@ Partial Class FrmTraspasosTodoTipoSuc
 		Dim Renglon As Integer
 		Renglon = e.RowIndex
 		If Renglon >= 0 Then
-			If (GridRecibidos.Columns(e.ColumnIndex).Name.ToUpper().Trim() = "COLRPOLIZA" Or GridRecibidos.Columns(e.ColumnIndex).Name.ToUpper().Trim() = "COLCPOLIZA") Then
+			If (GridRecibidos.Columns(e.ColumnIndex).Name.ToUpper().Trim() = "COLRPOLIZA" Or GridRecibidos.Columns(e.ColumnIndex).Name.ToUpper().Trim() = "COLRCPOLIZA") Then
 				Dim sPoliza As String
 
 				If GridRecibidos.Columns(e.ColumnIndex).Name.ToUpper().Trim() = "COLRPOLIZA" Then
