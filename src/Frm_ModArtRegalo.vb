@@ -18,6 +18,7 @@ Public Class Frm_ModArtRegalo
         txtArticulo.Text = Articulo
         TxtNomArticulo.Text = NomArticulo
         Consulta()
+        If String.IsNullOrEmpty(txtCantidad.Text) Then Return
         ' Runs after Consulta, so the loaded delivered value is set while the designer limit still
         ' applies; delivery is then capped at the invoice quantity.
         NupEntregado.Maximum = CInt(txtCantidad.Text)
