@@ -152,12 +152,17 @@ Public Class Medida
     End Property
 
     ''' <summary>
-    ''' Throws if the argument is not a Medida. Any two measures with the same Renglon compare equal
+    ''' Returns False for Nothing and throws if the argument is of another type. Any two measures with the same Renglon compare equal
     ''' whatever their other values.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
+        If obj Is Nothing Then Return False
         Dim medida As Medida = CType(obj, Medida)
         Return medida.Renglon.Equals(_renglon)
+    End Function
+
+    Public Overrides Function GetHashCode() As Integer
+        Return _renglon.GetHashCode()
     End Function
 End Class
 End Namespace
