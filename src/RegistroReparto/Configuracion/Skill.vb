@@ -92,12 +92,19 @@ Public Class Skill
     End Property
 
     ''' <summary>
-    ''' The argument is cast to Skill, so comparing against any other type throws. List(Of
+    ''' Comparing against Nothing or any other type returns False. List(Of
     ''' Skill).Contains and Remove match on this Renglon comparison.
     ''' </summary>
     Public Overrides Function Equals(ByVal obj As Object) As Boolean
-        Dim skill As Skill = CType(obj, Skill)
+        Dim skill As Skill = TryCast(obj, Skill)
+        If skill Is Nothing Then
+            Return False
+        End If
         Return skill.Renglon.Equals(_renglon)
+    End Function
+
+    Public Overrides Function GetHashCode() As Integer
+        Return _renglon.GetHashCode()
     End Function
 
 End Class
