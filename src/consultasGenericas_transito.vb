@@ -31,12 +31,21 @@ Public Class consultasGenericas_transito
         Dim Dr As SqlDataReader = cmd.ExecuteReader()
         Dim dt As New DataTable
         dt.Load(Dr)
+        Dr.Close()
+        For Each param In paramKeys
+            If cmd.Parameters.Contains(param) AndAlso cmd.Parameters(param).Direction = ParameterDirection.Output Then
+                params(param) = cmd.Parameters(param).Value
+            End If
+        Next
+        cmd.Dispose()
         cmd = Nothing
         Return dt
 
 ' Any error shows the message and the function returns Nothing, so callers must check for it.
 errHandler:
         MsgBox("Error en la consulta (GetConsultaSP). " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Application.ProductName)
+        If Dr IsNot Nothing Then Dr.Close()
+        If cmd IsNot Nothing Then cmd.Dispose()
 
     End Function
     ''' <summary>
