@@ -215,7 +215,7 @@ Public Class frmAbcCartaPorte
       Dim Cfdi4 As New CFDI_x4
       str_Mensaje = Cfdi4.SellarXML(sFileLlave, sPassLlave, sFileCer, oXMLCartaPorte, "")
       If str_Mensaje <> "" Then
-        MsgBox(Err.Description, vbOKOnly, str_Mensaje)
+        MsgBox(str_Mensaje, MsgBoxStyle.Exclamation, "Error (Timbrar documento)")
         Exit Sub
       End If
       ' XDocument.ToString leaves out the XML declaration, so it is added back before the sealed
@@ -263,8 +263,10 @@ Public Class frmAbcCartaPorte
 
     If dlgGuardar.ShowDialog() = DialogResult.OK Then
       archivoGuardar = dlgGuardar.FileName
+      dlgGuardar.Dispose()
       Return IO.Path.GetFullPath(archivoGuardar)
     End If
+    dlgGuardar.Dispose()
     Return String.Empty
   End Function
   ''' <summary>
@@ -283,7 +285,7 @@ Public Class frmAbcCartaPorte
       Exit Sub
     End If
 
-    Dim cpTimbre As String = dgvCartasPorte.SelectedRows(0).Cells("ColTimbre").Value
+    Dim cpTimbre As String = dgvCartasPorte.SelectedRows(0).Cells("ColTimbre").Value.ToString()
 
     If String.IsNullOrWhiteSpace(cpTimbre) Then
       MsgBox("El documento seleccionado no está timbrado", MsgBoxStyle.OkOnly, "Error ( Genera PDF )")
@@ -303,8 +305,9 @@ Public Class frmAbcCartaPorte
     Dim frmReporte As New FrmReporte
     NombreReporteCrystal = "CFDI_CCartaPorte_20.rpt"
 
-    ' The report is loaded again on every call into the shared document. The table names must
-    ' match those defined in CFDI_CCartaPorte_20.rpt.
+    ' A new report document is loaded on every call, so earlier viewers keep their own. The table
+    ' names must match those defined in CFDI_CCartaPorte_20.rpt.
+    _reporte = New CrystalDecisions.CrystalReports.Engine.ReportDocument
     _reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
     _reporte.Database.Tables("dtDatosComplementoTraslado").SetDataSource(datosComplCartaPorte)
     _reporte.Database.Tables("dtMercancia").SetDataSource(tablaMercancia)
