@@ -155,6 +155,7 @@ L0:
             Me.Text = " (" & i & ") Departamentos Encontrados "
             Exit Function
         End If
+        Dr.Close()
         Exit Function
 L0:
         Dr = Nothing
@@ -188,7 +189,7 @@ L0:
     End Sub
 
     Private Sub cmdModificar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdModificar.Click
-        If Me.Grid.Rows.Count <= 0 Then
+        If Me.Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -230,7 +231,7 @@ L0:
     End Sub
 
     Private Sub cmdEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdEliminar.Click
-        If Me.Grid.Rows.Count < 1 Then
+        If Me.Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -381,12 +382,13 @@ L0:
         Sql = Sql & " Values     (  "
         Sql = Sql & " @Depto,         "
         Sql = Sql & " @Nombre,   "
-        Sql = Sql & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
+        Sql = Sql & " @Fum, "
         Sql = Sql & " @IdUsuario) "
         Cmd = New SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Depto", Trim(TxtDepto.Text))
         Cmd.Parameters.AddWithValue("@Nombre", Trim(TxtDescripcion.Text))
         Cmd.Parameters.AddWithValue("@IdUsuario", Trim(Glb_Usuario))
+        Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.ExecuteNonQuery()
         Cmd = Nothing
         ' Return sits before L0 so the handler runs only after an error, reporting it and
@@ -405,13 +407,14 @@ L0:
         Dim Cmd As SqlCommand
         Sql = Sql & " Update alm.Departamentos Set "
         Sql = Sql & " Nombre        = @Nombre,  "
-        Sql = Sql & " Fum           = '" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "',    "
+        Sql = Sql & " Fum           = @Fum,    "
         Sql = Sql & " IdUsUario    = @IdUsuario            "
         Sql = Sql & " Where Depto   = @Depto"
         Cmd = New SqlCommand(Sql, Glb_cnnServer)
         Cmd.Parameters.AddWithValue("@Nombre", Trim(TxtDescripcion.Text))
         Cmd.Parameters.AddWithValue("@IdUsuario", Trim(Glb_Usuario))
         Cmd.Parameters.AddWithValue("@Depto", Trim(TxtDepto.Text))
+        Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.ExecuteNonQuery()
         Cmd = Nothing
         Return True
@@ -450,6 +453,10 @@ L0:
             Exit Sub
         End If
         If AccionDeptosArticulos = 1 Then
+            If Len(Trim(TxtDepto.Text)) <= 0 Then
+                MsgBox("El Campo Depto es Obligatorio, Verifica la informacion ", MsgBoxStyle.Information, " Departamento Incorrecto")
+                Exit Sub
+            End If
             ' A new code is refused when ExisteDeptos reports one or more matches, before any
             ' insert is tried.
             If ExisteDeptos(Trim(TxtDepto.Text)) >= 1 Then
