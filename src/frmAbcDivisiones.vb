@@ -95,10 +95,12 @@ L0:
 
     Private Sub ActivaControles()
         TxtDescripcion.Enabled = True
+        TxtDivision.Enabled = False
     End Sub
 
     Private Sub DesActivaControles()
         TxtDescripcion.Enabled = False
+        TxtDivision.Enabled = False
     End Sub
 
     Private Sub Activar(Opcion As Integer)
@@ -157,6 +159,7 @@ L0:
         Return Resultado
 
 L0:
+        If Dr2 IsNot Nothing Then Dr2.Close()
         Dr2 = Nothing
         Cmd2 = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
@@ -190,7 +193,7 @@ L0:
 
     Private Sub cmdModificar_Click(sender As System.Object, e As System.EventArgs) Handles CmdModificar.Click
 
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbOKOnly + vbInformation, "Celda Invalida")
             Exit Sub
         End If
@@ -237,7 +240,7 @@ L0:
 
     Private Sub cmdEliminar_Click(sender As System.Object, e As System.EventArgs) Handles CmdEliminar.Click
 
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbOKOnly + vbInformation, "Celda Invalida")
             Exit Sub
         End If
@@ -314,6 +317,7 @@ L0:
         Exit Sub
 
 L0:
+        If Dr2 IsNot Nothing Then Dr2.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
 
@@ -344,14 +348,15 @@ L0:
         Sql = Sql & " Values     (  "
         Sql = Sql & "@Division,      "
         Sql = Sql & "@Nombre,   "
-        ' The timestamp comes from the client clock as a literal, not from the server's getdate().
-        Sql = Sql & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
+        ' The timestamp comes from the client clock, not from the server's getdate().
+        Sql = Sql & "@Fum, "
         Sql = Sql & "@IdUsuario) "
 
         Dim cmd As New SqlCommand(Sql, Glb_cnnServer())
         cmd.Parameters.AddWithValue("@Division", Trim$(Me.TxtDivision.Text))
         cmd.Parameters.AddWithValue("@Nombre", Trim(Me.TxtDescripcion.Text))
         cmd.Parameters.AddWithValue("@IdUsuario", Trim(Glb_Usuario))
+        cmd.Parameters.AddWithValue("@Fum", Date.Now)
         cmd.ExecuteNonQuery()
         cmd = Nothing
 
@@ -373,7 +378,7 @@ L0:
         Sql = Sql & " Update alm.Divisiones Set "
         Sql = Sql & " Nombre    = @Nombre,"
         ' Fum and IdUsuario are overwritten on every modify, so they record the last change.
-        Sql = Sql & " Fum       = '" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "',"
+        Sql = Sql & " Fum       = @Fum,"
         Sql = Sql & " IdUsuario     = @IdUsuario"
         Sql = Sql & " Where Division = @Division"
 
@@ -381,6 +386,7 @@ L0:
         cmd.Parameters.AddWithValue("@Nombre", Trim(Me.TxtDescripcion.Text))
         cmd.Parameters.AddWithValue("@IdUsuario", Trim(Glb_Usuario))
         cmd.Parameters.AddWithValue("@Division", Trim(Me.TxtDivision.Text))
+        cmd.Parameters.AddWithValue("@Fum", Date.Now)
         cmd.ExecuteNonQuery()
         cmd = Nothing
 
@@ -392,11 +398,12 @@ L0:
     End Function
 
     Private Function EliminarDivision(sDivision As String) As Boolean
+        Dim TR As SqlTransaction = Nothing
         Try
 
             Me.Cursor = Cursors.Default
 
-            Dim TR As SqlTransaction = Glb_cnnServer.BeginTransaction
+            TR = Glb_cnnServer.BeginTransaction
             Dim Sssql As String = ""
             Sssql = Sssql & " Delete alm.Divisiones                 "
             Sssql = Sssql & " Where Division= @Division "
@@ -414,6 +421,10 @@ L0:
             Return (True)
         Catch ex As Exception
             MsgBox(Err.Description, vbOKOnly, "Error ( EliminarDivision )")
+            If TR IsNot Nothing Then
+                If TR.Connection IsNot Nothing Then TR.Rollback()
+                TR.Dispose()
+            End If
             Return (False)
         End Try
     End Function
