@@ -105,7 +105,7 @@ L0:
         CmbDivision.Enabled = False
         TxtFamilia.Enabled = False
         TxtDescripcion.Enabled = False
-        BtnBusca_cClave.Enabled = True
+        BtnBusca_cClave.Enabled = False
     End Sub
     Private Sub Activar(ByVal Opcion As Integer)
         Select Case Opcion
@@ -163,10 +163,13 @@ L0:
             cmdConsulta = Nothing
             ' The title shows how many rows matched the family key.
             Me.Text = My.Application.Info.ProductName & " (" & Existe & ") Familias Encontradas "
+        Else
+            dtrDatos.Close()
         End If
         TraerDatos = Hay
         Exit Function
 L0:
+        If dtrDatos IsNot Nothing AndAlso Not dtrDatos.IsClosed Then dtrDatos.Close()
         dtrDatos = Nothing
         cmdConsulta = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
@@ -201,7 +204,7 @@ L0:
     End Sub
 
     Private Sub cmdModificar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdModificar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
         Else
             AccionFamilias = 2
@@ -248,7 +251,7 @@ L0:
         End If
     End Sub
     Private Sub cmdEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEliminar.Click
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
         Else
             AccionFamilias = 4
@@ -371,6 +374,7 @@ L0:
         Me.Text = " (" & Existe & ") Familias Encontradas "
         Exit Sub
 L0:
+        If dtrDatos IsNot Nothing AndAlso Not dtrDatos.IsClosed Then dtrDatos.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub
@@ -400,9 +404,8 @@ L0:
         Sql = Sql & "@Familia,          "
         Sql = Sql & "@Nombre,       "
         Sql = Sql & "@ClaveProdServ,       "
-        ' Fum comes from the client machine's clock and is inlined as text, not passed as a
-        ' parameter.
-        Sql = Sql & "'" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "', "
+        ' Fum comes from the client machine's clock.
+        Sql = Sql & "@Fum, "
         Sql = Sql & "@IdUsuario) "
         CmdInsert = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         CmdInsert.Parameters.AddWithValue("@Division", Trim(CmbDivision.SelectedValue))
@@ -411,6 +414,7 @@ L0:
         CmdInsert.Parameters.AddWithValue("@Nombre", Trim(TxtDescripcion.Text))
         CmdInsert.Parameters.AddWithValue("@ClaveProdServ", Trim(Txtc_ClaveProdServ.Text))
         CmdInsert.Parameters.AddWithValue("@IdUsuario", Trim(Glb_Usuario))
+        CmdInsert.Parameters.AddWithValue("@Fum", Date.Now)
         CmdInsert.ExecuteNonQuery()
         CmdInsert = Nothing
         InsertaFamilia = True
@@ -427,7 +431,7 @@ L0:
         Sql = ""
         Sql = Sql & " Update alm.Familias Set "
         Sql = Sql & " Nombre        = @Nombre,       "
-        Sql = Sql & " Fum           = '" & Format(Date.Now, "yyyy/MM/dd HH:mm:ss") & "',     "
+        Sql = Sql & " Fum           = @Fum,     "
         Sql = Sql & " c_ClaveProdServ = @ClaveProdServ,     "
         Sql = Sql & " IdUsuario    = @IdUsuario        "
         ' The update is matched on Familia alone, using the full stored key shown in TxtFamilia.
@@ -438,6 +442,7 @@ L0:
         cmdUpdate.Parameters.AddWithValue("@ClaveProdServ", Trim(Txtc_ClaveProdServ.Text))
         cmdUpdate.Parameters.AddWithValue("@IdUsuario", Trim(Glb_Usuario))
         cmdUpdate.Parameters.AddWithValue("@Familia", Trim(TxtFamilia.Text))
+        cmdUpdate.Parameters.AddWithValue("@Fum", Date.Now)
         cmdUpdate.ExecuteNonQuery()
         cmdUpdate = Nothing
         ModificaFamilia = True
@@ -677,7 +682,7 @@ L0:
         cmdConsulta = Nothing
         Exit Function
 L0:
-
+        If dtrDatos IsNot Nothing AndAlso Not dtrDatos.IsClosed Then dtrDatos.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( GeneraReporteFamilias )")
     End Function
