@@ -196,6 +196,7 @@ L0:
                     MsgBox("El Registro  Ha Sido Dado De Alta Correctamente", MsgBoxStyle.Information, "")
                     Call CmdCancela_Click(sender, e)
                 Else
+                    MsgBox(Mensaje(1), MsgBoxStyle.Information, "")
                     Exit Sub
                 End If
             Case 2
@@ -221,6 +222,7 @@ L0:
         cmd = New SqlClient.SqlCommand(sSql, Glb_cnnServer)
         Call AgregaParametros(cmd)
         dr = cmd.ExecuteReader()
+        Try
         sTab = ""
         iRow = 0
         Me.Cursor = Cursors.WaitCursor
@@ -253,10 +255,14 @@ L0:
         End If
         ' The title shows how many rows were loaded.
         Me.Text = My.Application.Info.ProductName & " ( " & iRow & " Combos Encontrados)"
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
+        Finally
         Me.Cursor = Cursors.Default
         ' The reader must be closed before another command runs on the shared connection, unless
         ' that connection allows multiple active result sets.
         dr.Close()
+        End Try
         cmd = Nothing
         dr = Nothing
     End Sub
@@ -341,6 +347,7 @@ L0:
         Exit Function
 L0:
         cmd = Nothing
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         TraerDatosServicio = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (TraerDatosServicio)")
