@@ -225,7 +225,7 @@ Public Class frmActividadesUsuario
                 ' The values must follow the designer column order of GridActividades, 15 columns
                 ' from IdAct to Fum. Inserting a column in the designer shifts every value after
                 ' it.
-                Me.GridActividades.Rows.Add(Trim(Rs("Id_Actividad")), Trim(Texto), Trim(Comentar), Trim(Rs("Com")), Trim(Rs("CL")), Trim(Rs("CNL")), Trim(Rs("PrioridadActividad")), Format(Rs("FechaActividad"), "dd/MM/yyyy"), Trim(Rs("DescripcionActividad")), Trim(Rs("Estatus")), Trim(Rs("ChecarVence")), Format(Rs("FechaVenceActividad"), "dd/MM/yyyy"), Trim(Solicitante), Trim(Asignado), Format(Rs("fum"), "dd/MM/yyyy hh:mm:ss"))
+                Me.GridActividades.Rows.Add(Trim(Rs("Id_Actividad")), Trim(Texto), Trim(Comentar), Trim(Rs("Com")), Trim(Rs("CL")), Trim(Rs("CNL")), Trim(Rs("PrioridadActividad")), Format(Rs("FechaActividad"), "dd/MM/yyyy"), Trim(Rs("DescripcionActividad")), Trim(Rs("Estatus")), Trim(Rs("ChecarVence")), Format(Rs("FechaVenceActividad"), "dd/MM/yyyy"), Trim(Solicitante), Trim(Asignado), Format(Rs("fum"), "dd/MM/yyyy HH:mm:ss"))
                 '
                 Select Case Trim(UCase(Rs("Estatus")))
                     Case "CANCELADO"
@@ -245,9 +245,9 @@ Public Class frmActividadesUsuario
                 End Select
                 '
                 If Rs("CNL") >= 1 Then
-                    ' Index 6 is counted in designer order (IdAct = 0). Adding a column ahead of
+                    ' Index 5 is counted in designer order (IdAct = 0). Adding a column ahead of
                     ' it moves this highlight.
-                    Me.GridActividades.Rows(Me.GridActividades.Rows.Count - 1).Cells(6).Style.BackColor = Color.Violet
+                    Me.GridActividades.Rows(Me.GridActividades.Rows.Count - 1).Cells(5).Style.BackColor = Color.Violet
                 End If
                 '
                 Me.ContadorActividades += 1
@@ -261,6 +261,7 @@ Public Class frmActividadesUsuario
         Exit Sub
         '
 Falla_local:
+        If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
         Rs = Nothing
         ComandoSql = Nothing
         Me.Cursor = Cursors.Default
@@ -314,7 +315,7 @@ Falla_local:
                 End If
                 ' The values follow the designer column order of GridEncargos, which matches
                 ' GridActividades column for column.
-                Me.GridEncargos.Rows.Add(Trim(Rs("Id_Actividad")), Trim(Texto), Trim(Comentar), Trim(Rs("Com")), Trim(Rs("CL")), Trim(Rs("CNL")), Trim(Rs("PrioridadActividad")), Format(Rs("FechaActividad"), "dd/MM/yyyy"), Trim(Rs("DescripcionActividad")), Trim(Rs("Estatus")), Trim(Rs("ChecarVence")), Format(Rs("FechaVenceActividad"), "dd/MM/yyyy"), Trim(Solicitante), Trim(Asignado), Format(Rs("fum"), "dd/MM/yyyy hh:mm:ss"))
+                Me.GridEncargos.Rows.Add(Trim(Rs("Id_Actividad")), Trim(Texto), Trim(Comentar), Trim(Rs("Com")), Trim(Rs("CL")), Trim(Rs("CNL")), Trim(Rs("PrioridadActividad")), Format(Rs("FechaActividad"), "dd/MM/yyyy"), Trim(Rs("DescripcionActividad")), Trim(Rs("Estatus")), Trim(Rs("ChecarVence")), Format(Rs("FechaVenceActividad"), "dd/MM/yyyy"), Trim(Solicitante), Trim(Asignado), Format(Rs("fum"), "dd/MM/yyyy HH:mm:ss"))
                 '
                 Select Case Trim(UCase(Rs("Estatus")))
                     Case "CANCELADO"
@@ -334,7 +335,7 @@ Falla_local:
                 End Select
                 '
                 If Rs("CNL") >= 1 Then
-                    Me.GridEncargos.Rows(Me.GridEncargos.Rows.Count - 1).Cells(6).Style.BackColor = Color.Violet
+                    Me.GridEncargos.Rows(Me.GridEncargos.Rows.Count - 1).Cells(5).Style.BackColor = Color.Violet
                 End If
                 '
                 Me.ContadorEncargos += 1
@@ -352,6 +353,7 @@ Falla_local:
         Exit Sub
         '
 Falla_local:
+        If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
         Rs = Nothing
         ComandoSql = Nothing
         Me.Cursor = Cursors.Default
@@ -561,6 +563,7 @@ Falla_Local:
             FrmDetalle.Text = "Agregar Comentarios al Encargo Con Folio :" & Trim(idEnc)
             FrmDetalle.TxtIdActividad.Text = Trim(idEnc)
             FrmDetalle.ShowDialog()
+            FrmDetalle.Dispose()
             ' The counts are read again after the dialog closes, because comments added or read
             ' there change CT, CL and CNL.
             DameDetallesComentariosEncargosCRM(Trim(idEnc))
@@ -599,6 +602,7 @@ Falla_Local:
             FrmDetalle.Text = "Agregar Comentarios a la Actividad Con Folio :" & Trim(idAct)
             FrmDetalle.TxtIdActividad.Text = Trim(idAct)
             FrmDetalle.ShowDialog()
+            FrmDetalle.Dispose()
             DameDetallesComentariosActividadesCRM(Trim(idAct))
             Me.GridActividades.Rows.Item(Fila).Cells("ColComActividades").Value = If(CStr(ComActTot), "")
             Me.GridActividades.Rows.Item(Fila).Cells("ColComActividadesLeidos").Value = If(CStr(ComActLeidos), "")

@@ -39,6 +39,8 @@ Public Class CrmTests
         Dim f = Tablero()
         Dim fila = FilaDe(f.GridEncargos, "ColIdActEncargo", Id)
         Assert.Equal("1", CStr(f.GridEncargos.Rows(fila).Cells("ColComEncargosNL").Value))
+        ' The unread count is the highlighted cell.
+        Assert.Equal(Drawing.Color.Violet, f.GridEncargos.Rows(fila).Cells("ColComEncargosNL").Style.BackColor)
         Programa.Responde("OK")
         Programa.AlMostrar = Sub(d)
                                  Programa.AlMostrar = Nothing
