@@ -232,7 +232,7 @@ Partial Public Class frmArticulos
 
         If Trim(Me.CboEstatusConsulta.Text) <> "TODOS" And Trim(Me.CboEstatusConsulta.Text).Length > 0 Then
             EstableceSql = EstableceSql + " and  A.Estatus ='" & Replace(Trim(Me.CboEstatusConsulta.Text), "'", "''") & "'"
-        Else
+        ElseIf Trim(Me.CboEstatusConsulta.Text).Length = 0 Then
             EstableceSql = EstableceSql + " and A.Estatus ='ACTIVO' "
         End If
 
@@ -350,8 +350,7 @@ Partial Public Class frmArticulos
 
                 If Trim(Dr!Estatus) <> "ACTIVO" Then
                     Grid.Rows.Item(Grid.Rows.Count - 1).Cells(0).Style.BackColor = Color.LightPink
-                End If
-                If Trim(Dr!Inventariable) = 1 Then
+                ElseIf Trim(Dr!Inventariable) = 1 Then
                     Grid.Rows.Item(Grid.Rows.Count - 1).Cells(0).Style.BackColor = Color.Chartreuse
                 Else
                     Grid.Rows.Item(Grid.Rows.Count - 1).Cells(0).Style.BackColor = Color.PaleGoldenrod
@@ -403,6 +402,7 @@ Partial Public Class frmArticulos
 L0:
         Me.Cursor = Cursors.Default
         Cmd = Nothing
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
@@ -434,7 +434,7 @@ L0:
 
     Private Sub CmdModificar_Click(ByVal sender As System.Object, e As EventArgs) Handles cmdModificar.Click
 
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbInformation, "Celda Invalida")
             Exit Sub
         End If

@@ -146,6 +146,12 @@ Public Class ArticulosTests
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal({"Deseas Eliminar El Articulo ?"}, Programa.Mensajes)
         Assert.Equal("INACTIVO", CStr(Programa.Valor("SELECT Estatus FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
+
+        ' All statuses list it again, marked pink as inactive.
+        f.CboEstatusConsulta.Text = "TODOS"
+        Programa.Clic(f, "CmdRefrescar")
+        Elige(f.Grid, Codigo)
+        Assert.Equal(Drawing.Color.LightPink, f.Grid.CurrentRow.Cells(0).Style.BackColor)
         f.Close()
     End Sub
 
