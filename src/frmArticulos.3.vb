@@ -9,7 +9,7 @@ Partial Public Class frmArticulos
     Private Sub CmdEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEliminar.Click
 
         '------------------------------------------------------------------------------------------
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
         Else
             AccionArticulos = 4
@@ -80,6 +80,7 @@ Partial Public Class frmArticulos
         Dim Rs As SqlDataReader = Cmd.ExecuteReader
         Dim Datos As Boolean = False
         Dim x As Integer = 0
+        Try
         If Rs.HasRows Then
             Do While Rs.Read
 
@@ -114,7 +115,7 @@ Partial Public Class frmArticulos
                 txtGenerico1.Text = Trim(UCase(Rs!Generico1))
                 txtGenerico2.Text = Trim(UCase(Rs!Generico2))
                 '--------------------------------------------------------
-                If Rs!Imagen.ToString.Trim.Length > 0 Then
+                If DirectCast(Rs!Imagen, Byte()).Length > 0 Then
                     pictureBox1.Image = ByteArrayToImage(Rs!Imagen)
                     pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
                 End If
@@ -126,10 +127,12 @@ Partial Public Class frmArticulos
             Datos = True
 
         End If
+        Finally
         ' The reader is closed before returning because it runs on the shared connection. ADO.NET
         ' allows only one open reader per connection unless multiple active result sets are
         ' enabled, so later commands would fail.
         Rs.Close()
+        End Try
         Rs = Nothing
         Cmd = Nothing
         Return Datos
@@ -177,7 +180,7 @@ Partial Public Class frmArticulos
                 CmbFamilia.Focus()
                 Exit Sub
             End If
-            If Trim(CmbMarca.Text) <= "" Then
+            If Trim(CmbMarca.Text) <> "" Then
                 If ExisteMarca(Trim(CmbMarca.Text)) <= 0 Then
                     MsgBox("La Marca Especificada para el Articulo no Existe" & Chr(13) & "Si no Conoces la Marca del Articulo Puedes Omitirla.", MsgBoxStyle.Information, "Falta Marca de Articulo")
                     CmbMarca.SelectedIndex = -1
@@ -399,7 +402,7 @@ Partial Public Class frmArticulos
         cmd.Parameters.AddWithValue("@division", Trim(Me.CmbDivision.SelectedValue))
         cmd.Parameters.AddWithValue("@depto", Trim(Me.CmbDepartamento.SelectedValue))
         cmd.Parameters.AddWithValue("@Familia", Trim(Me.CmbFamilia.SelectedValue))
-        cmd.Parameters.AddWithValue("@marca", Me.CmbMarca.SelectedValue)
+        cmd.Parameters.AddWithValue("@marca", If(Me.CmbMarca.SelectedValue, 0))
         cmd.Parameters.AddWithValue("@Es_Kit", If(Me.chkEsKIT.Checked, 1, 0))
         cmd.Parameters.AddWithValue("@Inventariable", IIf(Me.chkEsInventariable.Checked = True, 1, 0))
         cmd.Parameters.AddWithValue("@unidadVta", Trim(Me.CmbUnidadVta.Text))
@@ -432,8 +435,8 @@ Partial Public Class frmArticulos
         Else
             cmd.Parameters.Add("@Imagen", SqlDbType.Image).Value = Img
         End If
-        ' The modification stamp is local time, sent as text in yyyy/MM/dd HH:mm:ss format.
-        cmd.Parameters.AddWithValue("@Fum", Format(Now, "yyyy/MM/dd HH:mm:ss"))
+        ' The modification stamp is local time.
+        cmd.Parameters.AddWithValue("@Fum", Now)
         cmd.Parameters.AddWithValue("@id_usuario", Glb_Usuario)
         cmd.ExecuteNonQuery()
         cmd = Nothing

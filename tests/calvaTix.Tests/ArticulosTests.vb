@@ -81,6 +81,28 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
+    Public Sub UnArticuloSinMarcaSeDaDeAlta()
+        ' The brand may be left out, as the form's own message says.
+        Dim f = Articulos()
+        Programa.Clic(f, "cmdNuevo")
+        Dim Codigo = f.TxtArticulo.Text
+        f.TxtNombreArticulo.Text = "EMPAQUE SIN MARCA"
+        f.CmbDivision.SelectedValue = "01"
+        f.CmbDepartamento.SelectedValue = "01"
+        Pierde(f, "CmbDepartamento")
+        f.CmbFamilia.SelectedValue = "01-01-01"
+        f.CmbMarca.SelectedIndex = -1
+        f.CmbUnidadVta.SelectedValue = "H87"
+        f.CmbUnidadCompra.Text = "PIEZA"
+        f.CmbUnidadBase.Text = "PIEZA"
+        f.txtPesoUVta.Text = "1"
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Equal(1, CInt(Programa.Valor("SELECT COUNT(*) FROM alm.Articulos WHERE Articulo = @p0 AND Marca = 0", Codigo)))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub DosArticulosRapidosSeRegistranYSeListan()
         ' The user makes a brand with Nueva Marca (No: no other), types the name, picks
         ' department, division and family, registers, answers Yes for another, then No.
