@@ -130,6 +130,7 @@ Partial Public Class frmArticulosSinInv
         Me.CmbFamilia.Enabled = False
         Me.BtnNuevaMarca.Enabled = False
         Me.CmbEstatus.Enabled = False
+        Me.BtnBuscaMaquinaria.Enabled = False
         Me.txtComentarios.Enabled = False
         Me.CmbUnidadUso.Enabled = False
         Me.txtCapacidad.Enabled = False
@@ -210,7 +211,7 @@ Partial Public Class frmArticulosSinInv
             CadenaSql += " A.Estatus ='" & Trim(Me.CboEstatusConsulta.Text).Replace("'", "''") & "'"
 
         Else
-            CadenaSql += " A.Estatus ='ACTIVO' "
+            CadenaSql += If(Trim(CboEstatusConsulta.Text) = "TODOS", " 1=1 ", " A.Estatus ='ACTIVO' ")
         End If
 
         If Len(Trim(txtFiltro.Text)) >= 1 Then
