@@ -25,8 +25,9 @@ Partial Public Class frmArticulosSinInv
                 Grid.Rows.Add(Trim(DrA("CodigoSDK")), Trim(DrA("Consecutivo")), Trim(DrA("codigobarra")), " ...", Trim(DrA("Nombre")), Trim(DrA("Unidad_Operacion")), Trim(DrA("Division")), Trim(DrA("Depto")), Trim(DrA("Familia")), Trim(DrA("Marca")), Trim(DrA("Estatus")), Format(DrA("Fum"), "dd/MM/yyyy HH:mm:ss"), Trim(DrA("id_Usuario")))
                 If Trim(DrA("Estatus")) <> "ACTIVO" Then
                     Grid.Rows(Grid.Rows.Count - 1).Cells(0).Style.BackColor = Color.LightPink
+                Else
+                    Grid.Rows(Grid.Rows.Count - 1).Cells(0).Style.BackColor = Color.PaleGoldenrod
                 End If
-                Grid.Rows(Grid.Rows.Count - 1).Cells(0).Style.BackColor = Color.PaleGoldenrod
                 If Trim(DrA("Division")) = "" Then
                     Grid.Rows(Grid.Rows.Count - 1).Cells("ColDivision").Style.BackColor = Color.Salmon
                 End If
@@ -69,6 +70,7 @@ Partial Public Class frmArticulosSinInv
 Err_RellenaGrid:
         Cursor = Cursors.Default
         CmdA = Nothing
+        If Not DrA Is Nothing Then DrA.Close()
         DrA = Nothing
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error ( RellenaGrid )")
 
@@ -99,7 +101,7 @@ Err_RellenaGrid:
 
     Private Sub CmdModificar_Click(sender As Object, e As EventArgs) Handles cmdModificar.Click
 
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -143,7 +145,7 @@ Err_RellenaGrid:
 
     Private Sub CmdEliminar_Click(sender As Object, e As EventArgs) Handles cmdEliminar.Click
 
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -429,15 +431,14 @@ Err_RellenaGrid:
         StrSql = StrSql & " @id_usuario)   "
 
         ' The consecutive number is requested again at save time and stored in Codigo. With the
-        ' automatic-code box unchecked, Articulo is built from TxtCodigo instead, so the two
-        ' values come from separate calls.
+        ' automatic-code box unchecked, Articulo is built from this same number.
         Consecutivo = SiguienteArticuloSinInv(Nothing)
-        ' Checked means TxtArticulo is saved as typed. Unchecked rebuilds the code from TxtCodigo
+        ' Checked means TxtArticulo is saved as typed. Unchecked rebuilds the code from Consecutivo
         ' with the same "TAC" plus six-digit padding used when a new article is started.
         If chkCodigoAut.Checked = True Then
             ProductoStr = TxtArticulo.Text.Trim
         Else
-            ProductoStr = "TAC" & Trim(TxtCodigo.Text).PadLeft(6, "0")
+            ProductoStr = "TAC" & CStr(Consecutivo).PadLeft(6, "0")
         End If
         Cursor = Cursors.WaitCursor
 
@@ -451,11 +452,11 @@ Err_RellenaGrid:
         Cmd.Parameters.AddWithValue("@division", Trim(CmbDivision.SelectedValue))
         Cmd.Parameters.AddWithValue("@depto", Trim(CmbDepartamento.SelectedValue))
         Cmd.Parameters.AddWithValue("@Familia", Trim(CmbFamilia.SelectedValue))
-        Cmd.Parameters.AddWithValue("@marca", CmbMarca.SelectedValue)
+        Cmd.Parameters.AddWithValue("@marca", If(CmbMarca.SelectedValue, 0))
         Cmd.Parameters.AddWithValue("@unidad_operacion", Trim(CmbUnidadUso.Text))
         ' An empty capacity is stored as 0. Non-numeric text makes CDec raise an error, which
         ' jumps to Err_InsertaXml and returns False, so nothing is inserted.
-        Cmd.Parameters.AddWithValue("@Capacidad_Operacion", IIf(txtCapacidad.Text.Trim.Length <= 0, 0, CDec(txtCapacidad.Text)))
+        Cmd.Parameters.AddWithValue("@Capacidad_Operacion", If(txtCapacidad.Text.Trim.Length <= 0, 0D, CDec(txtCapacidad.Text)))
         Cmd.Parameters.AddWithValue("@Comentarios", Trim(txtComentarios.Text))
         Cmd.Parameters.AddWithValue("@Estatus", CmbEstatus.Text.Trim)
         ' With no picture the column gets DBNull. The parameter is typed as Image because
@@ -467,8 +468,8 @@ Err_RellenaGrid:
         End If
 
         Cmd.Parameters.AddWithValue("@Id_Maquinaria", Me.TxtId_Maquinaria_R.Text)
-        ' Fum is sent as text in yyyy/MM/dd HH:mm:ss form, not as a DateTime value.
-        Cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
+        ' Fum is sent as a DateTime value, not as text.
+        Cmd.Parameters.AddWithValue("@Fum", Date.Now)
         Cmd.Parameters.AddWithValue("@id_usuario", Glb_Usuario)
         Cmd.ExecuteNonQuery() : Cmd = Nothing
         InsertaXmlArticuloOri = True
