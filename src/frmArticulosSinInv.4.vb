@@ -52,7 +52,7 @@ Partial Public Class frmArticulosSinInv
         objcmm.Parameters.AddWithValue("@Division", Trim(CmbDivision.SelectedValue))
         objcmm.Parameters.AddWithValue("@Depto", Trim(CmbDepartamento.SelectedValue))
         objcmm.Parameters.AddWithValue("@Familia", Trim(CmbFamilia.SelectedValue))
-        objcmm.Parameters.AddWithValue("@Marca", CmbMarca.SelectedValue)
+        objcmm.Parameters.AddWithValue("@Marca", If(CmbMarca.SelectedValue, 0))
         objcmm.Parameters.AddWithValue("@Unidad_operacion", Trim(CmbUnidadUso.Text))
         ' A blank capacity is sent as 0. Any other text goes through untrimmed and unvalidated, so
         ' the server must convert it and rejects non-numeric input.
@@ -62,9 +62,8 @@ Partial Public Class frmArticulosSinInv
         ' This is blank when no machine was picked, because the machine lookup leaves an empty box
         ' for id 0.
         objcmm.Parameters.AddWithValue("@Id_Maquinaria", TxtId_Maquinaria_R.Text)
-        ' The timestamp is sent as text in year/month/day 24-hour form, so the server converts it
-        ' rather than receiving a typed datetime.
-        objcmm.Parameters.AddWithValue("@Fum", Format(Now, "yyyy/MM/dd HH:mm:ss"))
+        ' The timestamp is sent as a typed datetime, so the server does not convert text.
+        objcmm.Parameters.AddWithValue("@Fum", Now)
         objcmm.Parameters.AddWithValue("@Id_usuario", Glb_Usuario)
         ' The parameter is typed as Image explicitly so that DBNull still goes out as an image
         ' value, which clears any stored picture instead of keeping the old one.
@@ -173,7 +172,7 @@ Errores:
                 ' Each value is wrapped in single quotes so the Crystal formula reads it as a
                 ' string literal.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("Filtro").Text = "'" & Trim(sFiltro) & "'"
                 ' DtArticulos has just been refilled by GeneraReporteArticulos, so this call has
                 ' to come after that function succeeds.
@@ -249,6 +248,7 @@ Errores:
         Exit Function
 Errores:
         Me.Cursor = Cursors.Default
+        If Not IsNothing(dtConsulta) Then dtConsulta.Close()
         cmmConsulta = Nothing
         dtConsulta = Nothing
 
@@ -296,7 +296,7 @@ Errores:
     End Sub
 
     Private Sub CmbDivision_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDivision.LostFocus
-        If CboDivisionConsulta.Items.Count > 0 And CboDeptoConsulta.Items.Count > 0 Then
+        If CmbDivision.Items.Count > 0 And CmbDepartamento.Items.Count > 0 Then
             ADivision = Trim(CmbDivision.SelectedValue)
             CargaFamilias(CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
             AFamilia = CmbFamilia.SelectedValue
@@ -307,7 +307,7 @@ Errores:
     End Sub
 
     Private Sub CmbDepartamento_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDepartamento.LostFocus
-        If CboDivisionConsulta.Items.Count > 0 And CboDeptoConsulta.Items.Count > 0 Then
+        If CmbDivision.Items.Count > 0 And CmbDepartamento.Items.Count > 0 Then
             ADepartamento = CmbDepartamento.SelectedValue
             CargaFamilias(CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
         End If
@@ -332,6 +332,7 @@ Errores:
             pictureBox1.Image = System.Drawing.Image.FromFile(opf.FileName)
             pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
+        opf.Dispose()
     End Sub
 
     Private Sub btnNvaMarca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNvaMarca.Click
