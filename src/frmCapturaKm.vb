@@ -14,7 +14,7 @@ Public Class frmCapturaKm
             MsgBox("No se especifico el tipo (E,S), verifique informacion e intente nuevamente ", MsgBoxStyle.Exclamation, "")
             Exit Sub
         End If
-        If Len(Trim(Me.txt_Km.Text)) <= 0 Then
+        If Len(Trim(Me.txt_Km.Text)) <= 0 OrElse Not IsNumeric(Me.txt_Km.Text) Then
             MsgBox("No se especifico el km, verifique informacion e intente nuevamente ", MsgBoxStyle.Exclamation, "")
             Exit Sub
         End If
