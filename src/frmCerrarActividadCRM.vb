@@ -41,8 +41,10 @@ Public Class frmCerrarActividadCRM
 
             MsgBox("La Actividad No Es Presenta Un Estatus 'ACTIVO', No es Posible Modificar el Estatus", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fecha de Movimiento Incorrecta")
 
-            Me.Close()
-            Dispose()
+            Me.BeginInvoke(New MethodInvoker(Sub()
+                                                 Me.Close()
+                                                 Dispose()
+                                             End Sub))
 
             Exit Sub
 
