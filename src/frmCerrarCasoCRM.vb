@@ -61,7 +61,7 @@ Public Class frmCerrarCasoCRM
        
         TxtDescripcion.Text = ""
         TxtUsuario.Text = Trim(Glb_Usuario)
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         CmbGenero.SelectedIndex = -1
         ' A preset new status locks the options, so the choice Load makes from txtNuevoEstatus
         ' cannot be changed.
@@ -111,6 +111,10 @@ ByVal e As System.EventArgs) Handles cmdAceptar.Click
             Estatus = "FINALIZADO"
 
 
+        End If
+        If Trim(Estatus) = "" Then
+            MsgBox("Debes Seleccionar el Nuevo Estatus del Caso", MsgBoxStyle.Exclamation, "Estatus Obligatorio")
+            Exit Sub
         End If
         If Trim(TxtEstatus.Text) = Trim(Estatus) Then
             MsgBox("El Estatus Para Modificar del Caso No Puede Ser Igual Al Estatus Actual del Caso, Verifica Nuevo Estatus", MsgBoxStyle.Information, "Estatus Incorrecto")
@@ -177,6 +181,7 @@ ByVal e As System.EventArgs) Handles cmdCancela.Click
     Private Sub CmbFolioCaso_LostFocus(sender As Object, e As EventArgs) Handles CmbFolioCaso.LostFocus
         If CmbFolioCaso.Items.Count >= 1 Then
             txtFolioCaso.Text = CmbFolioCaso.SelectedValue
+            TxtEstatus.Text = DameEstatusCaso(txtFolioCaso.Text)
         End If
     End Sub
 

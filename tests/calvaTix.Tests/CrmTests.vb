@@ -114,8 +114,12 @@ Public Class CrmTests
     Public Sub QuienCreoElCasoCambiaSuEstatusConUnMotivo()
         Dim c = CType(AbreConClave("Estatus de un caso", "9001"), frmCerrarCasoCRM)
         c.DpFechaCreacion.Value = Date.Today
-        c.OptFinalizado.Checked = True
         c.TxtDescripcion.Text = "Equipo reparado"
+        ' With no status chosen the case keeps its own.
+        Dim Antes = Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9001'")
+        Programa.Clic(c, "cmdAceptar")
+        Assert.Equal(Antes, Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9001'"))
+        c.OptFinalizado.Checked = True
         Programa.Clic(c, "cmdAceptar")
         Assert.Equal("FINALIZADO", Programa.Valor("SELECT EstatusCaso FROM CrmCasos WHERE FolioCaso = '9001'"))
         Assert.Equal("Equipo reparado", Programa.Valor("SELECT RazonEstatus FROM CrmCasos WHERE FolioCaso = '9001'"))
