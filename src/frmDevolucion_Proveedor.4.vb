@@ -44,12 +44,12 @@ Partial Public Class frmDevolucion_Proveedor
         If lector.HasRows Then
             ' If several rows come back, the controls end up showing the last one.
             While lector.Read
-                DpFecha.Value = Format(lector.Item("Fecha"), "dd/MM/yyyy")
+                DpFecha.Value = CDate(lector.Item("Fecha")).Date
                 txtMovimiento.Text = Trim(lector.Item("Movimiento"))
                 txtFolio.Text = Trim(lector.Item("FolioDevPro"))
                 TxtConcepto.Text = lector.Item("Concepto").ToString.Trim
                 TxtProovedor.Text = Trim(lector.Item("Proveedor"))
-                TxtNombreProveedor.Text = Trim(lector.Item("NomProveedor"))
+                TxtNombreProveedor.Text = lector.Item("NomProveedor").ToString.Trim
 
                 TxtTotRenglones.Text = Trim(lector.Item("Renglones"))
                 TxtTotArticulos.Text = Trim(lector.Item("CantArt"))
@@ -58,7 +58,7 @@ Partial Public Class frmDevolucion_Proveedor
                 txtTotDescuentos.Text = FormatNumber(lector.Item("Descuento"), 2)
                 txtTotImporte.Text = FormatNumber(lector.Item("Importe"), 2)
 
-                dpFechaFactura.Value = Format(lector.Item("FechaRecPed"), "dd/MM/yyyy")
+                dpFechaFactura.Value = CDate(lector.Item("FechaRecPed")).Date
                 txtMovimientoRecPed.Text = Trim(lector.Item("MovimientoOrigen"))
                 txtFolioRecPed.Text = Trim(lector.Item("FolioOrigen"))
                 TxtConceptoRecPed.Text = lector.Item("ConceptoRecPed").ToString.Trim
@@ -82,6 +82,7 @@ Partial Public Class frmDevolucion_Proveedor
         lector = Nothing
         Return found
 L0:
+        If lector IsNot Nothing AndAlso Not lector.IsClosed Then lector.Close()
         comando = Nothing
         lector = Nothing
 
@@ -112,7 +113,7 @@ L0:
 
             If TxtConcepto.Text.Trim.Length <= 0 Then
                 MsgBox("El Campo Concepto es obligatorio", MsgBoxStyle.Critical, "Concepto Incorrecto")
-                TxtConceptoRecPed.Focus()
+                TxtConcepto.Focus()
                 Exit Sub
             End If
 
@@ -281,21 +282,23 @@ L0:
         Consulta = Consulta & " coalesce(M.costo,0) + coalesce(M.ivacosto,0) as Importe "
         Consulta = Consulta & " From  Movtosinvent M "
         Consulta = Consulta & " left join Proveedores P on M.Proveedor = P.Proveedor "
-        ' The receipt is looked up only by movement number, with no filter on company, type or
-        ' branch.
+        ' The receipt is looked up by the current company and movement number, with no filter on
+        ' type or branch.
         Consulta = Consulta & " Where M.movimiento = @Movimiento"
+        Consulta = Consulta & " And M.Id_Empresa = @Id_Empresa"
 
         Dim ComandoGeneral As SqlClient.SqlCommand
         Dim lectorGeneral As SqlClient.SqlDataReader
 
         ComandoGeneral = New SqlClient.SqlCommand(Consulta, Glb_cnnServer)
         ComandoGeneral.Parameters.AddWithValue("@Movimiento", Trim(txtMovimientoRecPed.Text.Trim))
+        ComandoGeneral.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim())
         lectorGeneral = ComandoGeneral.ExecuteReader()
 
         If lectorGeneral.HasRows Then
 
             While lectorGeneral.Read
-                dpFechaFactura.Value = Format(lectorGeneral.Item("Fecha"), "dd/MM/yyyy")
+                dpFechaFactura.Value = CDate(lectorGeneral.Item("Fecha")).Date
                 txtMovimientoRecPed.Text = Trim(lectorGeneral.Item("Movimiento"))
                 txtFolioRecPed.Text = Trim(lectorGeneral.Item("Folio"))
                 TxtConceptoRecPed.Text = lectorGeneral.Item("Concepto").ToString.Trim
@@ -330,6 +333,7 @@ L0:
 
         Exit Sub
 L0:
+        If lectorGeneral IsNot Nothing AndAlso Not lectorGeneral.IsClosed Then lectorGeneral.Close()
         ComandoGeneral = Nothing
         lectorGeneral = Nothing
 
