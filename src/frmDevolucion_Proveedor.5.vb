@@ -7,7 +7,7 @@ Partial Public Class frmDevolucion_Proveedor
 
 
     Private Sub GridArti_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GridArti.CellEndEdit
-        If GridArti.Rows.Count > 0 And GridArti.Columns.Item(e.ColumnIndex).Name.Trim.ToUpper = "COLDEVUELTO" And AccionDevoluciones = 1 Or AccionDevoluciones = 2 Then
+        If GridArti.Rows.Count > 0 And GridArti.Columns.Item(e.ColumnIndex).Name.Trim.ToUpper = "COLDEVUELTO" And (AccionDevoluciones = 1 Or AccionDevoluciones = 2) Then
             Dim dCantRecPed, dCantDevPro, dCostoDevPro, dImpDevpro, dPorcDscto, dPorcImp As Double
 
             dCantRecPed = Val(GridArti.Rows.Item(e.RowIndex).Cells("ColCantRecPed").Value)
@@ -42,15 +42,15 @@ Partial Public Class frmDevolucion_Proveedor
             SubImporte = dCostoDevPro * dCantDevPro
             dImpDevpro = SubImporte * (dPorcImp / 100)
             ImporteCIVA = SubImporte + dImpDevpro
-            ' This writes to the DataTable row at the grid's row index. That only matches while
-            ' GridArti stays bound to dtDetalleDevolucion in its original row order; sorting the
-            ' grid would update a different line.
-            dtDetalleDevolucion.Rows(e.RowIndex).Item("CantDevPro") = dCantDevPro
+            ' This writes to the DataTable row bound to the edited grid row, so sorting the grid
+            ' does not change which line is updated.
+            Dim rowDev As DataRow = CType(GridArti.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+            rowDev.Item("CantDevPro") = dCantDevPro
             ' Amounts are stored rounded to 2 decimals, so the totals below add rounded line
             ' values.
-            dtDetalleDevolucion.Rows(e.RowIndex).Item("subtotalDevPro") = FormatNumber(ImporteCIVA, 2)
-            dtDetalleDevolucion.Rows(e.RowIndex).Item("impuestoDevPro") = FormatNumber(dImpDevpro, 2)
-            dtDetalleDevolucion.Rows(e.RowIndex).Item("ImporteDevPro") = FormatNumber(SubImporte, 2)
+            rowDev.Item("subtotalDevPro") = FormatNumber(ImporteCIVA, 2)
+            rowDev.Item("impuestoDevPro") = FormatNumber(dImpDevpro, 2)
+            rowDev.Item("ImporteDevPro") = FormatNumber(SubImporte, 2)
 
 
             'PONER LOS TOTALES
@@ -88,9 +88,9 @@ Partial Public Class frmDevolucion_Proveedor
         If iOpc = 1 Then
             ' consulta para el reporte detallado
             Consulta = " SELECT DEV.*, A.nombre, RecPed.cantidad as CantRecPed,  A.unidadvta, "
-            Consulta = Consulta + " RecPed.costoneto  * RecPed.cantidad as ImporteRecPed,  "
-            Consulta = Consulta + " ((RecPed.costoneto * RecPed.cantidad) * (RecPed.iva/100))  as impuestoRecPed, "
-            Consulta = Consulta + " 0 as DsctoRecPed, (RecPed.costoneto  * RecPed.cantidad)  + ((RecPed.costoneto * RecPed.cantidad) * (RecPed.iva/100))   as SubtotalRecPed"
+            Consulta = Consulta + " RecPed.ImporteRecPed,  "
+            Consulta = Consulta + " RecPed.impuestoRecPed, "
+            Consulta = Consulta + " 0 as DsctoRecPed, RecPed.ImporteRecPed + RecPed.impuestoRecPed as SubtotalRecPed"
             Consulta = Consulta + " From ("
             Consulta = Consulta + " Select  D.Id_Empresa, D.articulo,D.renglon, D.cantidad ,  "
             Consulta = Consulta + " D.costoneto AS Costo ,D.iva, D.costoneto  * D.cantidad as Importe,((D.costoneto * D.cantidad) * (D.iva/100)) as Impuesto, "
@@ -99,9 +99,9 @@ Partial Public Class frmDevolucion_Proveedor
             Consulta = Consulta + " WHERE D.movimiento =@Movimiento) DEV "
             Consulta = Consulta + " Inner Join alm.Articulos A on A.articulo = DEV.articulo "
             ' The join is by article only. An article on several lines of the received movement
-            ' repeats the return line once per match, and an article missing there leaves the
-            ' received columns NULL.
-            Consulta = Consulta + " left join movtosinventdet RecPed on RecPed.articulo =DEV.articulo  AND  RecPed.movimiento=@MovimientoRecPed"
+            ' is summed into one received quantity and amount, and an article missing there
+            ' leaves the received columns NULL.
+            Consulta = Consulta + " left join (Select articulo, SUM(cantidad) as cantidad, SUM(costoneto * cantidad) as ImporteRecPed, SUM((costoneto * cantidad) * (iva/100)) as impuestoRecPed From movtosinventdet Where movimiento=@MovimientoRecPed Group By articulo) RecPed on RecPed.articulo =DEV.articulo "
         Else
             Consulta = " Select  D.articulo,D.renglon, A.nombre, D.cantidad ,D.cantidad as CantRecPed, "
             Consulta = Consulta + " A.unidadvta, D.costoneto AS Costo ,D.iva,"
@@ -186,6 +186,7 @@ Partial Public Class frmDevolucion_Proveedor
 
 L0:
         Cursor = Cursors.Default
+        If dtDato2 IsNot Nothing AndAlso Not dtDato2.IsClosed Then dtDato2.Close()
         dtcomm2 = Nothing
         dtDato2 = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGridDetalle )")

@@ -399,6 +399,28 @@ Public Class AlmacenTests
         d2.Close() : f.Close()
     End Sub
 
+    ''' <summary>A receipt with one article on two lines, both partly returned: the return opens for modification with its two lines.</summary>
+    <Fact>
+    Public Sub DevolucionDeUnArticuloEnDosRenglonesSeAbreConSusDosRenglones()
+        Dim d2 = Abre("Devoluciones a Proveedor")
+        Dim dt As New DataTable
+        dt.Columns.Add("Articulo") : dt.Columns.Add("recibida", GetType(Decimal)) : dt.Columns.Add("costo", GetType(Decimal))
+        dt.Rows.Add("ALM-003", 2D, 10D) : dt.Rows.Add("ALM-003", 3D, 10D)
+        Dim rec = Conexiones.ALM_SP_Insertar_MovtosInvent_RecPed({"EAGLE", "TIENDA", "", Pub_FechayHora_Str(Now, 0), "300", "RECPED", "DOS RENGLONES", "", "", "", "", "", ""}, dt)(0)
+        Responde()
+        Assert.True(Conexiones.ALM_SP_Actualizar_MovtosInvent("EAGLE", "TIENDA", rec))
+        Dim lineas As New DataTable
+        lineas.Columns.Add("articulo") : lineas.Columns.Add("CantDevPro", GetType(Decimal)) : lineas.Columns.Add("CantRecPed", GetType(Decimal))
+        lineas.Rows.Add("ALM-003", -1D, 2D) : lineas.Rows.Add("ALM-003", -1D, 3D)
+        Dim devpro = Conexiones.ALM_SP_Genera_DevPro(lineas, rec, "DEVOLUCION DE DOS", Pub_FechayHora_Str(Now, 0))(2)
+        CType(C(d2, "DpFechaIni"), DateTimePicker).Value = Date.Today.AddDays(-1)
+        Clic(d2, "cmdRefrescar")
+        Assert.True(Selecciona(CType(C(d2, "Grid"), DataGridView), "ColMovimiento", devpro), String.Join(" / ", Mensajes))
+        Responde() : Clic(d2, "cmdModificar")
+        Assert.Equal(2, CType(C(d2, "dtDetalleDevolucion"), DataTable).Rows.Count)
+        d2.Close()
+    End Sub
+
     ''' <summary>In Articulos de Produccion a bill of materials is made for a stock article picked in the stock articles' search (Nuevo, Aceptar), a component is added to it there and another after Modificar, and it is listed with both.</summary>
     <Fact>
     Public Sub ArticulosDeProduccionListaLaListaDeMaterialesConSusComponentes()
