@@ -42,9 +42,9 @@ Partial Public Class frmDevolucion_Proveedor
 
         ' Formula text is Crystal formula syntax, so each value is wrapped in single quotes to
         ' make it a string literal.
-        Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(NetVariables.GLb_NombreEmpresa) & "'"
-        Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Trim(NetVariables.Glb_CiudadEdoPaisEmpresa) & "'"
-        Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Trim(NetVariables.Glb_DomicilioEmpresa) & "'"
+        Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Replace(Trim(NetVariables.GLb_NombreEmpresa), "'", "''") & "'"
+        Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(NetVariables.Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+        Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Replace(Trim(NetVariables.Glb_DomicilioEmpresa), "'", "''") & "'"
         Reporte.DataDefinition.FormulaFields("RFCEmpresa").Text = "'" & Trim(NetVariables.Glb_Rfc_Empresa) & "'"
         Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(NetVariables.Glb_TelefonoEmpresa) & "'"
 
@@ -55,47 +55,50 @@ Partial Public Class frmDevolucion_Proveedor
         Dim Comando As New SqlCommand(Cmm_, Glb_cnnServer)
         Dim Dr As SqlDataReader = Comando.ExecuteReader()
 
+        Try
         If Dr.HasRows Then
             ' Each row writes the same formula fields, so when the query returns several rows the
             ' last one read sets the printed header.
             While Dr.Read
-                Reporte.DataDefinition.FormulaFields("TipoMovto").Text = "'" & Trim(Dr("Tipo")) & "'"
-                Reporte.DataDefinition.FormulaFields("Movimiento").Text = "'" & Trim(MovimientoDevPro) & "'"
-                Reporte.DataDefinition.FormulaFields("FolioMovto").Text = "'" & Trim(Dr("Folio")) & "'"
+                Reporte.DataDefinition.FormulaFields("TipoMovto").Text = "'" & Replace(Trim(Dr("Tipo")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("Movimiento").Text = "'" & Replace(Trim(MovimientoDevPro), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("FolioMovto").Text = "'" & Replace(Trim(Dr("Folio")), "'", "''") & "'"
                 ' Dates print day first, with two-digit day and month and a four-digit year.
                 Reporte.DataDefinition.FormulaFields("FechaMovto").Text = "'" & Format(Dr("Fecha"), "dd/MM/yyyy") & "'"
-                Reporte.DataDefinition.FormulaFields("Estatus").Text = "'" & Trim(Dr("Estatus")) & "'"
+                Reporte.DataDefinition.FormulaFields("Estatus").Text = "'" & Replace(Trim(Dr("Estatus")), "'", "''") & "'"
 
-                Reporte.DataDefinition.FormulaFields("Pedido").Text = "'" & Trim(Dr("OC")) & "'"
+                Reporte.DataDefinition.FormulaFields("Pedido").Text = "'" & Replace(Trim(Dr("OC")), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("FechaPedido").Text = "'" & Format(Dr("FechaOC"), "dd/MM/yyyy") & "'"
-                Reporte.DataDefinition.FormulaFields("SolicitaPedido").Text = "'" & Trim(Dr("SolicitaPedido")) & "'"
-                Reporte.DataDefinition.FormulaFields("Comprador").Text = "'" & Trim(Dr("Comprador")) & "'"
+                Reporte.DataDefinition.FormulaFields("SolicitaPedido").Text = "'" & Replace(Trim(Dr("SolicitaPedido")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("Comprador").Text = "'" & Replace(Trim(Dr("Comprador")), "'", "''") & "'"
 
-                Reporte.DataDefinition.FormulaFields("DoctoOrigen").Text = "'" & Trim(Dr("DoctoOrigen")) & "'"
-                Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Trim(Dr("FolioDoctoOrigen")) & "'"
-                Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Trim(Dr("FechaDoctoOrigen")) & "'"
-                Reporte.DataDefinition.FormulaFields("MovimientoRecPed").Text = "'" & Trim(Dr("MovimientoRecPed")) & "'"
+                Reporte.DataDefinition.FormulaFields("DoctoOrigen").Text = "'" & Replace(Trim(Dr("DoctoOrigen")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Replace(Trim(Dr("FolioDoctoOrigen")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Replace(Trim(Dr("FechaDoctoOrigen")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("MovimientoRecPed").Text = "'" & Replace(Trim(Dr("MovimientoRecPed")), "'", "''") & "'"
 
 
-                Reporte.DataDefinition.FormulaFields("Proveedor").Text = "'" & Trim(Dr("Proveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields("NombreProveedor").Text = "'" & Trim(Dr("NombreProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields("DireccionProveedor").Text = "'" & Trim(Dr("DireccionProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields("ColoniaProveedor").Text = "'" & Trim(Dr("ColoniaProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields("MunicipioProveedor").Text = "'" & Trim(Dr("CiudadProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields("EstadoProveedor").Text = "'" & Trim(Dr("EstadoProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields("PaisProveedor").Text = "'" & Trim(Dr("PaisProveedor")) & "'"
+                Reporte.DataDefinition.FormulaFields("Proveedor").Text = "'" & Replace(Trim(Dr("Proveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("NombreProveedor").Text = "'" & Replace(Trim(Dr("NombreProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("DireccionProveedor").Text = "'" & Replace(Trim(Dr("DireccionProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("ColoniaProveedor").Text = "'" & Replace(Trim(Dr("ColoniaProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("MunicipioProveedor").Text = "'" & Replace(Trim(Dr("CiudadProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("EstadoProveedor").Text = "'" & Replace(Trim(Dr("EstadoProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("PaisProveedor").Text = "'" & Replace(Trim(Dr("PaisProveedor")), "'", "''") & "'"
 
-                Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Trim(Dr("Referencia")) & "'"
-                Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Trim(Dr("Coment1")) & "'"
+                Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Replace(Trim(Dr("Referencia")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Replace(Trim(Dr("Coment1")), "'", "''") & "'"
 
-                Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Trim(Dr("id_Usuario")) & "'"
-                Reporte.DataDefinition.FormulaFields("Sucursal").Text = "'" & Trim(Dr("id_sucursal")) & "'"
+                Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Replace(Trim(Dr("id_Usuario")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields("Sucursal").Text = "'" & Replace(Trim(Dr("id_sucursal")), "'", "''") & "'"
 
             End While
         End If
+        Finally
         ' The reader must be closed before the detail query below, since a SqlConnection allows
         ' only one open reader unless multiple active result sets are enabled.
         Dr.Close()
+        End Try
         Comando = Nothing
         Dr = Nothing
 
@@ -156,6 +159,7 @@ Partial Public Class frmDevolucion_Proveedor
 ' Only reached through the error handler, because the normal path returns just above.
 L0:
         Comando = Nothing
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         DtMovtoAlmDetalle.Rows.Clear()
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteMovtoAlmacen ) ")
