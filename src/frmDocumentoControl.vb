@@ -49,7 +49,7 @@ Public Class frmDocumentoControl
 
         ' The trip range starts on the same day as the invoice range.
         dtFechaBusquedaSalidaInicio.Value = dtFechaBusquedaFacturaInicio.Value
-        dtFechaBusquedaFacturaFin.Value = DateTime.Today
+        dtFechaBusquedaSalidaFin.Value = DateTime.Today
     End Sub
 
     ''' <summary>
@@ -146,6 +146,10 @@ Public Class frmDocumentoControl
             Return
         End If
 
+        If e.RowIndex < 0 Then
+            Return
+        End If
+
         ' The movement shown in the clicked row identifies the document to the controller.
         Dim movimiento As String = CStr(dgvDoctosControl.Rows(e.RowIndex).Cells("DgvDoctosMovimiento").Value)
         Dim resultado As Boolean = False
@@ -199,6 +203,7 @@ Public Class frmDocumentoControl
         AddHandler frm.Cerrar, AddressOf ClienteCerrar
 
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     ''' <summary>
