@@ -54,9 +54,8 @@ Partial Public Class frmEntradaPorAjuste
     ''' Clears rows only; the columns of both detail tables are kept for the next entry.
     ''' </summary>
     Private Sub Reset()
-        ' The date goes through a "dd/MM/yyyy" string and back, so the result is today's date with
-        ' no time part.
-        DpFecha.Value = CDate(Format(DateTime.Today, "dd/MM/yyyy"))
+        ' The result is today's date with no time part.
+        DpFecha.Value = DateTime.Today
         TxtNombreProveedor.Text = ""
         TxtConcepto.Text = ""
         TxtProovedor.Text = ""
