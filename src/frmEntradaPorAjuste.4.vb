@@ -11,7 +11,7 @@ Partial Public Class frmEntradaPorAjuste
     Private Function EstableceSql(Parametros As List(Of SqlParameter)) As String
         Dim Cont As Integer = 0
         EstableceSql = ""
-        EstableceSql = EstableceSql + " Select M.Movimiento,M.id_sucursal,coalesce(M.Pedido1,'') as MovimientoOrigen,coalesce(M.NumeroFactura,'') as FolioOrigen,M.Folio as FolioAlmacen,  "
+        EstableceSql = EstableceSql + " Select M.Movimiento,M.id_sucursal,coalesce(M.TipoFactura,'') as MovimientoOrigen,coalesce(M.NumeroFactura,'') as FolioOrigen,M.Folio as FolioAlmacen,  "
         EstableceSql = EstableceSql + " M.Tipo as MovimientoAlmacen,M.estatus,M.fecha,M.proveedor ,"
         EstableceSql = EstableceSql + " coalesce((Select nombre from proveedores where id_empresa=M.Id_Empresa and proveedor = M.proveedor),'') as NomProveedor,"
         EstableceSql = EstableceSql + " coalesce(M.coment1,'') as Concepto,"
@@ -33,7 +33,7 @@ Partial Public Class frmEntradaPorAjuste
         EstableceSql = EstableceSql + " Case When Coalesce((Select count(distinct(Poliza)) From movtosinventdet Det Where Det.MOVIMIENTO=M.MOVIMIENTO),0) >1 Then "
         ' This subquery runs only when the count is 1 or less, so DISTINCT returns at most one row
         ' here.
-        EstableceSql = EstableceSql + " '...' else Coalesce((Select distinct(Poliza) From movtosinventdet Det Where Det.MOVIMIENTO=M.MOVIMIENTO),'') end"
+        EstableceSql = EstableceSql + " '...' else Coalesce((Select distinct(Poliza) From movtosinventdet Det Where Det.MOVIMIENTO=M.MOVIMIENTO And Det.Poliza Is Not Null),'') end"
         EstableceSql = EstableceSql + " as Poliza"
         EstableceSql = EstableceSql + " From  movtosinvent M"
         EstableceSql = EstableceSql + " Where "
@@ -60,11 +60,11 @@ Partial Public Class frmEntradaPorAjuste
                 Parametros.Add(New SqlParameter("@Id_Usuario", CboUsuarios.SelectedValue.ToString.Trim))
             End If
 
-            ' Both date bounds are inclusive.
+            ' From midnight of the start day up to, not including, midnight after the end day.
             EstableceSql = EstableceSql + " And M.Fecha >= @FechaIni"
             Parametros.Add(New SqlParameter("@FechaIni", Pub_FechayHora_Str(DpFechaIni.Value, 1)))
-            EstableceSql = EstableceSql + " And M.Fecha <= @FechaFin"
-            Parametros.Add(New SqlParameter("@FechaFin", Pub_FechayHora_Str(DpFechaFin.Value, 2)))
+            EstableceSql = EstableceSql + " And M.Fecha < @FechaFin"
+            Parametros.Add(New SqlParameter("@FechaFin", Pub_FechayHora_Str(DpFechaFin.Value.AddDays(1), 1)))
 
             If cboTipoMovimientoConsulta.Text.Trim.ToUpper <> "TODOS" And cboTipoMovimientoConsulta.Text.Trim.ToUpper <> "TODAS" Then
                 EstableceSql = EstableceSql + " And M.Tipo = @Tipo"
@@ -164,6 +164,7 @@ Partial Public Class frmEntradaPorAjuste
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
+        If Glb_DtrTempo IsNot Nothing Then Glb_DtrTempo.Close()
         Glb_CmdTmp = Nothing
         Glb_DtrTempo = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -321,7 +322,7 @@ L0:
         Dim SqlStr As String = ""
         SqlStr = ""
         ' Here MovimientoOrigen comes from TipoFactura and the order number from Pedido1. In the
-        ' list query, MovimientoOrigen is Pedido1.
+        ' list query, MovimientoOrigen is also TipoFactura.
         SqlStr = SqlStr + " Select M.Movimiento,M.id_sucursal,coalesce(M.TipoFactura,'') as MovimientoOrigen,coalesce(M.NumeroFactura,'') as FolioOrigen,M.Folio as FolioAlmacen,  "
         SqlStr = SqlStr + " M.Tipo as MovimientoAlmacen,M.estatus,M.fecha,M.proveedor ,"
         SqlStr = SqlStr + " coalesce((Select nombre from proveedores where Id_Empresa=M.id_empresa and proveedor = M.proveedor),'') as NomProveedor,"
@@ -342,11 +343,13 @@ L0:
         ' row. Such a movement is reported as not found.
         SqlStr = SqlStr + " inner join  operacionesinv O on M.tipo=O.Tipo and M.id_empresa=O.id_Empresa and M.id_sucursal=O.id_sucursal "
         SqlStr = SqlStr + " Where "
-        ' The lookup filters on the movement number alone. If several rows match, the loop keeps
-        ' the last one's values.
+        ' The lookup filters on the current company and the movement number. If several rows
+        ' match, the loop keeps the last one's values.
         SqlStr = SqlStr + " M.movimiento = @Movimiento   "
+        SqlStr = SqlStr + " And M.Id_Empresa = @Id_Empresa "
         Dim Glb_CmdTmp As New SqlCommand(SqlStr, Glb_cnnServer)
         Glb_CmdTmp.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
+        Glb_CmdTmp.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
         Dim Glb_DtrTempo As SqlDataReader = Glb_CmdTmp.ExecuteReader
         TraerDatosMovimientoInv = False
         If Glb_DtrTempo.HasRows Then
@@ -382,6 +385,7 @@ L0:
         Glb_DtrTempo = Nothing
         Exit Function
 L0:
+        If Glb_DtrTempo IsNot Nothing Then Glb_DtrTempo.Close()
         Glb_CmdTmp = Nothing
         Glb_DtrTempo = Nothing
         TraerDatosMovimientoInv = False
