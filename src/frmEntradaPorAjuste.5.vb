@@ -95,6 +95,7 @@ Partial Public Class frmEntradaPorAjuste
 L0:
         Me.Cursor = Cursors.Default
         sqlComando = Nothing
+        If SQLReader IsNot Nothing Then SQLReader.Close()
         SQLReader = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGridDetalle )")
 
@@ -111,8 +112,8 @@ L0:
 
         SQLQuery = "SELECT D.Pedido, "
         SQLQuery = SQLQuery + " D.renglon, "
-        SQLQuery = SQLQuery + " D.id_sucursal,D.id_sucursal1, "
-        SQLQuery = SQLQuery + " D.cve_sucursal,D.cve_sucursal1, "
+        SQLQuery = SQLQuery + " D.id_sucursal,coalesce(D.id_sucursal1,'') id_sucursal1, "
+        SQLQuery = SQLQuery + " D.cve_sucursal,coalesce(D.cve_sucursal1,'') cve_sucursal1, "
         SQLQuery = SQLQuery + " a.articulo, "
         SQLQuery = SQLQuery + " a.nombre, "
         SQLQuery = SQLQuery + " a.unidadvta, "
@@ -256,6 +257,7 @@ L0:
 L0:
         Me.Cursor = Cursors.Default
         sqlComando = Nothing
+        If SQLReader IsNot Nothing Then SQLReader.Close()
         SQLReader = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGridDetalle )")
         Return bRegreso
