@@ -110,6 +110,7 @@ Public Class frmEntregasParcialAutorizacion
         frm.Width = CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width * 0.8)
         frm.Height = CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height * 0.6)
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub btnAutorizar_Click(sender As Object, e As EventArgs) Handles btnAutorizar.Click
         AutorizaRechaza(True, False)
