@@ -70,7 +70,8 @@ Public Class frmEntregasPrincipal
         If (TabControl.SelectedIndex = TabRutas.TabIndex) Then
 
             ' Cargamos los resultados
-            TabEntregas.Controls.Clear()
+            LiberaPestana(TabEntregas)
+            LiberaPestana(TabRutas)
 
             _frmDiaria = Nothing
 
@@ -91,7 +92,8 @@ Public Class frmEntregasPrincipal
         ElseIf (TabControl.SelectedIndex = TabEntregas.TabIndex) Then
 
             ' Cargamos las entregas del día
-            TabRutas.Controls.Clear()
+            LiberaPestana(TabRutas)
+            LiberaPestana(TabEntregas)
             _frmResultado = Nothing
             _frmDiaria = New frmEntregasDia
             _frmDiaria.Dock = DockStyle.Fill
@@ -109,7 +111,7 @@ Public Class frmEntregasPrincipal
         ElseIf (TabControl.SelectedIndex = TabEntregasVendedor.TabIndex) Then
 
             ' Cargamos las entregas del vendedor
-            TabEntregasVendedor.Controls.Clear()
+            LiberaPestana(TabEntregasVendedor)
             _frmVendedor = Nothing
             _frmVendedor = New frmEntregasVendedor
             _frmVendedor.Dock = DockStyle.Fill
@@ -146,9 +148,22 @@ Public Class frmEntregasPrincipal
         Dim sucursal As String = _frmVendedor.ObtenSucursal()
         Dim vendedor As String = _frmVendedor.ObtenVendedor()
 
-        Dim Form As New frmEntregasVendedorSalida(sucursal, vendedor, lstMovimientos)
-        Form.ShowDialog()
+        Using Form As New frmEntregasVendedorSalida(sucursal, vendedor, lstMovimientos)
+            Form.ShowDialog()
+        End Using
 
+    End Sub
+
+    ''' <summary>
+    ''' Quita y libera los controles de una pestaña
+    ''' </summary>
+    Private Sub LiberaPestana(tab As TabPage)
+        Dim ctls(tab.Controls.Count - 1) As Control
+        tab.Controls.CopyTo(ctls, 0)
+        tab.Controls.Clear()
+        For Each ctl As Control In ctls
+            ctl.Dispose()
+        Next
     End Sub
 
     Private Sub btnSalir_Click(sender As Object, e As EventArgs) Handles btnSalir.Click

@@ -379,6 +379,10 @@ Public Class RepartoEntregasTests
         Dim id = Programa.Valor("SELECT MAX(idSalida) FROM regrep.SalidasFacturas WHERE idMovimiento = 'RE0005'")
         Assert.NotEqual(DBNull.Value, id)
         Assert.Equal(902, CInt(Programa.Valor("SELECT idEmpleado FROM regrep.Salidas WHERE idSalida = @p0 AND esVendedor", id)))
+        ' Back on the day's tab, it holds one form only: the one its buttons act on.
+        principal.TabControl.SelectedTab = principal.TabEntregas
+        Espera()
+        Assert.Single(principal.TabEntregas.Controls.OfType(Of frmEntregasDia))
     End Sub
 
     <Fact>
