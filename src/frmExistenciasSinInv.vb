@@ -64,7 +64,7 @@ Public Class frmExistenciasSinInv
         ' The main query is wrapped as derived table Y. This lets the optional last-movement join
         ' and the ORDER BY work on its output columns by alias.
         Sql = " Select Y.* From ( "
-        Sql = Sql & " SELECT S.id_Sucursal,E.Arancel,A.estatus, A.Articulo,A.nombre,A.codigo, "
+        Sql = Sql & " SELECT S.id_Sucursal,E.Arancel,A.estatus, A.Articulo,A.nombre,A.codigo,A.Marca, "
         Sql = Sql & " coalesce((Select Nombre From divisiones where Division=A.division),'') as Division,  "
         Sql = Sql & " coalesce((Select Nombre From Deptos where Depto=A.depto),'') as Depto, "
         Sql = Sql & " coalesce((Select Nombre From Familias where Familia=A.Familia),'') as Familia, "
@@ -76,7 +76,7 @@ Public Class frmExistenciasSinInv
         ' GROUP BY folds the detail lines of one movement into one row. TOP 1 with fecha desc then
         ' keeps the most recent movement.
         Sql = Sql & " coalesce((Select Top 1 M.movimiento+'-'+ M.tipo +'-' + convert(nvarchar(10),M.folio) "
-        Sql = Sql & "   from MovtosInventdet D inner join movtosinvent M on M.movimiento =D.movimiento "
+        Sql = Sql & "   from MovtosSinInvDet D inner join MovtosSinInv M on M.movimiento =D.movimiento "
         Sql = Sql & " where M.id_empresa=E.id_empresa and M.id_sucursal=S.Id_Sucursal and D.articulo=E.articulo and Entrada>0 AND M.ESTATUS='Actualizad'"
         Sql = Sql & " group by M.movimiento, M.Tipo , convert(nvarchar(10),M.folio) ,M.fecha  "
         Sql = Sql & " order by M.fecha desc ) ,'---------') as UltEntrada, "
@@ -95,7 +95,7 @@ Public Class frmExistenciasSinInv
 
         If Trim(CboEstatusConsulta.Text) <> "TODOS" And Len(Trim(CboEstatusConsulta.Text)) > 0 Then
             Sql = Sql & " And  A.Estatus =" & ParametroSql(Trim(CboEstatusConsulta.Text))
-        Else
+        ElseIf Trim(CboEstatusConsulta.Text) <> "TODOS" Then
             Sql = Sql & " And A.Estatus ='ACTIVO' "
         End If
 
@@ -150,14 +150,14 @@ Public Class frmExistenciasSinInv
             Sql = Sql & " Inner Join"
             Sql = Sql & " ("
             Sql = Sql & " SELECT Fecha,id_sucursal,"
-            Sql = Sql & " MOVIMIENTO,"
+            Sql = Sql & " MAX(MOVIMIENTO) AS MOVIMIENTO,"
             Sql = Sql & " Articulo "
             Sql = Sql & " FROM ("
             Sql = Sql & " SELECT M.fecha ,M.id_sucursal,D.movimiento ,D.articulo  ,"
-            ' DENSE_RANK gives rank 1 to every movement on an article's latest date. Rankk < 2
-            ' therefore keeps all of them, and a Y row can join more than once when several
-            ' movements share that date.
-            Sql = Sql & " DENSE_Rank() over (Partition BY Articulo order by M.Fecha desc) AS Rankk"
+            ' DENSE_RANK gives rank 1 to every movement on an article's latest date in each branch. Rankk < 2
+            ' therefore keeps all of them, and the Group By makes them one row, so a Y row joins
+            ' once even when several movements share that date.
+            Sql = Sql & " DENSE_Rank() over (Partition BY M.id_sucursal, Articulo order by M.Fecha desc) AS Rankk"
             Sql = Sql & " from MovtosSinInvdet D "
             Sql = Sql & " Inner Join MovtosSinInv M on M.movimiento =D.movimiento  "
             Sql = Sql & " Where M.id_empresa=" & ParametroSql(MdiPrincipal.CboEmpresas.Text) & " and Entrada>0 AND M.ESTATUS='Actualizad' "
@@ -167,6 +167,7 @@ Public Class frmExistenciasSinInv
             End If
             Sql = Sql & " )RS"
             Sql = Sql & " Where Rankk < 2"
+            Sql = Sql & " Group By Fecha,id_sucursal,Articulo"
             ' The date is passed as a 'yyyy/MM/dd' string, so SQL Server converts it when
             ' comparing with fecha.
             Sql = Sql & " )I on I.articulo=Y.articulo and i.id_sucursal=Y.id_sucursal and i.fecha<" & ParametroSql(Format(DpFechaUltEn.Value, "yyyy/MM/dd"))
@@ -177,11 +178,11 @@ Public Class frmExistenciasSinInv
             Sql = Sql & " Inner Join"
             Sql = Sql & " ("
             Sql = Sql & " SELECT Fecha,id_sucursal,"
-            Sql = Sql & " MOVIMIENTO,"
+            Sql = Sql & " MAX(MOVIMIENTO) AS MOVIMIENTO,"
             Sql = Sql & " Articulo "
             Sql = Sql & " FROM ("
             Sql = Sql & " SELECT M.fecha ,M.id_sucursal,D.movimiento ,D.articulo  ,"
-            Sql = Sql & " DENSE_Rank() over (Partition BY Articulo order by M.Fecha desc) AS Rankk"
+            Sql = Sql & " DENSE_Rank() over (Partition BY M.id_sucursal, Articulo order by M.Fecha desc) AS Rankk"
             Sql = Sql & " from MovtosSinInvdet D "
             Sql = Sql & " Inner Join MovtosSinInv M on M.movimiento =D.movimiento  "
             Sql = Sql & " Where M.id_empresa=" & ParametroSql(MdiPrincipal.CboEmpresas.Text) & " and Salida>0 AND M.ESTATUS='Actualizad' "
@@ -191,6 +192,7 @@ Public Class frmExistenciasSinInv
             End If
             Sql = Sql & " )RS"
             Sql = Sql & " Where Rankk < 2"
+            Sql = Sql & " Group By Fecha,id_sucursal,Articulo"
             Sql = Sql & " )I on I.articulo=Y.articulo and i.id_sucursal=Y.id_sucursal and i.fecha<" & ParametroSql(Format(DpFechaUltSal.Value, "yyyy/MM/dd"))
 
         End If
@@ -297,6 +299,7 @@ Public Class frmExistenciasSinInv
 
 L0:     Me.Cursor = Cursors.Default
         Comando = Nothing
+        If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
 
@@ -324,9 +327,10 @@ L0:     Me.Cursor = Cursors.Default
                 ' The report file path is the reports folder, then Glb_Modulo, then the file name.
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
                 ' Each value is wrapped in single quotes so Crystal reads it as a string literal.
-                ' A quote inside the value would end that literal early.
+                ' A quote inside the value would end that literal early, so the address has its
+                ' quotes doubled.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("Filtro").Text = "'" & Trim("Reporte de Existencias Con Costos") & "'"
                 frm.Text = "Reporte de Existencias Con Costos"
                 frm.Visor.ReportSource = Reporte
@@ -349,6 +353,7 @@ L0:     Me.Cursor = Cursors.Default
         GeneraReporteExistencias = False
         Dim Comando As New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         Comando.Parameters.AddRange(ParametrosSql.ToArray())
+        Comando.CommandTimeout = 600
         Dim Rs As SqlClient.SqlDataReader = Comando.ExecuteReader
         Me.Cursor = Cursors.WaitCursor
         TotalUltimo = 0
@@ -370,6 +375,7 @@ L0:     Me.Cursor = Cursors.Default
 
 L0:     Me.Cursor = Cursors.Default
         Comando = Nothing
+        If Rs IsNot Nothing AndAlso Not Rs.IsClosed Then Rs.Close()
         Rs = Nothing
         GeneraReporteExistencias = False
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteExistencias )")
