@@ -71,7 +71,7 @@ Public Class frmExistenciasxPedimento
         EstableceSql = EstableceSql & " coalesce((Select Nombre "
         EstableceSql = EstableceSql & " From Familias "
         EstableceSql = EstableceSql & " Where Familia = A.Familia And ID_EMPRESA = E.ID_EMPRESA),'') as Familia, "
-        EstableceSql = EstableceSql & " A.unidadvta, A.unidad_empaque, "
+        EstableceSql = EstableceSql & " A.unidadvta, A.unidad_empaque, A.Marca, "
         ' Style 1 on MONEY returns text with thousands separators and two decimals, e.g. 1234.5
         ' becomes "1,234.50". The grid and the CDec in RellenaGrid work on this text, not on a
         ' number.
@@ -124,7 +124,7 @@ Public Class frmExistenciasxPedimento
         EstableceSql = EstableceSql & " Where E.id_empresa = @Id_Empresa"
         If Trim(CboEstatusConsulta.Text) <> "TODOS" And Len(Trim(CboEstatusConsulta.Text)) > 0 Then
             EstableceSql = EstableceSql & " And  A.Estatus = @Estatus"
-        Else
+        ElseIf Len(Trim(CboEstatusConsulta.Text)) = 0 Then
             EstableceSql = EstableceSql & " And A.Estatus ='ACTIVO' "
         End If
         If Not Len(Trim(txtFiltro.Text)) < 1 Then
@@ -180,15 +180,13 @@ Public Class frmExistenciasxPedimento
             EstableceSql = EstableceSql & " Inner Join"
             EstableceSql = EstableceSql & " ("
             EstableceSql = EstableceSql & " SELECT Fecha,id_sucursal,"
-            EstableceSql = EstableceSql & " MOVIMIENTO,"
+            EstableceSql = EstableceSql & " MAX(MOVIMIENTO) AS MOVIMIENTO,"
             EstableceSql = EstableceSql & " Articulo "
             EstableceSql = EstableceSql & " FROM ("
             EstableceSql = EstableceSql & " SELECT M.fecha ,M.id_sucursal,D.movimiento ,D.articulo  ,"
-            ' The ranking is per article only. With no branch chosen, the latest date comes from
-            ' all branches, and the join below then keeps only the branch rows whose last movement
-            ' fell on that date. DENSE_RANK with Rankk < 2 keeps every movement that shares the
-            ' latest date, not just one.
-            EstableceSql = EstableceSql & " DENSE_Rank() over (Partition BY Articulo order by M.Fecha desc) AS Rankk"
+            ' The ranking is per article and branch. DENSE_RANK with Rankk < 2 keeps every
+            ' movement that shares the latest date, not just one; the Group By makes them one row.
+            EstableceSql = EstableceSql & " DENSE_Rank() over (Partition BY M.id_sucursal, Articulo order by M.Fecha desc) AS Rankk"
             EstableceSql = EstableceSql & " from MovtosInventdet D "
             EstableceSql = EstableceSql & " Inner Join movtosinvent M on M.movimiento =D.movimiento  "
             EstableceSql = EstableceSql & " Where M.id_empresa = @Id_Empresa_Mov and Entrada>0 AND M.ESTATUS='Actualizad' "
@@ -197,17 +195,18 @@ Public Class frmExistenciasxPedimento
             End If
             EstableceSql = EstableceSql & " )RS"
             EstableceSql = EstableceSql & " Where Rankk < 2"
+            EstableceSql = EstableceSql & " Group By Fecha,id_sucursal,Articulo"
             EstableceSql = EstableceSql & " )I on I.articulo=Y.articulo and i.id_sucursal=Y.id_sucursal and i.fecha < @FechaUltEn"
         End If
         If OptUltimaSalida.Checked = True Then
             EstableceSql = EstableceSql & " Inner Join"
             EstableceSql = EstableceSql & " ("
             EstableceSql = EstableceSql & " SELECT Fecha,id_sucursal,"
-            EstableceSql = EstableceSql & " MOVIMIENTO,"
+            EstableceSql = EstableceSql & " MAX(MOVIMIENTO) AS MOVIMIENTO,"
             EstableceSql = EstableceSql & " Articulo "
             EstableceSql = EstableceSql & " FROM ("
             EstableceSql = EstableceSql & " SELECT M.fecha ,M.id_sucursal,D.movimiento ,D.articulo  ,"
-            EstableceSql = EstableceSql & " DENSE_Rank() over (Partition BY Articulo order by M.Fecha desc) AS Rankk"
+            EstableceSql = EstableceSql & " DENSE_Rank() over (Partition BY M.id_sucursal, Articulo order by M.Fecha desc) AS Rankk"
             EstableceSql = EstableceSql & " from MovtosInventdet D "
             EstableceSql = EstableceSql & " Inner Join movtosinvent M on M.movimiento =D.movimiento  "
             EstableceSql = EstableceSql & " Where M.id_empresa = @Id_Empresa_Mov and Salida>0 AND M.ESTATUS='Actualizad' "
@@ -216,6 +215,7 @@ Public Class frmExistenciasxPedimento
             End If
             EstableceSql = EstableceSql & " )RS"
             EstableceSql = EstableceSql & " Where Rankk < 2"
+            EstableceSql = EstableceSql & " Group By Fecha,id_sucursal,Articulo"
             EstableceSql = EstableceSql & " )I on I.articulo=Y.articulo and i.id_sucursal=Y.id_sucursal and i.fecha < @FechaUltSal"
         End If
 
@@ -332,6 +332,7 @@ Public Class frmExistenciasxPedimento
 L0:
         Me.Cursor = Cursors.Default
         Cmb = Nothing
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Dr = Nothing
         Call MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
@@ -363,7 +364,7 @@ L0:
                 ' Crystal formula text needs a string literal, hence the single quotes around each
                 ' value.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("Filtro").Text = "'" & Trim("Reporte de Existencias Con Costos") & "'"
                 f.Text = "Reporte de Existencias Con Costos"
                 f.Visor.ReportSource = Reporte
@@ -401,6 +402,7 @@ L0:
 L0:
         Me.Cursor = Cursors.Default
         Cmb = Nothing
+        If Dr IsNot Nothing AndAlso Not Dr.IsClosed Then Dr.Close()
         Dr = Nothing
         GeneraReporteExistencias = False
         Call MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteExistencias )")
