@@ -77,7 +77,7 @@ Public Class frmExistenciasxSucxPedimento
     Private Function EstableceSql() As String
         ParametrosSql.Clear()
         EstableceSql = " Select Y.* From ( "
-        EstableceSql += " SELECT S.id_Sucursal,E.Arancel,A.estatus, A.Articulo,A.nombre,A.codigo,"
+        EstableceSql += " SELECT S.id_Sucursal,E.Arancel,A.estatus, A.Articulo,A.nombre,A.codigo,A.Marca,"
         EstableceSql += " coalesce((Select Nombre From divisiones where Division=A.division),'') as Division, "
         EstableceSql += " coalesce((Select Nombre From Deptos where Depto=A.depto),'') as Depto,"
         EstableceSql += " coalesce((Select Nombre From Familias where Familia=A.Familia),'') as Familia,"
@@ -132,7 +132,7 @@ Public Class frmExistenciasxSucxPedimento
         If Trim(CboEstatusConsulta.Text) <> "TODOS" And Trim(CboEstatusConsulta.Text).Length > 0 Then
             EstableceSql += " And  A.Estatus = @Estatus"
             ParametrosSql.Add(New SqlParameter("@Estatus", Trim(CboEstatusConsulta.Text)))
-        Else
+        ElseIf Trim(CboEstatusConsulta.Text) <> "TODOS" Then
             EstableceSql += " And A.Estatus ='ACTIVO' "
         End If
 
@@ -202,11 +202,11 @@ Public Class frmExistenciasxSucxPedimento
             EstableceSql += " Inner Join"
             EstableceSql += " ("
             EstableceSql += " SELECT Fecha,id_sucursal,"
-            EstableceSql += " MOVIMIENTO,"
+            EstableceSql += " MAX(MOVIMIENTO) AS MOVIMIENTO,"
             EstableceSql += " Articulo "
             EstableceSql += " FROM ("
             EstableceSql += " SELECT M.fecha ,M.id_sucursal,D.movimiento ,D.articulo  ,"
-            EstableceSql += " DENSE_Rank() over (Partition BY Articulo order by M.Fecha desc) AS Rankk"
+            EstableceSql += " DENSE_Rank() over (Partition BY Articulo, M.id_sucursal order by M.Fecha desc) AS Rankk"
             EstableceSql += " from MovtosInventdet D "
             EstableceSql += " Inner Join movtosinvent M on M.movimiento =D.movimiento  "
             EstableceSql += " Where M.id_empresa=@Empresa and Entrada>0 AND M.ESTATUS='Actualizad' "
@@ -217,6 +217,7 @@ Public Class frmExistenciasxSucxPedimento
 
             EstableceSql += " )RS"
             EstableceSql += " Where Rankk < 2"
+            EstableceSql += " Group By Fecha,id_sucursal,Articulo"
             ' The date goes into the SQL as a yyyy/MM/dd literal, not as a parameter.
             EstableceSql += " )I on I.articulo=Y.articulo and i.id_sucursal=Y.id_sucursal and i.fecha<'" & Format(DpFechaUltEn.Value, "yyyy/MM/dd") & "'"
         End If
@@ -224,11 +225,11 @@ Public Class frmExistenciasxSucxPedimento
             EstableceSql += " Inner Join"
             EstableceSql += " ("
             EstableceSql += " SELECT Fecha,id_sucursal,"
-            EstableceSql += " MOVIMIENTO,"
+            EstableceSql += " MAX(MOVIMIENTO) AS MOVIMIENTO,"
             EstableceSql += " Articulo "
             EstableceSql += " FROM ("
             EstableceSql += " SELECT M.fecha ,M.id_sucursal,D.movimiento ,D.articulo  ,"
-            EstableceSql += " DENSE_Rank() over (Partition BY Articulo order by M.Fecha desc) AS Rankk"
+            EstableceSql += " DENSE_Rank() over (Partition BY Articulo, M.id_sucursal order by M.Fecha desc) AS Rankk"
             EstableceSql += " from MovtosInventdet D "
             EstableceSql += " Inner Join movtosinvent M on M.movimiento =D.movimiento  "
             EstableceSql += " Where M.id_empresa=@Empresa and Salida>0 AND M.ESTATUS='Actualizad' "
@@ -240,6 +241,7 @@ Public Class frmExistenciasxSucxPedimento
 
             EstableceSql += " )RS"
             EstableceSql += " Where Rankk < 2"
+            EstableceSql += " Group By Fecha,id_sucursal,Articulo"
             EstableceSql += " )I on I.articulo=Y.articulo and i.id_sucursal=Y.id_sucursal and i.fecha<'" & Format(DpFechaUltSal.Value, "yyyy/MM/dd") & "'"
         End If
         ' Text that matches no case falls through to Codigo, and so does the empty item in
@@ -350,6 +352,7 @@ Public Class frmExistenciasxSucxPedimento
         Exit Sub
 L0:
         Cursor = Cursors.Default
+        If dRdo IsNot Nothing AndAlso Not dRdo.IsClosed Then dRdo.Close()
         Sqlcmd = Nothing
         dRdo = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -378,7 +381,7 @@ L0:
                 ' Formula fields take Crystal expressions, so text values are wrapped in single
                 ' quotes.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Trim(GLB_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Replace(Trim(GLB_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("Filtro").Text = "'" & Trim("Reporte de Existencias Con Costos") & "'"
                 frm.Text = "Reporte de Existencias Con Costos"
                 frm.Visor.ReportSource = Reporte
@@ -400,6 +403,7 @@ L0:
         Sql = EstableceSql()
         Sqlcmd = New SqlCommand(Sql, Conexiones.Glb_cnnServer)
         Sqlcmd.Parameters.AddRange(ParametrosSql.ToArray())
+        Sqlcmd.CommandTimeout = 600
         dRdo = Sqlcmd.ExecuteReader
         Cursor = Cursors.WaitCursor
         TotalUltimo = 0
@@ -418,6 +422,7 @@ L0:
         Exit Function
 L0:
         Cursor = Cursors.Default
+        If dRdo IsNot Nothing AndAlso Not dRdo.IsClosed Then dRdo.Close()
         Sqlcmd = Nothing
         dRdo = Nothing
         GeneraReporteExistencias = False
