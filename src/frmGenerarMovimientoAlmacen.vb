@@ -14,12 +14,12 @@ Public Class frmGenerarMovimientoAlmacen
     Private Sub Reset()
         Cve_Documento = ""
         Cve_Movimiento = ""
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFecha.Value = Date.Today
         TxtCve_Movimiento.Text = ""
         TxtFolio.Text = ""
         txtNombreProveedor.Text = ""
         TxtFolioFactura.Text = ""
-        DpFechaFactura.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFechaFactura.Value = Date.Today
         TxtRemision.Text = ""
         CmbTipoDocumento.Text = ""
         TxtReferencia.Text = ""
@@ -28,7 +28,7 @@ Public Class frmGenerarMovimientoAlmacen
         ' Setting the term fires ValueChanged, which recomputes the due date. The next line then
         ' overwrites it with today, so the reset always ends with today's date.
         CmbPlazo.Value = 0
-        DpFechaVence.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFechaVence.Value = Date.Today
         CmbEstatus.Text = ""
         TxtRenglones.Text = ""
         TxtArticulos.Text = ""
@@ -109,7 +109,7 @@ Public Class frmGenerarMovimientoAlmacen
 
         If dr.HasRows Then
             Do While dr.Read()
-                DpFecha.Value = Format(dr("Fecha"), "dd/MM/yyyy")
+                DpFecha.Value = CDate(dr("Fecha")).Date
                 TxtCve_Movimiento.Text = Trim(dr("Cve_Movimiento"))
                 TxtFolio.Text = Trim(dr("Folio"))
                 CmbEstatus.Text = Trim(dr("Estatus"))
@@ -121,13 +121,12 @@ Public Class frmGenerarMovimientoAlmacen
                 CmbPlazo.Value = Trim(dr("Plazo"))
                 ' Due date = document date + term in days. For example, 01/03 with a term of 30
                 ' gives 31/03.
-                DpFechaVence.Value = Format(DateAdd(DateInterval.Day,
+                DpFechaVence.Value = DateAdd(DateInterval.Day,
                                                 CmbPlazo.Value,
-                                                DpFechaDestino.Value),
-                                                "dd/MM/yyyy")
+                                                DpFechaDestino.Value).Date
                 TxtFolioFactura.Text = Trim(dr("Factura"))
                 TxtRemision.Text = Trim(dr("Remision"))
-                DpFechaFactura.Value = Format(dr("FechaFactura"), "dd/MM/yyyy")
+                DpFechaFactura.Value = CDate(dr("FechaFactura")).Date
                 txtNombreProveedor.Text = Trim(dr("Nombre"))
                 TxtEstatusProveedor.Text = Trim(dr("EstatusProveedor"))
                 CmbTipoDocumento.Text = Trim(dr("TipoMovto"))
@@ -149,6 +148,7 @@ Public Class frmGenerarMovimientoAlmacen
         dr = Nothing
         Exit Function
 L0:
+        If dr IsNot Nothing Then dr.Close()
         Cmd = Nothing
         dr = Nothing
         TraerDatosXmlMovtoAlmacen = False
@@ -208,7 +208,13 @@ L0:
             ' Takes the last six characters of the key as the purchase number. For example,
             ' "COMP000123" gives Mid(s, 5, 6) = "000123", which is 123. A key shorter than six
             ' characters or with a non-numeric tail raises an error.
-            NumCompra = CInt(Mid(Cve_Documento, Len(Cve_Documento) - 5, 6))
+            Try
+                NumCompra = CInt(Mid(Cve_Documento, Len(Cve_Documento) - 5, 6))
+                Transa.Commit()
+            Catch
+                Transa.Rollback()
+                Throw
+            End Try
 
         End If
 
@@ -236,10 +242,10 @@ L0:
     ''' it.
     ''' </summary>
     Private Sub DpFechaDestino_LostFocus(sender As Object, e As EventArgs) Handles DpFechaDestino.LostFocus
-        DpFechaVence.Value = Format(DateAdd(DateInterval.Day, CmbPlazo.Value, DpFechaDestino.Value), "dd/MM/yyyy")
+        DpFechaVence.Value = DateAdd(DateInterval.Day, CmbPlazo.Value, DpFechaDestino.Value).Date
     End Sub
 
     Private Sub CmbPlazo_ValueChanged(sender As Object, e As EventArgs) Handles CmbPlazo.ValueChanged
-        DpFechaVence.Value = Format(DateAdd(DateInterval.Day, CmbPlazo.Value, DpFechaDestino.Value), "dd/MM/yyyy")
+        DpFechaVence.Value = DateAdd(DateInterval.Day, CmbPlazo.Value, DpFechaDestino.Value).Date
     End Sub
 End Class
