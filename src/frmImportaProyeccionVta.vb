@@ -34,7 +34,7 @@ Public Class frmImportaProyeccionVta
 
             ' LicenseContext is a setting of EPPlus 5 and newer; EPPlus 4.5.3.3 (LGPL) opens packages without it.
             ' OfficeOpenXml.ExcelPackage.LicenseContext = LicenseContext.Commercial
-            Dim oDialogo As OpenFileDialog = New OpenFileDialog
+            Using oDialogo As New OpenFileDialog
             Dim comentario As String = ""
 
             ' Estructura para almacenar los datos de la hoja de Excel
@@ -95,18 +95,22 @@ Public Class frmImportaProyeccionVta
                             Dim estatusInvmin As String = sheet.Cells(row, columnIndexes("ESTATUS INV MIN")).Text
                             dtExcel.Rows.Add(Sucursal, SKU, nuevaAsignacion, estatusAsignacion, invmin, estatusInvmin)
                         Next
+                        ' Set before validating because OpcValidar only ever clears it, when a check
+                        ' rejects products.
+                        puedeCargar = True
 
                     Else
+                        puedeCargar = False
                         MessageBox.Show("No se encontraron todas las columnas necesarias en el archivo Excel.")
                     End If
 
                 End Using
-                ' Set before validating because OpcValidar only ever clears it, when a check
-                ' rejects products.
-                puedeCargar = True
                 Grid.DataSource = dtExcel
-                ValidarInfo(dtExcel)
+                If puedeCargar Then
+                    ValidarInfo(dtExcel)
+                End If
             End If
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "Error, Verifique lo siguiente:" & vbNewLine & "-> Que incluya las columnas solicitadas" & vbNewLine & "-> Que la información venga en formato de tabla", , "Error")
@@ -162,10 +166,12 @@ Public Class frmImportaProyeccionVta
                                         .opc = opc
                                     }
                     SKUIncorrectos.ShowDialog()
+                    SKUIncorrectos.Dispose()
                     Exit Sub
                 End If
             End If
         Catch ex As Exception
+            puedeCargar = False
             MsgBox("Error: " & ex.Message)
         End Try
 
