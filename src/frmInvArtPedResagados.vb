@@ -19,6 +19,7 @@ Public Class frmInvArtPedResagados
     End Sub
 
     Private Sub frmInvArtPedResagados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BtnCancelar = False
         ' Button rights are evaluated only for the INCLUYENTE profile, compared trimmed and
         ' case-insensitively.
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then
@@ -70,7 +71,7 @@ Public Class frmInvArtPedResagados
         SqlStr &= " Select S.id_sucursal ,E.Articulo,A.Nombre,"
         ' Total cost is average cost times stock, e.g. CostoProm 12.50 and Existencia 4 give
         ' 50.00.
-        SqlStr &= " coalesce(E.Existencia,0) as ExistenciaActual,coalesce(E.CostoProm,0)as Costo,(E.CostoProm * coalesce(E.Existencia,0)) as CostoTotal, E.Arancel,"
+        SqlStr &= " coalesce(E.Existencia,0) as ExistenciaActual,coalesce(E.CostoProm,0)as Costo,(coalesce(E.CostoProm,0) * coalesce(E.Existencia,0)) as CostoTotal, E.Arancel,"
         ' Takes the newest order with status 'Actualizad' for the item, by P.Fecha descending.
         ' COALESCE turns "no such order" into an empty comment; a null in any joined field also
         ' nulls the whole text.
@@ -154,6 +155,7 @@ Public Class frmInvArtPedResagados
 L0:
         Cursor = Cursors.Default
         Cmd = Nothing
+        If rdr IsNot Nothing AndAlso Not rdr.IsClosed Then rdr.Close()
         rdr = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
