@@ -136,7 +136,7 @@ Partial Public Class frmInvFisicos
                               FormatNumber(dr.Item("LtosTotalSistema"), 2), _
                               FormatNumber(dr.Item("LtosTotalFisico"), 2), _
                               FormatNumber(dr.Item("DifLtos"), 2), _
-                              Format(dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss"), _
+                              Format(dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss"), _
                               Trim(dr.Item("id_Usuario")))
 
 
@@ -185,6 +185,7 @@ Partial Public Class frmInvFisicos
 
 L0:
         Cursor = Cursors.Default
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
 
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -438,6 +439,7 @@ L0:
 
 L0:
         cmd = Nothing
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         TraerDatosInvFisico = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosInvFisico )")
@@ -574,6 +576,7 @@ L0:
 L0:
         Cursor = Cursors.Default
         cmd = Nothing
+        If Not dr Is Nothing Then dr.Close()
         dr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridDetalle )")
 
