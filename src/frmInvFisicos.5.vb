@@ -27,13 +27,13 @@ Partial Public Class frmInvFisicos
             End If
             If CboEjercicio.Text.Trim.Length <= 0 Then
                 MsgBox("Debes especificar el Ejercicio del Inventario", MsgBoxStyle.Critical, "Ejercico de Registro de Inventarios")
-                CboResponsable.Focus()
+                CboEjercicio.Focus()
                 Exit Sub
             End If
 
             If CboMes.Text.Trim.Length <= 0 Then
                 MsgBox("Debes especificar el Periodo del Inventario", MsgBoxStyle.Critical, "Periodo de Registro de Inventarios")
-                CboResponsable.Focus()
+                CboMes.Focus()
                 Exit Sub
             End If
 
@@ -391,6 +391,8 @@ L0:
         End If
         If System.IO.File.Exists(TxtDirectorio) = False Then
             TxtDirectorio = ""
+            XlApp.Quit()
+            releaseObject()
             Exit Sub
         End If
         '----Abre el libro dentro de la Ruta especificada------
@@ -452,10 +454,10 @@ L0:
                         ' Column layout: A article, E physical count, H Faltante, I Dañado, J
                         ' Obsoleto, K Sobrante.
                         rRenglones(0)!ExistenciaFisica = dExistenciaFisica
-                        rRenglones(0)("Faltante") = xlWorkSheet.Cells(iReglon, 8).Value
-                        rRenglones(0)("Dañado") = xlWorkSheet.Cells(iReglon, 9).Value
-                        rRenglones(0)("Obsoleto") = xlWorkSheet.Cells(iReglon, 10).Value
-                        rRenglones(0)("Sobrante") = xlWorkSheet.Cells(iReglon, 11).Value
+                        rRenglones(0)("Faltante") = If(xlWorkSheet.Cells(iReglon, 8).Value, DBNull.Value)
+                        rRenglones(0)("Dañado") = If(xlWorkSheet.Cells(iReglon, 9).Value, DBNull.Value)
+                        rRenglones(0)("Obsoleto") = If(xlWorkSheet.Cells(iReglon, 10).Value, DBNull.Value)
+                        rRenglones(0)("Sobrante") = If(xlWorkSheet.Cells(iReglon, 11).Value, DBNull.Value)
                     End If '----Termina de buscar el renglon que coincide
 
 
@@ -492,6 +494,7 @@ L0:
 L0:
 
         MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
+        releaseObject()
     End Sub
 
     Private Sub releaseObject()

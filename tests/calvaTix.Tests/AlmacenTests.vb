@@ -506,6 +506,29 @@ Public Class AlmacenTests
         Assert.Equal(CInt(Programa.Valor("SELECT COUNT(*) FROM Existencias WHERE Id_Empresa = 'EAGLE' AND Tienda = 'SALTILLO'")),
                      CInt(Programa.Valor("SELECT COUNT(*) FROM invfisicosdet WHERE Movimiento = @p0", mov)))
 
+        ' Imported from a workbook whose sheet is named as the count: article in A, physical
+        ' quantity in E, and the missing, damaged, obsolete and surplus cells (H to K) left empty.
+        Dim Archivo = IO.Path.Combine(IO.Path.GetTempPath(), "calvatix_invfisico.xlsx")
+        If IO.File.Exists(Archivo) Then IO.File.Delete(Archivo)
+        Using Paquete As New OfficeOpenXml.ExcelPackage(New IO.FileInfo(Archivo))
+            Dim Hoja = Paquete.Workbook.Worksheets.Add(mov)
+            Hoja.Cells(1, 1).Value = "ALM-002" : Hoja.Cells(1, 5).Value = 4
+            Paquete.Save()
+        End Using
+        Responde()
+        AlMostrar = Sub(m)
+                        ' The file dialog: the path typed in its file name box, then Open.
+                        Dim Pila As New Stack(Of Control)({m})
+                        Do
+                            Dim c = Pila.Pop()
+                            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = Archivo : Exit Do
+                            For Each h As Control In c.Controls : Pila.Push(h) : Next
+                        Loop
+                        CType(m.AcceptButton, Button).PerformClick()
+                    End Sub
+        Invoca(f, "BtnImportarExcel_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(4D, CDec(Programa.Valor("SELECT ExistenciaFisica FROM invfisicosdet WHERE Movimiento = @p0 AND Articulo = 'ALM-002'", mov)))
+
         ' The count stays open on its lines: the physical quantity is captured and saved.
         Dim det = CType(C(f, "dtDetalleInvFisico"), DataTable)
         det.Select("Articulo = 'ALM-001'").Single()("ExistenciaFisica") = 7D
