@@ -33,6 +33,7 @@ L0:
     End Sub
 
     Private Sub frmKardex_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        BtnCancelar = False
 
         FormateaGrid()
 
@@ -189,6 +190,7 @@ L0:
 
         Me.Cursor = Cursors.Default
         Barra.Value = Barra.Maximum
+        If Readerx IsNot Nothing Then Readerx.Close()
         Readerx = Nothing
 
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
@@ -303,6 +305,7 @@ L0:
         Exit Function
 L0:
         TraeDatosArticulo = False
+        If Readerx IsNot Nothing Then Readerx.Close()
         MsgBox(Err.Description, vbOKOnly, "Error ( TraeDatosArticulo )")
     End Function
 
@@ -484,9 +487,12 @@ L0:
             Exit Function
         End If
 
+        Rs.Close()
+        Me.Cursor = Cursors.Default
         Exit Function
 L0:
         Me.Cursor = Cursors.Default
+        If Rs IsNot Nothing Then Rs.Close()
 
         GeneraReporteKardex = False
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteKardex )")
