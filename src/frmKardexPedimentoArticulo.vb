@@ -45,6 +45,7 @@ L0:
     End Sub
 
     Private Sub frmKardexPedimentoArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        BtnCancelar = False
         FormateaGrid()
 
         Call pubRellenarCboSucursales(Cbo_Id_Sucursal, True, Glb_TipoSucursales_Almacen)
@@ -104,9 +105,13 @@ L0:
         cmd.Parameters.AddWithValue("@Id_Sucursal", Cbo_Id_Sucursal.Text.Trim)
         cmd.Parameters.AddWithValue("@Pedimento", txtPedimento.Text.Trim)
         cmd.Parameters.AddWithValue("@Articulo", txt_Articulo.Text.Trim)
-        ' @FechaIni always comes from DpFechaIni, in monthly mode too. It is sent as text,
+        ' In monthly mode @FechaIni is the first day of the chosen month, otherwise DpFechaIni. It is sent as text,
         ' "yyyy/MM/dd 00:00:00", so only movements dated strictly before that midnight count.
-        cmd.Parameters.AddWithValue("@FechaIni", Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00")
+        If ChkMensual.Checked = True Then
+            cmd.Parameters.AddWithValue("@FechaIni", CStr(CInt(CmbEjercicio.Value)) & "/" & String.Format("{0:00}", CInt(NumMes(CmbPeriodo.Text))) & "/01 00:00:00")
+        Else
+            cmd.Parameters.AddWithValue("@FechaIni", Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00")
+        End If
     End Sub
 
     Private Sub CmdRefrescar_Click(sender As Object, e As EventArgs) Handles CmdRefrescar.Click
@@ -276,6 +281,8 @@ L0:
 ' routine.
 L0:
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+        If drMv IsNot Nothing AndAlso Not drMv.IsClosed Then drMv.Close()
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGridKardex )")
 
     End Sub
@@ -390,6 +397,7 @@ L0:
             TxtEstatus.Text = ""
             TxtDepto.Text = ""
             TxtDivision.Text = ""
+            txtFamilia.Text = ""
             txtNombreArticulo.Text = ""
         End If
 
@@ -400,6 +408,7 @@ L0:
         Exit Function
 L0:
         TraeDatosArticulo = False
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         MsgBox(Err.Description, vbOKOnly, "Error ( TraeDatosArticulo )")
 
     End Function
@@ -634,10 +643,14 @@ L0:
 
         End If
 
+        drArts.Close()
+        Me.Cursor = Cursors.Default
         Exit Function
 L0:
 
         Me.Cursor = Cursors.Default
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+        If drArts IsNot Nothing AndAlso Not drArts.IsClosed Then drArts.Close()
 
         GeneraReporteKardex = False
         MsgBox(Err.Description, vbOKOnly, "Error ( GeneraReporteKardex )")

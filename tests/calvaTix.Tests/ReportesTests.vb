@@ -146,6 +146,12 @@ Public Class ReportesTests
         Dim r = Reporte(f)
         Assert.Equal("SALINI", CStr(r.Rows(0)("Tipo")))
         Assert.Equal(10D, CDec(r.Rows(0)("Existencia")))
+        ' Monthly, January 2024 opens empty, so its entry of 10 leaves 10.
+        f.ChkMensual.Checked = True
+        f.CmbEjercicio.Value = 2024
+        f.CmbPeriodo.Text = "ENERO"
+        Clic(f, "CmdRefrescar")
+        Assert.Equal(10D, CDec(Celda(f.GridKardex, 1, "ColExistencia")))
         f.Close()
     End Sub
 
