@@ -96,6 +96,9 @@ Partial Class frmMercancia
         Me.pnlHeader = New System.Windows.Forms.Panel()
         Me.pnlBody = New System.Windows.Forms.Panel()
         Me.pnlFooter = New System.Windows.Forms.Panel()
+        Me.pnlDimensiones = New System.Windows.Forms.Panel()
+        Me.pnlPeligroso = New System.Windows.Forms.Panel()
+        Me.pnlImportado = New System.Windows.Forms.Panel()
         CType(Me.dgvMercanciasMovimiento, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numAnchura, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numAltura, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -768,7 +771,7 @@ Partial Class frmMercancia
         Me.rbDimensionesPulgadas.AutoSize = True
         Me.rbDimensionesPulgadas.CheckAlign = System.Drawing.ContentAlignment.TopLeft
         Me.rbDimensionesPulgadas.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rbDimensionesPulgadas.Location = New System.Drawing.Point(349, 212)
+        Me.rbDimensionesPulgadas.Location = New System.Drawing.Point(126, 0)
         Me.rbDimensionesPulgadas.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.rbDimensionesPulgadas.Name = "rbDimensionesPulgadas"
         Me.rbDimensionesPulgadas.Size = New System.Drawing.Size(111, 24)
@@ -783,7 +786,7 @@ Partial Class frmMercancia
         Me.rbDimensionesCentimetros.AutoSize = True
         Me.rbDimensionesCentimetros.CheckAlign = System.Drawing.ContentAlignment.TopLeft
         Me.rbDimensionesCentimetros.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rbDimensionesCentimetros.Location = New System.Drawing.Point(223, 212)
+        Me.rbDimensionesCentimetros.Location = New System.Drawing.Point(0, 0)
         Me.rbDimensionesCentimetros.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.rbDimensionesCentimetros.Name = "rbDimensionesCentimetros"
         Me.rbDimensionesCentimetros.Size = New System.Drawing.Size(62, 24)
@@ -797,7 +800,7 @@ Partial Class frmMercancia
         '
         Me.rbPeligrosoNo.AutoSize = True
         Me.rbPeligrosoNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rbPeligrosoNo.Location = New System.Drawing.Point(349, 245)
+        Me.rbPeligrosoNo.Location = New System.Drawing.Point(126, 0)
         Me.rbPeligrosoNo.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.rbPeligrosoNo.Name = "rbPeligrosoNo"
         Me.rbPeligrosoNo.Size = New System.Drawing.Size(57, 24)
@@ -810,7 +813,7 @@ Partial Class frmMercancia
         '
         Me.rbPeligrosoSi.AutoSize = True
         Me.rbPeligrosoSi.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rbPeligrosoSi.Location = New System.Drawing.Point(223, 245)
+        Me.rbPeligrosoSi.Location = New System.Drawing.Point(0, 0)
         Me.rbPeligrosoSi.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.rbPeligrosoSi.Name = "rbPeligrosoSi"
         Me.rbPeligrosoSi.Size = New System.Drawing.Size(51, 24)
@@ -823,7 +826,7 @@ Partial Class frmMercancia
         '
         Me.rbImportadoNo.AutoSize = True
         Me.rbImportadoNo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rbImportadoNo.Location = New System.Drawing.Point(349, 347)
+        Me.rbImportadoNo.Location = New System.Drawing.Point(130, 0)
         Me.rbImportadoNo.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.rbImportadoNo.Name = "rbImportadoNo"
         Me.rbImportadoNo.Size = New System.Drawing.Size(57, 24)
@@ -836,7 +839,7 @@ Partial Class frmMercancia
         '
         Me.rbImportadoSi.AutoSize = True
         Me.rbImportadoSi.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.rbImportadoSi.Location = New System.Drawing.Point(219, 347)
+        Me.rbImportadoSi.Location = New System.Drawing.Point(0, 0)
         Me.rbImportadoSi.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.rbImportadoSi.Name = "rbImportadoSi"
         Me.rbImportadoSi.Size = New System.Drawing.Size(51, 24)
@@ -865,17 +868,41 @@ Partial Class frmMercancia
         Me.pnlBody.Size = New System.Drawing.Size(1274, 212)
         Me.pnlBody.TabIndex = 3
         '
+        'pnlDimensiones
+        '
+        Me.pnlDimensiones.Controls.Add(Me.rbDimensionesCentimetros)
+        Me.pnlDimensiones.Controls.Add(Me.rbDimensionesPulgadas)
+        Me.pnlDimensiones.Location = New System.Drawing.Point(223, 212)
+        Me.pnlDimensiones.Name = "pnlDimensiones"
+        Me.pnlDimensiones.Size = New System.Drawing.Size(240, 26)
+        Me.pnlDimensiones.TabIndex = 74
+        '
+        'pnlPeligroso
+        '
+        Me.pnlPeligroso.Controls.Add(Me.rbPeligrosoSi)
+        Me.pnlPeligroso.Controls.Add(Me.rbPeligrosoNo)
+        Me.pnlPeligroso.Location = New System.Drawing.Point(223, 245)
+        Me.pnlPeligroso.Name = "pnlPeligroso"
+        Me.pnlPeligroso.Size = New System.Drawing.Size(183, 26)
+        Me.pnlPeligroso.TabIndex = 52
+        '
+        'pnlImportado
+        '
+        Me.pnlImportado.Controls.Add(Me.rbImportadoSi)
+        Me.pnlImportado.Controls.Add(Me.rbImportadoNo)
+        Me.pnlImportado.Location = New System.Drawing.Point(219, 347)
+        Me.pnlImportado.Name = "pnlImportado"
+        Me.pnlImportado.Size = New System.Drawing.Size(187, 26)
+        Me.pnlImportado.TabIndex = 63
+        '
         'pnlFooter
         '
         Me.pnlFooter.Controls.Add(Me.rbArticuloNoEnCatalogo)
         Me.pnlFooter.Controls.Add(Me.rbArticuloCatalogo)
-        Me.pnlFooter.Controls.Add(Me.rbImportadoNo)
-        Me.pnlFooter.Controls.Add(Me.rbPeligrosoNo)
-        Me.pnlFooter.Controls.Add(Me.rbImportadoSi)
-        Me.pnlFooter.Controls.Add(Me.rbDimensionesPulgadas)
-        Me.pnlFooter.Controls.Add(Me.rbPeligrosoSi)
+        Me.pnlFooter.Controls.Add(Me.pnlImportado)
+        Me.pnlFooter.Controls.Add(Me.pnlPeligroso)
         Me.pnlFooter.Controls.Add(Me.Label13)
-        Me.pnlFooter.Controls.Add(Me.rbDimensionesCentimetros)
+        Me.pnlFooter.Controls.Add(Me.pnlDimensiones)
         Me.pnlFooter.Controls.Add(Me.Label79)
         Me.pnlFooter.Controls.Add(Me.btnNuevo)
         Me.pnlFooter.Controls.Add(Me.Label76)
@@ -1027,4 +1054,7 @@ Partial Class frmMercancia
     Friend WithEvents pnlHeader As Panel
     Friend WithEvents pnlBody As Panel
     Friend WithEvents pnlFooter As Panel
+    Friend WithEvents pnlDimensiones As Panel
+    Friend WithEvents pnlPeligroso As Panel
+    Friend WithEvents pnlImportado As Panel
 End Class

@@ -87,6 +87,8 @@ Public Class CartaPorteTests
         AgregaMercancia(carga, "Refacciones de montacargas", "35")
         Assert.True(2 = CInt(Programa.Valor("SELECT count(*) FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
         Assert.Equal(2, carga.dgvMercanciasMovimiento.Rows.Count)
+        ' Each line keeps the unit of its dimensions, the panel's centimetres.
+        Assert.True(CBool(Programa.Valor("SELECT bool_and(EsCentimetros AND NOT EsPulgadas) FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
 
         ' Transport: the truck from the vehicle catalogue, its permit, insurance and weight.
         editor.btnTransporte.PerformClick()
