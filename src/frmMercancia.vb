@@ -196,6 +196,7 @@ Public Class frmMercancia
         ' Each radio is set before its dependent text boxes. Its CheckedChanged handler clears
         ' those boxes, so setting the text first would lose it.
         rbArticuloCatalogo.Checked = _mercancia.EsArticuloEmpresa
+        rbArticuloNoEnCatalogo.Checked = Not _mercancia.EsArticuloEmpresa
         txtEmpresa.Text = _mercancia.IdEmpresa
         txtIdArticulo.Text = _mercancia.Articulo
         txtArticulo.Text = _mercancia.DescripcionArticulo
@@ -207,7 +208,8 @@ Public Class frmMercancia
         txtPeso.Text = _mercancia.Peso
         txtValor.Text = _mercancia.Valor
 
-        rbDimensionesCentimetros.Checked = _mercancia.EsCentimetros
+        rbDimensionesCentimetros.Checked = Not _mercancia.EsPulgadas
+        rbDimensionesPulgadas.Checked = _mercancia.EsPulgadas
         Dim dimensiones As String = _mercancia.Dimensiones
 
         ' Dimensions are stored as "width/height/length", for example "30/20/15". Any other text
@@ -537,6 +539,7 @@ Public Class frmMercancia
         AddHandler frmModal.Cancelar, AddressOf Me.CatalogoArticulosCancelar
         AddHandler frmModal.Cerrar, AddressOf Me.CatalogoArticulosCerrar
         frmModal.ShowDialog()
+        frmModal.Dispose()
     End Sub
 
     Private Sub txtClaveProdServ_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtClaveProdServ.KeyPress
@@ -623,6 +626,7 @@ Public Class frmMercancia
         AddHandler form.FinalizarSeleccion, AddressOf Me.FinalizoImportacion
         AddHandler form.FormClosing, AddressOf Me.ImportacionCerrando
         form.ShowDialog()
+        form.Dispose()
     End Sub
 
     Private Sub ImportacionCerrando(sender As Object, e As FormClosingEventArgs)
@@ -701,6 +705,10 @@ Public Class frmMercancia
             Dim dr = grid.SelectedRows(0)
             ' _mercancia must exist before the article search is used. The catalogue values are
             ' written straight into it, not only into the text boxes.
+            If Me._mercancia Is Nothing Then
+                MsgBox("No se ha creado ni consultado ninguna mercancía", MsgBoxStyle.Exclamation, "Error (Aceptar)")
+                Return
+            End If
             Me._mercancia.EsArticuloEmpresa = True
             Me._mercancia.ClaveProdServ = dr.Cells("ClaveProdServ").Value
             Me._mercancia.DescripcionFamiliaSat = dr.Cells("FamiliaSat").Value
@@ -717,6 +725,8 @@ Public Class frmMercancia
             ' Assigning the product and unit keys fires their TextChanged lookups, which fill the
             ' SAT family and unit descriptions.
             txtIdArticulo.Text = Me._mercancia.Articulo
+            txtEmpresa.Text = Me._mercancia.IdEmpresa
+            txtArticulo.Text = Me._mercancia.DescripcionArticulo
             txtClaveProdServ.Text = Me._mercancia.ClaveProdServ
             txtClaveUnidad.Text = Me._mercancia.ClaveUnidad
 
@@ -750,6 +760,7 @@ Public Class frmMercancia
         AddHandler frmModal.Cancelar, AddressOf Me.CatalogoSATCancelar
         AddHandler frmModal.Cerrar, AddressOf Me.CatalogoSATCerrar
         frmModal.ShowDialog()
+        frmModal.Dispose()
     End Sub
 
     Public Sub CatalogoSATFormaCargada(ByRef grid As DataGridView, ByRef lblFiltro1 As Label, ByRef cbFiltro1 As ComboBox, ByRef lblFiltro2 As Label, ByRef cbFiltro2 As ComboBox, ByRef lblFiltro3 As Label, ByRef cbFiltro3 As ComboBox, ByRef lblSugerencia As Label, ByRef txtSugerencia As TextBox)

@@ -257,4 +257,32 @@ Public Class CartaPorteTests
         Assert.Equal(3D, CDec(lineas.Rows(0)("Cantidad")))
     End Sub
 
+    ''' <summary>A goods line picked from the article catalogue is saved with its company and description.</summary>
+    <Fact>
+    Public Sub UnArticuloDelCatalogoSeGuardaConSuEmpresaYDescripcion()
+        CfdiTests.PreparaCfdi()
+        Programa.Valor("INSERT INTO ccp.CatalogoSat VALUES (2, '26121600', 'Cables') ON CONFLICT DO NOTHING")
+        Dim llave = CStr(Programa.Valor("SELECT parcadllavecartaporte FROM ccp.UbicacionGuarda(parcadusuario => 'ADMIN', parcadempresaentorno => 'EAGLE', parbitesorigen => true)"))
+        Dim m As New frmMercancia(New CreacionCartaPorte.CartaPorteController(CStr(Programa.Valor("SELECT LlaveGeneradaTraslado FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), llave))
+        m.Show()
+        Ctl(Of Button)(m, "btnNuevo").PerformClick()
+        m.rbArticuloCatalogo.Checked = True
+        Responde()
+        AlMostrar = Sub(d)
+                        Dim busqueda = CType(d, frmModalBusquedaCartaPorte)
+                        busqueda.cbFiltro1.SelectedValue = "EAGLE"
+                        busqueda.txtSugerencia.Text = "CABLE"
+                        busqueda.btnBuscar.PerformClick()
+                        busqueda.btnAceptar.PerformClick()
+                    End Sub
+        Ctl(Of Button)(m, "btnBuscarCatalogo").PerformClick()
+        AlMostrar = Nothing
+        m.txtCantidad.Text = "1"
+        m.txtPeso.Text = "2"
+        m.txtValor.Text = "100"
+        Ctl(Of Button)(m, "btnGuardar").PerformClick()
+        Assert.True("EAGLE|CABLE 10M" = CStr(Programa.Valor("SELECT IdEmpresa || '|' || DescripcionInterna FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave)), String.Join(" | ", Mensajes))
+        m.Close()
+    End Sub
+
 End Class
