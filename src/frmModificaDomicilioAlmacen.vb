@@ -91,6 +91,10 @@ Public Class frmModificaDomicilioAlmacen
 
         cbTipo.SelectedValue = IIf(_domicilio.EsCliente, "CLIENTES", "PERSONALIZADO")
 
+        _indiceCliente = _domicilio.IdCliente
+        _externoCliente = _domicilio.Externo
+        _clavePkCliente = _domicilio.ClavePk
+
         txtRfc.Text = _domicilio.Rfc
         txtNombre.Text = _domicilio.Nombre
 
@@ -277,6 +281,7 @@ Public Class frmModificaDomicilioAlmacen
         AddHandler fCatCliente.Cerrar, AddressOf CatalogoClientesCerrar
 
         fCatCliente.ShowDialog()
+        fCatCliente.Dispose()
 
     End Sub
 
@@ -298,6 +303,8 @@ Public Class frmModificaDomicilioAlmacen
             txtNombre.Enabled = True
 
             _indiceCliente = -1
+            _externoCliente = False
+            _clavePkCliente = -1
         End If
 
     End Sub
@@ -577,7 +584,8 @@ Public Class frmModificaDomicilioAlmacen
         _domicilio.SinNumero = sinNumeroExt
         _domicilio.NumeroInterior = numeroInt
         _domicilio.SinNumeroInterior = sinNumeroInt
-        ' _indiceCliente stays -1 unless a row was accepted from the client search.
+        ' _indiceCliente is the loaded address's client or the row accepted from the client search,
+        ' and -1 for a personalised address.
         _domicilio.IdCliente = _indiceCliente
         _domicilio.Rfc = rfc
         _domicilio.Externo = _externoCliente
