@@ -28,6 +28,7 @@ L0:
     End Sub
 
     Private Sub frmKardex_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        BtnCancelar = False
 
         FormateaGrid()
 
@@ -112,6 +113,7 @@ L0:
 L0:
         Me.Cursor = Cursors.Default
         Barra.Value = Barra.Maximum
+        If Not Rs_RptKardex Is Nothing Then Rs_RptKardex.Close()
         Rs_RptKardex = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
 
@@ -235,6 +237,7 @@ L0:
         Exit Function
 
 L0:
+        If Not Rs Is Nothing Then Rs.Close()
         TraeDatosArticulo = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraeDatosArticulo )")
     End Function
@@ -328,6 +331,7 @@ L0:
         Return DtKardex.Rows.Count > 0
 L0:
         Me.Cursor = Cursors.Default
+        If Not Rs Is Nothing Then Rs.Close()
         GeneraReporteKardex = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteKardex )")
     End Function
