@@ -176,10 +176,10 @@ Public Class frmMovtosDiariosAlmacen
                 Sql = Sql + " And M.Id_sucursal   = @Id_Sucursal"
                 Parametros.Add(New SqlParameter("@Id_Sucursal", CboSucursal.Text.Trim()))
             End If
-            ' The range covers whole days, from midnight of the start date through the last second
-            ' of the end date.
+            ' The range covers whole days, from midnight of the start date up to, but not including,
+            ' midnight after the end date.
             Sql = Sql + " And M.Fecha >= '" + Format(DpFechaIni.Value, "yyyy/MM/dd") + " 00:00:00'"
-            Sql = Sql + " And M.Fecha <= '" + Format(DpFechaFin.Value, "yyyy/MM/dd") + " 23:59:59'"
+            Sql = Sql + " And M.Fecha < '" + Format(DpFechaFin.Value.AddDays(1), "yyyy/MM/dd") + " 00:00:00'"
             If cboTipoMovimientoConsulta.Text.Trim.ToUpper <> "TODOS" And cboTipoMovimientoConsulta.Text.Trim.ToUpper <> "TODAS" Then
                 Sql = Sql + " And M.Tipo = @Tipo"
                 Parametros.Add(New SqlParameter("@Tipo", "" & cboTipoMovimientoConsulta.SelectedValue))
@@ -228,7 +228,7 @@ Public Class frmMovtosDiariosAlmacen
 
                 ' The values are positional and must follow the designer's column order exactly,
                 ' 27 in all, from ColSucursal to ColId_Usuario.
-                Grid.Rows.Add(Trim(Rs!Id_Sucursal), Trim(Rs!Movimiento), Trim(Rs!Id_Sucursal1), Trim(Rs!Movimiento1), Trim(Rs!MovimientoOrigen), Trim(Rs!FolioOrigen), Trim(Rs!MovimientoAlmacen), Trim(Rs!FolioAlmacen), Trim(Rs!Estatus), Format(Rs!Fecha, "dd/MM/yyyy"), Trim(Rs!Proveedor), IIf(Not IsDBNull(Rs!NomProveedor), Rs!NomProveedor, ""), Trim(Rs!Concepto), Trim(Rs!Renglon), Trim(Rs!Articulo), Trim(Rs!Nombre), Trim(Rs!UnidadVta), FormatNumber(Rs!Cantidad, 2), FormatNumber(Rs!Costo, 2), FormatNumber(Rs!Iva, 2), FormatNumber(Rs!Impuesto, 2), FormatNumber(Rs!Importe, 2), FormatNumber(Rs!Subtotal, 2), Trim(Rs!Poliza), Trim(Rs!PolizaCanc), Format(Rs!Fum, "dd/MM/yyyy hh:mm:ss"), Trim(Rs!id_Usuario))
+                Grid.Rows.Add(Trim(Rs!Id_Sucursal), Trim(Rs!Movimiento), Trim(Rs!Id_Sucursal1), Trim(Rs!Movimiento1), Trim(Rs!MovimientoOrigen), Trim(Rs!FolioOrigen), Trim(Rs!MovimientoAlmacen), Trim(Rs!FolioAlmacen), Trim(Rs!Estatus), Format(Rs!Fecha, "dd/MM/yyyy"), Trim(Rs!Proveedor), IIf(Not IsDBNull(Rs!NomProveedor), Rs!NomProveedor, ""), Trim(Rs!Concepto), Trim(Rs!Renglon), Trim(Rs!Articulo), Trim(Rs!Nombre), Trim(Rs!UnidadVta), FormatNumber(Rs!Cantidad, 2), FormatNumber(Rs!Costo, 2), FormatNumber(Rs!Iva, 2), FormatNumber(Rs!Impuesto, 2), FormatNumber(Rs!Importe, 2), FormatNumber(Rs!Subtotal, 2), Trim(Rs!Poliza), Trim(Rs!PolizaCanc), Format(Rs!Fum, "dd/MM/yyyy HH:mm:ss"), Trim(Rs!id_Usuario))
 
                 ' Row colours follow the status, and an unlisted status keeps the grid default.
                 If Trim(Rs!Estatus).ToString.ToUpper = "CAPTURA" Then
@@ -295,6 +295,7 @@ Public Class frmMovtosDiariosAlmacen
 L0:
         Cursor = Cursors.Default
         Cmd = Nothing
+        If Not Rs Is Nothing Then Rs.Close()
         Rs = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
 
@@ -321,14 +322,14 @@ L0:
 
         Dim iRenglon As Integer = 0
 
-        iRenglon = Grid.CurrentRow.Index
-
         Dim SqlMovto As String
 
-        If Grid.Rows.Count < 1 Then
+        If Grid.Rows.Count < 1 OrElse Grid.CurrentRow Is Nothing Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
+
+        iRenglon = Grid.CurrentRow.Index
 
         Dim dtMovtoReporte As DataTable
 
@@ -350,6 +351,10 @@ L0:
 
                 NombreReporteCrystal = "rptRecPed.rpt"
 
+            Case Else
+                MsgBox("No Existe Reporte Para El Tipo de Movimiento : " + Trim(Movimiento), MsgBoxStyle.Information, "Reporte no Disponible")
+                Exit Sub
+
         End Select
 
 
@@ -364,9 +369,9 @@ L0:
             'Datos de la empresa
             DatosEmpresa(MdiPrincipal.CboEmpresas.Text.Trim())
             ' Formula text is wrapped in single quotes so Crystal reads it as a string constant.
-            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Trim(Glb_CiudadEdoPaisEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
             Reporte.DataDefinition.FormulaFields("RFCEmpresa").Text = "'" & Trim(Glb_Rfc_Empresa) & "'"
             Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(Glb_TelefonoEmpresa) & "'"
 
@@ -400,16 +405,16 @@ L0:
                     Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Trim(rs!FolioDoctoOrigen) & "'"
                     Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Trim(rs!FechaDoctoOrigen) & "'"
 
-                    Reporte.DataDefinition.FormulaFields("Proveedor").Text = "'" & Trim(rs!Proveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("NombreProveedor").Text = "'" & Trim(rs!NombreProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("DireccionProveedor").Text = "'" & Trim(rs!DireccionProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("ColoniaProveedor").Text = "'" & Trim(rs!ColoniaProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("MunicipioProveedor").Text = "'" & Trim(rs!CiudadProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("EstadoProveedor").Text = "'" & Trim(rs!EstadoProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("PaisProveedor").Text = "'" & Trim(rs!PaisProveedor) & "'"
+                    Reporte.DataDefinition.FormulaFields("Proveedor").Text = "'" & Replace(Trim(rs!Proveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("NombreProveedor").Text = "'" & Replace(Trim(rs!NombreProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("DireccionProveedor").Text = "'" & Replace(Trim(rs!DireccionProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("ColoniaProveedor").Text = "'" & Replace(Trim(rs!ColoniaProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("MunicipioProveedor").Text = "'" & Replace(Trim(rs!CiudadProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("EstadoProveedor").Text = "'" & Replace(Trim(rs!EstadoProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("PaisProveedor").Text = "'" & Replace(Trim(rs!PaisProveedor), "'", "''") & "'"
 
-                    Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Trim(rs!Referencia) & "'"
-                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Trim(rs!Coment1) & "'"
+                    Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Replace(Trim(rs!Referencia), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Replace(Trim(rs!Coment1), "'", "''") & "'"
 
                     Reporte.DataDefinition.FormulaFields("Sucursal").Text = "'" & Trim(rs!id_sucursal) & "'"
                     Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Trim(rs!id_Usuario) & "'"
@@ -487,6 +492,7 @@ L0:
         Return dtMovimiento
 L0:
         Cmd = Nothing
+        If Not Rs Is Nothing Then Rs.Close()
         Rs = Nothing
         dtMovimiento.Rows.Clear()
         MsgBox(Err.Description, , "Error ( GeneraReporteMovtoAlmacen ) ")
@@ -550,6 +556,7 @@ L0:
                     lblSuc.Text = "Sucursal Recibe"
                     cboSucursal1.Visible = True
                 Else
+                    lblSuc.Text = "Sucursal"
                     lblSuc1.Text = ""
                     cboSucursal1.Visible = False
                 End If
