@@ -54,6 +54,7 @@ Public Class frmNuevaFamila
     Private Sub frmXmlNuevaMarca_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Reset on load so an earlier code is not read as new.
         aMarca = ""
+        NetVariables.BtnCancelar = False
         CargaDivisiones(CmbDivision, False)
         ' Set after filling so the preselection can match a loaded item.
         CmbDivision.Text = aDivision
