@@ -92,14 +92,14 @@ Public Class frmNuevoArticulo
                                     Exit Sub
                                 End If
                             End If
-                            If (Trim(CmbMarca.Text) <= "") Then
+                            If (Trim(CmbMarca.Text) > "") Then
                                 If ExisteMarca(CmbMarca.SelectedValue) <= 0 Then
                                     MsgBox(
                                         "La Marca Especificada para el Articulo no Existe" & Chr(13) &
                                         "Si no Conoces la Marca del Articulo Puedes Omitirla.",
                                         MsgBoxStyle.Information, "Falta Marca de Articulo")
-                                    CmbFamilia.SelectedIndex = -1
-                                    CmbFamilia.Focus()
+                                    CmbMarca.SelectedIndex = -1
+                                    CmbMarca.Focus()
                                     Exit Sub
                                 End If
                             End If
@@ -231,7 +231,7 @@ Public Class frmNuevoArticulo
         cmd.Parameters.AddWithValue("@division", Trim(CmbDivision.SelectedValue))
         cmd.Parameters.AddWithValue("@depto", Trim(CmbDepartamento.SelectedValue))
         cmd.Parameters.AddWithValue("@Familia", Trim(CmbFamilia.SelectedValue))
-        cmd.Parameters.AddWithValue("@marca", CmbMarca.SelectedValue)
+        cmd.Parameters.AddWithValue("@marca", If(CmbMarca.SelectedValue, 0))
         ' Both flags are stored as 1 or 0.
         cmd.Parameters.AddWithValue("@Es_Kit", If(chkEsKIT.Checked, 1, 0))
         cmd.Parameters.AddWithValue("@Inventariable", IIf(chkEsInventariable.Checked = True, 1, 0))
@@ -252,8 +252,8 @@ Public Class frmNuevoArticulo
         ' The type is given explicitly so the null goes out as an image value instead of a type
         ' inferred from DBNull.
         cmd.Parameters.Add("@Imagen", SqlDbType.Image).Value = DBNull.Value
-        ' The modification stamp comes from the client clock and is sent as formatted text.
-        cmd.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
+        ' The modification stamp comes from the client clock.
+        cmd.Parameters.AddWithValue("@Fum", Date.Now)
 
         cmd.Parameters.AddWithValue("@id_usuario", Glb_Usuario)
 
@@ -274,7 +274,7 @@ Public Class frmNuevoArticulo
         Exit Function
 
 Err_InsertaXmlArticuloOri:
-        oTrans.Rollback()
+        If oTrans IsNot Nothing Then oTrans.Rollback()
         oTrans = Nothing
         Cursor = Cursors.Default
 
