@@ -101,9 +101,10 @@ Public Class frmOperador
     Private Sub OperadorCarga()
         _operador = _controller.OperadorCarga
         ' Set the nationality before the RFC and tax ID text, because changing it runs
-        ' ToggleDatosRfc, which empties one of those boxes. When the flag is False this only
-        ' unchecks Mexicano; it does not check Extranjero.
+        ' ToggleDatosRfc, which empties one of those boxes. When the flag is False Extranjero is
+        ' checked instead of Mexicano.
         rbOperadorMexicano.Checked = _operador.EsTransportistaNacional
+        rbOperadorExtranjero.Checked = Not _operador.EsTransportistaNacional
         txtRfcOperador.Text = _operador.Rfc
         txtNumRegIdTribFiscOperador.Text = _operador.NumRegIdTrib
         txtNombreOperador.Text = _operador.Nombre
@@ -299,6 +300,7 @@ Public Class frmOperador
         AddHandler _modalBusqueda.Busqueda, AddressOf OperadorBusqueda
         AddHandler _modalBusqueda.Cerrar, AddressOf OperadorCerrar
         Call _modalBusqueda.ShowDialog()
+        _modalBusqueda.Dispose()
     End Sub
 
     Public Sub OperadorFormaCargada(ByRef grid As DataGridView,
@@ -395,6 +397,7 @@ Public Class frmOperador
         Dim _calle As String = grid.SelectedRows().Item(0).Cells("Calle").Value.ToString
         '4. Asignar valor al control
         rbOperadorMexicano.Checked = _esMexicano
+        rbOperadorExtranjero.Checked = Not _esMexicano
         txtRfcOperador.Text = _rfcOperador
         txtNumRegIdTribFiscOperador.Text = _numRegIdOperador
         txtNombreOperador.Text = _nombre
