@@ -132,6 +132,7 @@ Partial Public Class frmOrdenReparto
 ErrorLlenado:
         Me.Cursor = Cursors.Default
         Cmd = Nothing
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridGral )")
     End Sub
@@ -296,7 +297,7 @@ Err_cmdEliminar:
         If Dr.HasRows Then
             Do While Dr.Read()
 
-                DpFecha.Value = Format(Dr!Fecha, "dd/MM/yyyy")
+                DpFecha.Value = CDate(Dr!Fecha).Date
                 cboSucursal.Text = Trim(Dr!Id_Sucursal)
                 txtOrden.Text = Trim(Dr!Orden)
                 cboRepartidor.SelectedValue = Trim(Dr!id_repartidor)
@@ -319,6 +320,7 @@ Err_cmdEliminar:
 
 ErrorTraerDatosOS:
         Cmd = Nothing
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         TraerDatosOS = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosOS )")
@@ -514,8 +516,8 @@ ErrorTraerDatosOS:
                 frmCapturaKm.lblTitle.Text = "Kilometraje al Salir de Almacén"
                 ' S marks the departure reading and E the return reading, matching the titles.
                 frmCapturaKm.txtTipo.Text = "S"
-                frmCapturaKm.lblVehiculo.Text = strVehiculo
-                frmCapturaKm.txtId_Vehiculo.Text = strNomVehiculo
+                frmCapturaKm.lblVehiculo.Text = strNomVehiculo
+                frmCapturaKm.txtId_Vehiculo.Text = strVehiculo
                 frmCapturaKm.txtMovimiento.Text = sIdOrden
                 frmCapturaKm.ShowDialog()
 
@@ -530,8 +532,8 @@ ErrorTraerDatosOS:
                 iActualizaGrid = 0
                 frmCapturaKm.lblTitle.Text = "Kilometraje al Regresar a Almacén"
                 frmCapturaKm.txtTipo.Text = "E"
-                frmCapturaKm.lblVehiculo.Text = strVehiculo
-                frmCapturaKm.txtId_Vehiculo.Text = strNomVehiculo
+                frmCapturaKm.lblVehiculo.Text = strNomVehiculo
+                frmCapturaKm.txtId_Vehiculo.Text = strVehiculo
                 frmCapturaKm.txtMovimiento.Text = sIdOrden
                 frmCapturaKm.ShowDialog()
 
