@@ -26,7 +26,7 @@ Partial Public Class frmOrdenReparto
         vFile = "OrdenReparto_" & Glb_Prefijo_Reporte & ".rpt"
         Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & vFile)
         ''--------------------------------------------------------------------------
-        Reporte.DataDefinition.FormulaFields("NomEmpresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
+        Reporte.DataDefinition.FormulaFields("NomEmpresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
         ''--------------------------------------------------------------------------
         Reporte.SetDataSource(dtOrdenServicio)
         frmR.Visor.ReportSource = Reporte
@@ -160,15 +160,18 @@ Mal:
             End While
 
         End If
+        ReadR.Close()
 
         Me.Cursor = Cursors.Default
 
         GridMO.DataSource = dtDetallePedidoMO
 
 
-        ' With an empty result, TxtTotRenglones keeps whatever value it had before.
+        ' With an empty result, TxtTotRenglones is set to 0.
         If dtDetallePedidoMO.Rows.Count > 0 Then
             TxtTotRenglones.Text = dtDetallePedidoMO.Rows.Count
+        Else
+            TxtTotRenglones.Text = 0
         End If
 
         ilen = CInt(dtDetallePedidoMO.Rows.Count)
@@ -177,6 +180,7 @@ Mal:
         Exit Sub
 
 Error1:
+        If ReadR IsNot Nothing AndAlso Not ReadR.IsClosed Then ReadR.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGridGral)")
     End Sub
@@ -188,7 +192,7 @@ Error1:
             Exit Sub
         End If
         '---
-        dtDetallePedidoMO.Rows(GridMO.CurrentRow.Index).Delete()
+        CType(GridMO.CurrentRow.DataBoundItem, DataRowView).Row.Delete()
 
         '---
         GridMO.DataSource = dtDetallePedidoMO

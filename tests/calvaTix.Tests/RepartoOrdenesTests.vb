@@ -53,6 +53,19 @@ Public Class RepartoOrdenesTests
             Programa.Clic(f, "BtnAgregarMO")
         Next
         Assert.Equal(2, f.GridMO.Rows.Count)
+        ' Sorted by movement so that the second invoice shows first, the selected one is removed; then added back.
+        f.GridMO.Sort(f.GridMO.Columns("ColMovimientoDet"), If(String.Compare(movs(1), movs(0)) > 0, ComponentModel.ListSortDirection.Descending, ComponentModel.ListSortDirection.Ascending))
+        f.GridMO.CurrentCell = f.GridMO.Rows(0).Cells("ColMovimientoDet")
+        Programa.Clic(f, "BtnEliminarMO")
+        Assert.Equal({movs(0)}, f.GridMO.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells("ColMovimientoDet").Value)).ToArray)
+        Programa.AlMostrar = Sub(d)
+                                 Dim sel = DirectCast(d, frmSelFacturasPendEntrega)
+                                 ClicCelda(sel.Grid, "CellClick", "ColMovimiento", Fila(sel.Grid, "ColMovimiento", movs(1)))
+                                 Programa.Clic(sel, "cmdAceptar")
+                             End Sub
+        Programa.Clic(f, "btnSelFactura")
+        Programa.Clic(f, "BtnAgregarMO")
+        Assert.Equal(2, f.GridMO.Rows.Count)
         Programa.Responde("Yes", "OK")
         Programa.Clic(f, "CmdAceptar")
         Assert.Equal(2L, CLng(Programa.Valor("SELECT COUNT(*) FROM facturas WHERE OrdenReparto = @p0", orden)))
