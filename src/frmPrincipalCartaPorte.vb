@@ -51,7 +51,7 @@ Public Class frmPrincipalCartaPorte
 
     Private Sub SustituyeForma(ByRef nuevaForma As Form, ByRef nombreVerificacion As String, Optional ByRef esOrigen As Boolean = False)
         ' Any runtime error here, such as an empty access table making Rows(0) fail, jumps to L0.
-        ' The swap is then skipped silently and the previous tab stays shown.
+        ' The swap is then skipped with a message and the previous tab stays shown.
         On Error GoTo L0
 
         ' With no carta porte key yet, only the origin tab may open. Every other tab waits until
@@ -73,7 +73,9 @@ Public Class frmPrincipalCartaPorte
             End If
         End If
 
+        Dim formaAnterior As Form = _frm
         pnlForma.Controls.Clear()
+        If formaAnterior IsNot Nothing AndAlso formaAnterior IsNot nuevaForma Then formaAnterior.Dispose()
         ' The form must stop being top-level before it is added to a panel. WinForms rejects a
         ' top-level control as a child.
         nuevaForma.TopLevel = False
@@ -81,7 +83,9 @@ Public Class frmPrincipalCartaPorte
         _frm.Dock = DockStyle.Fill
         pnlForma.Controls.Add(nuevaForma)
         _frm.Show()
+        Exit Sub
 L0:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "Error (Cambiar pestaña)")
     End Sub
 
     Private Sub GuardaForma()
@@ -188,10 +192,13 @@ L0:
             End If
         Next
 
-        SustituyeForma(New frmUbicacion(_cartaPorteController, "OR", idUbicacion), "PuedeAccederPestanaOrigen", True)
-        ' The handler goes on whatever _frm holds after the swap. Its ModificacionExitosa supplies
+        Dim formaOrigen As Form = New frmUbicacion(_cartaPorteController, "OR", idUbicacion)
+        SustituyeForma(formaOrigen, "PuedeAccederPestanaOrigen", True)
+        ' The handler goes on the origin form only when the swap installed it. Its ModificacionExitosa supplies
         ' the keys that let the other tabs pass the access check.
-        AddHandler (CType(_frm, frmUbicacion)).ModificacionExitosa, AddressOf CreacionExitosa
+        If _frm Is formaOrigen Then
+            AddHandler (CType(formaOrigen, frmUbicacion)).ModificacionExitosa, AddressOf CreacionExitosa
+        End If
     End Sub
 
     Private Sub btnDestino_Click(sender As Object, e As EventArgs) Handles btnDestino.Click
