@@ -13,7 +13,7 @@ Public Class frmProgressBar
         cpBar.InnerColor = System.Drawing.Color.FromArgb(CType(CType(48, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(158, Byte), Integer))
         cpBar.InnerMargin = -1
         cpBar.InnerWidth = -1
-        cpBar.Location = New System.Drawing.Point(536, 656)
+        cpBar.Location = New System.Drawing.Point((Me.ClientSize.Width - 240) \ 2, (Me.ClientSize.Height - 222) \ 2)
         cpBar.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         cpBar.MarqueeAnimationSpeed = 2000
         cpBar.OuterColor = System.Drawing.Color.FromArgb(CType(CType(48, Byte), Integer), CType(CType(215, Byte), Integer), CType(CType(158, Byte), Integer))
