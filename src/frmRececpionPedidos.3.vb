@@ -61,9 +61,8 @@ Partial Public Class frmRececpionPedidos
 
     End Sub
     Private Sub Reset()
-        ' Format returns a string, which is converted back to a date under the current culture
-        ' before it reaches Value.
-        DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+        ' Value takes today's date directly; the picker's custom format handles the display.
+        DpFecha.Value = Date.Today
         TxtNombreProveedor.Text = ""
         TxtConcepto.Text = ""
         TxtProovedor.Text = ""
