@@ -61,7 +61,7 @@ Partial Public Class frmRececpionPedidos
         ' REINICIA LA VARIABLE DE DATOS
         EstableceSql = ""
         ParametrosConsulta = New List(Of SqlParameter)
-        EstableceSql = EstableceSql + " Select M.Movimiento,M.id_sucursal,coalesce(M.Pedido1,'') as MovimientoOrigen,coalesce(M.NumeroFactura,'') as FolioOrigen,M.Folio as FolioAlmacen,  "
+        EstableceSql = EstableceSql + " Select M.Movimiento,M.id_sucursal,coalesce(M.TipoFactura,'') as MovimientoOrigen,coalesce(M.NumeroFactura,'') as FolioOrigen,M.Folio as FolioAlmacen,  "
         EstableceSql = EstableceSql + " M.Tipo as MovimientoAlmacen,M.estatus,M.fecha,M.proveedor ,"
         EstableceSql = EstableceSql + " coalesce((Select nombre from proveedores where id_empresa=M.Id_Empresa and proveedor = M.proveedor),'') as NomProveedor,"
         EstableceSql = EstableceSql + " coalesce(M.coment1,'') as Concepto,"
@@ -78,7 +78,7 @@ Partial Public Class frmRececpionPedidos
         ' value; none shows ''. For example, detail polizas A, A, B count as 2 distinct, so the
         ' cell shows '...'.
         EstableceSql = EstableceSql + " Case When Coalesce((Select count(distinct(Poliza)) From movtosinventdet Det Where Det.MOVIMIENTO=M.MOVIMIENTO),0) >1 Then "
-        EstableceSql = EstableceSql + " '...' else Coalesce((Select distinct(Poliza) From movtosinventdet Det Where Det.MOVIMIENTO=M.MOVIMIENTO),'') end"
+        EstableceSql = EstableceSql + " '...' else Coalesce((Select max(Poliza) From movtosinventdet Det Where Det.MOVIMIENTO=M.MOVIMIENTO),'') end"
         EstableceSql = EstableceSql + " as Poliza"
         EstableceSql = EstableceSql + " From  movtosinvent M"
 
@@ -106,9 +106,9 @@ Partial Public Class frmRececpionPedidos
                 EstableceSql = EstableceSql + " And M.id_usuario   = @Id_Usuario"
                 ParametrosConsulta.Add(New SqlParameter("@Id_Usuario", CboUsuarios.SelectedValue.ToString().Trim))
             End If
-            ' Both date bounds are inclusive.
+            ' From midnight of the start day up to, not including, midnight after the end day.
             EstableceSql = EstableceSql + " And M.Fecha >= '" + Pub_FechayHora_Str(DpFechaIni.Value, 1) + "'"
-            EstableceSql = EstableceSql + " And M.Fecha <= '" + Pub_FechayHora_Str(DpFechaFin.Value, 2) + "'"
+            EstableceSql = EstableceSql + " And M.Fecha < '" + Pub_FechayHora_Str(DpFechaFin.Value.AddDays(1), 1) + "'"
 
             If cboTipoMovimientoConsulta.Text.Trim.ToUpper <> "TODOS" And cboTipoMovimientoConsulta.Text.Trim.ToUpper <> "TODAS" Then
                 EstableceSql = EstableceSql + " And M.Tipo = @Tipo"
@@ -260,6 +260,7 @@ Partial Public Class frmRececpionPedidos
 L0:
         Cursor = Windows.Forms.Cursors.Default
 
+        If oDts IsNot Nothing Then oDts.Close()
         olecmd = Nothing
         oDts = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
@@ -436,10 +437,10 @@ L0:
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( Eliminar Movimiento )")
     End Sub
     ''' <summary>
-    ''' Loads one movement into the edit controls by movement number alone. The inner join with
-    ''' operacionesinv means a movement without a matching operation row for its type, company and
-    ''' branch returns False as if it did not exist. If several rows come back, the last one read is
-    ''' what stays in the controls.
+    ''' Loads one movement into the edit controls by the current company and movement number. The
+    ''' inner join with operacionesinv means a movement without a matching operation row for its
+    ''' type, company and branch returns False as if it did not exist. If several rows come back,
+    ''' the last one read is what stays in the controls.
     ''' </summary>
     Public Function TraerDatosMovimientoInv(MovimientoInv As String) As Boolean
         ' ----- >> Iniciamos
@@ -473,10 +474,12 @@ L0:
         sSQL = sSQL + " inner join  operacionesinv O on M.tipo=O.Tipo and M.id_empresa=O.id_Empresa and M.id_sucursal=O.id_sucursal "
         sSQL = sSQL + " Where "
         sSQL = sSQL + " M.movimiento = @Movimiento   "
+        sSQL = sSQL + " And M.Id_Empresa = @Id_Empresa "
 
         ' ----- >> Ejecutamos la Instruccion SQL
         olecmd = New SqlClient.SqlCommand(sSQL, Glb_cnnServer)
         olecmd.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
+        olecmd.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
         oDtsCte = olecmd.ExecuteReader()
         TraerDatosMovimientoInv = False
         If oDtsCte.HasRows = True Then
@@ -493,7 +496,7 @@ L0:
                 txtComentarios.Text = oDtsCte("Comentarios").ToString.Trim
                 txtOC.Text = oDtsCte("OC").ToString.Trim
                 TxtProovedor.Text = Trim(oDtsCte("Proveedor"))
-                TxtNombreProveedor.Text = Trim(oDtsCte("NomProveedor"))
+                TxtNombreProveedor.Text = oDtsCte("NomProveedor").ToString.Trim
                 TxtTotRenglones.Text = oDtsCte("Renglones")
                 TxtTotArticulos.Text = oDtsCte("CantArt")
                 TxtTotSubTotal.Text = FormatNumber(oDtsCte("SubTotal"), 2)
@@ -513,6 +516,7 @@ L0:
         Exit Function
 
 L0:
+        If oDtsCte IsNot Nothing Then oDtsCte.Close()
         olecmd = Nothing
         oDtsCte = Nothing
         ' After an error the function returns False, so callers also show their "not located"
