@@ -85,6 +85,7 @@ Partial Public Class frmRececpionPedidos
 L0:
         Cursor = Cursors.Default
         sp = Nothing
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         dr = Nothing
         ' On any error the wait cursor is restored and the message is shown. The grid keeps
         ' whatever rows were loaded before the failure.
@@ -100,8 +101,8 @@ L0:
         Dim sp As New SqlClient.SqlCommand
         sSql = "SELECT D.Pedido, "
         sSql += " D.renglon, "
-        sSql += " D.id_sucursal,D.id_sucursal1, "
-        sSql += " D.cve_sucursal,D.cve_sucursal1, "
+        sSql += " D.id_sucursal,coalesce(D.id_sucursal1,'') id_sucursal1, "
+        sSql += " D.cve_sucursal,coalesce(D.cve_sucursal1,'') cve_sucursal1, "
         sSql += " a.articulo, "
         sSql += " a.nombre, "
         sSql += " a.unidadvta, "
@@ -218,6 +219,7 @@ L0:
 L0:
         Cursor = Cursors.Default
         sp = Nothing
+        If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         dr = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridDetalle )")
         Return Bln_Exito
