@@ -65,15 +65,21 @@ Partial Public Class frmReparto
 
         End Try
 
-        'Realiza el bind de la info en la grid
-        BindInformacion(opcion, ds)
+        Try
 
-        'Realiza el grafico con la info
-        RealizaGrafico(opcion, ds)
+            'Realiza el bind de la info en la grid
+            BindInformacion(opcion, ds)
 
-        ' The modal stays open through binding and charting and closes only once both are
-        ' finished.
-        miBackWorker.CancelarModal()
+            'Realiza el grafico con la info
+            RealizaGrafico(opcion, ds)
+
+        Finally
+
+            ' The modal stays open through binding and charting and closes only once both are
+            ' finished.
+            miBackWorker.CancelarModal()
+
+        End Try
 
 
     End Sub
@@ -405,6 +411,11 @@ Partial Public Class frmReparto
 
         ElseIf opcion = 3 Then
 
+            If dt.Rows.Count = 0 Then
+                GraficaDetalle.Series.Clear()
+                Exit Sub
+            End If
+
             Dim totalGasolina As Double = dt.Compute("SUM(costoAproximadoGasolina)", "")
             Dim totalSueldos As Double = dt.Compute("SUM(costoSueldoSalida)", "")
             Dim totalOtros As Double = dt.Compute("SUM(costoOtrosGastos)", "")
@@ -444,19 +455,19 @@ Partial Public Class frmReparto
 
     Private Sub ChkRegiones_CheckedChanged(sender As Object, e As EventArgs) Handles ChkRegiones.CheckedChanged
 
-        SeleccionarTodo(lbRegion)
+        If ChkRegiones.Checked Then SeleccionarTodo(lbRegion) Else lbRegion.ClearSelected()
 
     End Sub
 
     Private Sub ChkZonas_CheckedChanged(sender As Object, e As EventArgs) Handles ChkZonas.CheckedChanged
 
-        SeleccionarTodo(lbZona)
+        If ChkZonas.Checked Then SeleccionarTodo(lbZona) Else lbZona.ClearSelected()
 
     End Sub
 
     Private Sub ChkSucursales_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSucursales.CheckedChanged
 
-        SeleccionarTodo(lbSucursal)
+        If ChkSucursales.Checked Then SeleccionarTodo(lbSucursal) Else lbSucursal.ClearSelected()
 
     End Sub
 
