@@ -11,8 +11,8 @@ Partial Public Class frmReportePeriodosEntrega
     End Sub
     Protected Overrides Sub OnLoad(e As System.EventArgs)
         MyBase.OnLoad(e)
-        CargaRegiones()
         Glb_Id_Empresa = "EAGLE"
+        CargaRegiones()
         ' The range defaults to the first day of the current month through today, so on the 17th
         ' it covers days 1 to 17.
         dtFechaInicio.Value = New DateTime(DateTime.Today.Year, DateTime.Today.Month, 1)
@@ -116,7 +116,7 @@ Partial Public Class frmReportePeriodosEntrega
             Exit Sub
         End If
 
-        If dtZonas.Rows.Count < 0 Then
+        If dtZonas.Rows.Count = 0 Then
             MsgBox("Error: Verifique que haya al menos una zona seleccionada", MsgBoxStyle.Exclamation, "Error (Reporte reparto)")
             Exit Sub
         End If
@@ -334,15 +334,15 @@ Partial Public Class frmReportePeriodosEntrega
     End Sub
 
     Private Sub ChkRegiones_CheckedChanged(sender As Object, e As EventArgs) Handles ChkRegiones.CheckedChanged
-        SeleccionarTodo(lbRegion)
+        If ChkRegiones.Checked Then SeleccionarTodo(lbRegion) Else lbRegion.ClearSelected()
     End Sub
 
     Private Sub ChkZonas_CheckedChanged(sender As Object, e As EventArgs) Handles ChkZonas.CheckedChanged
-        SeleccionarTodo(lbZona)
+        If ChkZonas.Checked Then SeleccionarTodo(lbZona) Else lbZona.ClearSelected()
     End Sub
 
     Private Sub ChkSucursales_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSucursales.CheckedChanged
-        SeleccionarTodo(lbSucursal)
+        If ChkSucursales.Checked Then SeleccionarTodo(lbSucursal) Else lbSucursal.ClearSelected()
     End Sub
 
     Private Sub CargaRegiones()
