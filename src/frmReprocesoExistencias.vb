@@ -100,7 +100,8 @@ Public Class frmReprocesoExistencias
             ' The movements are filtered by Id_Sucursal, so the row's company and Tienda are
             ' mapped to that id for each article.
             Cmd01.Parameters.AddWithValue("@Id_Sucursal", CStr(pubTraerIdSucursal(CStr(Reg.Item("Id_Empresa")), CStr(Reg.Item("Tienda")))))
-            Cmd01.Parameters.AddWithValue("@Fecha", FFin)
+            ' The cut-off is midnight after the month's last day, so all of that day counts.
+            Cmd01.Parameters.AddWithValue("@Fecha", Format(CDate(FFin).AddDays(1), "yyyy/MM/dd"))
             Cmd01.Parameters.AddWithValue("@Articulo", Trim(CStr(Reg.Item("Articulo"))))
             Reg01 = Cmd01.ExecuteReader
 
@@ -142,6 +143,8 @@ Public Class frmReprocesoExistencias
 
 Err_Render:
         Calcula_Existencias = False
+        If Reg01 IsNot Nothing AndAlso Not Reg01.IsClosed Then Reg01.Close()
+        If Reg IsNot Nothing AndAlso Not Reg.IsClosed Then Reg.Close()
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error al calcular existencias")
 

@@ -243,6 +243,26 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
+    Public Sub ReprocesoDeExistenciasCuentaElUltimoDiaDelMes()
+        ' The entry of 900003 (7 units) moved to the afternoon of January's last day.
+        Programa.Valor("UPDATE MovtosInvent SET Fecha = '2024-01-31 15:00' WHERE Movimiento = 'RPK0000007'")
+        Try
+            Dim f = CType(Abre("Reportes", "Reproceso de existencias"), frmReprocesoExistencias)
+            f.Cbo_id_Empresa.Text = "EAGLE"
+            f.Msk_Ejercicio.Text = "2024"
+            f.Msk_Periodo.Text = "ENERO"
+            f.Txt_Articulo.Text = "900003"
+            Programa.Responde()
+            Clic(f, "Cmd_Recalcular")
+            Assert.Equal(7D, CDec(Programa.Valor("SELECT Existencia FROM Existencias WHERE Articulo = '900003' AND Tienda = 'MTY'")))
+            f.Close()
+        Finally
+            Programa.Valor("UPDATE MovtosInvent SET Fecha = '2024-01-20 10:00' WHERE Movimiento = 'RPK0000007'")
+            Programa.Valor("UPDATE Existencias SET Existencia = 7, Disponible = 7 WHERE Articulo = '900003' AND Tienda = 'MTY'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RecalcularCostoDeUnMovimientoInformaElMovimientoQueNoExiste()
         Dim r = Conexiones.ALM_ACTUALIZA_COSTOS_MOVTOSINVENTDET_X_MOVTO("MATRIZ", "NOEXISTE")
         Assert.NotEqual(0, CInt(Val(r(0))))
