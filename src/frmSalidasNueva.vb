@@ -161,8 +161,14 @@ Public Class frmSalidasNueva
         _salida.HoraLlegada = _utils.ObtenValor(txtHoraFin)
     End Sub
 
+    Private Function KmValidos() As Boolean
+        Dim valor As Decimal
+        Return Decimal.TryParse(_utils.ObtenValor(txtKmAntes), valor) AndAlso Decimal.TryParse(_utils.ObtenValor(txtKmFinal), valor)
+    End Function
+
     Public Sub OcurreSalida()
         GuardaModelo()
+        If _salida IsNot Nothing AndAlso Not KmValidos() Then Return
 
         Dim resultado As Boolean = False
         Dim msg As String = String.Empty
@@ -183,6 +189,7 @@ Public Class frmSalidasNueva
         End If
 
         GuardaModelo()
+        If _salida IsNot Nothing AndAlso Not KmValidos() Then Return
 
         Dim resultado As Boolean = False
         Dim msg As String = String.Empty
@@ -210,6 +217,7 @@ Public Class frmSalidasNueva
         AddHandler formaCatalogo.Cerrar, AddressOf FacturasCerrar
         AddHandler formaCatalogo.FiltroUnoCambio, AddressOf FacturasFiltroUnoCambio
         formaCatalogo.ShowDialog()
+        formaCatalogo.Dispose()
     End Sub
 
     Private Sub Guardar()
@@ -225,7 +233,7 @@ Public Class frmSalidasNueva
         Dim fechaLLegada As Date = dtFechaRegreso.Value
 
         ' An empty _idSalida creates the trip; otherwise the loaded _salida is modified.
-        If String.IsNullOrEmpty(_idSalida) Then
+        If String.IsNullOrWhiteSpace(_idSalida) Then
             Try
                 resultado = _controller.SalidaCreaManual(idEmpresa,
                                                          sucursal,
@@ -244,6 +252,8 @@ Public Class frmSalidasNueva
                     _idSalida = idSalida
                     _utils.MuestraMensaje(mensaje, "Crea salida", resultado)
                     PreparaForma()
+                Else
+                    _utils.MuestraMensaje(mensaje, "Crea salida", resultado)
                 End If
             Catch ex As Exception
                 _utils.MuestraMensajeAdvertencia(ex.Message, "Crea salida")
@@ -258,6 +268,7 @@ Public Class frmSalidasNueva
                 ' The same controller call adds invoices in FacturasAceptar with a list and True.
                 ' Here it sends only the header changes.
                 resultado = _controller.SalidaModificaManual(_salida, Nothing, False, mensaje)
+                _utils.MuestraMensaje(mensaje, "Modifica salida", resultado)
 
                 CargaDetallesSalida()
             Catch ex As Exception
@@ -372,6 +383,7 @@ Public Class frmSalidasNueva
         AddHandler formaCatalogo.Cancelar, AddressOf VehiculoCancelar
         AddHandler formaCatalogo.Cerrar, AddressOf VehiculoCerrar
         formaCatalogo.ShowDialog()
+        formaCatalogo.Dispose()
     End Sub
 
     Private Sub VehiculoPersonalizaForma(ByRef grid As DataGridView, ByRef filtro1 As ComboBox, ByRef lblFiltro1 As Label, ByRef filtro2 As ComboBox, ByRef lblFiltro2 As Label, ByRef filtro3 As ComboBox, ByRef lblFiltro3 As Label, ByRef txtSugerencia As TextBox, ByRef lblSugerencia As Label)
@@ -478,6 +490,7 @@ Public Class frmSalidasNueva
         ' The partial-delivery detail opens modally for this trip and invoice.
         Dim forma As New frmSalidasDetalleFactura(_idSalida, factura)
         forma.ShowDialog()
+        forma.Dispose()
     End Sub
 
     Private Sub btnEliminarFactura_Click(sender As Object, e As EventArgs) Handles btnEliminarFactura.Click

@@ -140,6 +140,16 @@ Public Class RepartoEntregasTests
             Assert.Equal("ENTREGADA", r.Cells("DgvDetalleSucEstado").Value.ToString)
             Assert.Equal(Date.Today, CDate(r.Cells("DgvDetalleSucFechaLlegada").Value).Date)
         Next
+
+        ' Modified once closed, the trip is refused, and the user is told so.
+        principal.TabControl1.SelectedTab = principal.TabIndice
+        principal.btnRefrescar.PerformClick()
+        Selecciona(principal.TabIndice.Controls.OfType(Of frmSalidasIndice).Single.dgvSalidas, "idSalida", id)
+        principal.btnModificar.PerformClick()
+        Espera()
+        principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single.btnGuardarModificaciones.PerformClick()
+        Espera()
+        Assert.Contains(Mensajes, Function(m) m.Contains("está cerrada"))
     End Sub
 
     <Fact>
