@@ -27,8 +27,8 @@ Public Class frmSalidasPrincipal
         TabControl1_SelectedIndexChanged(Nothing, Nothing)
 
         PersonalizarForma()
-        ' Runs after the tab state is set; it changes only Visible, while tab changes change only
-        ' Enabled, so neither undoes the other.
+        ' Runs after the tab state is set; it changes only Visible and may remove the manual tab,
+        ' while tab changes change only Enabled, so neither undoes the other.
         VerificaPermisosAgregarSalidas()
     End Sub
 
@@ -44,6 +44,7 @@ Public Class frmSalidasPrincipal
             btnNuevaSalida.Visible = False
             btnReabrirSalida.Visible = False
             TabManual.Visible = False
+            TabControl1.TabPages.Remove(TabManual)
         End If
     End Sub
 
@@ -104,6 +105,7 @@ Public Class frmSalidasPrincipal
 
         ' Each call replaces the detail form, so the departure, return, undeliverable and delay
         ' buttons act on the last dispatch opened.
+        _frmDetalle.Dispose()
         _frmDetalle = New frmSalidasDetalle(idSalida)
         TabDetalle.Controls.Clear()
         FormateoForma(_frmDetalle)
@@ -140,6 +142,7 @@ Public Class frmSalidasPrincipal
     Private Sub btnNuevaSalida_Click(sender As Object, e As EventArgs) Handles btnNuevaSalida.Click
         ' The previous capture form is removed so a blank one starts empty.
         TabManual.Controls.Clear()
+        _frmSalidasNueva.Dispose()
         _frmSalidasNueva = New frmSalidasNueva()
         FormateoForma(_frmSalidasNueva)
         TabManual.Controls.Add(_frmSalidasNueva)
@@ -156,6 +159,7 @@ Public Class frmSalidasPrincipal
         End If
 
         TabManual.Controls.Clear()
+        _frmSalidasNueva.Dispose()
         _frmSalidasNueva = New frmSalidasNueva(idSalida)
         FormateoForma(_frmSalidasNueva)
         TabManual.Controls.Add(_frmSalidasNueva)
