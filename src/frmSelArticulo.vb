@@ -11,6 +11,8 @@ Public Class frmSelArticulo
 
     Private Sub frmSelArticulo_Load(sender As Object, e As EventArgs) Handles Me.Load
         FormateaGrid()
+        NetVariables.Glb_Articulo = ""
+        NetVariables.Glb_NombreArticulo = ""
         txtFiltro.Focus()
         ' Works because ACTIVO is one of the list items. By default the search is limited to
         ' active articles.
@@ -56,7 +58,7 @@ L0:
 
         If Trim(txtFiltro.Text) <> "" Then
 
-            sSqlString = sSqlString + " And ( A.articulo Like '%' + @Filtro + '%'"
+            sSqlString = sSqlString + " And (( A.articulo Like '%' + @Filtro + '%'"
             sSqlString = sSqlString + " or A.Nombre Like '%' + @Filtro + '%'"
 
             ' A numeric filter also gets an exact match on the article code.
@@ -64,7 +66,7 @@ L0:
                 sSqlString = sSqlString + " Or A.Articulo = @Filtro"
             End If
 
-            sSqlString = sSqlString + " Or A.CodigoProveedor Like '%' + @Filtro + '%'"
+            sSqlString = sSqlString + " Or A.CodigoProveedor Like '%' + @Filtro + '%' )"
 
         End If
 
@@ -113,14 +115,14 @@ L0:
 
         If Trim(txtFiltro.Text) <> "" Then
 
-            sSqlString = sSqlString + " And ( A.articulo Like '%' + @Filtro + '%'"
+            sSqlString = sSqlString + " And (( A.articulo Like '%' + @Filtro + '%'"
             sSqlString = sSqlString + " or A.Nombre Like '%' + @Filtro + '%'"
 
             If IsNumeric(txtFiltro.Text) = True Then
                 sSqlString = sSqlString + " Or A.Articulo = @Filtro"
             End If
 
-            sSqlString = sSqlString + " Or A.CodigoProveedor Like '%' + @Filtro + '%'"
+            sSqlString = sSqlString + " Or A.CodigoProveedor Like '%' + @Filtro + '%' )"
 
         End If
 
@@ -157,6 +159,7 @@ L0:
         Comando.Parameters.AddWithValue("@Filtro", Trim(txtFiltro.Text))
         Comando.Parameters.AddWithValue("@Estatus", Trim(cmbEstatus.Text))
         dr = Comando.ExecuteReader()
+        Try
 
         If dr.HasRows Then
 
@@ -182,11 +185,15 @@ L0:
                 ' Rows were cleared and users cannot add rows, so nConta is always the index
                 ' of the row just added.
                 nConta = nConta + 1
-                Barra.Value = nConta
+                If nConta <= Barra.Maximum Then Barra.Value = nConta
 
             End While
 
         End If
+        Finally
+            dr.Close()
+            Me.Cursor = Cursors.Default
+        End Try
 
         Me.Text = nConta & " Articulos Encontradas"
         Me.Cursor = Cursors.Default

@@ -254,6 +254,12 @@ Public Class ArticulosTests
         ' A click on a text cell: under Mono it raises CellClick, not CellContentClick.
         Programa.ClicCelda(f.Grid, "CellClick", "ColArticulo", 0)
         Assert.Equal("000002", NetVariables.Glb_Articulo)
+        ' An inactive article matching by name stays out of the active list.
+        Dim Clave = CStr(Now.Ticks Mod 1000000000)
+        Programa.Valor("INSERT INTO alm.Articulos (Articulo, Nombre, Estatus) VALUES (@p0, @p1, 'INACTIVO')", "R" & Clave, "CABLE RETIRADO " & Clave)
+        f.txtFiltro.Text = "CABLE RETIRADO " & Clave
+        Programa.Clic(f, "cmdRefrescar")
+        Assert.Equal(0, f.Grid.Rows.Count)
         f.Close()
     End Sub
 
