@@ -111,6 +111,8 @@ Public Class frmSelCliente
         Exit Sub
 
 Err_RellenaGrid:
+        Me.Cursor = Cursors.Default
+        If Not RegistrosSQL Is Nothing Then RegistrosSQL.Close()
         RegistrosSQL = Nothing
         ComandoSql = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
