@@ -1,5 +1,7 @@
 Public Class frmSelEst
 
+    Private mDivisionCargada As Object
+
     Private Sub frmSelEst_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CargaDivisiones(CmbDivision, False)
         If CmbDivision.Items.Count >= 1 Then
@@ -11,6 +13,7 @@ Public Class frmSelEst
                 Me.CmbDivision.SelectedValue = Trim(TxtDivision.Text)
             End If
             CargaDepartamentos(CmbDepartamento, CmbDivision.SelectedValue, False)
+            mDivisionCargada = CmbDivision.SelectedValue
         End If
         If Trim(TxtDepto.Text) = "" Then
             CmbDepartamento.SelectedIndex = -1
@@ -31,9 +34,11 @@ Public Class frmSelEst
     ''' only after the user moves away.
     ''' </summary>
     Private Sub CmbDivision_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDivision.LostFocus
+        If Object.Equals(CmbDivision.SelectedValue, mDivisionCargada) Then Exit Sub
         If Me.CmbDivision.Items.Count >= 1 Then
             CargaDepartamentos(CmbDepartamento, CmbDivision.SelectedValue, False)
         End If
+        mDivisionCargada = CmbDivision.SelectedValue
         ' Clearing the department after the reload makes the user choose again under the new
         ' division.
         Me.CmbDepartamento.SelectedIndex = -1
