@@ -84,6 +84,7 @@ Public Class frmSelFacturasPendEntrega
 L0:
         Cursor = Cursors.Default
         myCmd = Nothing
+        If myRs IsNot Nothing AndAlso Not myRs.IsClosed Then myRs.Close()
         myRs = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
 
@@ -114,6 +115,7 @@ L0:
         selFact_Id_Cli = ""
         selFact_NomCli = ""
         selFact_UUId = ""
+        selFact_Concepto = ""
         selFact_Total = 0
         selFact_Renglones = 0
     End Sub
