@@ -120,6 +120,8 @@ Public Class frmSelMaquinaria
         Grid.Focus()
         Exit Sub
 Err_RellenaGrid:
+        If mDr IsNot Nothing Then mDr.Close()
+        Me.Cursor = Cursors.Default
         mDr = Nothing
         mCmd = Nothing
         MsgBox(Err.Description, , "Error (RellenaGrid)")
