@@ -114,6 +114,7 @@ L0:
         NuevoComando.Parameters.AddWithValue("@proveedor", TxtProovedor.Text)
         NuevoComando.Parameters.AddWithValue("@filtro", txtFiltro.Text)
         rsCursor = NuevoComando.ExecuteReader()
+        Try
         If rsCursor.HasRows Then
             Me.Cursor = Cursors.WaitCursor
             While rsCursor.Read
@@ -121,9 +122,13 @@ L0:
                 ' 'Captura', e.g. 10 pending minus 4 in capture shows 6.
                 Grid.Rows.Add(Trim(rsCursor("Pedido")), Trim(rsCursor("Fecha")), Trim(rsCursor("Concepto")), Trim(rsCursor("ArtTotales")), Trim(rsCursor("ArtRecepcionados")), Val(rsCursor("ArtPendientes") - rsCursor("ArtRecCaptura")), Trim(rsCursor("Estatus")))
                 i = i + 1
+                If i > Barra.Maximum Then Barra.Maximum = i
                 Barra.Value = i
             End While
         End If
+        Finally
+            rsCursor.Close()
+        End Try
         Me.Text = i & " Articulos Encontradas"
         Me.Cursor = Cursors.Default
         rsCursor.Close()
