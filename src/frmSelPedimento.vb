@@ -50,6 +50,7 @@ Public Class frmSelPedimento
 L0:
         Me.Cursor = Cursors.Default
         cmdConsulta = Nothing
+        If Not rsConsulta Is Nothing Then rsConsulta.Close()
         rsConsulta = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
