@@ -91,7 +91,7 @@ Public Class frmSelRecPed
                                 FormatNumber(lector("ImpIva"), 2),
                                 FormatNumber(lector("Descuento"), 2),
                                 FormatNumber(lector("Importe"), 2),
-                                Format(lector("Fum"), "dd/MM/yyyy hh:mm:ss"),
+                                Format(lector("Fum"), "dd/MM/yyyy HH:mm:ss"),
                                 Trim(lector("id_Usuario")))
 
                 ' Because users cannot add rows, the last row is always the one just added.
@@ -109,6 +109,7 @@ Public Class frmSelRecPed
 
         Exit Sub
 L0:
+        If lector IsNot Nothing AndAlso Not lector.IsClosed Then lector.Close()
         Cursor = Cursors.Default : cmd = Nothing : lector = Nothing
         MsgBox(Err.Description, vbOKOnly, "Error ( RellenaGrid )")
     End Sub
