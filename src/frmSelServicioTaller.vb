@@ -86,6 +86,7 @@ Public Class frmSelServicioTaller
         myCmd = New SqlCommand(sSql, Conexiones.Glb_cnnServer())
         myCmd.Parameters.AddWithValue("@Estatus", Trim(cmbEstatus.Text))
         myCmd.Parameters.AddWithValue("@Filtro", Trim(txtFiltro.Text))
+        Try
         MyDR = myCmd.ExecuteReader
         If MyDR.HasRows = True Then
             Me.Cursor = Cursors.WaitCursor
@@ -107,8 +108,10 @@ Public Class frmSelServicioTaller
 
         End If
         Me.Text = Cont & " Articulos Encontradas"
+        Finally
         Me.Cursor = Cursors.Default
-        MyDR.Close()
+        If MyDR IsNot Nothing Then MyDR.Close()
+        End Try
         MyDR = Nothing
         myCmd = Nothing
 
