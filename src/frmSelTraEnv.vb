@@ -82,6 +82,7 @@ Public Class frmSelTraEnv
             cmmReporta.Parameters.AddWithValue("@filtro", txtFiltro.Text)
         End If
         drdMovimientos = cmmReporta.ExecuteReader()
+        Try
         If drdMovimientos.HasRows Then
             Me.Cursor = Cursors.WaitCursor
             Do While drdMovimientos.Read()
@@ -97,8 +98,10 @@ Public Class frmSelTraEnv
 
         Barra.Value = 100
         Me.Text = CStr(Mem) & " Movimientos Encontrados"
+        Finally
         Me.Cursor = Cursors.Default
         drdMovimientos.Close()
+        End Try
         drdMovimientos = Nothing
         cmmReporta = Nothing
         Grid.Focus()
