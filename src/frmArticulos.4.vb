@@ -68,7 +68,7 @@ Partial Public Class frmArticulos
         cmmXml.Parameters.AddWithValue("@Division", Trim(CmbDivision.SelectedValue))
         cmmXml.Parameters.AddWithValue("@Depto", Trim(CmbDepartamento.SelectedValue))
         cmmXml.Parameters.AddWithValue("@Familia", Trim(CmbFamilia.SelectedValue))
-        cmmXml.Parameters.AddWithValue("@Marca", CmbMarca.SelectedValue)
+        cmmXml.Parameters.AddWithValue("@Marca", If(CmbMarca.SelectedValue, 0))
         cmmXml.Parameters.AddWithValue("@UnidadVta", Trim(CmbUnidadVta.Text))
         ' Blank text is sent as 0. Any other text is sent as typed, and the server converts it to
         ' the column type.
@@ -91,9 +91,7 @@ Partial Public Class frmArticulos
         cmmXml.Parameters.AddWithValue("@Generico1", Trim(txtGenerico1.Text))
         cmmXml.Parameters.AddWithValue("@Generico2", Trim(txtGenerico2.Text))
         cmmXml.Parameters.AddWithValue("@Estatus", Trim(CmbEstatus.Text))
-        ' "/" in this pattern is the current culture's date separator, so the sent text follows
-        ' the machine's regional settings.
-        cmmXml.Parameters.AddWithValue("@Fum", Format(Date.Now, "yyyy/MM/dd HH:mm:ss"))
+        cmmXml.Parameters.AddWithValue("@Fum", Date.Now)
         cmmXml.Parameters.AddWithValue("@Id_usuario", Trim(Glb_Usuario))
         cmmXml.Parameters.AddWithValue("@Es_ObjetoImpuesto", IIf(chkEsObjetoImpuesto.Checked, 1, 0))
 
@@ -227,9 +225,10 @@ L0:
 
                 Reporte.Load(GlbXmlRutaAccesoReportes & "\" & NombreReporteCrystal)
                 ' Each value is wrapped in single quotes so Crystal reads it as a string literal.
-                ' The values must therefore contain no single quote.
+                ' A quote inside the value would end that literal early, so the address has its
+                ' quotes doubled.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
-                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+                Reporte.DataDefinition.FormulaFields("DetallesEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields("Filtro").Text = "'" & Trim(Datos_Filtro) & "'"
 
                 ' DtArticulos was just refilled by GeneraReporteArticulos, so the report shows the
@@ -344,7 +343,7 @@ L0:
     End Sub
 
     Private Sub CmbDivision_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDivision.LostFocus
-        If CboDivisionConsulta.Items.Count > 0 And CboDeptoConsulta.Items.Count > 0 Then
+        If CmbDivision.Items.Count > 0 And CmbDepartamento.Items.Count > 0 Then
             ' The edit-side division and family are recorded here. When either lookup list is
             ' empty they are cleared to "".
             aDivision = Trim(CmbDivision.SelectedValue)
@@ -358,7 +357,7 @@ L0:
     End Sub
 
     Private Sub CmbDepartamento_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbDepartamento.LostFocus
-        If CboDivisionConsulta.Items.Count > 0 And CboDeptoConsulta.Items.Count > 0 Then
+        If CmbDivision.Items.Count > 0 And CmbDepartamento.Items.Count > 0 Then
             aDepartamento = (CmbDepartamento.SelectedValue)
             CargaFamilias(CmbFamilia, CmbDivision.SelectedValue, CmbDepartamento.SelectedValue, False)
         End If
@@ -402,6 +401,7 @@ L0:
             ' StretchImage fills the box and does not keep the picture's aspect ratio.
             pictureBox1.SizeMode = PictureBoxSizeMode.StretchImage
         End If
+        BUSCAImagen.Dispose()
 
     End Sub
 
@@ -520,8 +520,9 @@ L0:
         Dim Articulo As String = Grid.SelectedRows(0).Cells("ColArticulo").Value
         Dim Nombre As String = Grid.SelectedRows(0).Cells("ColNombre").Value
         ' The dimensions form opens modally, keyed by item and company.
-        Dim frmArtDim As New frmArticulosDimensiones(Articulo, Nombre, Glb_Id_Empresa)
-        frmArtDim.ShowDialog()
+        Using frmArtDim As New frmArticulosDimensiones(Articulo, Nombre, Glb_Id_Empresa)
+            frmArtDim.ShowDialog()
+        End Using
 
 
     End Sub
