@@ -43,9 +43,8 @@ Partial Public Class frmReparto
         InicializaTabla(dtZonas)
         InicializaTabla(dtSucursales)
 
-        CargaRegiones()
-
         Glb_Id_Empresa = "EAGLE"
+        CargaRegiones()
 
         ' The range runs from the first of the current month to today. On the 17th it covers the
         ' 1st through the 17th.
