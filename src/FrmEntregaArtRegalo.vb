@@ -45,8 +45,9 @@ Public Class FrmEntregaArtRegalo
     End Sub
 
     Private Sub BtnBuscaClienteConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscaClienteConsulta.Click
-        Dim frmBuscaClientes As New frmSelCliente
-        frmBuscaClientes.ShowDialog()
+        Using frmBuscaClientes As New frmSelCliente
+            frmBuscaClientes.ShowDialog()
+        End Using
 
         ' The dialog is modal, so Glb_IdCliente is read only after it closes. Whatever value it
         ' holds then replaces the typed id.
@@ -204,11 +205,12 @@ Public Class FrmEntregaArtRegalo
             Dim nomArticulo As String = selectedRow.Cells(5).Value.ToString()
 
             ' Abrir el formulario hijo con los datos del artículo
-            Dim frmHijo As New Frm_ModArtRegalo
-            frmHijo.Factura = fac
-            frmHijo.Articulo = codArt
-            frmHijo.NomArticulo = nomArticulo
-            frmHijo.ShowDialog()
+            Using frmHijo As New Frm_ModArtRegalo
+                frmHijo.Factura = fac
+                frmHijo.Articulo = codArt
+                frmHijo.NomArticulo = nomArticulo
+                frmHijo.ShowDialog()
+            End Using
 
             ' Reload after the editor closes so the grid shows any delivery change. This also runs
             ' when nothing was saved.
