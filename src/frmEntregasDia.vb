@@ -80,15 +80,17 @@ Public Class frmEntregasDia
             Return
         End If
         Dim entrega = CInt(dgvEntregas.SelectedRows(0).Cells("entrega").Value)
-        Dim frm As New frmConfiguracionEntregas(entrega, _idSolicitud)
-        frm.ShowDialog()
+        Using frm As New frmConfiguracionEntregas(entrega, _idSolicitud)
+            frm.ShowDialog()
+        End Using
         Refrescar()
     End Sub
 
     Public Sub NuevaOptimizacion()
-        Dim frm As New frmEntregasNueva
-        AddHandler frm.SolicitudCreada, AddressOf Refrescar
-        frm.ShowDialog()
+        Using frm As New frmEntregasNueva
+            AddHandler frm.SolicitudCreada, AddressOf Refrescar
+            frm.ShowDialog()
+        End Using
     End Sub
 
     Private Sub dtFecha_ValueChanged(sender As Object, e As EventArgs) Handles dtFecha.ValueChanged
