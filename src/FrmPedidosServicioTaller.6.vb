@@ -8,7 +8,7 @@ Partial Public Class FrmPedidosServicioTaller
     ''' </summary>
     Private Sub DesActualiza()
         On Error GoTo EventError
-        If GridPedidos.Rows.Count < 1 Then
+        If GridPedidos.Rows.Count <= 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
