@@ -149,9 +149,9 @@ Partial Public Class frmDevolucion_Proveedor
                 Sql = Sql + " And M.id_usuario = @Id_Usuario"
                 ParametrosConsulta.Add(New SqlParameter("@Id_Usuario", CboUsuarios.SelectedValue.ToString().Trim))
             End If
-            Sql = Sql + " And M.Fecha >= @FechaIni And M.Fecha <= @FechaFin"
+            Sql = Sql + " And M.Fecha >= @FechaIni And M.Fecha < @FechaFin"
             ParametrosConsulta.Add(New SqlParameter("@FechaIni", DpFechaIni.Value.Date))
-            ParametrosConsulta.Add(New SqlParameter("@FechaFin", DpFechaFin.Value.Date.AddDays(1).AddSeconds(-1)))
+            ParametrosConsulta.Add(New SqlParameter("@FechaFin", DpFechaFin.Value.Date.AddDays(1)))
             If CboEstatusConsulta.Text.Trim.ToUpper <> "TODOS" And CboEstatusConsulta.Text.Trim <> "" Then
                 Sql = Sql + " And M.Estatus = @Estatus"
                 ParametrosConsulta.Add(New SqlParameter("@Estatus", CboEstatusConsulta.Text.Trim))
