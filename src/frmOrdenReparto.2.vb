@@ -36,7 +36,7 @@ Partial Public Class frmOrdenReparto
     Private Sub Reset(ByVal iOpc As Integer)
         iOpcEx1 = 0
         If iOpc = 1 Then
-            DpFecha.Value = Format(Date.Today, "dd/MM/yyyy")
+            DpFecha.Value = Date.Today
             cboRepartidor.Text = ""
             cboSucursal.Text = ""
             txtOrden.Text = ""
@@ -183,7 +183,7 @@ Partial Public Class frmOrdenReparto
             End If
 
             sSql = sSql & " And R.Fecha >= '" & Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00'"
-            sSql = sSql & " And R.Fecha <= '" & Format(DpFechaFin.Value, "yyyy/MM/dd") & " 23:59:59'"
+            sSql = sSql & " And R.Fecha < '" & Format(DpFechaFin.Value.AddDays(1), "yyyy/MM/dd") & " 00:00:00'"
             sSql = sSql & " Order By R.Fecha Asc"
         Else
             sSql = sSql & " Select Coalesce(tempAccion,'')tempAccion,Orden,Tipo,Fecha,Id_Repartidor, Id_Sucursal,Coalesce(id_vehiculo,'')id_vehiculo, "
