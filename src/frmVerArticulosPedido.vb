@@ -198,9 +198,7 @@ L0:
 
                 I = I + 1
 
-                ' The formatted string is converted back to Date under the current culture, so
-                ' day-first text only reads correctly where that culture expects day first.
-                DpFechaCreacion.Value = Format(Dr.Item("FechaCreacion"), "dd/MM/yyyy")
+                DpFechaCreacion.Value = CDate(Dr.Item("FechaCreacion")).Date
 
                 TxtFolioCaso.Text = Trim(Dr.Item("FolioCaso"))
 
@@ -224,11 +222,11 @@ L0:
 
                 CmbEstatus.Text = Trim(Dr.Item("EstatusCaso"))
 
-                DpFechaVence.Value = Format(Dr.Item("FechaVence"), "dd/MM/yyyy")
+                DpFechaVence.Value = CDate(Dr.Item("FechaVence")).Date
 
                 TxtUsuario.Text = Trim(Dr.Item("Id_Usuario"))
 
-                TxtFum.Text = Format(Dr.Item("Fum"), "dd/MM/yyyy hh:mm:ss")
+                TxtFum.Text = Format(Dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss")
 
                 ' Only the exact value SI, after trimming, checks the box.
                 If Trim(Dr.Item("ChecaVence")) = "SI" Then
@@ -282,7 +280,7 @@ L0:
     ''' </summary>
     Private Sub Reset()
 
-        DpFechaCreacion.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFechaCreacion.Value = Date.Today
 
         TxtFolioCaso.Text = ""
 
@@ -300,11 +298,11 @@ L0:
 
         CmbEstatus.SelectedIndex = -1
 
-        DpFechaVence.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFechaVence.Value = Date.Today
 
         TxtUsuario.Text = Trim(Glb_Usuario)
 
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
 
         ChkVence.Checked = False
 
