@@ -91,7 +91,7 @@ Public Class frmVerBitacora
                               Rs("HrFin"), _
                               Trim$(Rs("Descripcion")), _
                               Trim$(IIf(IsDBNull(Rs("Servicio")), "", Rs("Servicio"))), _
-                              Format(Rs("fum"), "dd/MM/yyyy hh:mm:ss"), _
+                              Format(Rs("fum"), "dd/MM/yyyy HH:mm:ss"), _
                               Trim$(Rs("Usuario")))
                 Cont = Cont + 1
             End While
@@ -127,9 +127,8 @@ L0:
         If Rs.HasRows Then
             While Rs.Read
                 Cont = Cont + 1
-                ' Formatting removes the time. The string is converted back to a Date using the
-                ' current culture.
-                DpFechaCreacion.Value = Format(Rs("FechaCreacion"), "dd/MM/yyyy")
+                ' Only the day is kept; the time is removed.
+                DpFechaCreacion.Value = CDate(Rs("FechaCreacion")).Date
                 TxtFolioCaso.Text = Trim$(Rs("FolioCaso"))
                 TxtTituloCaso.Text = Trim$(Rs("TituloCaso"))
                 TxtDescripcion.Text = Trim$(Rs("Descripcion"))
@@ -142,10 +141,9 @@ L0:
                     TxtNombreAsignadoA.Text = Trim$(Rs("Responsable"))
                 End If
                 CmbEstatus.Text = Trim$(Rs("EstatusCaso"))
-                DpFechaVence.Value = Format(Rs("FechaVence"), "dd/MM/yyyy")
+                DpFechaVence.Value = CDate(Rs("FechaVence")).Date
                 TxtUsuario.Text = Trim$(Rs("Id_Usuario"))
-                ' "hh" is the 12-hour hour, and no AM/PM marker is written.
-                TxtFum.Text = Format(Rs("Fum"), "dd/MM/yyyy hh:mm:ss")
+                TxtFum.Text = Format(Rs("Fum"), "dd/MM/yyyy HH:mm:ss")
                 If Trim(Rs("ChecaVence")) = "SI" Then
                     ChkVence.Checked = True
                 Else
@@ -179,7 +177,7 @@ L0:
         End If
     End Sub
     Private Sub Reset()
-        DpFechaCreacion.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFechaCreacion.Value = Date.Today
         TxtFolioCaso.Text = ""
         TxtTituloCaso.Text = ""
         TxtDescripcion.Text = ""
@@ -188,10 +186,10 @@ L0:
         TxtAsignadoA.Text = ""
         TxtNombreAsignadoA.Text = ""
         CmbEstatus.SelectedIndex = -1
-        DpFechaVence.Value = Format(Date.Today, "dd/MM/yyyy")
+        DpFechaVence.Value = Date.Today
         ' After a reset, the user box shows the current user and the current time.
         TxtUsuario.Text = Trim(Glb_Usuario)
-        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy hh:mm:ss")
+        TxtFum.Text = Format(Date.Now, "dd/MM/yyyy HH:mm:ss")
         ChkVence.Checked = False
         CmbTipoCaso.SelectedIndex = -1
         EstatusCaso = ""
