@@ -76,6 +76,7 @@ L0:
     ''' shown.
     ''' </summary>
     Private Sub frmKardexPorArticulo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        BtnCancelar = False
         FormateaGrid()
 
         Call pubRellenarCboSucursales(Cbo_Id_Sucursal, True, Glb_TipoSucursales_Almacen)
