@@ -223,7 +223,7 @@ Partial Public Class FrmTraspasosRecibidos
         Sql = Sql + " Case When Coalesce((Select count(distinct(Poliza)) From movtosinventdet Det Where Det.MOVIMIENTO=Rec.MOVIMIENTO),0) >1 Then "
         ' With one distinct policy or none, this subquery returns at most one row: the policy, or
         ' '' when there is none.
-        Sql = Sql + " '...' else Coalesce((Select distinct(Poliza) From movtosinventdet Det Where Det.MOVIMIENTO=Rec.MOVIMIENTO),'') end"
+        Sql = Sql + " '...' else Coalesce((Select distinct(Poliza) From movtosinventdet Det Where Det.MOVIMIENTO=Rec.MOVIMIENTO And Det.Poliza Is Not Null),'') end"
         Sql = Sql + " as Poliza"
         Sql = Sql + " From  movtosinvent REC"
         Sql = Sql + " inner join operacionesinv O on REC.tipo=O.Tipo and REC.id_empresa=O.id_Empresa and REC.id_sucursal=O.id_sucursal  "
