@@ -54,9 +54,9 @@ Partial Public Class FrmTraspasosRecibidos
 
             ' Each value is wrapped in single quotes so the formula evaluates as a text literal
             ' rather than as a field or expression.
-            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Trim(Glb_CiudadEdoPaisEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
             Reporte.DataDefinition.FormulaFields("RFCEmpresa").Text = "'" & Trim(Glb_Rfc_Empresa) & "'"
             Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(Glb_TelefonoEmpresa) & "'"
 
@@ -101,8 +101,8 @@ Partial Public Class FrmTraspasosRecibidos
                     Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Trim(RdTipo("FolioDoctoRef")) & "'"
                     Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Trim(RdTipo("FechaDoctoOrigen")) & "'"
 
-                    Reporte.DataDefinition.FormulaFields("Comentarios").Text = "'" & Trim(RdTipo("Comentarios")) & "'"
-                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Trim(RdTipo("Concepto")) & "'"
+                    Reporte.DataDefinition.FormulaFields("Comentarios").Text = "'" & Replace(Trim(RdTipo("Comentarios")), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Replace(Trim(RdTipo("Concepto")), "'", "''") & "'"
                     Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Trim(RdTipo("id_Usuario")) & "'"
 
                 End While
