@@ -39,9 +39,9 @@ Partial Public Class frmRececpionPedidos
 
         ' Crystal formula text is an expression, so each value is wrapped in single quotes to
         ' become a string literal. For example, a name of Norte becomes 'Norte'.
-        Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-        Reporte.DataDefinition.FormulaFields.Item("CiudadEdoPaisEmpresa").Text = "'" & Trim(Glb_CiudadEdoPaisEmpresa) & "'"
-        Reporte.DataDefinition.FormulaFields.Item("DireccionEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+        Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+        Reporte.DataDefinition.FormulaFields.Item("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+        Reporte.DataDefinition.FormulaFields.Item("DireccionEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
         Reporte.DataDefinition.FormulaFields.Item("RFCEmpresa").Text = "'" & Trim(Glb_Rfc_Empresa) & "'"
         Reporte.DataDefinition.FormulaFields.Item("TelefonoEmpresa").Text = "'" & Trim(Glb_TelefonoEmpresa) & "'"
 
@@ -68,15 +68,15 @@ Partial Public Class frmRececpionPedidos
                 Reporte.DataDefinition.FormulaFields.Item("DoctoOrigen").Text = "'" & Trim(dr.Item("DoctoOrigen")) & "'"
                 Reporte.DataDefinition.FormulaFields.Item("FolioDoctoOrigen").Text = "'" & Trim(dr.Item("FolioDoctoOrigen")) & "'"
                 Reporte.DataDefinition.FormulaFields.Item("FechaDoctoOrigen").Text = "'" & Trim(dr.Item("FechaDoctoOrigen")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("Proveedor").Text = "'" & Trim(dr.Item("Proveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("NombreProveedor").Text = "'" & Trim(dr.Item("NombreProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("DireccionProveedor").Text = "'" & Trim(dr.Item("DireccionProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("ColoniaProveedor").Text = "'" & Trim(dr.Item("ColoniaProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("MunicipioProveedor").Text = "'" & Trim(dr.Item("CiudadProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("EstadoProveedor").Text = "'" & Trim(dr.Item("EstadoProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("PaisProveedor").Text = "'" & Trim(dr.Item("PaisProveedor")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("ReferenciaMovto").Text = "'" & Trim(dr.Item("Referencia")) & "'"
-                Reporte.DataDefinition.FormulaFields.Item("ConceptoMovto").Text = "'" & Trim(dr.Item("Coment1")) & "'"
+                Reporte.DataDefinition.FormulaFields.Item("Proveedor").Text = "'" & Replace(Trim(dr.Item("Proveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("NombreProveedor").Text = "'" & Replace(Trim(dr.Item("NombreProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("DireccionProveedor").Text = "'" & Replace(Trim(dr.Item("DireccionProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("ColoniaProveedor").Text = "'" & Replace(Trim(dr.Item("ColoniaProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("MunicipioProveedor").Text = "'" & Replace(Trim(dr.Item("CiudadProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("EstadoProveedor").Text = "'" & Replace(Trim(dr.Item("EstadoProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("PaisProveedor").Text = "'" & Replace(Trim(dr.Item("PaisProveedor")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("ReferenciaMovto").Text = "'" & Replace(Trim(dr.Item("Referencia")), "'", "''") & "'"
+                Reporte.DataDefinition.FormulaFields.Item("ConceptoMovto").Text = "'" & Replace(Trim(dr.Item("Coment1")), "'", "''") & "'"
                 Reporte.DataDefinition.FormulaFields.Item("id_Usuario").Text = "'" & Trim(dr.Item("id_Usuario")) & "'"
 
             Loop
