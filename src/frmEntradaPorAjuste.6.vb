@@ -46,9 +46,9 @@ Partial Public Class frmEntradaPorAjuste
 
             ' Formula text is wrapped in single quotes so Crystal treats each value as a string
             ' literal.
-            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Trim(Glb_CiudadEdoPaisEmpresa) & "'"
-            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Trim(Glb_DomicilioEmpresa) & "'"
+            Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("CiudadEdoPaisEmpresa").Text = "'" & Replace(Trim(Glb_CiudadEdoPaisEmpresa), "'", "''") & "'"
+            Reporte.DataDefinition.FormulaFields("DireccionEmpresa").Text = "'" & Replace(Trim(Glb_DomicilioEmpresa), "'", "''") & "'"
             Reporte.DataDefinition.FormulaFields("RFCEmpresa").Text = "'" & Trim(Glb_Rfc_Empresa) & "'"
             Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(Glb_TelefonoEmpresa) & "'"
 
@@ -77,17 +77,17 @@ Partial Public Class frmEntradaPorAjuste
                     Reporte.DataDefinition.FormulaFields("FolioDoctoOrigen").Text = "'" & Trim(Rs!FolioDoctoOrigen) & "'"
                     Reporte.DataDefinition.FormulaFields("FechaDoctoOrigen").Text = "'" & Trim(Rs!FechaDoctoOrigen) & "'"
 
-                    Reporte.DataDefinition.FormulaFields("Proveedor").Text = "'" & Trim(Rs!Proveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("NombreProveedor").Text = "'" & Trim(Rs!NombreProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("DireccionProveedor").Text = "'" & Trim(Rs!DireccionProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("ColoniaProveedor").Text = "'" & Trim(Rs!ColoniaProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("MunicipioProveedor").Text = "'" & Trim(Rs!CiudadProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("EstadoProveedor").Text = "'" & Trim(Rs!EstadoProveedor) & "'"
-                    Reporte.DataDefinition.FormulaFields("PaisProveedor").Text = "'" & Trim(Rs!PaisProveedor) & "'"
+                    Reporte.DataDefinition.FormulaFields("Proveedor").Text = "'" & Replace(Trim(Rs!Proveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("NombreProveedor").Text = "'" & Replace(Trim(Rs!NombreProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("DireccionProveedor").Text = "'" & Replace(Trim(Rs!DireccionProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("ColoniaProveedor").Text = "'" & Replace(Trim(Rs!ColoniaProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("MunicipioProveedor").Text = "'" & Replace(Trim(Rs!CiudadProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("EstadoProveedor").Text = "'" & Replace(Trim(Rs!EstadoProveedor), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("PaisProveedor").Text = "'" & Replace(Trim(Rs!PaisProveedor), "'", "''") & "'"
 
 
-                    Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Trim(Rs!Referencia) & "'"
-                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Trim(Rs!Coment1) & "'"
+                    Reporte.DataDefinition.FormulaFields("ReferenciaMovto").Text = "'" & Replace(Trim(Rs!Referencia), "'", "''") & "'"
+                    Reporte.DataDefinition.FormulaFields("ConceptoMovto").Text = "'" & Replace(Trim(Rs!Coment1), "'", "''") & "'"
                     Reporte.DataDefinition.FormulaFields("id_Usuario").Text = "'" & Trim(Rs!id_Usuario) & "'"
                     Reporte.DataDefinition.FormulaFields("Sucursal").Text = "'" & Trim(Rs!id_sucursal) & "'"
 
