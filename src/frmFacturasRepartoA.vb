@@ -505,7 +505,7 @@ Err:
         Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & ARchivodelcristal)
         ' The company name is wrapped in single quotes so the formula field reads it as a string
         ' literal.
-        Reporte.DataDefinition.FormulaFields("NomEmpresa").Text = "'" & Trim(GLb_NombreEmpresa) & "'"
+        Reporte.DataDefinition.FormulaFields("NomEmpresa").Text = "'" & Replace(Trim(GLb_NombreEmpresa), "'", "''") & "'"
         Reporte.SetDataSource(dtRel_Doc_Alm_Fac1)
         Forma.Visor.ReportSource = (Reporte)
         Forma.WindowState = FormWindowState.Maximized
