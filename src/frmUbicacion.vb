@@ -306,6 +306,7 @@ Public Class frmUbicacion
         AddHandler modal.Seleccionado, AddressOf UbicacionesSeleccionado
         ' Abre el modalResult
         modal.ShowDialog()
+        modal.Dispose()
     End Sub
 
 #Region "Buscar ubicación"
