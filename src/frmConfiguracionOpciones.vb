@@ -207,9 +207,11 @@ Public Class frmConfiguracionOpciones
             ' The dialog is modal. The grid is not reloaded after it closes, so a new row appears
             ' only after Refrescar.
             frmNew.ShowDialog()
+            frmNew.Dispose()
         Else
             Dim frmNew As New frmConfiguracionSkills()
             frmNew.ShowDialog()
+            frmNew.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -229,9 +231,11 @@ Public Class frmConfiguracionOpciones
             ' column.
             Dim frmEdit As New frmConfiguracionDimensiones(ren)
             frmEdit.ShowDialog()
+            frmEdit.Dispose()
         Else
             Dim frmEdit As New frmConfiguracionSkills(ren)
             frmEdit.ShowDialog()
+            frmEdit.Dispose()
         End If
     End Sub
 
