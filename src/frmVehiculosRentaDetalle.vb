@@ -256,6 +256,7 @@ Public Class frmVehiculosRentaDetalle
         Dim capturaOC As New frmVehiculosRentaCapturaOC(frmVehiculosRentaCapturaOC.OperacionesRenta.Activar, _configuracion, _id)
         AddHandler capturaOC.OperacionExitosa, AddressOf OperacionRentaExitosa
         capturaOC.ShowDialog()
+        capturaOC.Dispose()
 
     End Sub
 
@@ -273,6 +274,7 @@ Public Class frmVehiculosRentaDetalle
                                                         _configuracion)
         AddHandler capturaOC.OperacionExitosa, AddressOf OperacionRentaExitosa
         capturaOC.ShowDialog()
+        capturaOC.Dispose()
     End Sub
 
     Private Sub DetallesPeriodoRenta()
@@ -290,6 +292,7 @@ Public Class frmVehiculosRentaDetalle
                                                         _configuracion)
         AddHandler capturaOC.OperacionExitosa, AddressOf OperacionRentaExitosa
         capturaOC.ShowDialog()
+        capturaOC.Dispose()
     End Sub
 
     ''' <summary>
@@ -320,6 +323,7 @@ Public Class frmVehiculosRentaDetalle
         ' Blocks until the search dialog closes. The handlers above drive its filters, search and
         ' selection.
         frmBusquedaTIpos.ShowDialog()
+        frmBusquedaTIpos.Dispose()
     End Sub
 
     Private Sub ProveedoresPersonalizaForma(ByRef grid As DataGridView, ByRef filtro1 As ComboBox, ByRef lblFiltro1 As Label, ByRef filtro2 As ComboBox, ByRef lblFiltro2 As Label, ByRef filtro3 As ComboBox, ByRef lblFiltro3 As Label, ByRef txtSugerencia As TextBox, ByRef lblSugerencia As Label)
@@ -450,6 +454,7 @@ Public Class frmVehiculosRentaDetalle
         AddHandler frmBusquedaTIpos.Cerrar, AddressOf EmpleadoCerrar
 
         frmBusquedaTIpos.ShowDialog()
+        frmBusquedaTIpos.Dispose()
     End Sub
 
     Private Sub EmpleadoPersonalizaForma(ByRef grid As DataGridView, ByRef filtro1 As ComboBox, ByRef lblFiltro1 As Label, ByRef filtro2 As ComboBox, ByRef lblFiltro2 As Label, ByRef filtro3 As ComboBox, ByRef lblFiltro3 As Label, ByRef txtSugerencia As TextBox, ByRef lblSugerencia As Label)
