@@ -9,6 +9,7 @@ Partial Class FrmSLAReporte
         Dim Modal As New Frm_ModalFillSLA
         Modal.movimiento = Convert.ToString(Dgv_Detalle.Rows(e.RowIndex).Cells("Movimiento").Value)
         Modal.ShowDialog()
+        Modal.Dispose()
     End Sub
 
 End Class
