@@ -516,16 +516,7 @@ Public Class AlmacenTests
             Paquete.Save()
         End Using
         Responde()
-        AlMostrar = Sub(m)
-                        ' The file dialog: the path typed in its file name box, then Open.
-                        Dim Pila As New Stack(Of Control)({m})
-                        Do
-                            Dim c = Pila.Pop()
-                            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = Archivo : Exit Do
-                            For Each h As Control In c.Controls : Pila.Push(h) : Next
-                        Loop
-                        CType(m.AcceptButton, Button).PerformClick()
-                    End Sub
+        AlMostrar = Sub(m) EligeArchivo(m, Archivo)
         Invoca(f, "BtnImportarExcel_Click", Nothing, EventArgs.Empty)
         Assert.Equal(4D, CDec(Programa.Valor("SELECT ExistenciaFisica FROM invfisicosdet WHERE Movimiento = @p0 AND Articulo = 'ALM-002'", mov)))
 

@@ -142,6 +142,17 @@ Public Module Programa
         Next
     End Sub
 
+    ''' <summary>Answers a file dialog: the path typed in its file name box, then its accept button.</summary>
+    Public Sub EligeArchivo(ByVal Dialogo As Form, ByVal Archivo As String)
+        Dim Pila As New Stack(Of Control)({Dialogo})
+        Do
+            Dim c = Pila.Pop()
+            If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = Archivo : Exit Do
+            For Each h As Control In c.Controls : Pila.Push(h) : Next
+        Loop
+        CType(Dialogo.AcceptButton, Button).PerformClick()
+    End Sub
+
     ''' <summary>One value read straight from the database.</summary>
     Public Function Valor(ByVal Sql As String, ParamArray Parametros() As Object) As Object
         Principal()

@@ -463,14 +463,7 @@ Public Class ReportesTests
                                                        Rechazos.Add(m)
                                                        m.Close()
                                                    Else
-                                                       ' The file dialog: the path typed in its file name box, then Open.
-                                                       Dim Pila As New Stack(Of Control)({m})
-                                                       Do
-                                                           Dim c = Pila.Pop()
-                                                           If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = Archivo : Exit Do
-                                                           For Each h As Control In c.Controls : Pila.Push(h) : Next
-                                                       Loop
-                                                       CType(m.AcceptButton, Button).PerformClick()
+                                                       EligeArchivo(m, Archivo)
                                                    End If
                                                End Sub
                           Clic(f, "cmdImportar")
