@@ -199,7 +199,7 @@ Public Class ComercioDigitalCFDIv4
             codigo = toi(s1)
 
         Catch ex As Exception
-            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
+            CierraRespuesta(ex)
             codigo = 833
             errMsg = "833 Error TXM " & link & "   err=" & ex.Message
         End Try
@@ -315,7 +315,7 @@ FIN:
             If toi(codigo) = 0 Then Return True
             Return False
         Catch ex As System.Exception
-            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
+            CierraRespuesta(ex)
             codigo = "003"
             errMsg = "Error CANC TXM " & url1 & "   err=" & ex.Message
             acuse = ""
@@ -422,7 +422,7 @@ FIN:
             codigo = toi(ctx)
 
         Catch ex As Exception
-            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
+            CierraRespuesta(ex)
             codigo = 3
             mensaje = "Error CANC TXM " & link & "   err=" & ex.Message
         End Try
@@ -514,7 +514,7 @@ FIN:
             codigo = toi(ctx)
 
         Catch ex As Exception
-            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
+            CierraRespuesta(ex)
             codigo = 3
             mensaje = "Error CANC TXM " & link & "   err=" & ex.Message
         End Try
@@ -631,12 +631,19 @@ FIN:
             Return False
 
         Catch ex As Exception
-            If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
+            CierraRespuesta(ex)
             codigo = "003"
             desc_err = "Error TXM " & link & "   err=" & ex.Message
             Return False
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Closes the error response a WebException carries, so its pooled connection is released.
+    ''' </summary>
+    Private Shared Sub CierraRespuesta(ex As Exception)
+        If TypeOf ex Is WebException AndAlso CType(ex, WebException).Response IsNot Nothing Then CType(ex, WebException).Response.Close()
+    End Sub
 
 End Class
