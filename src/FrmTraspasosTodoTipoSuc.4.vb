@@ -328,12 +328,10 @@ Err_Renamed:
 
             End If
             Finally
+                ' Closing here, before the detail query below, is required because both queries run on
+                ' Glb_cnnServer.
                 lector.Close()
             End Try
-
-            ' Closing here, before the detail query below, is required because both queries run on
-            ' Glb_cnnServer.
-            lector.Close()
             lector = Nothing
 
             ' Detail lines become the report's data source. The header formulas above stay as set.
