@@ -115,7 +115,6 @@ Public Class FrmSelArtSinInv
         Me.Text = i & " Articulos Encontrados"
 
         Me.Cursor = Cursors.Default
-        rs.Close()
         rs = Nothing
         cmd = Nothing
 

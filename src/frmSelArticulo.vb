@@ -196,9 +196,7 @@ L0:
         End Try
 
         Me.Text = nConta & " Articulos Encontradas"
-        Me.Cursor = Cursors.Default
 
-        dr.Close()
         dr = Nothing
         Comando = Nothing
 

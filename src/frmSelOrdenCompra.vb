@@ -131,7 +131,6 @@ L0:
         End Try
         Me.Text = i & " Articulos Encontradas"
         Me.Cursor = Cursors.Default
-        rsCursor.Close()
         rsCursor = Nothing
         NuevoComando = Nothing
         Grid.Focus()
