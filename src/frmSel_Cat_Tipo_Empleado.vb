@@ -102,7 +102,9 @@ Public Class frmSel_Cat_Tipo_Empleado
         Exit Sub
 
 NotificaError:
+        If rly_Reader IsNot Nothing Then rly_Reader.Close()
         rly_Reader = Nothing
+        Me.Cursor = Cursors.Default
         MsgBox(Err.Description, vbOKOnly, "Error (RellenaGrid)")
     End Sub
 
@@ -149,6 +151,8 @@ NotificaError:
 
     Private Sub cmdCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancelar.Click
         ResetVar()
+        sClave_ca_t_e = ""
+        sNombreEmpleadoSel = ""
         Me.Close()
     End Sub
 
