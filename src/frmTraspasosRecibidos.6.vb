@@ -67,6 +67,7 @@ Partial Public Class FrmTraspasosRecibidos
             Dim RdTipo As SqlClient.SqlDataReader
 
             RdTipo = dtCmd.ExecuteReader
+            Try
             ' Every row read overwrites the same formula fields, so when the query returns several
             ' rows the report shows the last one.
             If RdTipo.HasRows Then
@@ -107,10 +108,12 @@ Partial Public Class FrmTraspasosRecibidos
 
                 End While
             End If
+            Finally
             ' The header reader must be closed before GeneraReporteMovtoAlmacen runs its own
             ' command on Glb_cnnServer. Without multiple active result sets, SqlClient allows only
             ' one open reader per connection.
             RdTipo.Close()
+            End Try
             dtCmd = Nothing
             RdTipo = Nothing
 
@@ -175,6 +178,7 @@ Partial Public Class FrmTraspasosRecibidos
         RdTipo = Nothing
         Exit Function
 Err:
+        If Not RdTipo Is Nothing Then RdTipo.Close()
         dtCmd = Nothing
         RdTipo = Nothing
         GeneraReporteMovtoAlmacen.Rows.Clear()
@@ -207,10 +211,12 @@ Err:
         odtCmd.Parameters.AddWithValue("@Pedido", If(sPedido, ""))
         Dim tRd As SqlClient.SqlDataReader = odtCmd.ExecuteReader
         Dim n As Integer = 0
+        Dim bHayPendientes As Boolean = tRd.HasRows
+        tRd.Close()
 
         Me.Cursor = Cursors.WaitCursor
         dtDetalleMovtosInv.Rows.Clear()
-        If tRd.HasRows Then
+        If bHayPendientes Then
             Return True
 
         Else
@@ -460,12 +466,8 @@ Err:
             ' reloading overwrites the received-quantity detail.
             If txtMovTraEnv.Text.Trim.Length > 0 And sTraEnv_Sel.Trim.Length > 0 And txtMovTraEnv.Text <> sTraEnv_Sel Then
 
-                TxtConcepto.Text = sConceptoTraEnv_Sel
-                dpFecha.Text = Pub_Muestra_Fecha(dFechaTraEnv_Sel, 0)
-                txtMovTraEnv.Text = sTraEnv_Sel
-
                 If MsgBox("Estas seguro de cambiar el TraEnv, se actualizara la informacion del detalle de la Recepcion de Traspaso", vbQuestion + vbYesNo, "TraEnv ha sido modificado") = vbYes Then
-                    TraerDatosMovimientoInv(txtMovTraEnv.Text)
+                    TraerDatosMovimientoInv(sTraEnv_Sel)
                 Else
                     Exit Sub
                 End If

@@ -237,6 +237,17 @@ Public Class AlmacenTests
         f.Close()
     End Sub
 
+    ''' <summary>Traspasos Recibidos' search: the sent transfer env picked in frmSelTraEnv, the message boxes answered with Botones.</summary>
+    Private Shared Sub EligeTraspasoEnviado(ByVal r As Form, ByVal env As String, ByVal ParamArray Botones() As String)
+        Responde(Botones)
+        AlMostrar = Sub(d)
+                        Dim s = CType(d, frmSelTraEnv)
+                        ClicCelda(s.Grid, "CellClick", 0, Fila(s.Grid, "Movimiento", env))
+                        Clic(s, "cmdAceptar")
+                    End Sub
+        Clic(r, "btnBuscaOC")
+    End Sub
+
     ''' <summary>
     ''' A two-article transfer sent from MATRIZ to SALTILLO, received with Recepcionar on Traspasos
     ''' Recibidos (picked in frmSelTraEnv), saved at SALTILLO, posted (its stock rises) and printed.
@@ -246,19 +257,18 @@ Public Class AlmacenTests
         Dim f = Abre("Traspasos entre Almacenes")
         Dim mov = Solicitud(f, "SALTILLO", "PRUEBA RECEPCIONAR", "ALM-001", "2", "ALM-002", "1")
         Dim env = SolicitaAceptaYEnvia(f, mov, "SALTILLO")
+        f.Close() : f = Abre("Traspasos entre Almacenes")
+        Dim otro = SolicitaAceptaYEnvia(f, Solicitud(f, "SALTILLO", "PRUEBA RECEPCIONAR OTRO", "ALM-001", "1"), "SALTILLO")
         f.Close()
         Dim s1 = Existencia("SALTILLO", "ALM-001"), s2 = Existencia("SALTILLO", "ALM-002")
 
         Dim r = CType(Abre("Traspasos Recibidos"), FrmTraspasosRecibidos)
         Clic(r, "btnRecepcionar")
         r.cboOrigen.Text = "MATRIZ" : r.cboDestino.Text = "SALTILLO"
-        Responde()
-        AlMostrar = Sub(d)
-                        Dim s = CType(d, frmSelTraEnv)
-                        ClicCelda(s.Grid, "CellClick", 0, Fila(s.Grid, "Movimiento", env))
-                        Clic(s, "cmdAceptar")
-                    End Sub
-        Clic(r, "btnBuscaOC")
+        EligeTraspasoEnviado(r, env)
+        Assert.Equal(env, r.txtMovTraEnv.Text)
+        ' Another transfer picked, and the change declined: the loaded one stays in the header.
+        EligeTraspasoEnviado(r, otro, "No")
         Assert.Equal(env, r.txtMovTraEnv.Text)
         Responde() : Clic(r, "CmdAceptar")
         Dim rec = Trim(CStr(Programa.Valor("SELECT movimiento1 FROM movtosinvent WHERE Movimiento = @p0", env)))
