@@ -534,6 +534,8 @@ Public Class frmUbicacion
                 txtSeleccionado.Text = String.Format("{0} {1} {2}", row.Cells("nombreRazonSocial").Value.ToString(), row.Cells("apPaterno").Value.ToString(), row.Cells("apMaterno").Value.ToString())
             ElseIf esPersonaMoral Then
                 txtSeleccionado.Text = row.Cells("nombreRazonSocial").Value.ToString()
+            Else
+                txtSeleccionado.Text = String.Format("{0} {1} {2}", row.Cells("nombreRazonSocial").Value.ToString(), row.Cells("apPaterno").Value.ToString(), row.Cells("apMaterno").Value.ToString())
             End If
         End If
     End Sub
@@ -680,7 +682,7 @@ Public Class frmUbicacion
         ' This is filled only when blank, so a loaded stop keeps its stored type.
         If String.IsNullOrWhiteSpace(_ubicacion.TipoUbicacion) Then
             Dim tipoUbicacion As String = "Origen"
-            If _ubicacion.EsDestino Then
+            If Not _ubicacion.EsOrigen Then
                 tipoUbicacion = "Destino"
             End If
             _ubicacion.TipoUbicacion = tipoUbicacion
