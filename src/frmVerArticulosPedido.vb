@@ -97,8 +97,8 @@ Public Class frmVerArticulosPedido
         Sql = Sql & " Where A. Articulo  = PD.Articulo                  "
         Sql = Sql & " And P.Pedido = PD.Pedido                          "
         Sql = Sql & " And ServicioTaller = @ServicioTaller "
-        ' Only Renglon orders the rows, so lines from different orders interleave by line number.
-        Sql = Sql & " Order By Renglon Asc                              "
+        ' Rows are grouped by order and then sorted by line number within each order.
+        Sql = Sql & " Order By P.Pedido Asc, Renglon Asc                "
 
         Return Sql
 
@@ -162,6 +162,7 @@ Public Class frmVerArticulosPedido
 
         Exit Sub
 L0:
+        If Not Dr Is Nothing Then Dr.Close()
         Dr = Nothing
         Cmd = Nothing
         Me.Cursor = Cursors.Default
@@ -210,7 +211,7 @@ L0:
 
                 TxtNombreCliente.Text = Trim(Dr.Item("NomCliente"))
 
-                TxtAsignadoA.Text = Trim(Dr.Item("AsignadoA"))
+                TxtAsignadoA.Text = Trim(IIf(IsDBNull(Dr.Item("AsignadoA")) = True, "", Dr.Item("AsignadoA")))
 
                 ' This hidden box carries the workshop service into MuestraBitacoraDet, so it must
                 ' be filled before the grid query runs. A null service becomes an empty string.
@@ -222,7 +223,9 @@ L0:
 
                 CmbEstatus.Text = Trim(Dr.Item("EstatusCaso"))
 
-                DpFechaVence.Value = CDate(Dr.Item("FechaVence")).Date
+                If IsDBNull(Dr.Item("FechaVence")) = False Then
+                    DpFechaVence.Value = CDate(Dr.Item("FechaVence")).Date
+                End If
 
                 TxtUsuario.Text = Trim(Dr.Item("Id_Usuario"))
 
@@ -251,6 +254,7 @@ L0:
 
         Exit Function
 L0:
+        If Not Dr Is Nothing Then Dr.Close()
         Cmd = Nothing
         Dr = Nothing
         MuestraDatosCaso = False
