@@ -47,7 +47,7 @@ Public Class frmVerBitacora
         StrSql = StrSql & " B.Fecha,          "
         StrSql = StrSql & " B.Id_Empleado,    "
         ' In SQL Server, joining text with + gives NULL if any part is NULL.
-        StrSql = StrSql & " E.Nombre + ' ' + E.App + ' ' + E.Apm as Empleado,"
+        StrSql = StrSql & " IsNull(E.Nombre,'') + ' ' + IsNull(E.App,'') + ' ' + IsNull(E.Apm,'') as Empleado,"
         StrSql = StrSql & " E.Nombre,         "
         StrSql = StrSql & " B.HrInicio,       "
         StrSql = StrSql & " B.HrFin,          "
@@ -105,6 +105,7 @@ Public Class frmVerBitacora
         Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = System.Drawing.Color.LightCyan
         Exit Sub
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Rs = Nothing
         Cmd = Nothing
         Me.Cursor = Cursors.Default
@@ -134,14 +135,16 @@ L0:
                 TxtDescripcion.Text = Trim$(Rs("Descripcion"))
                 TxtIdCliente.Text = Trim$(Rs("Id_Cliente"))
                 TxtNombreCliente.Text = Trim$(Rs("NomCliente"))
-                TxtAsignadoA.Text = Trim$(Rs("AsignadoA"))
+                TxtAsignadoA.Text = Trim$(IIf(IsDBNull(Rs("AsignadoA")), "", Rs("AsignadoA")))
                 ' Responsable is NULL when the left join finds no user; the previous text is then
                 ' left in place.
                 If Not IsDBNull(Rs("Responsable")) Then
                     TxtNombreAsignadoA.Text = Trim$(Rs("Responsable"))
                 End If
                 CmbEstatus.Text = Trim$(Rs("EstatusCaso"))
-                DpFechaVence.Value = CDate(Rs("FechaVence")).Date
+                If Not IsDBNull(Rs("FechaVence")) Then
+                    DpFechaVence.Value = CDate(Rs("FechaVence")).Date
+                End If
                 TxtUsuario.Text = Trim$(Rs("Id_Usuario"))
                 TxtFum.Text = Format(Rs("Fum"), "dd/MM/yyyy HH:mm:ss")
                 If Trim(Rs("ChecaVence")) = "SI" Then
@@ -159,6 +162,7 @@ L0:
         Rs = Nothing
         Exit Function
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Cmd = Nothing
         Rs = Nothing
         MuestraDatosCaso = False

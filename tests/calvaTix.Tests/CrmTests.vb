@@ -101,6 +101,22 @@ Public Class CrmTests
     End Sub
 
     <Fact>
+    Public Sub LaBitacoraDelCasoListaSuTrabajoYUnCasoSinAsignarSeAbre()
+        Dim b = CType(AbreConClave("Bitácora de un caso", "9001"), frmVerBitacora)
+        Assert.Empty(Programa.Mensajes)
+        Assert.Equal("Pedro Ramos Luna", b.Grid.Rows(0).Cells("ColEmpleado").Value)
+        b.Close()
+        ' A case with no one assigned opens in both views of a case.
+        Programa.Valor("UPDATE CrmCasos SET AsignadoA = NULL WHERE FolioCaso = '9002'")
+        For Each Entrada In {"Bitácora de un caso", "Artículos pedidos de un caso"}
+            Dim f = AbreConClave(Entrada, "9002")
+            Assert.Empty(Programa.Mensajes)
+            Assert.Equal("9002", Programa.Ctl(Of TextBox)(f, "TxtFolioCaso").Text)
+            f.Close()
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CerrarUnaActividadLaFinaliza()
         Dim Id = CInt(Programa.Valor("SELECT id_Actividad FROM CrmActividades WHERE TituloActividad = 'Enviar cotización'"))
         Programa.Valor("UPDATE CrmActividades SET Estatus = 'ACTIVO' WHERE id_Actividad = @p0", Id)
