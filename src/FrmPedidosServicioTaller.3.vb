@@ -405,6 +405,7 @@ inff:
         cmd = Nothing
         Exit Function
 inff:
+        If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         cmd = Nothing
         RevizarSiHayRecPed = False
@@ -446,6 +447,7 @@ inff:
         cmd = Nothing
         Exit Function
 inf:
+        If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         cmd = Nothing
         MsgBox(Err.Description, vbExclamation + vbOKOnly, "Error al Verificar articulos Entregados")
@@ -485,6 +487,7 @@ inf:
         cmd = Nothing
         Exit Function
 inf:
+        If rs IsNot Nothing Then rs.Close()
         rs = Nothing
         cmd = Nothing
         MsgBox(Err.Description, vbExclamation + vbOKOnly, "Error al Verificar articulos Facturados")
