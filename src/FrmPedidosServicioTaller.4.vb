@@ -190,6 +190,7 @@ Partial Public Class FrmPedidosServicioTaller
 ' Any failure in either query or in filling the controls lands here. The user sees only the error
 ' text.
 OcurrioError:
+        If iExec IsNot Nothing Then iExec.Close()
         Cursor = Cursors.Default
         MsgBox(Err.Description, vbOKOnly, "Error (RellenaGridPedidosArti)")
     End Sub
