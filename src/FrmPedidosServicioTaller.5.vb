@@ -94,6 +94,7 @@ Partial Public Class FrmPedidosServicioTaller
         Leer = Nothing
         Exit Function
 L0:
+        If Leer IsNot Nothing Then Leer.Close()
         Me.Cursor = Cursors.Default
         cmmd = Nothing
         Leer = Nothing
