@@ -593,6 +593,7 @@ L0:
 
         Exit Sub
 L0:
+        If Reader IsNot Nothing Then Reader.Close()
         Cursor = Cursors.Default
         Cmd = Nothing
 
