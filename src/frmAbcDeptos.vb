@@ -158,6 +158,7 @@ L0:
         Dr.Close()
         Exit Function
 L0:
+        If Dr IsNot Nothing Then Dr.Close()
         Dr = Nothing
         Cmd = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (RellenaGrid)")
@@ -321,6 +322,7 @@ L0:
         Me.Text = " (" & Cont & ") Departamentos Encontrados "
         Exit Sub
 L0:
+        If Dr IsNot Nothing Then Dr.Close()
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
         Exit Sub
