@@ -296,6 +296,7 @@ L0:
         Exit Function
 
 L0:
+        If Dr IsNot Nothing Then Dr.Close()
         Me.Cursor = Cursors.Default
         Cmd = Nothing
         Dr = Nothing
