@@ -391,6 +391,7 @@ L0:
         Exit Function
 
 L0:
+        If dr IsNot Nothing Then dr.Close()
         cmd = Nothing
         dr = Nothing
         TraerDatosServicio = False
@@ -440,6 +441,7 @@ L0:
         Exit Function
 
 L0:
+        If dr IsNot Nothing Then dr.Close()
 
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, , "Error ( RellenaGrid )")
