@@ -196,6 +196,7 @@ Partial Public Class frmDevolucion_Proveedor
         oDts.Close()
         Exit Sub
 L0:
+        If oDts IsNot Nothing Then oDts.Close()
         Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
     End Sub
