@@ -155,6 +155,7 @@ Partial Public Class frmEntradaPorAjuste
         Rs = Nothing
         Exit Function
 L0:
+        If Rs IsNot Nothing Then Rs.Close()
         Comando = Nothing
         Rs = Nothing
         GeneraReporteMovtoAlmacen.Rows.Clear()
