@@ -446,6 +446,7 @@ L0:
         Exit Sub
 
 L0:
+        If rd IsNot Nothing Then rd.Close()
         ' Restores the cursor set at the start, because the error skips the normal reset.
         Me.Cursor = Cursors.Default
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGridKardex )")
@@ -565,6 +566,7 @@ L0:
         End If
 
 L0:
+        If rd IsNot Nothing Then rd.Close()
         TraeDatosArticulo = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraeDatosArticulo )")
 
@@ -810,6 +812,7 @@ L0:
         Exit Function
 
 L0:
+        If rd IsNot Nothing Then rd.Close()
         Me.Cursor = Cursors.Default
         GeneraReporteKardex = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteKardex )")
