@@ -146,6 +146,7 @@ Partial Public Class frmRececpionPedidos
         Return dtDetalle
 
 Error_Renamed:
+        If dr02 IsNot Nothing Then dr02.Close()
         cmd02 = Nothing
         dr02 = Nothing
         dtDetalle.Rows.Clear()
