@@ -251,6 +251,8 @@ L0:
     End Sub
 
     Private Sub cmdCancelar_Click(sender As Object, e As EventArgs) Handles cmdCancelar.Click
+        NetVariables.Glb_Articulo = ""
+        NetVariables.Glb_NombreArticulo = ""
         Me.Close()
     End Sub
 End Class
