@@ -126,8 +126,7 @@ Err_RellenaGrid:
     Private Sub Grid_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         If (Grid.Rows.Count() >= 1) Then
 
-            ' Glb_IdCliente is set on every cell entry, so it holds the last row visited even if
-            ' the form is then cancelled.
+            ' Glb_IdCliente is set on every cell entry; Cancel clears it again.
             Glb_IdCliente = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
             Me.Text = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString) & " - " & Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells(1).Value.ToString)
         Else
@@ -164,6 +163,7 @@ Err_RellenaGrid:
 
     Private Sub cmdCancelar_Click(sender As System.Object, e As System.EventArgs) Handles cmdCancelar.Click
         Reset()
+        Glb_IdCliente = 0
         Me.Close()
     End Sub
 End Class
