@@ -1,5 +1,5 @@
 -- calvaTix database: the catalogues and tables that the shared members of Conexiones and the
--- shared pickers read (issue 4): articles, divisions, departments, families, brands,
+-- shared pickers read: articles, divisions, departments, families, brands,
 -- suppliers, customers, employees and the inventory movements' header.
 -- PostgreSQL dialect (see db/00_base.sql). A part that needs more columns in one of these
 -- tables adds them with ALTER TABLE ... ADD COLUMN IF NOT EXISTS in its own file.

@@ -1,4 +1,4 @@
--- calvaTix database: articles and catalogues (issue 5). The article, division, department,
+-- calvaTix database: articles and catalogues. The article, division, department,
 -- family and brand tables come from db/01_shared.sql; this file adds the columns the article
 -- forms name, the tables of the non-stock articles, bills of materials, units, locations,
 -- applications to machinery and delivery dimensions, and the tables the selector dialogs read.

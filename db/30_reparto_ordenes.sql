@@ -1,4 +1,4 @@
--- Delivery orders and invoice delivery tracking (issue 8): frmOrdenReparto, frmCapturaKm,
+-- Delivery orders and invoice delivery tracking: frmOrdenReparto, frmCapturaKm,
 -- frmSelFacturasPendEntrega, frmFacturasRepartoA, frmAbc_Repartidores.
 -- Tables with the columns the program's SQL names, the ALM_/GRAL_/CLI_SP_* procedures as
 -- functions (parameters named as the T-SQL ones without '@'), and seed rows for company EAGLE.
@@ -563,7 +563,7 @@ INSERT INTO Gob_PerfilesPermisos (Id_Perfil, Permiso) VALUES
 ON CONFLICT DO NOTHING;
 
 -- =============================================================================================
--- Delivery cost and delivery period reports (issue 10): frmReparto, frmReportePeriodosEntrega.
+-- Delivery cost and delivery period reports: frmReparto, frmReportePeriodosEntrega.
 -- Regions and zones of the company's branches, and the trips (regrep.Salidas and its invoices,
 -- which the trips part, 35_reparto_entregas.sql, completes with its columns) with their costs.
 -- =============================================================================================

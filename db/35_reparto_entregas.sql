@@ -1,4 +1,4 @@
--- Deliveries, trips and delivery settings (issue 9): the RegistroReparto layer's tables and its
+-- Deliveries, trips and delivery settings: the RegistroReparto layer's tables and its
 -- regrep.* procedures (as functions, parameters named as the T-SQL ones without '@'), with seed
 -- rows for company EAGLE. Every writing procedure answers one row (exito, mensaje, id).
 -- The invoices (facturas, facturasdet), vehicles, employee roles and the trips' tables

@@ -378,7 +378,7 @@ INSERT INTO Gob_PerfilesPermisos (Id_Perfil, Permiso) VALUES
 ON CONFLICT DO NOTHING;
 
 -- =============================================================================================
--- Issue 14: service dashboards, purchasing management, transit and SLA
+-- Service dashboards, purchasing management, transit and SLA
 -- =============================================================================================
 -- Service data of an invoice: the promised and delivered dates and, per line, the quantity asked.
 ALTER TABLE Gob_Rel_DirEmpSuc ADD COLUMN IF NOT EXISTS Region citext NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS Zona citext NOT NULL DEFAULT '';

@@ -1,4 +1,4 @@
--- calvaTix, CFDI 4.0 (issue 12): the company's fiscal data, the invoice/note/payment tables the
+-- calvaTix, CFDI 4.0: the company's fiscal data, the invoice/note/payment tables the
 -- CFDI builders read, the CFDI de traslado of a transfer, the store of stamped XMLs and acuses,
 -- and the procedures CfdiTimbrar and Conexiones.Cfdi call. PostgreSQL dialect.
 

@@ -1,4 +1,4 @@
--- calvaTix, Carta Porte (issue 11): waybills of the ccp schema (header, locations, goods,
+-- calvaTix, Carta Porte: waybills of the ccp schema (header, locations, goods,
 -- transport, driver), their SAT catalogues and validation parameters, and the ccp procedures
 -- the CreacionCartaPorte classes call. PostgreSQL dialect. Saving procedures answer through the
 -- OUT pair parbitexito / parcadmensaje (ConexionesCartaPorte.AnadeParametrosSalida).

@@ -70,7 +70,7 @@ Public Class AlmacenTests
         Return datos
     End Function
 
-    ' ---------------------------------------------------------------- transfers (issue 6)
+    ' ---------------------------------------------------------------- transfers
 
     ''' <summary>
     ''' A new transfer request captured in the transfer form's detail dialog (origin MATRIZ, the
@@ -317,7 +317,7 @@ Public Class AlmacenTests
         Assert.Equal("ACTUALIZAD", Trim(CStr(Programa.Valor("SELECT estatus FROM movtosinvent WHERE Movimiento = @p0", res(0)))))
     End Sub
 
-    ' ---------------------------------------------------------------- receipts, returns, counts (issue 7)
+    ' ---------------------------------------------------------------- receipts, returns, counts
 
     ''' <summary>Looks for the supplier's pending orders with btnBuscaOC and picks OC-ALM-0001 in the picker (frmSelOrdenCompra) by clicking its concept.</summary>
     Private Shared Sub EligeOrden(ByVal f As Form)

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Articles and catalogues (issue 5): one test a job through the forms' own code as the menu
+''' Articles and catalogues: one test a job through the forms' own code as the menu
 ''' opens them, then the error paths the jobs rest on.
 ''' </summary>
 Public Class ArticulosTests

@@ -1,7 +1,7 @@
 Imports CrystalDecisions.CrystalReports.Engine
 
 ''' <summary>
-''' The shared pieces (issue 4) as their callers use them: each test does what a caller form
+''' The shared pieces as their callers use them: each test does what a caller form
 ''' does, on the rows the shared seed (db/01_shared.sql) puts in.
 ''' </summary>
 Public Class CompartidoTests
@@ -83,7 +83,7 @@ Public Class CompartidoTests
         End Using
     End Sub
 
-    ' ---------------------------------------------------------------- the stand-in answers as SQL Server (issue 19)
+    ' ---------------------------------------------------------------- the stand-in answers as SQL Server
 
     ''' <summary>
     ''' Familias, Nuevo, the SAT key search: its SQL takes Coalesce(date, '') as SQL Server does

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Deliveries, trips and delivery settings (issue 9): each job through the forms as the menu opens
+''' Deliveries, trips and delivery settings: each job through the forms as the menu opens
 ''' them. Message boxes and dialogs are answered by Programa's timer.
 ''' </summary>
 Public Class RepartoEntregasTests

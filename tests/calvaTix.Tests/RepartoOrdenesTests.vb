@@ -1,6 +1,6 @@
 ''' <summary>
-''' Delivery orders, invoice delivery tracking, drivers (issue 8) and the delivery cost and period
-''' reports (issue 10), each job driven through the forms' own code as the Reparto menu opens them.
+''' Delivery orders, invoice delivery tracking, drivers and the delivery cost and period
+''' reports, each job driven through the forms' own code as the Reparto menu opens them.
 ''' The message boxes and dialogs the jobs raise are answered by Programa's timer.
 ''' </summary>
 Public Class RepartoOrdenesTests

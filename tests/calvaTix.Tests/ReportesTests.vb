@@ -67,7 +67,7 @@ Public Class ReportesTests
         Return g
     End Function
 
-    ' ---------------------------------------------------------------- issue 13
+    ' ---------------------------------------------------------------- stock reports and kardex
 
     <Fact>
     Public Sub KardexValorizadoLlevaExistenciaYCostoPromedio()
@@ -335,7 +335,7 @@ Public Class ReportesTests
         f.Close()
     End Sub
 
-    ' ---------------------------------------------------------------- issue 14
+    ' ---------------------------------------------------------------- service dashboards, purchasing, transit and SLA
 
     <Fact>
     Public Sub DashboardGlobalDaNeSeFillRateYOtifDelSeed()
