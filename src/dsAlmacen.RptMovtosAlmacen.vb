@@ -3,7 +3,7 @@ Partial Public Class dsAlmacen
     ''' <summary>
     ''' The lines of an inventory movement for its printed report (transfers, receipts,
     ''' adjustments, returns, exits, daily movements). The same table stands in
-    ''' dsControlTaldedex.2.Designer.vb.
+    ''' dsControlTaldedex.MovtosYCasos.Designer.vb.
     ''' </summary>
     Public Class RptMovtosAlmacenDataTable
         Inherits Global.System.Data.TypedTableBase(Of RptMovtosAlmacenRow)
