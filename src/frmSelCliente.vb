@@ -156,7 +156,7 @@ Err_RellenaGrid:
    
     Private Sub Grid_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
         ' Enter on the focused grid accepts the current row, like a double click.
-        If e.KeyCode = 13 And Grid.Focused = True Then
+        If e.KeyCode = Keys.Enter And Grid.Focused = True Then
             Call cmdAceptar_Click(sender, e)
         End If
     End Sub
