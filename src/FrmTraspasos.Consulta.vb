@@ -180,14 +180,14 @@ Partial Public Class FrmTraspasos
             Dr = ALM_SP_Rpt_TraEnv(sDestino, sOrigen, Trim(txtMovimientoConsulta.Text), Pub_FechayHora_Str(DpFechaIni.Value, 1), Pub_FechayHora_Str(DpFechaFin.Value, 2), Trim(sEstatus))
             GridEnviados.Rows.Clear()
             If Dr.HasRows Then
-                Dim Xx As String
+                Dim sCfdiTraslado As String
                 While Dr.Read()
                     ' The empty string keeps a column slot free, so XML_Traslado lands in the
                     ' column after it. CFDI_Traslado and XML_Traslado go through ToString, so a
                     ' DBNull there becomes an empty string instead of raising an error.
                     GridEnviados.Rows.Add({Trim(Dr.Item("SucOrigen")), Trim(Dr.Item("Movimiento")), Trim(Dr.Item("TipoMovimiento")), Trim(Dr.Item("FolioAlmacen")), Trim(Dr.Item("SucDestino")), Trim(Dr.Item("Movimiento1")), Trim(Dr.Item("TipoMovimiento1")), Trim(Dr.Item("FolioAlmacen1")), Trim(Dr.Item("Estatus")), Trim(Dr.Item("Poliza")), Format(Dr.Item("Fecha"), "dd/MM/yyyy"), Trim(Dr.Item("Concepto")), Trim(Dr.Item("Renglones")), Trim(Dr.Item("CantArt")), FormatNumber((Dr.Item("SubTotal")), 2), FormatNumber((Dr.Item("ImpIva")), 2), FormatNumber((Dr.Item("Importe")), 2), Format(Dr.Item("Fum"), "dd/MM/yyyy HH:mm:ss"), Trim(Dr.Item("id_Usuario")), Trim(Dr.Item("Entrada_Salida")), Trim(Dr.Item("CFDI_Traslado").ToString), "", Trim(Dr.Item("XML_Traslado").ToString)})
                     If Trim(Dr.Item("CFDI_Traslado").ToString) <> "" Then
-                        Xx = Trim(Dr.Item("CFDI_Traslado").ToString)
+                        sCfdiTraslado = Trim(Dr.Item("CFDI_Traslado").ToString)
                     End If
                     ' This tab's statuses are CAPTURA, ACTUALIZAD and CANCELADO. Any other value,
                     ' including a longer spelling of ACTUALIZAD, gets no status colouring.

@@ -226,10 +226,10 @@ Err_Renamed:
         ' Modify always works on the incoming side (Movimiento1 and destination branch), whatever
         ' the row's Entrada_Salida value.
         MovimientoInv = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRMovimiento1").Value.ToString()
-        Dim iSuc As String = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRSucursaldes").Value.ToString()
+        Dim sSucursal As String = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRSucursaldes").Value.ToString()
         ' The status is looked up again in the database, because the grid may be out of date. Only
         ' a movement in CAPTURA may be edited.
-        EstatusMovimientoInv = DameValorMovtoAlmacen(MdiPrincipal.CboEmpresas.Text.Trim(), iSuc, MovimientoInv, "Estatus")
+        EstatusMovimientoInv = DameValorMovtoAlmacen(MdiPrincipal.CboEmpresas.Text.Trim(), sSucursal, MovimientoInv, "Estatus")
         If UCase(Trim(EstatusMovimientoInv)) <> "CAPTURA" Then
             MsgBox("El Movimiento Seleccionado : " & Trim(MovimientoInv) & " No Presenta un Estatus de Captura, no es Posible Modificarlo", MsgBoxStyle.Critical, "Estatus Incorrecto")
             Exit Sub
@@ -266,15 +266,15 @@ Err_Renamed:
     End Sub
 
     Private Sub cmdEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEliminar.Click
-        Dim iSuc As String
-        Dim iMov As String
-        Dim iTM As String
+        Dim sSucursal As String
+        Dim sMovimiento As String
+        Dim sTipoMovto As String
         AccionMovtosInv = 4
         On Error GoTo Error_Renamed
         ' The error handler covers the whole delete path. Any failure reading the selected row or
         ' deleting is reported in a message box and not propagated.
-        Dim r1 As Integer = GridRecibidos.CurrentRow.Index
-        If r1 < 0 Then
+        Dim iRenglon As Integer = GridRecibidos.CurrentRow.Index
+        If iRenglon < 0 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
             Exit Sub
         End If
@@ -283,26 +283,26 @@ Err_Renamed:
         ' uses the origin branch and outgoing movement, and "TE" uses the destination branch and
         ' incoming movement.
         If GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRES").Value.ToString().Trim.ToUpper = "TS" Then
-            iMov = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRMovimiento").Value.ToString()
-            iSuc = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRSucursalOri").Value.ToString()
-            iTM = GridRecibidos.Rows(r1).Cells("ColRTipoMovimiento").Value
+            sMovimiento = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRMovimiento").Value.ToString()
+            sSucursal = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRSucursalOri").Value.ToString()
+            sTipoMovto = GridRecibidos.Rows(iRenglon).Cells("ColRTipoMovimiento").Value
         Else
             If GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRES").Value.ToString().Trim.ToUpper = "TE" Then
-                iMov = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRMovimiento1").Value.ToString()
-                iSuc = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRSucursalDes").Value.ToString()
-                iTM = GridRecibidos.Rows(r1).Cells("ColRTipoMovimiento1").Value
+                sMovimiento = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRMovimiento1").Value.ToString()
+                sSucursal = GridRecibidos.Rows(GridRecibidos.CurrentCell.RowIndex).Cells("ColRSucursalDes").Value.ToString()
+                sTipoMovto = GridRecibidos.Rows(iRenglon).Cells("ColRTipoMovimiento1").Value
             End If
         End If
 
         ' The status is read from the database and not from the grid, so a movement changed since
         ' the last refresh is judged by its current state.
-        EstatusMovimientoInv = DameValorMovtoAlmacen(MdiPrincipal.CboEmpresas.Text.Trim(), iSuc, iMov, "Estatus")
-        If MsgBox("Deseas Elmiminar  el Movimiento : " & Trim(iTM.ToUpper) & "-" & Trim(iMov) & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.No Then Exit Sub
+        EstatusMovimientoInv = DameValorMovtoAlmacen(MdiPrincipal.CboEmpresas.Text.Trim(), sSucursal, sMovimiento, "Estatus")
+        If MsgBox("Deseas Elmiminar  el Movimiento : " & Trim(sTipoMovto.ToUpper) & "-" & Trim(sMovimiento) & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirmar") = MsgBoxResult.No Then Exit Sub
         ' Only movements still in CAPTURA are deleted. The confirmation is asked before this
         ' check, so a user can confirm and still be refused. After a successful delete the grid is
         ' reloaded so the row disappears.
         If EstatusMovimientoInv.Trim.ToUpper = "CAPTURA" Then
-            If SP_EliminarMovtoInvent(MdiPrincipal.CboEmpresas.Text.Trim(), iSuc.Trim, iMov.Trim) Then
+            If SP_EliminarMovtoInvent(MdiPrincipal.CboEmpresas.Text.Trim(), sSucursal.Trim, sMovimiento.Trim) Then
                 MsgBox("El Movimiento se Elimino satisfactoriamente ", MsgBoxStyle.Exclamation, "Atencion")
                 RellenaGrid()
             End If

@@ -42,21 +42,21 @@ Partial Class FrmTraspasosTodoTipoSuc
 	End Sub
 
 	Private Sub btnAceptarSol_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAceptarSol.Click
-		Dim TestIndice As Integer
+		Dim lRenglonSeleccionado As Integer
 
 		' With an empty grid or no current row, a message is shown and nothing is read from the
 		' grid.
 		If GridEnviados.Rows.Count < 1 OrElse GridEnviados.CurrentRow Is Nothing Then
 			MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
 		Else
-			TestIndice = GridEnviados.CurrentRow.Index
+			lRenglonSeleccionado = GridEnviados.CurrentRow.Index
 			' The action code is set before ShowDialog so it is already in place when the detail
 			' dialog opens.
 			glb_iAccionTraspasos = 6 'Aceptar Solicitud de Traspasos. 
-			MovimientoInv = GridEnviados.Rows(TestIndice).Cells("ColEMovimiento").Value.ToString
-			sOrigen = GridEnviados.Rows(TestIndice).Cells("ColESucursalori").Value.ToString
-			sDestino = GridEnviados.Rows(TestIndice).Cells("ColESucursaldes").Value.ToString
-			sTipoMovto = GridEnviados.Rows(TestIndice).Cells("ColETipoMovimiento").Value
+			MovimientoInv = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColEMovimiento").Value.ToString
+			sOrigen = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColESucursalori").Value.ToString
+			sDestino = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColESucursaldes").Value.ToString
+			sTipoMovto = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColETipoMovimiento").Value
 			If sTipoMovto = "SOLTRA" Then
 				' Accepting needs status PENDIENTE, compared after trimming and upper-casing.
 				EstatusMovimientoInv = DameValorMovtoAlmacen(MdiPrincipal.CboEmpresas.Text.Trim(), sOrigen, MovimientoInv, "Estatus")
@@ -80,25 +80,25 @@ Partial Class FrmTraspasosTodoTipoSuc
 	End Sub
 
 	Private Sub btnEnviar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEnviar.Click
-		Dim TestIndice As Integer, Movtito As String, Origen As String
+		Dim lRenglonSeleccionado As Integer, sMovimiento As String, Origen As String
 
 		If GridEnviados.Rows.Count < 1 OrElse GridEnviados.CurrentRow Is Nothing Then
 			MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
 			Exit Sub
 		End If
-		TestIndice = GridEnviados.CurrentRow.Index
-		Movtito = GridEnviados.Rows(TestIndice).Cells("ColEMovimiento").Value.ToString
-		Origen = GridEnviados.Rows(TestIndice).Cells("ColESucursalOri").Value.ToString
-		sTipoMovto = GridEnviados.Rows(TestIndice).Cells("ColETipoMovimiento").Value
+		lRenglonSeleccionado = GridEnviados.CurrentRow.Index
+		sMovimiento = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColEMovimiento").Value.ToString
+		Origen = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColESucursalOri").Value.ToString
+		sTipoMovto = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColETipoMovimiento").Value
 		' Only SOLTRA rows are handled; other movement types on this tab are ignored without a
 		' message.
 		If sTipoMovto = "SOLTRA" Then
-			If (MsgBox("Estas Seguro de Generar el Envio de la Solicitud de Traspaso " & Movtito & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Envio de Solitud Traspaso")) = vbYes Then
-				EstatusMovimientoInv = DameValorMovtoAlmacen(Glb_Id_Empresa, Origen, Movtito, "Estatus")
+			If (MsgBox("Estas Seguro de Generar el Envio de la Solicitud de Traspaso " & sMovimiento & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Envio de Solitud Traspaso")) = vbYes Then
+				EstatusMovimientoInv = DameValorMovtoAlmacen(Glb_Id_Empresa, Origen, sMovimiento, "Estatus")
 				' Sending goes ahead only for an ACEPTADO request; any other status ends without a
 				' message, and the grid is refilled only when the update returns True.
 				If Trim(UCase(EstatusMovimientoInv)) = "ACEPTADO" Then
-					If ALM_SP_Actualizar_MovtosInvent(Glb_Id_Empresa, Trim(Origen), Trim(Movtito)) Then
+					If ALM_SP_Actualizar_MovtosInvent(Glb_Id_Empresa, Trim(Origen), Trim(sMovimiento)) Then
 						RellenaGrid()
 					End If
 				End If
@@ -132,19 +132,19 @@ Partial Class FrmTraspasosTodoTipoSuc
 	End Sub
 
 	Private Sub btnRecibir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRecibir.Click
-		Dim TestIndice As Integer
+		Dim lRenglonSeleccionado As Integer
 
 		If GridRecibidos.Rows.Count < 1 OrElse GridRecibidos.CurrentRow Is Nothing Then
 			MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
 		Else
-			TestIndice = GridRecibidos.CurrentRow.Index
+			lRenglonSeleccionado = GridRecibidos.CurrentRow.Index
 			' This action code is set before the status check, so it changes even when receiving
 			' is refused.
 			glb_iAccionTraspasos = 3
-			MovimientoInv = GridRecibidos.Rows(TestIndice).Cells("ColRMovimiento").Value.ToString
-			sOrigen = GridRecibidos.Rows(TestIndice).Cells("ColRSucursalori").Value.ToString
-			sDestino = GridRecibidos.Rows(TestIndice).Cells("ColRSucursaldes").Value.ToString
-			sTipoMovto = GridRecibidos.Rows(TestIndice).Cells("ColES").Value
+			MovimientoInv = GridRecibidos.Rows(lRenglonSeleccionado).Cells("ColRMovimiento").Value.ToString
+			sOrigen = GridRecibidos.Rows(lRenglonSeleccionado).Cells("ColRSucursalori").Value.ToString
+			sDestino = GridRecibidos.Rows(lRenglonSeleccionado).Cells("ColRSucursaldes").Value.ToString
+			sTipoMovto = GridRecibidos.Rows(lRenglonSeleccionado).Cells("ColES").Value
 			If sTipoMovto = "TRAENV" Then
 				EstatusMovimientoInv = DameValorMovtoAlmacen(Glb_Id_Empresa, sOrigen, MovimientoInv, "Estatus")
 				' Only the exact trimmed, upper-cased status "ACTUALIZAD" allows receiving; any
@@ -213,17 +213,17 @@ Partial Class FrmTraspasosTodoTipoSuc
 	End Sub
 
 	Private Sub btnRechazarSol_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRechazarSol.Click
-		Dim TestIndice As Integer
+		Dim lRenglonSeleccionado As Integer
 
 		If GridEnviados.Rows.Count < 1 OrElse GridEnviados.CurrentRow Is Nothing Then
 			MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", MsgBoxStyle.Information, "Celda Invalida")
 		Else
-			TestIndice = GridEnviados.CurrentRow.Index
+			lRenglonSeleccionado = GridEnviados.CurrentRow.Index
 			glb_iAccionTraspasos = 3
-			MovimientoInv = GridEnviados.Rows(TestIndice).Cells("ColEMovimiento").Value.ToString()
-			sOrigen = GridEnviados.Rows(TestIndice).Cells("ColESucursalori").Value.ToString()
-			sDestino = GridEnviados.Rows(TestIndice).Cells("ColESucursaldes").Value.ToString()
-			sTipoMovto = GridEnviados.Rows(TestIndice).Cells("ColETipoMovimiento").Value
+			MovimientoInv = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColEMovimiento").Value.ToString()
+			sOrigen = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColESucursalori").Value.ToString()
+			sDestino = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColESucursaldes").Value.ToString()
+			sTipoMovto = GridEnviados.Rows(lRenglonSeleccionado).Cells("ColETipoMovimiento").Value
 			If sTipoMovto = "SOLTRA" Then
 				EstatusMovimientoInv = DameValorMovtoAlmacen(Glb_Id_Empresa, sOrigen, MovimientoInv, "Estatus")
 				' Both PENDIENTE and ACEPTADO requests may be rejected; the status is checked
