@@ -343,8 +343,7 @@ Err_GeneraReporte:
     End Function
 
     Public Function SqlReportes(ByVal iOpt As Integer, ByVal sCveDocumento As String) As String
-        Dim sSQL As String = ""
-        Return sSQL
+        Return ""
     End Function
 
     Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellContentClick

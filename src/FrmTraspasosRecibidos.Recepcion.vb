@@ -186,9 +186,7 @@ Err:
     End Function
 
     Public Function SqlReportes(ByVal iOpt As Integer, ByVal sCveDocumento As String) As String
-        Dim Tmp As String = ""
-
-        Return Tmp
+        Return ""
     End Function
 
     ''' <summary>

@@ -417,10 +417,7 @@ Err_Renamed:
     End Function
 
     Public Function SqlReportes(ByVal iOpt As Integer, ByVal sCveDocumento As String) As String
-        Dim sSql As String
-        sSql = ""
-
-        SqlReportes = sSql
+        SqlReportes = ""
 
     End Function
 
