@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Warehouse movements (issues 6 and 7), driven through the forms as the menu opens them: the
+''' Warehouse movements, driven through the forms as the menu opens them: the
 ''' transfer workflow (request, accept, send, receive short, post, unpost), the purchase-order
 ''' receipt and the return to the supplier, the physical count, and the faults they must refuse.
 ''' </summary>
