@@ -15,7 +15,7 @@ Partial Public Class FrmTraspasosRecibidos
         On Error GoTo Err_Renamed
 
         Dim sSql As String = ""
-        Dim X As Integer = 0
+        Dim cnt As Integer = 0
         Dim Reader As SqlClient.SqlDataReader
         Dim Cmd As SqlClient.SqlCommand
 
@@ -31,7 +31,7 @@ Partial Public Class FrmTraspasosRecibidos
         Barra.Value = 0
         If Reader.HasRows Then
             While Reader.Read()
-                Barra.Value = X
+                Barra.Value = cnt
                 ' The values are positional and must follow the grid's column order exactly, 22 in
                 ' all. Adding, removing or moving a column means changing this list in the same
                 ' order. CStr on a database NULL raises an error, which jumps to Err_Renamed and
@@ -163,9 +163,9 @@ Partial Public Class FrmTraspasosRecibidos
                 End If
 
 
-                X = X + 1
+                cnt = cnt + 1
                 ' Maximum is raised to one above the current Value before each step, so the next
-                ' row's Value = X never exceeds it. A fixed Maximum would raise an error once the
+                ' row's Value = cnt never exceeds it. A fixed Maximum would raise an error once the
                 ' row count passed it. For example, after three rows Maximum is 3 and Value is 3,
                 ' and the fourth row sets Value to 3 again.
                 Barra.Maximum = Barra.Value + 1
@@ -175,9 +175,9 @@ Partial Public Class FrmTraspasosRecibidos
         End If
 
         Me.Cursor = Cursors.Default
-        ' X counts the rows added, so the title shows how many documents were loaded, 0 when the
+        ' cnt counts the rows added, so the title shows how many documents were loaded, 0 when the
         ' query returns nothing.
-        Me.Text = My.Application.Info.ProductName & " (" & CStr(X) & ") " & "Documentos Encontrados "
+        Me.Text = My.Application.Info.ProductName & " (" & CStr(cnt) & ") " & "Documentos Encontrados "
         Reader.Close()
         Reader = Nothing
         Cmd = Nothing

@@ -64,7 +64,7 @@ Public Class frmSelTraEnv
 
         Sql = Sql & " ORDER BY TE.Movimiento"
 
-        Dim Mem As Integer
+        Dim cnt As Integer
         Dim cmmReporta As SqlClient.SqlCommand
         Dim drdMovimientos As SqlClient.SqlDataReader
         Grid.Rows.Clear()
@@ -90,14 +90,14 @@ Public Class frmSelTraEnv
                 ' ArtTotales, ArtRecepcionados, ArtPendientes, ColEstatus.
                 Grid.Rows.Add(Trim(drdMovimientos("movimiento")), Trim(drdMovimientos("Fecha")), Trim(drdMovimientos("Concepto")), Trim(drdMovimientos("ArtTotales")), Trim(drdMovimientos("ArtRecepcionados")), drdMovimientos("ArtPendientes"), Trim(drdMovimientos("Estatus")))
 
-                Mem += 1
+                cnt += 1
                 Barra.Value = 50
 
             Loop
         End If
 
         Barra.Value = 100
-        Me.Text = CStr(Mem) & " Movimientos Encontrados"
+        Me.Text = CStr(cnt) & " Movimientos Encontrados"
         Finally
         Me.Cursor = Cursors.Default
         drdMovimientos.Close()
