@@ -9,7 +9,7 @@ Public Class CompartidoTests
     <Fact>
     Public Sub ElSelectorDeProveedorDevuelveElElegidoYSuNombreYEstatus()
         Programa.Principal()
-        ' As frmRececpionPedidos.6 BtnBuscarProveedor_Click: the picker, then TraeProveedor.
+        ' As frmRececpionPedidos.Reportes BtnBuscarProveedor_Click: the picker, then TraeProveedor.
         Dim f = Global.calvaTix.My.MyProject.Forms.frmSelProveedor
         Programa.Responde()
         Programa.AlMostrar = Sub(d)
@@ -28,7 +28,7 @@ Public Class CompartidoTests
     <Fact>
     Public Sub ElVisorMuestraElReporteSusFormulasYSusRenglones()
         Programa.Principal()
-        ' As frmRececpionPedidos.6 prints a receipt: load, formulas, the lines, the viewer.
+        ' As frmRececpionPedidos.Reportes prints a receipt: load, formulas, the lines, the viewer.
         Dim Reporte As New ReportDocument
         NombreReporteCrystal = "rptRecPed_.rpt"
         Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
