@@ -119,14 +119,14 @@ Partial Public Class frmDevolucion_Proveedor
         End If
 
 
-        Dim dtcomm2 As New SqlCommand(Consulta, Glb_cnnServer)
+        Dim Comando As New SqlCommand(Consulta, Glb_cnnServer)
         ' @Movimiento is added only in the branch whose query uses it.
-        dtcomm2.Parameters.AddWithValue("@MovimientoRecPed", MovimientoRecPed.Trim())
+        Comando.Parameters.AddWithValue("@MovimientoRecPed", MovimientoRecPed.Trim())
         If iOpc = 1 Then
-            dtcomm2.Parameters.AddWithValue("@Movimiento", Movimiento.Trim())
+            Comando.Parameters.AddWithValue("@Movimiento", Movimiento.Trim())
         End If
 
-        Dim dtDato2 As SqlDataReader = dtcomm2.ExecuteReader()
+        Dim Lector As SqlDataReader = Comando.ExecuteReader()
         Dim iReg As Integer = 0
         Cursor = Cursors.WaitCursor
         ' Rows are cleared only after the query has run, so a failing query leaves the previous
@@ -134,35 +134,35 @@ Partial Public Class frmDevolucion_Proveedor
         dtDetalleDevolucion.Rows.Clear()
 
 
-        If dtDato2.HasRows Then
+        If Lector.HasRows Then
 
-            While dtDato2.Read()
+            While Lector.Read()
 
                 RowTemDetalle = dtDetalleDevolucion.NewRow()
-                RowTemDetalle("articulo") = Trim(dtDato2("articulo"))
-                RowTemDetalle("renglon") = Trim(dtDato2("renglon"))
-                RowTemDetalle("Descripcion") = dtDato2.Item("Nombre").ToString.Trim
-                RowTemDetalle("CantRecPed") = dtDato2.Item("CantRecPed")
+                RowTemDetalle("articulo") = Trim(Lector("articulo"))
+                RowTemDetalle("renglon") = Trim(Lector("renglon"))
+                RowTemDetalle("Descripcion") = Lector.Item("Nombre").ToString.Trim
+                RowTemDetalle("CantRecPed") = Lector.Item("CantRecPed")
                 ' Quantities and amounts come from the database positive. Negating them gives
                 ' loaded lines the same sign as edited ones, which the <0 filters in the totals
                 ' depend on.
-                RowTemDetalle("CantDevPro") = dtDato2.Item("cantidad") * -1
-                RowTemDetalle("unidadvta") = dtDato2.Item("unidadvta")
-                RowTemDetalle("Costo") = dtDato2.Item("Costo")
-                RowTemDetalle("iva") = dtDato2.Item("iva")
-                RowTemDetalle("Porcdscto") = dtDato2.Item("porcdscto") * -1
+                RowTemDetalle("CantDevPro") = Lector.Item("cantidad") * -1
+                RowTemDetalle("unidadvta") = Lector.Item("unidadvta")
+                RowTemDetalle("Costo") = Lector.Item("Costo")
+                RowTemDetalle("iva") = Lector.Item("iva")
+                RowTemDetalle("Porcdscto") = Lector.Item("porcdscto") * -1
 
-                RowTemDetalle("ImporteRecPed") = dtDato2.Item("ImporteRecPed")
-                RowTemDetalle("importeDevPro") = dtDato2.Item("importe") * -1
+                RowTemDetalle("ImporteRecPed") = Lector.Item("ImporteRecPed")
+                RowTemDetalle("importeDevPro") = Lector.Item("importe") * -1
 
-                RowTemDetalle("impuestoRecPed") = dtDato2.Item("impuestoRecPed")
-                RowTemDetalle("impuestoDevPro") = dtDato2.Item("impuesto") * -1
+                RowTemDetalle("impuestoRecPed") = Lector.Item("impuestoRecPed")
+                RowTemDetalle("impuestoDevPro") = Lector.Item("impuesto") * -1
 
-                RowTemDetalle("dsctoRecPed") = dtDato2.Item("dsctoRecPed")
-                RowTemDetalle("dsctoDevPro") = dtDato2.Item("dscto") * -1
+                RowTemDetalle("dsctoRecPed") = Lector.Item("dsctoRecPed")
+                RowTemDetalle("dsctoDevPro") = Lector.Item("dscto") * -1
 
-                RowTemDetalle("SubtotalRecPed") = dtDato2.Item("SubtotalRecPed")
-                RowTemDetalle("subtotalDevPro") = dtDato2.Item("subtotal") * -1
+                RowTemDetalle("SubtotalRecPed") = Lector.Item("SubtotalRecPed")
+                RowTemDetalle("subtotalDevPro") = Lector.Item("subtotal") * -1
 
                 RowTemDetalle("MovimientoRecPed") = MovimientoRecPed.Trim
                 RowTemDetalle("MovimientoDevPro") = Movimiento.Trim
@@ -179,16 +179,16 @@ Partial Public Class frmDevolucion_Proveedor
 
         Barra.Value = Barra.Maximum
         Me.Text = My.Application.Info.ProductName + " (" + CStr(iReg) + ") Renglones "
-        dtDato2.Close()
-        dtDato2 = Nothing
-        dtcomm2 = Nothing
+        Lector.Close()
+        Lector = Nothing
+        Comando = Nothing
         Exit Sub
 
 L0:
         Cursor = Cursors.Default
-        If dtDato2 IsNot Nothing AndAlso Not dtDato2.IsClosed Then dtDato2.Close()
-        dtcomm2 = Nothing
-        dtDato2 = Nothing
+        If Lector IsNot Nothing AndAlso Not Lector.IsClosed Then Lector.Close()
+        Comando = Nothing
+        Lector = Nothing
         MsgBox(Err.Description, , "Error ( RellenaGridDetalle )")
     End Sub
 

@@ -49,10 +49,10 @@ Partial Public Class frmDevolucion_Proveedor
         Reporte.DataDefinition.FormulaFields("TelefonoEmpresa").Text = "'" & Trim(NetVariables.Glb_TelefonoEmpresa) & "'"
 
 
-        Dim Cmm_ As String
-        Cmm_ = EstableceSqlReporteMovtosAlmacen(Trim(MovimientoDevPro), TipoMovimiento)
+        Dim Consulta As String
+        Consulta = EstableceSqlReporteMovtosAlmacen(Trim(MovimientoDevPro), TipoMovimiento)
 
-        Dim Comando As New SqlCommand(Cmm_, Glb_cnnServer)
+        Dim Comando As New SqlCommand(Consulta, Glb_cnnServer)
         Dim Dr As SqlDataReader = Comando.ExecuteReader()
 
         Try
@@ -120,12 +120,12 @@ Partial Public Class frmDevolucion_Proveedor
     Public Function GeneraReporteMovtoAlmacen(ByVal Id_Empresa As String, ByVal sMovimiento As String) As DataTable
         On Error GoTo L0
 
-        Dim Cmm_ As String
-        Cmm_ = EstableceSqlReporteMovtosAlmacenDetalle(Trim(sMovimiento))
+        Dim Consulta As String
+        Consulta = EstableceSqlReporteMovtosAlmacenDetalle(Trim(sMovimiento))
 
         Dim DtMovtoAlmDetalle As New dsAlmacen.RptMovtosAlmacenDataTable
 
-        Dim Comando As New SqlCommand(Cmm_, Glb_cnnServer)
+        Dim Comando As New SqlCommand(Consulta, Glb_cnnServer)
         Dim Dr As SqlDataReader = Comando.ExecuteReader()
         DtMovtoAlmDetalle.Rows.Clear()
 
