@@ -111,44 +111,44 @@ Partial Public Class frmRececpionPedidos
 
         SqlDet = EstableceSqlReporteMovtosAlmacenDetalle(Trim(sMovimiento))
         dtDetalle = New dsAlmacen.RptMovtosAlmacenDataTable
-        Dim cmd02 As New SqlClient.SqlCommand(SqlDet, Glb_cnnServer)
-        Dim dr02 As SqlClient.SqlDataReader = cmd02.ExecuteReader
+        Dim cmd As New SqlClient.SqlCommand(SqlDet, Glb_cnnServer)
+        Dim dr As SqlClient.SqlDataReader = cmd.ExecuteReader
 
         dtDetalle.Rows.Clear()
-        If dr02.HasRows Then
-            While dr02.Read
+        If dr.HasRows Then
+            While dr.Read
                 Dim RegTablaAux As DataRow = dtDetalle.NewRow
-                RegTablaAux("TipoMovto") = Trim(dr02.Item("Tipo"))
-                RegTablaAux("Movimiento") = Trim(dr02.Item("Movimiento"))
-                RegTablaAux("Articulo") = Trim(dr02.Item("Articulo"))
-                RegTablaAux("Division") = Trim(dr02.Item("Division"))
-                RegTablaAux("Depto") = Trim(dr02.Item("Depto"))
-                RegTablaAux("Familia") = Trim(dr02.Item("Familia"))
-                RegTablaAux("Descripcion") = Trim(dr02.Item("nombre"))
+                RegTablaAux("TipoMovto") = Trim(dr.Item("Tipo"))
+                RegTablaAux("Movimiento") = Trim(dr.Item("Movimiento"))
+                RegTablaAux("Articulo") = Trim(dr.Item("Articulo"))
+                RegTablaAux("Division") = Trim(dr.Item("Division"))
+                RegTablaAux("Depto") = Trim(dr.Item("Depto"))
+                RegTablaAux("Familia") = Trim(dr.Item("Familia"))
+                RegTablaAux("Descripcion") = Trim(dr.Item("nombre"))
                 ' Amounts are stored as text rounded to 2 decimals with the locale's grouping. For
                 ' example, 1234.5 becomes "1,234.50" under a comma-grouping culture.
-                RegTablaAux("Pedida") = FormatNumber(dr02.Item("Cantidad"), 2)
-                RegTablaAux("Costo") = FormatNumber(dr02.Item("Costo"), 2)
-                RegTablaAux("SubTotal") = FormatNumber(dr02.Item("SubTotal"), 2)
-                RegTablaAux("Descuento") = FormatNumber(dr02.Item("Descuento"), 2)
-                RegTablaAux("ImpIva") = FormatNumber(dr02.Item("Impuesto"), 2)
-                RegTablaAux("Importe") = FormatNumber(dr02.Item("Importe"), 2)
-                RegTablaAux("Iva") = Trim(dr02.Item("Iva"))
-                RegTablaAux("PorcDescuento") = Trim(dr02.Item("PorcDscto"))
+                RegTablaAux("Pedida") = FormatNumber(dr.Item("Cantidad"), 2)
+                RegTablaAux("Costo") = FormatNumber(dr.Item("Costo"), 2)
+                RegTablaAux("SubTotal") = FormatNumber(dr.Item("SubTotal"), 2)
+                RegTablaAux("Descuento") = FormatNumber(dr.Item("Descuento"), 2)
+                RegTablaAux("ImpIva") = FormatNumber(dr.Item("Impuesto"), 2)
+                RegTablaAux("Importe") = FormatNumber(dr.Item("Importe"), 2)
+                RegTablaAux("Iva") = Trim(dr.Item("Iva"))
+                RegTablaAux("PorcDescuento") = Trim(dr.Item("PorcDscto"))
                 dtDetalle.Rows.Add(RegTablaAux)
 
             End While
         End If
 
-        dr02.Close()
-        cmd02 = Nothing
-        dr02 = Nothing
+        dr.Close()
+        cmd = Nothing
+        dr = Nothing
         Return dtDetalle
 
 Error_Renamed:
-        If dr02 IsNot Nothing Then dr02.Close()
-        cmd02 = Nothing
-        dr02 = Nothing
+        If dr IsNot Nothing Then dr.Close()
+        cmd = Nothing
+        dr = Nothing
         dtDetalle.Rows.Clear()
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteMovtoAlmacen ) ")
         Return dtDetalle
