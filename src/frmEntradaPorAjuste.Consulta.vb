@@ -93,37 +93,37 @@ Partial Public Class frmEntradaPorAjuste
         Dim SqlStr As String = ""
         Dim Parametros As New List(Of SqlParameter)
         SqlStr = EstableceSql(Parametros)
-        Dim Glb_CmdTmp As New SqlCommand(SqlStr, Glb_cnnServer)
-        Glb_CmdTmp.Parameters.AddRange(Parametros.ToArray)
-        Dim Glb_DtrTempo As SqlDataReader = Glb_CmdTmp.ExecuteReader
+        Dim CmdTmp As New SqlCommand(SqlStr, Glb_cnnServer)
+        CmdTmp.Parameters.AddRange(Parametros.ToArray)
+        Dim DtrTempo As SqlDataReader = CmdTmp.ExecuteReader
         Dim iconta As Integer = 0
         Me.Cursor = Cursors.WaitCursor
         ' The grid is cleared only after the query has run. If the query fails, the rows already
         ' shown stay.
         Grid.Rows.Clear()
         Barra.Value = 0
-        If Glb_DtrTempo.HasRows Then
-            Do While Glb_DtrTempo.Read()
+        If DtrTempo.HasRows Then
+            Do While DtrTempo.Read()
                 Barra.Value = iconta
                 ' Values are passed by position, so their order must match the grid's column
                 ' order.
-                Grid.Rows.Add(Trim(Glb_DtrTempo.Item("Id_Sucursal")), Trim(Glb_DtrTempo.Item("Movimiento")), Trim(Glb_DtrTempo.Item("MovimientoOrigen")), _
-                              Trim(Glb_DtrTempo.Item("FolioOrigen")), Trim(Glb_DtrTempo.Item("MovimientoAlmacen")), Trim(Glb_DtrTempo.Item("FolioAlmacen")), _
-                              Trim(Glb_DtrTempo.Item("Estatus")), Format(Glb_DtrTempo.Item("Fecha"), "dd/MM/yyyy"), Trim(Glb_DtrTempo.Item("Poliza")), Trim(Glb_DtrTempo.Item("Proveedor")), Trim(Glb_DtrTempo.Item("NomProveedor")), _
-                              Trim(Glb_DtrTempo.Item("Concepto")), Trim(Glb_DtrTempo.Item("Renglones")), Trim(Glb_DtrTempo.Item("CantArt")), FormatNumber(Glb_DtrTempo.Item("SubTotal"), 2), FormatNumber(Glb_DtrTempo.Item("ImpIva"), 2), FormatNumber(Glb_DtrTempo.Item("Descuento"), 2), FormatNumber(Glb_DtrTempo.Item("Importe"), 2), Pub_Muestra_Fecha(CDate(Glb_DtrTempo.Item("Fum")), 0), Trim(Glb_DtrTempo.Item("id_Usuario")))
+                Grid.Rows.Add(Trim(DtrTempo.Item("Id_Sucursal")), Trim(DtrTempo.Item("Movimiento")), Trim(DtrTempo.Item("MovimientoOrigen")), _
+                              Trim(DtrTempo.Item("FolioOrigen")), Trim(DtrTempo.Item("MovimientoAlmacen")), Trim(DtrTempo.Item("FolioAlmacen")), _
+                              Trim(DtrTempo.Item("Estatus")), Format(DtrTempo.Item("Fecha"), "dd/MM/yyyy"), Trim(DtrTempo.Item("Poliza")), Trim(DtrTempo.Item("Proveedor")), Trim(DtrTempo.Item("NomProveedor")), _
+                              Trim(DtrTempo.Item("Concepto")), Trim(DtrTempo.Item("Renglones")), Trim(DtrTempo.Item("CantArt")), FormatNumber(DtrTempo.Item("SubTotal"), 2), FormatNumber(DtrTempo.Item("ImpIva"), 2), FormatNumber(DtrTempo.Item("Descuento"), 2), FormatNumber(DtrTempo.Item("Importe"), 2), Pub_Muestra_Fecha(CDate(DtrTempo.Item("Fum")), 0), Trim(DtrTempo.Item("id_Usuario")))
 
                 ' Each row is coloured by status. Statuses not listed here keep the grid's default
                 ' colours.
-                If Trim(Glb_DtrTempo.Item("Estatus")).ToString.ToUpper = "CAPTURA" Then
+                If Trim(DtrTempo.Item("Estatus")).ToString.ToUpper = "CAPTURA" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGray
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Black
-                ElseIf Trim(Glb_DtrTempo.Item("Estatus")).ToString.ToUpper = "ACTUALIZAD" Then
+                ElseIf Trim(DtrTempo.Item("Estatus")).ToString.ToUpper = "ACTUALIZAD" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightGreen
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Black
-                ElseIf Trim(Glb_DtrTempo.Item("Estatus")).ToString.ToUpper = "NORMAL" Then
+                ElseIf Trim(DtrTempo.Item("Estatus")).ToString.ToUpper = "NORMAL" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightYellow
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.Black
-                ElseIf Trim(Glb_DtrTempo.Item("Estatus")).ToString.ToUpper = "CANCELADO" Then
+                ElseIf Trim(DtrTempo.Item("Estatus")).ToString.ToUpper = "CANCELADO" Then
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.BackColor = Color.Maroon
                     Grid.Rows(Grid.Rows.Count - 1).DefaultCellStyle.ForeColor = Color.White
                 End If
@@ -133,11 +133,11 @@ Partial Public Class frmEntradaPorAjuste
                 Grid.Rows(Grid.Rows.Count - 1).Cells("ColTipoMovimiento").Style.ForeColor = Color.DarkBlue
 
 
-                If Trim(Glb_DtrTempo.Item("MovimientoOrigen")).ToString.ToUpper = "DEVOLUCION" Then
+                If Trim(DtrTempo.Item("MovimientoOrigen")).ToString.ToUpper = "DEVOLUCION" Then
                     Grid.Rows(Grid.Rows.Count - 1).Cells("ColTipoMovimiento").Style.BackColor = Color.OrangeRed
                     Grid.Rows(Grid.Rows.Count - 1).Cells("ColTipoMovimiento").Style.ForeColor = Color.DarkBlue
 
-                ElseIf Trim(Glb_DtrTempo.Item("MovimientoOrigen")).ToString.ToUpper = "CANC" Then
+                ElseIf Trim(DtrTempo.Item("MovimientoOrigen")).ToString.ToUpper = "CANC" Then
                     Grid.Rows(Grid.Rows.Count - 1).Cells("ColTipoMovimiento").Style.BackColor = Color.IndianRed
                     Grid.Rows(Grid.Rows.Count - 1).Cells("ColTipoMovimiento").Style.ForeColor = Color.White
                 End If
@@ -158,15 +158,15 @@ Partial Public Class frmEntradaPorAjuste
         Me.Cursor = Cursors.Default
         ' The title shows how many rows were loaded.
         Me.Text = My.Application.Info.ProductName & " (" & iconta & ") Documentos Encontrados "
-        Glb_DtrTempo.Close()
-        Glb_DtrTempo = Nothing
-        Glb_CmdTmp = Nothing
+        DtrTempo.Close()
+        DtrTempo = Nothing
+        CmdTmp = Nothing
         Exit Sub
 L0:
         Me.Cursor = Cursors.Default
-        If Glb_DtrTempo IsNot Nothing Then Glb_DtrTempo.Close()
-        Glb_CmdTmp = Nothing
-        Glb_DtrTempo = Nothing
+        If DtrTempo IsNot Nothing Then DtrTempo.Close()
+        CmdTmp = Nothing
+        DtrTempo = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( RellenaGrid )")
 
     End Sub
@@ -347,31 +347,31 @@ L0:
         ' match, the loop keeps the last one's values.
         SqlStr = SqlStr + " M.movimiento = @Movimiento   "
         SqlStr = SqlStr + " And M.Id_Empresa = @Id_Empresa "
-        Dim Glb_CmdTmp As New SqlCommand(SqlStr, Glb_cnnServer)
-        Glb_CmdTmp.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
-        Glb_CmdTmp.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
-        Dim Glb_DtrTempo As SqlDataReader = Glb_CmdTmp.ExecuteReader
+        Dim CmdTmp As New SqlCommand(SqlStr, Glb_cnnServer)
+        CmdTmp.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
+        CmdTmp.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
+        Dim DtrTempo As SqlDataReader = CmdTmp.ExecuteReader
         TraerDatosMovimientoInv = False
-        If Glb_DtrTempo.HasRows Then
-            Do While Glb_DtrTempo.Read()
-                txtMovimiento.Text = Glb_DtrTempo.Item("movimiento")
-                txtTipo.Text = Glb_DtrTempo.Item("MovimientoAlmacen")
-                DpFecha.Value = CDate(Pub_Muestra_Fecha(CDate(Glb_DtrTempo.Item("Fecha")), 0))
-                cboSucursal.Text = Trim(Glb_DtrTempo.Item("id_sucursal"))
-                txtMovimiento.Text = Trim(Glb_DtrTempo.Item("Movimiento"))
-                txtFolio.Text = Trim(Glb_DtrTempo.Item("FolioAlmacen"))
-                CboDoctoOrigen.Text = Trim(Glb_DtrTempo.Item("MovimientoOrigen"))
-                TxtConcepto.Text = Glb_DtrTempo.Item("Concepto").ToString.Trim
-                txtComentarios.Text = Glb_DtrTempo.Item("Comentarios").ToString.Trim
-                txtOC.Text = Glb_DtrTempo.Item("OC").ToString.Trim
-                TxtProovedor.Text = Trim(Glb_DtrTempo.Item("Proveedor"))
-                TxtNombreProveedor.Text = Trim(Glb_DtrTempo.Item("NomProveedor"))
-                TxtTotRenglones.Text = Glb_DtrTempo.Item("Renglones")
-                TxtTotArticulos.Text = Glb_DtrTempo.Item("CantArt")
-                TxtTotSubTotal.Text = FormatNumber(Glb_DtrTempo.Item("SubTotal"), 2)
-                TxtTotImpIva.Text = FormatNumber(Glb_DtrTempo.Item("ImpIva"), 2)
-                txtTotDescuentos.Text = FormatNumber(Glb_DtrTempo.Item("Descuento"), 2)
-                txtTotImporte.Text = FormatNumber(Glb_DtrTempo.Item("Importe"), 2)
+        If DtrTempo.HasRows Then
+            Do While DtrTempo.Read()
+                txtMovimiento.Text = DtrTempo.Item("movimiento")
+                txtTipo.Text = DtrTempo.Item("MovimientoAlmacen")
+                DpFecha.Value = CDate(Pub_Muestra_Fecha(CDate(DtrTempo.Item("Fecha")), 0))
+                cboSucursal.Text = Trim(DtrTempo.Item("id_sucursal"))
+                txtMovimiento.Text = Trim(DtrTempo.Item("Movimiento"))
+                txtFolio.Text = Trim(DtrTempo.Item("FolioAlmacen"))
+                CboDoctoOrigen.Text = Trim(DtrTempo.Item("MovimientoOrigen"))
+                TxtConcepto.Text = DtrTempo.Item("Concepto").ToString.Trim
+                txtComentarios.Text = DtrTempo.Item("Comentarios").ToString.Trim
+                txtOC.Text = DtrTempo.Item("OC").ToString.Trim
+                TxtProovedor.Text = Trim(DtrTempo.Item("Proveedor"))
+                TxtNombreProveedor.Text = Trim(DtrTempo.Item("NomProveedor"))
+                TxtTotRenglones.Text = DtrTempo.Item("Renglones")
+                TxtTotArticulos.Text = DtrTempo.Item("CantArt")
+                TxtTotSubTotal.Text = FormatNumber(DtrTempo.Item("SubTotal"), 2)
+                TxtTotImpIva.Text = FormatNumber(DtrTempo.Item("ImpIva"), 2)
+                txtTotDescuentos.Text = FormatNumber(DtrTempo.Item("Descuento"), 2)
+                txtTotImporte.Text = FormatNumber(DtrTempo.Item("Importe"), 2)
             Loop
             TraerDatosMovimientoInv = True
             ' iOpcEx1 is 1 only after a movement has loaded. It is reset to 0 at the start of each
@@ -380,14 +380,14 @@ L0:
             ' Detail lines are loaded only when the header was found.
             RellenaGridDetalle(MovimientoInv)
         End If
-        Glb_DtrTempo.Close()
-        Glb_CmdTmp = Nothing
-        Glb_DtrTempo = Nothing
+        DtrTempo.Close()
+        CmdTmp = Nothing
+        DtrTempo = Nothing
         Exit Function
 L0:
-        If Glb_DtrTempo IsNot Nothing Then Glb_DtrTempo.Close()
-        Glb_CmdTmp = Nothing
-        Glb_DtrTempo = Nothing
+        If DtrTempo IsNot Nothing Then DtrTempo.Close()
+        CmdTmp = Nothing
+        DtrTempo = Nothing
         TraerDatosMovimientoInv = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( TraerDatosMovimientoInv )")
     End Function
