@@ -5,7 +5,7 @@ Imports System.Data.SqlClient
 ''' sOC_Sel and sConcepto_OC_Sel.
 ''' </summary>
 Public Class frmSelOrdenCompra
-    Private Sub frmSelArticulo_FormClosing(
+    Private Sub frmSelOrdenCompra_FormClosing(
        ByVal sender As Object,
        ByVal e As System.Windows.Forms.FormClosingEventArgs) _
        Handles Me.FormClosing
@@ -13,12 +13,12 @@ Public Class frmSelOrdenCompra
         txtFiltro.Text = ""
         Grid.Rows.Clear()
     End Sub
-    Private Sub frmSelArticulo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSelOrdenCompra_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormateaGrid()
         RellenaGrid()
         txtFiltro.Focus()
     End Sub
-    Private Sub frmSelArticulo_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub frmSelOrdenCompra_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         On Error Resume Next
         Grid.Height = Me.Height - FrameOpciones.Height - 40
     End Sub
@@ -55,13 +55,13 @@ Public Class frmSelOrdenCompra
             Sql = Sql & " AND P.Pedido like '%' + @filtro + '%'"
         End If
         CuentaRegistros = 0
-        Dim ComandoX As SqlCommand = New SqlCommand(Sql, Glb_cnnServer)
-        ComandoX.Parameters.AddWithValue("@empresa", MdiPrincipal.CboEmpresas.Text.Trim)
-        ComandoX.Parameters.AddWithValue("@sucursal", Txt_Id_Sucursal.Text.Trim)
-        ComandoX.Parameters.AddWithValue("@proveedor", TxtProovedor.Text)
-        ComandoX.Parameters.AddWithValue("@filtro", txtFiltro.Text)
-        CuentaRegistros = ComandoX.ExecuteScalar()
-        ComandoX = Nothing
+        Dim Comando As SqlCommand = New SqlCommand(Sql, Glb_cnnServer)
+        Comando.Parameters.AddWithValue("@empresa", MdiPrincipal.CboEmpresas.Text.Trim)
+        Comando.Parameters.AddWithValue("@sucursal", Txt_Id_Sucursal.Text.Trim)
+        Comando.Parameters.AddWithValue("@proveedor", TxtProovedor.Text)
+        Comando.Parameters.AddWithValue("@filtro", txtFiltro.Text)
+        CuentaRegistros = Comando.ExecuteScalar()
+        Comando = Nothing
         Exit Function
 L0:
         CuentaRegistros = 0
@@ -71,7 +71,6 @@ L0:
         Dim Sql As String = ""
         Dim i As Integer
         Dim NuevoComando As SqlCommand
-        Dim registros As Integer
         Dim rsCursor As SqlDataReader
         Sql = ""
         Sql = Sql & " SELECT p.pedido, p.fecha,p.Observ1 as Concepto,  p.estatus  ,"
@@ -105,8 +104,7 @@ L0:
         i = 0
         ' The count query must keep the same joins and filters as this select, or Barra.Value can
         ' pass Barra.Maximum.
-        registros = CuentaRegistros()
-        Barra.Maximum = registros
+        Barra.Maximum = CuentaRegistros()
         Barra.Value = 0
         NuevoComando = New SqlCommand(Sql, Glb_cnnServer)
         NuevoComando.Parameters.AddWithValue("@empresa", MdiPrincipal.CboEmpresas.Text.Trim)
