@@ -176,7 +176,7 @@ L0:
 
     End Sub
 
-    Private Sub txtCliente_LostFocus(sender As Object, e As System.EventArgs) Handles TxtProovedor.LostFocus
+    Private Sub TxtProovedor_LostFocus(sender As Object, e As System.EventArgs) Handles TxtProovedor.LostFocus
         ' With Resume Next, a failing step is skipped and the following lines still run.
         On Error Resume Next
         ' A code that is not numeric is cleared without any lookup.

@@ -81,7 +81,7 @@ Partial Public Class frmEntradaPorAjuste
     ''' Runs once on open; the ordering here is what keeps the filters and the detail table
     ''' consistent.
     ''' </summary>
-    Private Sub frmEntradas_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmEntradaPorAjuste_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Only the "INCLUYENTE" profile has its action buttons evaluated per form; the comparison
         ' ignores case and surrounding spaces.
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then Call EvaluarAcciones(Me.Name, cmdNuevo, cmdModificar, cmdConsultar, cmdEliminar)
@@ -116,7 +116,7 @@ Partial Public Class frmEntradaPorAjuste
 
         Call CrearDtDetalleArticulos()
     End Sub
-    Private Sub frmEntradas_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmEntradaPorAjuste_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.SizeChanged
         ' Any error while resizing is skipped and the next line still runs.
         On Error Resume Next
 

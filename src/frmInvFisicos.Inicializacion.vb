@@ -129,7 +129,7 @@ Partial Public Class frmInvFisicos
 
     End Sub
 
-    Private Sub frmPedidosVentas_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmInvFisicos_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' Any failing line is skipped and the next still runs. For example, one control failing to
         ' resize does not stop the others.
         On Error Resume Next

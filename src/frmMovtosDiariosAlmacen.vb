@@ -35,7 +35,7 @@ Public Class frmMovtosDiariosAlmacen
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub
 
-    Private Sub frmEntradas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmMovtosDiariosAlmacen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Button rights are evaluated only for the INCLUYENTE profile. Other profiles keep the
         ' designer's enabled states.
@@ -63,7 +63,7 @@ Public Class frmMovtosDiariosAlmacen
 
         CambiaEtiqueta()
     End Sub
-    Private Sub frmEntradas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmMovtosDiariosAlmacen_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ' Resize errors are ignored, so very small form sizes do not raise messages. The grid
         ' follows the tab, which follows the form minus the action bar.
         On Error Resume Next

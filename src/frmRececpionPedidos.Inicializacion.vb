@@ -88,7 +88,7 @@ Partial Public Class frmRececpionPedidos
         dtDetalleMovtosInvTempo.Rows.Clear()
     End Sub
 
-    Private Sub frmEntradas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRececpionPedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Button permissions are evaluated only for the INCLUYENTE profile, ignoring case and
         ' surrounding spaces. Other profiles keep the buttons as designed.
@@ -133,7 +133,7 @@ Partial Public Class frmRececpionPedidos
 
     End Sub
 
-    Private Sub frmEntradas_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmRececpionPedidos_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' Any error in the sizing lines is ignored and the next line still runs. Grid and GridArti
         ' read SSTab.Height, so SSTab must be resized first. For example, a 600 form with a 100
         ' FrameAcciones gives SSTab 460.

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Public Class frmSelRecPed
 
-    Private Sub frmSelFacturas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSelRecPed_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txtRecPed.Text = ""
         txtConcepto.text = ""
         ' The branch combo must be filled before RellenaGrid, because the query reads its
