@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' The browse part of the supplier-return form, lost from the first commit and written after
+''' The browse part of the supplier-return form, written after
 ''' frmRececpionPedidos, which has the same controls: the load, the list of returns (DEVPRO) with
 ''' its filters, the toolbar (new, modify, view, delete, refresh, export, exit) and the helpers
 ''' that switch the form between browsing and capture. AccionDevoluciones: 1 new, 2 modify,
