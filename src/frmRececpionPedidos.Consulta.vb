@@ -451,7 +451,7 @@ L0:
 
         ' ----- >> Definimos Variables
         Dim olecmd As SqlCommand
-        Dim oDtsCte As SqlDataReader
+        Dim oDts As SqlDataReader
         Dim sSQL As String = ""
 
         sSQL = ""
@@ -480,29 +480,29 @@ L0:
         olecmd = New SqlClient.SqlCommand(sSQL, Glb_cnnServer)
         olecmd.Parameters.AddWithValue("@Movimiento", Trim(MovimientoInv))
         olecmd.Parameters.AddWithValue("@Id_Empresa", Glb_Id_Empresa.Trim)
-        oDtsCte = olecmd.ExecuteReader()
+        oDts = olecmd.ExecuteReader()
         TraerDatosMovimientoInv = False
-        If oDtsCte.HasRows = True Then
-            Do While oDtsCte.Read = True
-                txtMovimiento.Text = oDtsCte("movimiento")
-                txtTipo.Text = oDtsCte("MovimientoAlmacen")
-                DpFecha.Value = Pub_Muestra_Fecha(oDtsCte("Fecha"), 0)
-                cboSucursal.Text = Trim(oDtsCte("id_sucursal"))
-                txtMovimiento.Text = Trim(oDtsCte("Movimiento"))
-                txtFolio.Text = Trim(oDtsCte("FolioAlmacen"))
-                CboDoctoOrigen.Text = Trim(oDtsCte("MovimientoOrigen"))
-                txtFolioOrigen.Text = Trim(oDtsCte("FolioOrigen"))
-                TxtConcepto.Text = oDtsCte("Concepto").ToString.Trim
-                txtComentarios.Text = oDtsCte("Comentarios").ToString.Trim
-                txtOC.Text = oDtsCte("OC").ToString.Trim
-                TxtProovedor.Text = Trim(oDtsCte("Proveedor"))
-                TxtNombreProveedor.Text = oDtsCte("NomProveedor").ToString.Trim
-                TxtTotRenglones.Text = oDtsCte("Renglones")
-                TxtTotArticulos.Text = oDtsCte("CantArt")
-                TxtTotSubTotal.Text = FormatNumber(oDtsCte("SubTotal"), 2)
-                TxtTotImpIva.Text = FormatNumber(oDtsCte("ImpIva"), 2)
-                txtTotDescuentos.Text = FormatNumber(oDtsCte("Descuento"), 2)
-                txtTotImporte.Text = FormatNumber(oDtsCte("Importe"), 2)
+        If oDts.HasRows = True Then
+            Do While oDts.Read = True
+                txtMovimiento.Text = oDts("movimiento")
+                txtTipo.Text = oDts("MovimientoAlmacen")
+                DpFecha.Value = Pub_Muestra_Fecha(oDts("Fecha"), 0)
+                cboSucursal.Text = Trim(oDts("id_sucursal"))
+                txtMovimiento.Text = Trim(oDts("Movimiento"))
+                txtFolio.Text = Trim(oDts("FolioAlmacen"))
+                CboDoctoOrigen.Text = Trim(oDts("MovimientoOrigen"))
+                txtFolioOrigen.Text = Trim(oDts("FolioOrigen"))
+                TxtConcepto.Text = oDts("Concepto").ToString.Trim
+                txtComentarios.Text = oDts("Comentarios").ToString.Trim
+                txtOC.Text = oDts("OC").ToString.Trim
+                TxtProovedor.Text = Trim(oDts("Proveedor"))
+                TxtNombreProveedor.Text = oDts("NomProveedor").ToString.Trim
+                TxtTotRenglones.Text = oDts("Renglones")
+                TxtTotArticulos.Text = oDts("CantArt")
+                TxtTotSubTotal.Text = FormatNumber(oDts("SubTotal"), 2)
+                TxtTotImpIva.Text = FormatNumber(oDts("ImpIva"), 2)
+                txtTotDescuentos.Text = FormatNumber(oDts("Descuento"), 2)
+                txtTotImporte.Text = FormatNumber(oDts("Importe"), 2)
             Loop
             TraerDatosMovimientoInv = True
             iOpcEx1 = 1
@@ -510,15 +510,15 @@ L0:
             ' leaves the previous details on screen.
             RellenaGridDetalle(MovimientoInv)
         End If
-        oDtsCte.Close()
+        oDts.Close()
         olecmd = Nothing
-        oDtsCte = Nothing
+        oDts = Nothing
         Exit Function
 
 L0:
-        If oDtsCte IsNot Nothing Then oDtsCte.Close()
+        If oDts IsNot Nothing Then oDts.Close()
         olecmd = Nothing
-        oDtsCte = Nothing
+        oDts = Nothing
         ' After an error the function returns False, so callers also show their "not located"
         ' message after this error message.
         TraerDatosMovimientoInv = False
