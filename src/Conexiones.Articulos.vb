@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.IO
 
 ''' <summary>
-''' Data access of the articles and catalogues part: combo loaders of the machinery and unit
+''' Data access of the articles and catalogues: combo loaders of the machinery and unit
 ''' catalogues, the existence checks, next codes and inserts of the article and classification
 ''' forms, and the image helpers that keep article pictures in the Imagen columns.
 ''' </summary>

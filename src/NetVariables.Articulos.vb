@@ -1,5 +1,5 @@
 ''' <summary>
-''' Globals of the articles and catalogues part: the mode flags of the ABC forms, the values the
+''' Globals of the articles and catalogues: the mode flags of the ABC forms, the values the
 ''' quick-add dialogs hand back, and the choices the selector dialogs hand to their callers.
 ''' </summary>
 Partial Public Module NetVariables

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The typed tables of the articles part in the dsAlmacen data set: the rows the article
+''' The typed tables of the article forms in the dsAlmacen data set: the rows the article
 ''' report (rptArticulos.rpt; dtPedidosAlmacen also carries the workshop order report's columns,
 ''' FrmPedidosServicioTaller) and the family report (rptFamilias.rpt) are given.
 ''' </summary>
