@@ -190,7 +190,7 @@ Errores:
         On Error GoTo Errores
 
         Dim cmmConsulta As SqlClient.SqlCommand
-        Dim dtConsulta As SqlClient.SqlDataReader
+        Dim drConsulta As SqlClient.SqlDataReader
         Dim sSent As String
 
         ' EstableceSql builds the query text. The columns read below must exist in its result.
@@ -201,33 +201,33 @@ Errores:
         GeneraReporteArticulos = False
 
         cmmConsulta = New SqlClient.SqlCommand(sSent, Glb_cnnServer)
-        dtConsulta = cmmConsulta.ExecuteReader
+        drConsulta = cmmConsulta.ExecuteReader
         Me.Cursor = Cursors.WaitCursor
         Contador = 0
         ' Rows are cleared first so running the report again does not append to the previous
         ' result.
         DtArticulos.Rows.Clear()
 
-        If dtConsulta.HasRows Then
+        If drConsulta.HasRows Then
 
-            Do While dtConsulta.Read = True
+            Do While drConsulta.Read = True
 
                 RowTemp = DtArticulos.NewRow
 
-                RowTemp.Item("Articulo") = Trim(dtConsulta.Item("Articulo"))
-                RowTemp.Item("Nombre") = Trim(dtConsulta.Item("Nombre"))
-                RowTemp.Item("Codigo") = Trim(dtConsulta.Item("Codigo"))
-                RowTemp.Item("Division") = Trim(dtConsulta.Item("Division"))
-                RowTemp.Item("Depto") = Trim(dtConsulta.Item("Depto"))
-                RowTemp.Item("UnidadVta") = Trim(dtConsulta.Item("UnidadVta"))
-                RowTemp.Item("Marca") = Trim(dtConsulta.Item("Marca"))
+                RowTemp.Item("Articulo") = Trim(drConsulta.Item("Articulo"))
+                RowTemp.Item("Nombre") = Trim(drConsulta.Item("Nombre"))
+                RowTemp.Item("Codigo") = Trim(drConsulta.Item("Codigo"))
+                RowTemp.Item("Division") = Trim(drConsulta.Item("Division"))
+                RowTemp.Item("Depto") = Trim(drConsulta.Item("Depto"))
+                RowTemp.Item("UnidadVta") = Trim(drConsulta.Item("UnidadVta"))
+                RowTemp.Item("Marca") = Trim(drConsulta.Item("Marca"))
                 ' FormatNumber turns the amount into text using regional settings. For example,
                 ' 1234.5 may become "1,234.50".
-                RowTemp.Item("Costo_Compra") = FormatNumber(dtConsulta.Item("Costo_Compra"))
-                RowTemp.Item("Precio_Venta") = FormatNumber(dtConsulta.Item("Precio_Venta"))
-                RowTemp.Item("Iva") = Trim(dtConsulta.Item("Iva"))
-                RowTemp.Item("Comentarios") = Trim(dtConsulta.Item("Comentarios"))
-                RowTemp.Item("Estatus") = Trim(dtConsulta.Item("Estatus"))
+                RowTemp.Item("Costo_Compra") = FormatNumber(drConsulta.Item("Costo_Compra"))
+                RowTemp.Item("Precio_Venta") = FormatNumber(drConsulta.Item("Precio_Venta"))
+                RowTemp.Item("Iva") = Trim(drConsulta.Item("Iva"))
+                RowTemp.Item("Comentarios") = Trim(drConsulta.Item("Comentarios"))
+                RowTemp.Item("Estatus") = Trim(drConsulta.Item("Estatus"))
 
                 DtArticulos.Rows.Add(RowTemp)
 
@@ -240,17 +240,17 @@ Errores:
         End If
 
         Me.Cursor = Cursors.Default
-        dtConsulta.Close()
+        drConsulta.Close()
         cmmConsulta = Nothing
-        dtConsulta = Nothing
+        drConsulta = Nothing
 
 
         Exit Function
 Errores:
         Me.Cursor = Cursors.Default
-        If Not IsNothing(dtConsulta) Then dtConsulta.Close()
+        If Not IsNothing(drConsulta) Then drConsulta.Close()
         cmmConsulta = Nothing
-        dtConsulta = Nothing
+        drConsulta = Nothing
 
         GeneraReporteArticulos = False
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error ( GeneraReporteArticulos )")
@@ -356,14 +356,14 @@ Errores:
 
     Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellContentClick
 
-        Dim iResponse As Integer = e.RowIndex
+        Dim rowIndex As Integer = e.RowIndex
         ' Clicks on the header row give -1 and are ignored.
-        If iResponse < 0 Then
+        If rowIndex < 0 Then
             Exit Sub
         End If
 
-        Dim sArticulo As String = CStr(Grid.Rows(iResponse).Cells("ColArticulo").Value)
-        Dim sDesc As String = CStr(Grid.Rows(iResponse).Cells("ColNombre").Value)
+        Dim sArticulo As String = CStr(Grid.Rows(rowIndex).Cells("ColArticulo").Value)
+        Dim sDesc As String = CStr(Grid.Rows(rowIndex).Cells("ColNombre").Value)
 
 
         ' Only the Aplicaciones button column (named ColDependencia) opens the dialog, compared
