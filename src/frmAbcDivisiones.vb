@@ -404,11 +404,11 @@ L0:
             Me.Cursor = Cursors.Default
 
             TR = Glb_cnnServer.BeginTransaction
-            Dim Sssql As String = ""
-            Sssql = Sssql & " Delete alm.Divisiones                 "
-            Sssql = Sssql & " Where Division= @Division "
+            Dim sSql As String = ""
+            sSql = sSql & " Delete alm.Divisiones                 "
+            sSql = sSql & " Where Division= @Division "
 
-            Dim Cmd1 As New SqlCommand(Sssql, Glb_cnnServer())
+            Dim Cmd1 As New SqlCommand(sSql, Glb_cnnServer())
             Cmd1.Parameters.AddWithValue("@Division", sDivision)
             ' A command on a connection with an open local transaction must be enlisted in it, or
             ' SqlClient refuses to execute it.
@@ -549,18 +549,18 @@ L0:
 
     Private Sub RellenaDeptosDet(Division As String)
 
-        Dim Sssql As String = ""
-        Sssql = Sssql & " Select    "
-        Sssql = Sssql & " F.Division, "
-        Sssql = Sssql & " D.Depto,    "
-        Sssql = Sssql & " D.Nombre    "
-        Sssql = Sssql & " From alm.Familias F inner join alm.Departamentos D on F.Depto=D.Depto   "
-        Sssql = Sssql & " Where F.Division = @Division "
+        Dim sSql As String = ""
+        sSql = sSql & " Select    "
+        sSql = sSql & " F.Division, "
+        sSql = sSql & " D.Depto,    "
+        sSql = sSql & " D.Nombre    "
+        sSql = sSql & " From alm.Familias F inner join alm.Departamentos D on F.Depto=D.Depto   "
+        sSql = sSql & " Where F.Division = @Division "
         ' Several families of one department can belong to the same division. Grouping leaves one
         ' row per department.
-        Sssql = Sssql & " Group by  F.Division,D.Depto,D.Nombre "
+        sSql = sSql & " Group by  F.Division,D.Depto,D.Nombre "
 
-        Dim Cmd1 As New SqlCommand(Sssql, Glb_cnnServer())
+        Dim Cmd1 As New SqlCommand(sSql, Glb_cnnServer())
         Cmd1.Parameters.AddWithValue("@Division", Trim(Division))
         Dim Dr1 As SqlDataReader = Cmd1.ExecuteReader
 
