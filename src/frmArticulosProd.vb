@@ -8,7 +8,7 @@ Public Class frmArticulosProd
     Dim sArticulo As String
     Shared iChange As Integer
 
-    Private Sub frmServicioMttoTaller_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmArticulosProd_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Button permissions are evaluated only for the INCLUYENTE profile, compared trimmed and
         ' in upper case. Other profiles keep the designer's enabled state.
@@ -24,7 +24,7 @@ Public Class frmArticulosProd
         iChange = 0
         sArticulo = ""
     End Sub
-    Private Sub frmServicioMttoTaller_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmArticulosProd_SizeChanged(sender As System.Object, e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
 
         ' Worked example with a form Height of 653: SSTab = 653-71-40 = 542, Grid = 542-110-60 =
@@ -326,7 +326,7 @@ L0:
         dr = Nothing
 
     End Sub
-    Private Function EstableceSql(Optional ByVal Id_RelSeMttoTaller As String = "") As String
+    Private Function EstableceSql(Optional ByVal ArticuloProd As String = "") As String
 
         Dim Sql As String = ""
 
@@ -399,7 +399,7 @@ L0:
         Exit Function
 
     End Function
-    Public Function TraerDetalle(ByVal Id_RelSeMttoTaller As String) As Boolean
+    Public Function TraerDetalle(ByVal IdArtProd As String) As Boolean
 
         On Error GoTo L0
 
@@ -411,7 +411,7 @@ L0:
 
 
         Dim cmd As New SqlCommand(sSelec, Glb_cnnServer())
-        cmd.Parameters.AddWithValue("@id_artprod", Id_RelSeMttoTaller)
+        cmd.Parameters.AddWithValue("@id_artprod", IdArtProd)
         Dim dr As SqlDataReader = cmd.ExecuteReader()
         Dim i As Integer = 0
         Me.Cursor = Cursors.WaitCursor
@@ -649,7 +649,7 @@ L0:
     Private Sub FrameAcciones_Enter(sender As System.Object, e As System.EventArgs) Handles FrameAcciones.Enter
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles CmdArticuloFiltro.Click
+    Private Sub CmdArticuloFiltro_Click(sender As System.Object, e As System.EventArgs) Handles CmdArticuloFiltro.Click
         'SELECCIONA ARTICULO
         On Error Resume Next
         Call frmSelArticulo.ShowDialog()
