@@ -1,5 +1,5 @@
 Public Class frmNuevaFamila
-    Private Sub TxtMarca_LostFocus(sender As Object, e As EventArgs) Handles TxtFamilia.LostFocus
+    Private Sub TxtFamilia_LostFocus(sender As Object, e As EventArgs) Handles TxtFamilia.LostFocus
         ' Clicking Cancel takes focus from the code box first; the flag set while the pointer is
         ' on Cancel skips this check so its warning cannot block closing.
         If NetVariables.BtnCancelar = True Then
@@ -51,7 +51,7 @@ Public Class frmNuevaFamila
         Me.Close()
     End Sub
 
-    Private Sub frmXmlNuevaMarca_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmNuevaFamila_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Reset on load so an earlier code is not read as new.
         aMarca = ""
         NetVariables.BtnCancelar = False

@@ -282,7 +282,7 @@ Err_InsertaXmlArticuloOri:
         MsgBox(Err.Description, vbCritical, "Error ( Inserta XmlArticulo )")
     End Function
 
-    Private Sub frmXmlNuevoArticulo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNuevoArticulo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         sArticuloNew = ""
         Reset()
         ActivaControles()
