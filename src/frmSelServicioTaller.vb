@@ -1,20 +1,20 @@
 Imports System.Data.SqlClient
 
 Public Class frmSelServicioTaller
-    Private Sub frmSelArticulo_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmSelServicioTaller_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         txtFiltro.Text = ""
         cmbEstatus.Text = "ACTIVO"
         Grid.Rows.Clear()
     End Sub
 
-    Private Sub frmSelArticulo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSelServicioTaller_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FormateaGrid()
         ' Index 0 is "Servicio", so the first query looks for receptions with that status.
         cmbEstatus.SelectedIndex = 0
         txtFiltro.Focus()
     End Sub
 
-    Private Sub frmSelArticulo_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmSelServicioTaller_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
 
         On Error Resume Next
 
