@@ -39,7 +39,6 @@ Public Class frmSelServicioTaller
         Dim sSql As String = ""
         Dim Cont As Integer
 
-        'parte nueva
         sSql = ""
         sSql = sSql & "select d.movimiento,d.Pedido,d.articulo, d.Descripcion,q.serie,ma.marca,mo.modelo ,c.nombre as cliente,d.Estatus   "
         sSql = sSql & " From"
@@ -72,7 +71,6 @@ Public Class frmSelServicioTaller
 
         End If
         sSql = sSql & " Order By d.Movimiento,d.pedido"
-        'parte nueva
 
 
         Grid.Rows.Clear()
