@@ -321,10 +321,8 @@ Partial Public Class frmArticulos
     Private Sub RellenaGrid()
         ' Any error restores the default cursor and shows the message with the routine name.
         On Error GoTo L0
-        Dim Sql As String
-        Sql = EstableceSql()
 
-        Dim Cmd As New SqlCommand(Sql, Glb_cnnServer)
+        Dim Cmd As New SqlCommand(EstableceSql(), Glb_cnnServer)
         Dim Dr As SqlDataReader
         ' The query runs before the grid is cleared. If it fails, the handler jumps to L0 and the
         ' previous rows stay on screen.

@@ -9,8 +9,7 @@ Partial Public Class frmArticulosSinInv
         'Lista los articulos en el grid
         On Error GoTo Err_RellenaGrid
 
-        Dim StrSqlA As String = EstableceSql()
-        Dim CmdA As New SqlClient.SqlCommand(StrSqlA, Glb_cnnServer)
+        Dim CmdA As New SqlClient.SqlCommand(EstableceSql(), Glb_cnnServer)
         Dim DrA As SqlClient.SqlDataReader = CmdA.ExecuteReader
         Contador = 0
 
