@@ -292,7 +292,7 @@ Public Class frmAbcCartaPorte
       Exit Sub
     End If
     Dim llaveCp As String = dgvCartasPorte.SelectedRows(0).Cells("ColLlaveGenerada").Value.ToString()
-    Dim datosXml As DataSet = _controller.ObtenDatosParaPfd(llaveCp)
+    Dim datosXml As DataSet = _controller.ObtenDatosParaPdf(llaveCp)
 
     Dim xmlConsolidado As New CreacionCartaPorte.ExtraccionDatosXml(datosXml)
     xmlConsolidado.RealizaExtraccionDatos()
@@ -318,7 +318,7 @@ Public Class frmAbcCartaPorte
     frmReporte.Show()
   End Sub
 
-  Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnSalir.Click
+  Private Sub btnSalir_Click(sender As Object, e As EventArgs) Handles btnSalir.Click
     Close()
   End Sub
 
@@ -409,7 +409,7 @@ Public Class frmAbcCartaPorte
     End Try
   End Sub
 
-  Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles dtFechaInicio.ValueChanged
+  Private Sub dtFechaInicio_ValueChanged(sender As Object, e As EventArgs) Handles dtFechaInicio.ValueChanged
 
   End Sub
 #End Region

@@ -541,7 +541,7 @@ Public Class frmUbicacion
     End Sub
 #End Region
 
-    Private Sub sbNoInt_CheckedChanged(sender As Object, e As EventArgs) Handles snNoInt.CheckedChanged
+    Private Sub snNoInt_CheckedChanged(sender As Object, e As EventArgs) Handles snNoInt.CheckedChanged
         If snNoInt.Checked Then
             _utils.LimpiaDesactivaTextbox(txtNoInt)
             ' "SN" is written after the clear, so the disabled box shows it and GuardarInformacion

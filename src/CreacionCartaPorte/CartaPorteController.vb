@@ -106,7 +106,7 @@ Namespace CreacionCartaPorte
         ''' </summary>
         Public Function ObtenValidador(ByRef pestana As String) As IValidador
             Dim valida As IValidador = Nothing
-            Dim parametros As DataTable = _validacionConexiones.ObtneParametrosPestana(pestana)
+            Dim parametros As DataTable = _validacionConexiones.ObtenParametrosPestana(pestana)
 
             Select Case pestana
                 Case "MERCANCIA"
@@ -427,7 +427,7 @@ Namespace CreacionCartaPorte
         ''' when there is none.
         ''' </summary>
         Public Function ObtenCaracteresInvalidosMercancia() As String
-            Dim parametros As DataTable = _validacionConexiones.ObtneParametrosPestana("MERCANCIA")
+            Dim parametros As DataTable = _validacionConexiones.ObtenParametrosPestana("MERCANCIA")
             Dim res As String = String.Empty
 
             For Each reg As DataRow In parametros.Rows

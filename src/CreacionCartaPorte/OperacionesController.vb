@@ -105,7 +105,7 @@ Namespace CreacionCartaPorte
 
         End Function
 
-        Public Function ObtenDatosParaPfd(ByRef llaveGeneradaCartaPorte As String) As DataSet
+        Public Function ObtenDatosParaPdf(ByRef llaveGeneradaCartaPorte As String) As DataSet
 
             Return _conexiones.DatosPdf(llaveGeneradaCartaPorte)
 

@@ -11,7 +11,7 @@ Namespace CreacionCartaPorte
         ''' <summary>
         ''' Only the first result set of ccp.Parametros is returned.
         ''' </summary>
-        Public Function ObtneParametrosPestana(ByRef pestana As String) As DataTable
+        Public Function ObtenParametrosPestana(ByRef pestana As String) As DataTable
             CreaSp("ccp.Parametros")
             Cm.Parameters.AddWithValue("@ParCadPestana", pestana)
             Cm.Parameters("@ParCadPestana").Direction = ParameterDirection.Input
