@@ -78,18 +78,18 @@ Public Class frmOperador
         If validador.Validar(ObtenDiccionario, resultadoValidacion) Then
             OperadorBindCampos()
 
-            Dim _ObtenInformacion As String = String.Empty
+            Dim _mensajeSalida As String = String.Empty
             Dim _resultadoGuarda As Boolean = False
 
-            Dim mensajeError As String = String.Empty
+            Dim tituloMensaje As String = String.Empty
             Dim estiloMensaje As MsgBoxStyle = MsgBoxStyle.OkOnly
             Try
-                ' The message body is whatever _ObtenInformacion holds after the call. The caption
+                ' The message body is whatever _mensajeSalida holds after the call. The caption
                 ' and icon depend only on the Boolean result.
-                _resultadoGuarda = _controller.OperadorGuarda(_operador, _ObtenInformacion)
+                _resultadoGuarda = _controller.OperadorGuarda(_operador, _mensajeSalida)
                 estiloMensaje = IIf(_resultadoGuarda, MsgBoxStyle.Information, MsgBoxStyle.Exclamation)
-                mensajeError = IIf(_resultadoGuarda, "Éxito (Guarda operador)", "Error (Actualiza operador)")
-                MsgBox(_ObtenInformacion, estiloMensaje, mensajeError)
+                tituloMensaje = IIf(_resultadoGuarda, "Éxito (Guarda operador)", "Error (Actualiza operador)")
+                MsgBox(_mensajeSalida, estiloMensaje, tituloMensaje)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error (Elimina mercancía)")
             End Try

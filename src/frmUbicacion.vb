@@ -577,64 +577,64 @@ Public Class frmUbicacion
 
     Private Function PreparaDiccionario() As Dictionary(Of String, String)
         Dim result As New Dictionary(Of String, String)
-        Dim di As New Identificadores.Ubicacion
+        Dim llaves As New Identificadores.Ubicacion
 
         ' Dictionary.Add throws ArgumentException on a repeated key, so each
         ' Identificadores.Ubicacion key must be distinct. The DE and DI blocks below never both
         ' run.
-        result.Add(di.EsPersonaFisica, IIf(rbPersonaFisica.Checked, Boolean.TrueString, Boolean.FalseString))
-        result.Add(di.EsPersonaMoral, IIf(rbPersonaMoral.Checked, Boolean.TrueString, Boolean.FalseString))
-        result.Add(di.EsExtranjero, IIf(rbExtranjero.Checked, Boolean.TrueString, Boolean.FalseString))
+        result.Add(llaves.EsPersonaFisica, IIf(rbPersonaFisica.Checked, Boolean.TrueString, Boolean.FalseString))
+        result.Add(llaves.EsPersonaMoral, IIf(rbPersonaMoral.Checked, Boolean.TrueString, Boolean.FalseString))
+        result.Add(llaves.EsExtranjero, IIf(rbExtranjero.Checked, Boolean.TrueString, Boolean.FalseString))
 
-        result.Add(di.RFC, _utils.ObtenValorTextbox(txtRfc))
-        result.Add(di.NombreRazonSocial, _utils.ObtenValorTextbox(txtNombre))
-        result.Add(di.ApellidoPaterno, _utils.ObtenValorTextbox(txtApPaterno))
-        result.Add(di.ApellidoMaterno, _utils.ObtenValorTextbox(txtApMaterno))
+        result.Add(llaves.RFC, _utils.ObtenValorTextbox(txtRfc))
+        result.Add(llaves.NombreRazonSocial, _utils.ObtenValorTextbox(txtNombre))
+        result.Add(llaves.ApellidoPaterno, _utils.ObtenValorTextbox(txtApPaterno))
+        result.Add(llaves.ApellidoMaterno, _utils.ObtenValorTextbox(txtApMaterno))
 
-        result.Add(di.RegimenFiscal, _utils.ObtenValorTextbox(txtRegimenFiscal))
-        result.Add(di.DescripcionRegimenFiscal, _utils.ObtenValorTextbox(txtDescripcionRegimenFiscal))
-        result.Add(di.NumRegIdTrib, _utils.ObtenValorTextbox(txtNumRegidTrib))
-        result.Add(di.DomicilioFiscal, _utils.ObtenValorTextbox(txtCPDomicilioFiscal))
-        result.Add(di.ResFis, _utils.ObtenValorCombobox(cbResidenciaFiscal))
+        result.Add(llaves.RegimenFiscal, _utils.ObtenValorTextbox(txtRegimenFiscal))
+        result.Add(llaves.DescripcionRegimenFiscal, _utils.ObtenValorTextbox(txtDescripcionRegimenFiscal))
+        result.Add(llaves.NumRegIdTrib, _utils.ObtenValorTextbox(txtNumRegidTrib))
+        result.Add(llaves.DomicilioFiscal, _utils.ObtenValorTextbox(txtCPDomicilioFiscal))
+        result.Add(llaves.ResFis, _utils.ObtenValorCombobox(cbResidenciaFiscal))
         ' ToShortDateString follows the current culture, so the validator must parse the date with
         ' the same culture.
-        result.Add(di.FechaLlegadaSalida, dtFechaLlegadaSalida.Value.ToShortDateString())
-        result.Add(di.KmRecorridos, nupKmRecorridos.Value.ToString())
-        result.Add(di.HoraLlegadaSalida, txtHoraLlegadaSalida.Text)
+        result.Add(llaves.FechaLlegadaSalida, dtFechaLlegadaSalida.Value.ToShortDateString())
+        result.Add(llaves.KmRecorridos, nupKmRecorridos.Value.ToString())
+        result.Add(llaves.HoraLlegadaSalida, txtHoraLlegadaSalida.Text)
 
-        result.Add(di.LlaveCartaPorte, _controller.LlaveGeneradaCartaPorte)
-        result.Add(di.LlaveTraslado, _controller.LlaveGeneradaTraslado)
+        result.Add(llaves.LlaveCartaPorte, _controller.LlaveGeneradaCartaPorte)
+        result.Add(llaves.LlaveTraslado, _controller.LlaveGeneradaTraslado)
 
 
-        result.Add(di.Pais, _utils.ObtenValorCombobox(cbPais))
-        result.Add(di.Estado, _utils.ObtenValorCombobox(cbEstado))
-        result.Add(di.Municipio, _utils.ObtenValorCombobox(cbMunicipio))
-        result.Add(di.Localidad, _utils.ObtenValorCombobox(cbLocalidad))
-        result.Add(di.CP, _utils.ObtenValorCombobox(cbCodigoPostal))
-        result.Add(di.Colonia, _utils.ObtenValorCombobox(cbColonia))
-        result.Add(di.noExt, _utils.ObtenValorTextbox(txtNoExt))
-        result.Add(di.noInt, _utils.ObtenValorTextbox(txtNoInt))
-        result.Add(di.SNExt, CStr(IIf(snNoExt.Checked, Boolean.TrueString, Boolean.FalseString)))
-        result.Add(di.SNInt, CStr(IIf(snNoInt.Checked, Boolean.TrueString, Boolean.FalseString)))
-        result.Add(di.Calle, _utils.ObtenValorTextbox(txtCalle))
-        result.Add(di.Referencia, _utils.ObtenValorTextbox(txtReferencia))
-        result.Add(di.Tipo, _tipoUbicacion)
+        result.Add(llaves.Pais, _utils.ObtenValorCombobox(cbPais))
+        result.Add(llaves.Estado, _utils.ObtenValorCombobox(cbEstado))
+        result.Add(llaves.Municipio, _utils.ObtenValorCombobox(cbMunicipio))
+        result.Add(llaves.Localidad, _utils.ObtenValorCombobox(cbLocalidad))
+        result.Add(llaves.CP, _utils.ObtenValorCombobox(cbCodigoPostal))
+        result.Add(llaves.Colonia, _utils.ObtenValorCombobox(cbColonia))
+        result.Add(llaves.noExt, _utils.ObtenValorTextbox(txtNoExt))
+        result.Add(llaves.noInt, _utils.ObtenValorTextbox(txtNoInt))
+        result.Add(llaves.SNExt, CStr(IIf(snNoExt.Checked, Boolean.TrueString, Boolean.FalseString)))
+        result.Add(llaves.SNInt, CStr(IIf(snNoInt.Checked, Boolean.TrueString, Boolean.FalseString)))
+        result.Add(llaves.Calle, _utils.ObtenValorTextbox(txtCalle))
+        result.Add(llaves.Referencia, _utils.ObtenValorTextbox(txtReferencia))
+        result.Add(llaves.Tipo, _tipoUbicacion)
 
         ' Opcionales
         Dim ds As DataSet = _controller.UbicacionLimites(_controller.LlaveGeneradaCartaPorte, _ubicacion.IdUbicacion)
         Dim primerTramo As DataTable = ds.Tables(0)
         If _tipoUbicacion.Equals("DE") Then
-            result.Add(di.FechaInicio, primerTramo.Rows(0)("FechaSalidaLlegada"))
-            result.Add(di.HoraInicio, primerTramo.Rows(0)("HoraSalidaLlegada"))
+            result.Add(llaves.FechaInicio, primerTramo.Rows(0)("FechaSalidaLlegada"))
+            result.Add(llaves.HoraInicio, primerTramo.Rows(0)("HoraSalidaLlegada"))
         End If
         If _tipoUbicacion.Equals("DI") Then
             Dim segundoTramo As DataTable = ds.Tables(1)
             Dim tercerTramo As DataTable = ds.Tables(2)
-            result.Add(di.FechaInicio, primerTramo.Rows(0)("FechaSalidaLlegada"))
-            result.Add(di.HoraInicio, primerTramo.Rows(0)("HoraSalidaLlegada"))
-            result.Add(di.FechaFin, segundoTramo.Rows(0)("FechaSalidaLlegada"))
-            result.Add(di.HoraFin, segundoTramo.Rows(0)("HoraSalidaLlegada"))
-            result.Add(di.KmDisponible, tercerTramo.Rows(0)("distanciaDisponible"))
+            result.Add(llaves.FechaInicio, primerTramo.Rows(0)("FechaSalidaLlegada"))
+            result.Add(llaves.HoraInicio, primerTramo.Rows(0)("HoraSalidaLlegada"))
+            result.Add(llaves.FechaFin, segundoTramo.Rows(0)("FechaSalidaLlegada"))
+            result.Add(llaves.HoraFin, segundoTramo.Rows(0)("HoraSalidaLlegada"))
+            result.Add(llaves.KmDisponible, tercerTramo.Rows(0)("distanciaDisponible"))
         End If
         Return result
     End Function

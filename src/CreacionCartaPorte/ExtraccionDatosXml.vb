@@ -108,12 +108,12 @@ Namespace CreacionCartaPorte
 
         Private Sub extraeDatosMercancia()
 
-            Dim tmp As DataTable = _fuenteDatos.Tables(1)
+            Dim tablaMercancias As DataTable = _fuenteDatos.Tables(1)
             Dim rowCv As DataRow
 
             ' Every value is copied as a string whatever its source type. A DBNull becomes an
             ' empty string.
-            For Each row In tmp.Rows
+            For Each row In tablaMercancias.Rows
 
                 rowCv = _mercanciaData.NewRow
                 rowCv("claveArticuloInterna") = row("claveArticuloInterna").ToString

@@ -57,18 +57,18 @@ Namespace CreacionCartaPorte.Validacion
             Dim valor As String = diccionarioValores(_llave.Valor)
             Dim cantidad As String = diccionarioValores(_llave.Cantidad)
             Dim peso As String = diccionarioValores(_llave.Peso)
-            Dim llaveValor As Decimal = 0.0D
-            Dim llaveCantidad As Decimal = 0.0D
-            Dim llavePeso As Decimal = 0.0D
+            Dim valorNumerico As Decimal = 0.0D
+            Dim cantidadNumerica As Decimal = 0.0D
+            Dim pesoNumerico As Decimal = 0.0D
             ' Amounts below 1 fail, so "0.5" is rejected. Parsing follows the current culture, so
             ' "1,5" may read differently.
-            If Decimal.TryParse(valor, llaveValor) = False OrElse llaveValor < 1 Then
+            If Decimal.TryParse(valor, valorNumerico) = False OrElse valorNumerico < 1 Then
                 sb.AppendLine(EncuentraParametroPorLlave("INGRESE_VALOR"))
             End If
-            If Decimal.TryParse(peso, llavePeso) = False OrElse llavePeso < 1 Then
+            If Decimal.TryParse(peso, pesoNumerico) = False OrElse pesoNumerico < 1 Then
                 sb.AppendLine(EncuentraParametroPorLlave("INGRESE_PESO"))
             End If
-            If Decimal.TryParse(cantidad, llaveCantidad) = False OrElse llaveCantidad < 1 Then
+            If Decimal.TryParse(cantidad, cantidadNumerica) = False OrElse cantidadNumerica < 1 Then
                 sb.AppendLine(EncuentraParametroPorLlave("INGRESE_CANTIDAD"))
             End If
             ' Hazardous material fields are read always but checked only when the flag is True.

@@ -35,7 +35,7 @@ Public Class ValidacionOperador
 
         ' Each indexer read throws KeyNotFoundException if the dictionary lacks the key.
         ' Boolean.Parse throws unless the text is "True" or "False", in any case.
-        Dim esOpartExt As Boolean = Boolean.Parse(diccionarioValores(_llave.EsOperadorExtranjero))
+        Dim esOperadorExt As Boolean = Boolean.Parse(diccionarioValores(_llave.EsOperadorExtranjero))
         Dim esOperadorNac As Boolean = Boolean.Parse(diccionarioValores(_llave.EsOperadorNacional))
         Dim rfc As String = diccionarioValores(_llave.Rfc)
         Dim numRegIdTrib As String = diccionarioValores(_llave.NumRegIdTrib)
@@ -62,7 +62,7 @@ Public Class ValidacionOperador
         ' check. A valid RFC lets that check run when the foreign flag is also set.
         If esOperadorNac And Not System.Text.RegularExpressions.Regex.IsMatch(rfc, regPatRfc) Then
             sb.AppendLine(EncuentraParametroPorLlave("INGRESE_RFC"))
-        ElseIf esOpartExt And String.IsNullOrWhiteSpace(numRegIdTrib) Then
+        ElseIf esOperadorExt And String.IsNullOrWhiteSpace(numRegIdTrib) Then
             sb.AppendLine(EncuentraParametroPorLlave("INGRESE_NUMREGIDTRIB"))
         End If
 
