@@ -37,13 +37,11 @@ Namespace CreacionCartaPorte
                  ByRef opcion As Integer) As DataTable
 
             Dim ds As DataSet = _catalogo.CatalogoLugares(pais, estado, municipio, localidad, codigoPostal, opcion)
-            Dim dt As DataTable = ds.Tables(0)
-            Return dt
+            Return ds.Tables(0)
         End Function
 
         Public Function ObtenDescripcionCatalogo(ByRef clave As String, ByRef opcion As Integer) As String
-            Dim resultado As String = _catalogo.DescripcionItemCatalogo(clave, opcion)
-            Return resultado
+            Return _catalogo.DescripcionItemCatalogo(clave, opcion)
         End Function
 
         Public Function CatalogoSat(ByRef opcion As Integer, ByRef sugerencia As String) As DataTable

@@ -7,9 +7,7 @@ Public Class MercanciaConexiones
     Inherits ConexionesCartaPorte
 
     Public Function MovimientosCatalogo(ByRef usuario As String, ByRef tipoMovimiento As String, ByRef empresa As String, ByRef sucursal As String, ByRef filtroVariable As String, ByRef folio As String, ByRef fechaInicioBusqueda As Date, ByRef fechaFinBusqueda As Date, ByRef movtosYaIncluidos As DataTable) As DataTable
-        Dim cadCmd As String = "ccp.MovimientosParaImportar"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.MovimientosParaImportar")
 
         Cm.Parameters.AddWithValue("@ParCadUsuario", usuario)
         Cm.Parameters("@ParCadUsuario").Direction = ParameterDirection.Input
@@ -45,9 +43,7 @@ Public Class MercanciaConexiones
     End Function
 
     Public Function MovimientosImportar(ByRef llaveGeneradaCartaPorte As String, ByRef movtos As DataTable, ByRef msgSalida As String) As Boolean
-        Dim cadCmd = "ccp.MovimientosImportar"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.MovimientosImportar")
 
         ' The key is sent as @ParCadLlaveCartaPorte here, while MercanciasIncluidas sends it as
         ' @ParCadLlaveGeneradaCartaPorte.
@@ -66,9 +62,7 @@ Public Class MercanciaConexiones
     End Function
 
     Public Function MercanciasIncluidas(ByRef llaveGeneradaCartaPorte As String) As DataTable
-        Dim cadCmd = "ccp.MercanciasMovimiento"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.MercanciasMovimiento")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", llaveGeneradaCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
@@ -77,9 +71,7 @@ Public Class MercanciaConexiones
     End Function
 
     Public Function MercanciasDetalle(ByRef idInterno As Int64) As DataTable
-        Dim cadCmd As String = "ccp.MercanciasCargaMercancia"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.MercanciasCargaMercancia")
 
         Cm.Parameters.AddWithValue("@ParNumIdInterno", idInterno)
         Cm.Parameters("@ParNumIdInterno").Direction = ParameterDirection.Input
@@ -93,9 +85,7 @@ Public Class MercanciaConexiones
     ''' parameters are sent. Values on m for the others are not passed when their flag is False.
     ''' </summary>
     Public Function MercanciaGuarda(ByRef m As Mercancia, ByRef msgSalida As String) As Boolean
-        Dim cadCmd As String = "ccp.MercanciaGuarda"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.MercanciaGuarda")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", m.LlaveGeneradaCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
@@ -195,9 +185,7 @@ Public Class MercanciaConexiones
     End Function
 
     Public Function MercanciaElimina(ByRef idInterno As Int64, ByRef msgSalida As String) As Boolean
-        Dim cadCmd As String = "ccp.MercanciaElimina"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.MercanciaElimina")
 
         ' The id goes to @ParNumId, not @ParNumIdInterno as in MercanciasDetalle and
         ' MercanciaGuarda.
@@ -217,9 +205,7 @@ Public Class MercanciaConexiones
     ''' </summary>
     Public Function ArticulosCatalogo(ByRef empresa As String, ByRef usuario As String, ByRef desc As String, ByRef idArticulo As String) As DataTable
 
-        Dim cadCmd As String = "ccp.ArticulosCatalogo"
-
-        CreaSp(cadCmd)
+        CreaSp("ccp.ArticulosCatalogo")
 
         Cm.Parameters.AddWithValue("@ParCadEmpresa", empresa)
         Cm.Parameters("@ParCadEmpresa").Direction = ParameterDirection.Input

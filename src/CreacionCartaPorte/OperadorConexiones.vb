@@ -13,9 +13,7 @@ Public Class OperadorConexiones
     ''' is never reassigned.
     ''' </summary>
     Public Function OperadorCarga(ByRef llaveGeneradaCartaPorte As String) As DataTable
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.OperadorCargaDatos"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.OperadorCargaDatos")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", llaveGeneradaCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
@@ -28,9 +26,7 @@ Public Class OperadorConexiones
     ''' after execution.
     ''' </summary>
     Public Function OperadorGuarda(ByRef operador As Operador, ByRef msgSalida As String) As Boolean
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.OperadorGuardaDatos"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.OperadorGuardaDatos")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", operador.LlaveCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
@@ -130,9 +126,7 @@ Public Class OperadorConexiones
     ''' result table is returned, and none of the ByRef arguments is reassigned.
     ''' </summary>
     Public Function OperadorCatalogo(ByRef usuario As String, ByRef empresa As String, ByRef sucursal As String, ByRef sugerencia As String) As DataTable
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.OperadorImporta"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.OperadorImporta")
 
         Cm.Parameters.AddWithValue("@ParCadUsuario", usuario)
         Cm.Parameters("@ParCadUsuario").Direction = ParameterDirection.Input

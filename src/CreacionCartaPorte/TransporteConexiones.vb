@@ -12,9 +12,7 @@ Public Class TransporteConexiones
     ''' are never reassigned.
     ''' </summary>
     Public Function Catalogo(ByRef usuario As String, ByRef empresa As String, ByRef marca As String, ByRef sugerencia As String) As DataTable
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.VehiculosCatalogo"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.VehiculosCatalogo")
 
         Cm.Parameters.AddWithValue("@ParCadUsuario", usuario)
         Cm.Parameters("@ParCadUsuario").Direction = ParameterDirection.Input
@@ -32,9 +30,7 @@ Public Class TransporteConexiones
     End Function
 
     Public Function ObtenerDatosTransporte(ByRef llaveCartaPorte As String) As DataTable
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.TransporteMovimiento"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.TransporteMovimiento")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", llaveCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
@@ -47,9 +43,7 @@ Public Class TransporteConexiones
     ''' the row itself. Tables(0) throws if the procedure returns no table.
     ''' </summary>
     Public Function ObtenerTotalMercanciasPeligrosas(ByRef llaveCartaPorte As String) As DataTable
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.MovimientoMercanciasPeligrosas"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.MovimientoMercanciasPeligrosas")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", llaveCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
@@ -61,9 +55,7 @@ Public Class TransporteConexiones
     ''' Takes no parameters and returns the first table of trailer ownership types.
     ''' </summary>
     Public Function TiposPropietariosTransporte() As DataTable
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.TipoPropietarioRemolque"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.TipoPropietarioRemolque")
 
         Return ObtenDataSet.Tables(0)
     End Function
@@ -73,9 +65,7 @@ Public Class TransporteConexiones
     ''' ownership are added only when its flag is True.
     ''' </summary>
     Public Function GuardaDatosVehiculo(ByRef t As Transporte, ByRef msgSalida As String) As Boolean
-        Dim cadenaConsulta As String
-        cadenaConsulta = "ccp.TransporteGuarda"
-        CreaSp(cadenaConsulta)
+        CreaSp("ccp.TransporteGuarda")
 
         Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", t.LlaveGeneradaCartaPorte)
         Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input

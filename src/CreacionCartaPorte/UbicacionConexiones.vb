@@ -15,8 +15,7 @@ Namespace CreacionCartaPorte
             Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", llaveCartaPorte)
             Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
 
-            Dim info = ObtenDataSet()
-            Return info.Tables(0)
+            Return ObtenDataSet().Tables(0)
         End Function
 
         ''' <summary>
@@ -168,8 +167,7 @@ Namespace CreacionCartaPorte
             Cm.Parameters.AddWithValue("@ParCadLlaveCartaPorte", llaveGeneradaCartaPorte)
             Cm.Parameters("@ParCadLlaveCartaPorte").Direction = ParameterDirection.Input
 
-            Dim info = ObtenDataSet()
-            Return info.Tables(0)
+            Return ObtenDataSet().Tables(0)
         End Function
 
         ''' <summary>
@@ -188,8 +186,7 @@ Namespace CreacionCartaPorte
             Cm.Parameters.AddWithValue("@ParCadSugerencia", sugerencia)
             Cm.Parameters("@ParCadSugerencia").Direction = ParameterDirection.Input
 
-            Dim info = ObtenDataSet()
-            Return info.Tables(0)
+            Return ObtenDataSet().Tables(0)
         End Function
         Public Function UbicacionCarga(ByRef llaveGeneradaCartaPorte As String, ByRef idUbicacion As String) As DataTable
             CreaSp("ccp.UbicacionCarga")
@@ -198,8 +195,7 @@ Namespace CreacionCartaPorte
             Cm.Parameters.AddWithValue("@ParCadIdUbicacion", idUbicacion)
             Cm.Parameters("@ParCadIdUbicacion").Direction = ParameterDirection.Input
 
-            Dim info = ObtenDataSet()
-            Return info.Tables(0)
+            Return ObtenDataSet().Tables(0)
         End Function
 
         ''' <summary>
@@ -222,8 +218,7 @@ Namespace CreacionCartaPorte
             CreaSp("ccp.UbicacionDestinosIntermediosViaje")
             Cm.Parameters.AddWithValue("@ParCadLlaveGeneradaCartaPorte", llaveGeneradaCartaPorte)
             Cm.Parameters("@ParCadLlaveGeneradaCartaPorte").Direction = ParameterDirection.Input
-            Dim info = ObtenDataSet()
-            Return info.Tables(0)
+            Return ObtenDataSet().Tables(0)
         End Function
 
         ''' <summary>

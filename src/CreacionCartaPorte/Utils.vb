@@ -79,8 +79,7 @@ Namespace CreacionCartaPorte
 
             ' Cancel returns an empty string, which callers must check before using the path.
             If diagSave.ShowDialog() = DialogResult.OK Then
-                Dim ruta As String = diagSave.FileName
-                Return ruta
+                Return diagSave.FileName
             Else
                 Return String.Empty
             End If

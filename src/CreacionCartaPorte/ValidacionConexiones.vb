@@ -16,8 +16,7 @@ Namespace CreacionCartaPorte
             Cm.Parameters.AddWithValue("@ParCadPestana", pestana)
             Cm.Parameters("@ParCadPestana").Direction = ParameterDirection.Input
 
-            Dim a = ObtenDataSet()
-            Return a.Tables(0)
+            Return ObtenDataSet().Tables(0)
         End Function
         Public Sub New()
         End Sub

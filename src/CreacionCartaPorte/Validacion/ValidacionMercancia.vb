@@ -94,8 +94,7 @@ Namespace CreacionCartaPorte.Validacion
                     sb.AppendLine(EncuentraParametroPorLlave("INGRESE_PED"))
                 End If
             End If
-            Dim esValido = CType(IIf(sb.Length > 0, False, True), Boolean)
-            Return esValido
+            Return CType(IIf(sb.Length > 0, False, True), Boolean)
         End Function
     End Class
 End Namespace
