@@ -349,18 +349,18 @@ Partial Public Class CFDI_x4
         xmlDocument.GetElementsByTagName("cce11:ComercioExterior")(0).Attributes.RemoveNamedItem("xmlns:cce11")
         Return xmlDocument.DocumentElement
     End Function
-    Private Function SerializarComercioExterior(ine As ComercioExterior) As String
+    Private Function SerializarComercioExterior(comercio As ComercioExterior) As String
         Dim mRutaApp As String = Environment.CurrentDirectory
         Dim archivoXML As String = IO.Path.GetTempFileName()
         If IO.File.Exists(archivoXML) Then IO.File.Delete(archivoXML)
         Dim xmlWrite As New XmlTextWriter(archivoXML, System.Text.Encoding.UTF8)
         Dim xmlNS As New XmlSerializerNamespaces
-        Dim IngUniversitario As XmlSerializer = Nothing
+        Dim serializaComercioExterior As XmlSerializer = Nothing
         xmlNS.Add("cce11", "http://www.sat.gob.mx/ComercioExterior11")
-        IngUniversitario = New XmlSerializer(GetType(ComercioExterior))
-        SerializaEnTemporal(IngUniversitario, xmlWrite, ine, xmlNS, archivoXML)
+        serializaComercioExterior = New XmlSerializer(GetType(ComercioExterior))
+        SerializaEnTemporal(serializaComercioExterior, xmlWrite, comercio, xmlNS, archivoXML)
         xmlWrite.Close()
-        IngUniversitario = Nothing
+        serializaComercioExterior = Nothing
         xmlWrite = Nothing
         xmlNS = Nothing
         Return archivoXML

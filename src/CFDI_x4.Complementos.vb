@@ -205,8 +205,8 @@ Partial Public Class CFDI_x4
         ' attribute, SchemaLocationVal is Nothing and SetValue throws.
         SchemaLocationVal = AttributeVal.FirstOrDefault(Function(x) x.Name.LocalName.Equals("schemaLocation"))
 
-        Dim texto_COMENTARIO As String = "http://www.sat.gob.mx/ine http://www.sat.gob.mx/sitio_internet/cfd/ine/ine11.xsd"
-        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & texto_COMENTARIO)
+        Dim textoSchemaLocation As String = "http://www.sat.gob.mx/ine http://www.sat.gob.mx/sitio_internet/cfd/ine/ine11.xsd"
+        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & textoSchemaLocation)
 
         docXML.Save(cfdi)
     End Sub
@@ -330,10 +330,10 @@ Partial Public Class CFDI_x4
 
         SchemaLocationVal = AttributeVal.FirstOrDefault(Function(x) x.Name.LocalName.Equals("schemaLocation"))
 
-        Dim texto_COMENTARIO As String = "http://www.sat.gob.mx/leyendasFiscales http://www.sat.gob.mx/sitio_internet/cfd/leyendasFiscales/leyendasFisc.xsd"
+        Dim textoSchemaLocation As String = "http://www.sat.gob.mx/leyendasFiscales http://www.sat.gob.mx/sitio_internet/cfd/leyendasFiscales/leyendasFisc.xsd"
         ' Same append rule as for INE: one call per file, and the root must already carry
         ' schemaLocation.
-        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & texto_COMENTARIO)
+        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & textoSchemaLocation)
 
         docXML.Save(cfdi)
     End Sub
@@ -455,9 +455,9 @@ Partial Public Class CFDI_x4
 
         SchemaLocationVal = AttributeVal.FirstOrDefault(Function(x) x.Name.LocalName.Equals("schemaLocation"))
 
-        Dim texto_COMENTARIO As String = "http://www.sat.gob.mx/vehiculousado http://www.sat.gob.mx/sitio_internet/cfd/vehiculousado/vehiculousado.xsd"
+        Dim textoSchemaLocation As String = "http://www.sat.gob.mx/vehiculousado http://www.sat.gob.mx/sitio_internet/cfd/vehiculousado/vehiculousado.xsd"
         ' Same append rule: one call per file, and the root must already carry schemaLocation.
-        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & texto_COMENTARIO)
+        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & textoSchemaLocation)
 
         docXML.Save(cfdi)
     End Sub
@@ -517,9 +517,9 @@ Partial Public Class CFDI_x4
 
         SchemaLocationVal = AttributeVal.FirstOrDefault(Function(x) x.Name.LocalName.Equals("schemaLocation"))
 
-        Dim texto_COMENTARIO As String = "http://www.sat.gob.mx/ventavehiculos http://www.sat.gob.mx/sitio_internet/cfd/ventavehiculos/ventavehiculos11.xsd"
+        Dim textoSchemaLocation As String = "http://www.sat.gob.mx/ventavehiculos http://www.sat.gob.mx/sitio_internet/cfd/ventavehiculos/ventavehiculos11.xsd"
         ' Same append rule: one call per file, and the root must already carry schemaLocation.
-        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & texto_COMENTARIO)
+        SchemaLocationVal.SetValue(SchemaLocationVal.Value & " " & textoSchemaLocation)
 
         docXML.Save(cfdi)
     End Sub
