@@ -1038,10 +1038,10 @@ Err_Recordar:
         Dim dTotal_pago As Double = 0
         Dim c_Moneda As String = ""
         Dim iComprobante As Integer = 0
-        Dim Concepto_ As String
+        Dim TipoDeComprobante_ As String
         Dim c_MetodoPago As String = ""
         Dim V_MetodoPago As String = ""
-        Dim c_Impuesto As String = ""
+        Dim c_LugarDeExpedicion As String = ""
         Dim SerieFiscal As String = ""
         Dim V_TCambio As String = ""
         Dim V_Descuento As String = ""
@@ -1133,8 +1133,8 @@ Err_Recordar:
                 Total_ = 0
 
                 dTotal_pago = drX.Item("Total")
-                Concepto_ = drX.Item("c_TipoDeComprobante").ToString.Trim
-                c_Impuesto = drX.Item("c_LugarDeExpedicion").ToString.Trim
+                TipoDeComprobante_ = drX.Item("c_TipoDeComprobante").ToString.Trim
+                c_LugarDeExpedicion = drX.Item("c_LugarDeExpedicion").ToString.Trim
                 SerieFiscal = drX.Item("SerieFiscal").ToString.Trim
                 V_TCambio = drX.Item("tcambio")
                 ' The receipt header uses currency XXX with subtotal and total 0, as table entry
@@ -1192,9 +1192,9 @@ Err_Recordar:
 
                 ' Same 'X' marker as in the other generators. Problems are collected rather than
                 ' raised, and nothing is signed while cErroresFinal holds text.
-                If UCase(Trim(Concepto_)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI no especifica c_TipoDeComprobante *" & vbLf
+                If UCase(Trim(TipoDeComprobante_)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI no especifica c_TipoDeComprobante *" & vbLf
                 If UCase(Trim(V_FormaDePago)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_FormaPago *" & vbLf
-                If UCase(Trim(c_Impuesto)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_LugarDeExpedicion *" & vbLf
+                If UCase(Trim(c_LugarDeExpedicion)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_LugarDeExpedicion *" & vbLf
                 If UCase(Trim(v_c_Regimenfiscal)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_RegimenFiscal *" & vbLf
                 If UCase(Trim(v_UsoCFDI_R)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_UsoCFDI *" & vbLf
 
@@ -1258,7 +1258,7 @@ Err_Recordar:
             ' returns before CreaFacturaXML whenever an error was collected, so a partly built
             ' nCreaCFDI is never written to disk.
             If Len(Trim(cErroresFinal)) <= 0 Then .Comprobante(SerieFiscal, Cve_FacturaV4, FechaGenerado, "",
-                                                               SubTotal_, Total_, Concepto_, c_MetodoPago, c_Impuesto,
+                                                               SubTotal_, Total_, TipoDeComprobante_, c_MetodoPago, c_LugarDeExpedicion,
                                                                c_Exportacion, V_TCambioCFDI, V_Descuento, V_DescuentoArt,
                                                                c_MonedaCFDI, ICTReaunoPago_)
 
@@ -1506,10 +1506,10 @@ Err_Recordar:
         Dim ICTReaunoPago_ As String = ""
         Dim dTotal_pago As Double = 0
         Dim eMail_ As String = ""
-        Dim Concepto_ As String
+        Dim TipoDeComprobante_ As String
         Dim c_MetodoPago As String = ""
         Dim V_MetodoPago As String = ""
-        Dim c_Impuesto As String = ""
+        Dim c_LugarDeExpedicion As String = ""
         Dim SerieFiscal As String = ""
         Dim V_TCambio As String = ""
         Dim V_Descuento As String = ""
@@ -1619,8 +1619,8 @@ Err_Recordar:
                 c_MetodoPago = drX.Item("c_MetodoPago").ToString.Trim
                 SubTotal_ = drX.Item("subtotal")
                 Total_ = drX.Item("Total")
-                Concepto_ = drX.Item("c_TipoDeComprobante").ToString.Trim
-                c_Impuesto = drX.Item("c_LugarDeExpedicion").ToString.Trim
+                TipoDeComprobante_ = drX.Item("c_TipoDeComprobante").ToString.Trim
+                c_LugarDeExpedicion = drX.Item("c_LugarDeExpedicion").ToString.Trim
                 SerieFiscal = drX.Item("SerieFiscal").ToString.Trim
                 V_TCambio = drX.Item("tcambio")
                 V_Descuento = ""
@@ -1644,10 +1644,10 @@ Err_Recordar:
                 ' 'X' is what the header query returns through COALESCE when a catalog key is
                 ' missing. Each check appends one line instead of stopping, so the user sees every
                 ' missing field in a single message.
-                If UCase(Trim(Concepto_)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI no especifica c_TipoDeComprobante *" & vbLf
+                If UCase(Trim(TipoDeComprobante_)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI no especifica c_TipoDeComprobante *" & vbLf
                 If UCase(Trim(V_FormaDePago)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_FormaPago *" & vbLf
                 If UCase(Trim(c_MetodoPago)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_MetodoPago *" & vbLf
-                If UCase(Trim(c_Impuesto)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_LugarDeExpedicion *" & vbLf
+                If UCase(Trim(c_LugarDeExpedicion)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_LugarDeExpedicion *" & vbLf
                 If UCase(Trim(c_Moneda)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_Moneda *" & vbLf
                 If UCase(Trim(v_c_Regimenfiscal)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_RegimenFiscal para el Emisor*" & vbLf
                 ' The receptor regime also rejects "XXX", not only the 'X' marker.
@@ -1668,7 +1668,7 @@ Err_Recordar:
             ' stored date; table entry 401 rejects issue times outside a 72 hour window.
             FechaGenerado = FormatDateTime(Date.Now, DateFormat.GeneralDate)
             If Len(Trim(cErroresFinal)) <= 0 Then .Comprobante(SerieFiscal, Cve_Factura, FechaGenerado, V_FormaDePago,
-                                                               SubTotal_, Total_, Concepto_, c_MetodoPago, c_Impuesto,
+                                                               SubTotal_, Total_, TipoDeComprobante_, c_MetodoPago, c_LugarDeExpedicion,
                                                                c_Exportacion, V_TCambio, V_Descuento, V_DescuentoArt,
                                                                c_Moneda, ICTReaunoPago_)
 
@@ -1984,10 +1984,10 @@ Err_Recordar:
         Dim ICTReaunoPago_ As String = ""
         Dim dTotal_pago As Double = 0
         Dim eMail_ As String = ""
-        Dim Concepto_ As String
+        Dim TipoDeComprobante_ As String
         Dim c_MetodoPago As String = ""
         Dim V_MetodoPago As String = ""
-        Dim c_Impuesto As String = ""
+        Dim c_LugarDeExpedicion As String = ""
         Dim SerieFiscal As String = ""
         Dim V_TCambio As String = ""
         Dim V_Descuento As String = ""
@@ -2095,8 +2095,8 @@ Err_Recordar:
                 c_MetodoPago = drX.Item("c_MetodoPago").ToString.Trim
                 SubTotal_ = drX.Item("subtotal")
                 Total_ = drX.Item("Total")
-                Concepto_ = drX.Item("c_TipoDeComprobante").ToString.Trim
-                c_Impuesto = drX.Item("c_LugarDeExpedicion").ToString.Trim
+                TipoDeComprobante_ = drX.Item("c_TipoDeComprobante").ToString.Trim
+                c_LugarDeExpedicion = drX.Item("c_LugarDeExpedicion").ToString.Trim
                 SerieFiscal = drX.Item("SerieFiscal").ToString.Trim
                 V_TCambio = drX.Item("tcambio")
                 V_Descuento = ""
@@ -2119,10 +2119,10 @@ Err_Recordar:
 
                 V_c_ObjImpuesto = drX.Item("c_ObjImpuesto").ToString
 
-                If UCase(Trim(Concepto_)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI no especifica c_TipoDeComprobante *" & vbLf
+                If UCase(Trim(TipoDeComprobante_)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI no especifica c_TipoDeComprobante *" & vbLf
                 If UCase(Trim(V_FormaDePago)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_FormaPago *" & vbLf
                 If UCase(Trim(c_MetodoPago)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_MetodoPago *" & vbLf
-                If UCase(Trim(c_Impuesto)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_LugarDeExpedicion *" & vbLf
+                If UCase(Trim(c_LugarDeExpedicion)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_LugarDeExpedicion *" & vbLf
                 If UCase(Trim(c_Moneda)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_Moneda *" & vbLf
                 If UCase(Trim(v_c_Regimenfiscal)) = "X" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_RegimenFiscal *" & vbLf
                 If UCase(Trim(c_RegimenFiscal_R)) = "X" Or UCase(Trim(c_RegimenFiscal_R)) = "XXX" Then cErroresFinal = cErroresFinal & " * El CFDI  no especifica c_RegimenFiscal para el Receptor*" & vbLf
@@ -2190,7 +2190,7 @@ Err_Recordar:
             ' only chooses the folder.
             FechaGenerado = FormatDateTime(Date.Now, DateFormat.GeneralDate)
             If Len(Trim(cErroresFinal)) <= 0 Then .Comprobante(SerieFiscal, Cve_Factura, FechaGenerado, V_FormaDePago,
-                                                               SubTotal_, Total_, Concepto_, c_MetodoPago, c_Impuesto,
+                                                               SubTotal_, Total_, TipoDeComprobante_, c_MetodoPago, c_LugarDeExpedicion,
                                                                c_Exportacion, V_TCambio, V_Descuento, V_DescuentoArt,
                                                                c_Moneda, ICTReaunoPago_)
 
