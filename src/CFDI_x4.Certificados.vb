@@ -31,7 +31,7 @@ Partial Public Class CFDI_x4
             lCFDI.AppendChild(xmlDoc.ImportNode(Nodo.FirstChild, True))
             xmlDoc.Save(RutaArchivoXML)
         Catch ex As Exception
-            strError = ex.Message.ToString
+            strError = ex.Message
         End Try
         Return strError
     End Function
@@ -58,7 +58,7 @@ Partial Public Class CFDI_x4
             xNode = Nothing
             xmlDoc = Nothing
         Catch ex As Exception
-            strError = ex.Message.ToString
+            strError = ex.Message
         End Try
         Return strError
     End Function
@@ -113,7 +113,7 @@ Partial Public Class CFDI_x4
             strDatoConvertido = Nothing
             strNoCert = Nothing
         Catch ex As Exception
-            strError = ex.Message.ToString
+            strError = ex.Message
         End Try
         Return strError
     End Function
@@ -336,7 +336,7 @@ Partial Public Class CFDI_x4
                 .CuentaBancaria = CuentaBancaria
                 ' Banco is set only when the account is not 18 characters long. An 18-character
                 ' account leaves Banco unspecified even if a bank code was passed.
-                If .CuentaBancaria.ToString.Length <> 18 Then
+                If .CuentaBancaria.Length <> 18 Then
                     .Banco = DevuelveCodigoDeListaEnumerable(Of c_Banco)(Banco)
                     .BancoSpecified = True
                 End If

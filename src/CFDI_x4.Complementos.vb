@@ -601,8 +601,8 @@ Partial Public Class CFDI_x4
         Finally
             cert.Close()
         End Try
-        Dim Llave_Publica As Object = CType(crt, Object).GetPublicKey
-        CType(crt, Object).GetPublicKey()
+        Dim Llave_Publica As Object = crt.GetPublicKey
+        crt.GetPublicKey()
 
         Dim archivoPem As TextWriter = New StreamWriter(sFileTo & ".pem")
 
@@ -702,14 +702,12 @@ Partial Public Class CFDI_x4
         ' Invalid Base64 throws FormatException to the caller. The decoded bytes are read as
         ' UTF-8.
         Dim den_b() As Byte = Convert.FromBase64String(valor)
-        Dim nCadenaDecode As String = System.Text.Encoding.UTF8.GetString(den_b)
-        Return nCadenaDecode
+        Return System.Text.Encoding.UTF8.GetString(den_b)
     End Function
     Public Function EncodeStrToBase64(ByVal valor As String) As String
         ' Every 3 bytes become 4 characters, with = padding at the end, e.g. "Hola" (4 bytes)
         ' gives "SG9sYQ==".
         Dim den_b() As Byte = System.Text.Encoding.UTF8.GetBytes(valor)
-        Dim nCad As String = System.Convert.ToBase64String(den_b)
-        Return nCad
+        Return System.Convert.ToBase64String(den_b)
     End Function
 End Class

@@ -466,12 +466,12 @@ Partial Public Class CFDI_x4
 
             Next
 
-            Dim s As String = x.OuterXml.ToString
+            Dim s As String = x.OuterXml
             x = Nothing
             RegresaErrorFormateado = s
 
         Catch ex As Exception
-            RegresaErrorFormateado = "Error Formateado " & ex.Message.ToString
+            RegresaErrorFormateado = "Error Formateado " & ex.Message
         End Try
     End Function
     ''' <summary>
@@ -519,12 +519,12 @@ Partial Public Class CFDI_x4
 
             Next
 
-            Dim s As String = x.OuterXml.ToString
+            Dim s As String = x.OuterXml
             x = Nothing
             RegresaErrorFormateadoCERT = s
 
         Catch ex As Exception
-            RegresaErrorFormateadoCERT = "Error Formateado " & ex.Message.ToString
+            RegresaErrorFormateadoCERT = "Error Formateado " & ex.Message
         End Try
     End Function
     ' Se establece el sello de la factura obtenido de la sig. manera:
