@@ -1,11 +1,11 @@
 Public Class frmAbc_Repartidores
 
-    Private AccionCpostales As Integer
+    Private AccionRepartidor As Integer
     Private iID As Integer
     Private sOpcion, sArticulo As String
     Private Shared iChange As Integer
 
-    Private Sub frmAbc_CPostales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAbc_Repartidores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then Call EvaluarAcciones(Me.Name, cmdNuevo, Nothing, Nothing, cmdEliminar)
         ' iChange is Shared, so every open instance of this form sees the same value.
         iChange = 0
@@ -18,7 +18,7 @@ Public Class frmAbc_Repartidores
         iID = 0
     End Sub
 
-    Private Sub frmAbc_CPostales_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub frmAbc_Repartidores_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         On Error Resume Next
 
         ' For example, a form height of 653 with the 71-high action bar gives a tab height of 653
@@ -59,7 +59,7 @@ Public Class frmAbc_Repartidores
     Private Sub ActivaOpciones()
         ' Zero means browsing, and Aceptar and Cancelar stay disabled. Any other value means a
         ' record is being entered.
-        If AccionCpostales = 0 Then
+        If AccionRepartidor = 0 Then
             Me.CmdSalir.Visible = True
             Me.CmdAceptar.Enabled = False
             Me.CmdCancela.Enabled = False
@@ -87,7 +87,7 @@ Public Class frmAbc_Repartidores
     End Sub
 
     Private Sub cmdNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNuevo.Click
-        AccionCpostales = 1
+        AccionRepartidor = 1
         DesActivaAcciones()
         ActivaOpciones()
         ActivaControles()
@@ -106,9 +106,9 @@ Public Class frmAbc_Repartidores
     End Sub
 
     Private Sub CmdCancela_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCancela.Click
-        Select Case AccionCpostales
+        Select Case AccionRepartidor
             Case 1, 2
-                AccionCpostales = 0
+                AccionRepartidor = 0
                 Reset()
                 Call ActivaAcciones()
                 Call ActivaOpciones()
@@ -153,9 +153,9 @@ Public Class frmAbc_Repartidores
         If Val(Mensaje(0)) = 0 Then
             MsgBox("El Registro Ha Sido Dado De baja Correctamente", MsgBoxStyle.Information, "")
             Call RellenaGrid()
-            ' CmdCancela_Click only resets the screen when AccionCpostales is 1 or 2, so the value
+            ' CmdCancela_Click only resets the screen when AccionRepartidor is 1 or 2, so the value
             ' is set before the call.
-            AccionCpostales = 2
+            AccionRepartidor = 2
             Call CmdCancela_Click(sender, e)
         Else
             MsgBox(Mensaje(1), MsgBoxStyle.Information, "")
@@ -188,7 +188,7 @@ L0:
         Dim Mensaje(4) As String
         Dim Tabla(2) As String
         ' Only case 1 calls the stored procedure.
-        Select Case AccionCpostales
+        Select Case AccionRepartidor
             Case 1
                 Parametros(4) = 1
                 Mensaje = GRAL_SP_ABC_Cat_Tipo_Empleado(Parametros)

@@ -60,7 +60,7 @@ Public Class frmCapturaKm
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txt_Km.TextChanged
+    Private Sub txt_Km_TextChanged(sender As Object, e As EventArgs) Handles txt_Km.TextChanged
 
     End Sub
 

@@ -483,8 +483,8 @@ Public Class frmModificaDomicilioAlmacen
         Dim lat As Decimal
         Dim lng As Decimal
 
-        Dim estado_min As Decimal
-        Dim estado_max As Decimal
+        Dim longitud_min As Decimal
+        Dim longitud_max As Decimal
 
         Dim latitud_min As Decimal
         Dim latitud_max As Decimal
@@ -543,10 +543,10 @@ Public Class frmModificaDomicilioAlmacen
         End If
 
         ' The four bounds come from Mensajes keys and are parsed outside any Try, so a missing or
-        ' non-numeric entry throws here. estado_max and estado_min hold the east and west
+        ' non-numeric entry throws here. longitud_max and longitud_min hold the east and west
         ' longitude limits.
-        estado_max = Decimal.Parse(Mensajes.ObtenerMensaje("LONGITUD_ESTE"))
-        estado_min = Decimal.Parse(Mensajes.ObtenerMensaje("LONGITUD_OESTE"))
+        longitud_max = Decimal.Parse(Mensajes.ObtenerMensaje("LONGITUD_ESTE"))
+        longitud_min = Decimal.Parse(Mensajes.ObtenerMensaje("LONGITUD_OESTE"))
         latitud_max = Decimal.Parse(Mensajes.ObtenerMensaje("LATITUD_NORTE"))
         latitud_min = Decimal.Parse(Mensajes.ObtenerMensaje("LATITUD_SUR"))
 
@@ -557,8 +557,8 @@ Public Class frmModificaDomicilioAlmacen
             Exit Sub
         End If
 
-        If lng > estado_max OrElse lng < estado_min Then
-            _utils.MuestraMensajeAdvertencia(String.Format(Mensajes.ObtenerMensaje("DOM_LONG"), estado_max, estado_min), "Error (Guarda domicilio)")
+        If lng > longitud_max OrElse lng < longitud_min Then
+            _utils.MuestraMensajeAdvertencia(String.Format(Mensajes.ObtenerMensaje("DOM_LONG"), longitud_max, longitud_min), "Error (Guarda domicilio)")
             Exit Sub
         End If
 

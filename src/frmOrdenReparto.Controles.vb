@@ -79,7 +79,7 @@ Partial Public Class frmOrdenReparto
         cboSucursal_LostFocus(sender, e)
     End Sub
 
-    Private Sub frmPedidosVentas_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmOrdenReparto_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
 
         SSTab.Height = Me.Height - FrameAcciones.Height - 40

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 
 Public Class frmSelFacturasPendEntrega
 
-    Private Sub frmSelCFDiaRelacionar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSelFacturasPendEntrega_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Load clears only these two globals. The selFact_ values keep whatever they held before.
         Glb_sCveDocumentoFacturaRel = ""
