@@ -58,12 +58,10 @@ Public Class frmDocumentoControl
     Private Sub Busca()
         Dim sucursal As String = _utils.ObtenValor(cbSucursal)
         Dim factura As String = _utils.ObtenValor(txtFactura)
-        Dim tmpMsg As String
         ' The invoice filter is limited to 15 characters. The message receives the field name and
         ' that limit.
         If factura.Length > 15 Then
-            tmpMsg = String.Format(Reparto.Helpers.Mensajes.ObtenerMensaje("EXCEDE_LONG"), "FACTURA", "15")
-            _utils.MuestraMensajeAdvertencia(tmpMsg, "Error (Búsqueda)")
+            _utils.MuestraMensajeAdvertencia(String.Format(Reparto.Helpers.Mensajes.ObtenerMensaje("EXCEDE_LONG"), "FACTURA", "15"), "Error (Búsqueda)")
             Return
         End If
 
@@ -250,8 +248,7 @@ Public Class frmDocumentoControl
         Dim txtSug As String = _utils.ObtenValor(txtSugerencia)
         ' The search text is limited to 100 characters.
         If txtSug.Length > 100 Then
-            Dim msg As String = String.Format(Reparto.Helpers.Mensajes.ObtenerMensaje("EXCEDE_LONG"), "SUGERENCIA", "100")
-            _utils.MuestraMensajeAdvertencia(msg, "Error (Búsqueda)")
+            _utils.MuestraMensajeAdvertencia(String.Format(Reparto.Helpers.Mensajes.ObtenerMensaje("EXCEDE_LONG"), "SUGERENCIA", "100"), "Error (Búsqueda)")
             Return
         End If
 

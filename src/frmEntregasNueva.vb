@@ -38,8 +38,7 @@ Public Class frmEntregasNueva
         Dim resultado As Boolean
 
         If Not System.Text.RegularExpressions.Regex.IsMatch(horaSalida, expHora) Then
-            Dim titulo As String = "TD_HORA"
-            MsgBox(String.Format(RegistroReparto.Reparto.Helpers.Mensajes.ObtenerMensaje(titulo), "HORA DE SALIDA"), MsgBoxStyle.Exclamation, "Error (Crear nueva salida)")
+            MsgBox(String.Format(RegistroReparto.Reparto.Helpers.Mensajes.ObtenerMensaje("TD_HORA"), "HORA DE SALIDA"), MsgBoxStyle.Exclamation, "Error (Crear nueva salida)")
         Else
             resultado = False
             Dim mensaje As String = String.Empty

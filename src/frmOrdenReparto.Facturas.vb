@@ -174,7 +174,7 @@ Mal:
             TxtTotRenglones.Text = 0
         End If
 
-        ilen = CInt(dtDetallePedidoMO.Rows.Count)
+        ilen = dtDetallePedidoMO.Rows.Count
 
         Barra.Value = Barra.Maximum
         Exit Sub
