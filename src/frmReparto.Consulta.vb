@@ -168,7 +168,7 @@ Partial Public Class frmReparto
                 End If
 
 
-            Case 2
+            Case Tipo.Zona
 
                 dgvSucursales.DataSource = Nothing
                 dgvSucursales.Columns("DgvEntregasSucSucursal").DataPropertyName = "sucursal"
@@ -229,7 +229,7 @@ Partial Public Class frmReparto
                 End If
 
 
-            Case 3
+            Case Tipo.Sucursal
 
                 dgvDetalleSucursal.Columns("DgvDetalleIdSalida").DataPropertyName = "idSalida"
                 dgvDetalleSucursal.Columns("DgvDetalleIdZona").DataPropertyName = "Id_Zona"
@@ -307,7 +307,7 @@ Partial Public Class frmReparto
 
                 End If
 
-            Case 4
+            Case Tipo.Salida
 
 
 
@@ -340,7 +340,7 @@ Partial Public Class frmReparto
                 lblKmAntes.Text = Double.Parse(dr("kmFinal")).ToString("N2")
                 lblKmPost.Text = Double.Parse(dr("kmPrevio")).ToString("N2")
 
-            Case 5
+            Case Tipo.Movimiento
 
 
                 dgvArticulos.Columns("DgvArticulosEmpresa").DataPropertyName = "idEmpresa"
@@ -398,7 +398,7 @@ Partial Public Class frmReparto
             Next
 
 
-        ElseIf opcion = 2 Then
+        ElseIf opcion = Tipo.Zona Then
 
             GraficaSucursal.Series.Clear()
             GraficaSucursal.Series.Add("Costo")
@@ -409,7 +409,7 @@ Partial Public Class frmReparto
 
             Next
 
-        ElseIf opcion = 3 Then
+        ElseIf opcion = Tipo.Sucursal Then
 
             If dt.Rows.Count = 0 Then
                 GraficaDetalle.Series.Clear()
