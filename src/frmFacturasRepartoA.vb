@@ -242,7 +242,7 @@ Public Class frmFacturasRepartoA
 
     End Sub
 
-    Private Sub chk_Entregado_CheckedChanged(sender As Object, e As EventArgs) Handles chk_EnTransito.CheckedChanged
+    Private Sub chk_EnTransito_CheckedChanged(sender As Object, e As EventArgs) Handles chk_EnTransito.CheckedChanged
 
     End Sub
 

@@ -142,21 +142,21 @@ Public Class frmSalidasNueva
 
         Dim kmPrevio As String = _utils.ObtenValor(txtKmAntes)
         Dim kmRegreso As String = _utils.ObtenValor(txtKmFinal)
-        Dim dccKmPrevio As Decimal = Nothing
-        Dim dccKmRegreso As Decimal = Nothing
+        Dim decKmPrevio As Decimal = Nothing
+        Dim decKmRegreso As Decimal = Nothing
 
-        If Not Decimal.TryParse(kmPrevio, dccKmPrevio) Then
+        If Not Decimal.TryParse(kmPrevio, decKmPrevio) Then
             _utils.MuestraMensajeAdvertencia(String.Format(Reparto.Helpers.Mensajes.ObtenerMensaje("TD_DECIMAL"), "KILOMETRAJE PREVIO"), "Error (Guardar)")
             Return
         End If
 
-        If Not Decimal.TryParse(kmRegreso, dccKmRegreso) Then
+        If Not Decimal.TryParse(kmRegreso, decKmRegreso) Then
             _utils.MuestraMensajeAdvertencia(String.Format(Reparto.Helpers.Mensajes.ObtenerMensaje("TD_DECIMAL"), "KILOMETRAJE AL REGRESAR"), "Error (Guardar)")
             Return
         End If
 
-        _salida.KmPrevio = dccKmPrevio
-        _salida.KmFinal = dccKmRegreso
+        _salida.KmPrevio = decKmPrevio
+        _salida.KmFinal = decKmRegreso
         _salida.HoraSalida = _utils.ObtenValor(txtHoraInicio)
         _salida.HoraLlegada = _utils.ObtenValor(txtHoraFin)
     End Sub

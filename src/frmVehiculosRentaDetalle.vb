@@ -312,18 +312,18 @@ Public Class frmVehiculosRentaDetalle
     End Sub
 
     Private Sub AbreProveedores()
-        Dim frmBusquedaTIpos As New frmBusquedaRegRep
-        AddHandler frmBusquedaTIpos.PersonalizaForma, AddressOf ProveedoresPersonalizaForma
-        AddHandler frmBusquedaTIpos.Buscar, AddressOf ProveedoresBuscar
-        AddHandler frmBusquedaTIpos.Aceptar, AddressOf ProveedoresAceptar
-        AddHandler frmBusquedaTIpos.Cancelar, AddressOf ProveedoresCancelar
-        AddHandler frmBusquedaTIpos.Cerrar, AddressOf ProveedoresCerrar
+        Dim formaCatalogo As New frmBusquedaRegRep
+        AddHandler formaCatalogo.PersonalizaForma, AddressOf ProveedoresPersonalizaForma
+        AddHandler formaCatalogo.Buscar, AddressOf ProveedoresBuscar
+        AddHandler formaCatalogo.Aceptar, AddressOf ProveedoresAceptar
+        AddHandler formaCatalogo.Cancelar, AddressOf ProveedoresCancelar
+        AddHandler formaCatalogo.Cerrar, AddressOf ProveedoresCerrar
 
 
         ' Blocks until the search dialog closes. The handlers above drive its filters, search and
         ' selection.
-        frmBusquedaTIpos.ShowDialog()
-        frmBusquedaTIpos.Dispose()
+        formaCatalogo.ShowDialog()
+        formaCatalogo.Dispose()
     End Sub
 
     Private Sub ProveedoresPersonalizaForma(ByRef grid As DataGridView, ByRef filtro1 As ComboBox, ByRef lblFiltro1 As Label, ByRef filtro2 As ComboBox, ByRef lblFiltro2 As Label, ByRef filtro3 As ComboBox, ByRef lblFiltro3 As Label, ByRef txtSugerencia As TextBox, ByRef lblSugerencia As Label)
@@ -446,15 +446,15 @@ Public Class frmVehiculosRentaDetalle
     End Sub
 
     Private Sub AbrirEmpleado()
-        Dim frmBusquedaTIpos As New frmBusquedaRegRep
-        AddHandler frmBusquedaTIpos.PersonalizaForma, AddressOf EmpleadoPersonalizaForma
-        AddHandler frmBusquedaTIpos.Buscar, AddressOf EmpleadoBuscar
-        AddHandler frmBusquedaTIpos.Aceptar, AddressOf EmpleadoAceptar
-        AddHandler frmBusquedaTIpos.Cancelar, AddressOf EmpleadoCancelar
-        AddHandler frmBusquedaTIpos.Cerrar, AddressOf EmpleadoCerrar
+        Dim formaCatalogo As New frmBusquedaRegRep
+        AddHandler formaCatalogo.PersonalizaForma, AddressOf EmpleadoPersonalizaForma
+        AddHandler formaCatalogo.Buscar, AddressOf EmpleadoBuscar
+        AddHandler formaCatalogo.Aceptar, AddressOf EmpleadoAceptar
+        AddHandler formaCatalogo.Cancelar, AddressOf EmpleadoCancelar
+        AddHandler formaCatalogo.Cerrar, AddressOf EmpleadoCerrar
 
-        frmBusquedaTIpos.ShowDialog()
-        frmBusquedaTIpos.Dispose()
+        formaCatalogo.ShowDialog()
+        formaCatalogo.Dispose()
     End Sub
 
     Private Sub EmpleadoPersonalizaForma(ByRef grid As DataGridView, ByRef filtro1 As ComboBox, ByRef lblFiltro1 As Label, ByRef filtro2 As ComboBox, ByRef lblFiltro2 As Label, ByRef filtro3 As ComboBox, ByRef lblFiltro3 As Label, ByRef txtSugerencia As TextBox, ByRef lblSugerencia As Label)
