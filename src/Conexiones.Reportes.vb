@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports System.IO
 
 ''' <summary>
-''' Data access of the stock reports, kardex and stock maintenance (part Reportes): the stored
+''' Data access of the stock reports, kardex and stock maintenance: the stored
 ''' procedures they call, the combos they fill, month helpers and the stock upkeep helpers.
 ''' </summary>
 Partial Module Conexiones
@@ -252,7 +252,7 @@ Partial Module Conexiones
 
 End Module
 
-''' <summary>Company -> region -> zone -> branch lists of the service dashboards (part Reportes).</summary>
+''' <summary>Company -> region -> zone -> branch lists of the service dashboards.</summary>
 Partial Module Conexiones
 
     Private Function LeeLista(ByVal Sql As String, ByVal Valores As IEnumerable(Of String)) As List(Of String)

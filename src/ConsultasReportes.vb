@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
-' Stored-procedure runners of the dashboards, purchasing and inventory-level forms (part
-' Reportes). They share consultasGenericas_transito's GetConsultaSP(Dictionary) contract, so they
+' Stored-procedure runners of the dashboards, purchasing and inventory-level forms.
+' They share consultasGenericas_transito's GetConsultaSP(Dictionary) contract, so they
 ' inherit it; each adds the Excel export its forms call, handed on to Conexiones.Exporta_a_Excel.
 
 ''' <summary>Runner of the service (fill rate, OTIF, SLA) procedures.</summary>

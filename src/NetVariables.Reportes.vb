@@ -1,4 +1,4 @@
-''' <summary>Globals of the stock reports and stock maintenance (part Reportes).</summary>
+''' <summary>Globals of the stock reports and stock maintenance.</summary>
 Partial Module NetVariables
 
     ''' <summary>Set by frmReprocesoExistencias when it rebuilt the stock.</summary>

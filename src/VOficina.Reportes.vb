@@ -1,5 +1,5 @@
 ''' <summary>
-''' Kardex SQL of the kardex forms (part Reportes). The callers run the text as it is, without
+''' Kardex SQL of the kardex forms. The callers run the text as it is, without
 ''' parameters, so each value goes in as a quoted literal.
 ''' </summary>
 Partial Module VOficina

@@ -1,4 +1,4 @@
-' dsAlmacen tables of the stock reports and kardex (part Reportes).
+' dsAlmacen tables of the stock reports and kardex.
 Partial Public Class dsAlmacen
 
     ''' <summary>Kardex rows of one article as the kardex forms write them for the report.</summary>
