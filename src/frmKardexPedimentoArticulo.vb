@@ -108,7 +108,7 @@ L0:
         ' In monthly mode @FechaIni is the first day of the chosen month, otherwise DpFechaIni. It is sent as text,
         ' "yyyy/MM/dd 00:00:00", so only movements dated strictly before that midnight count.
         If ChkMensual.Checked = True Then
-            cmd.Parameters.AddWithValue("@FechaIni", CStr(CInt(CmbEjercicio.Value)) & "/" & String.Format("{0:00}", CInt(NumMes(CmbPeriodo.Text))) & "/01 00:00:00")
+            cmd.Parameters.AddWithValue("@FechaIni", CStr(CInt(CmbEjercicio.Value)) & "/" & String.Format("{0:00}", NumMes(CmbPeriodo.Text)) & "/01 00:00:00")
         Else
             cmd.Parameters.AddWithValue("@FechaIni", Format(DpFechaIni.Value, "yyyy/MM/dd") & " 00:00:00")
         End If

@@ -99,7 +99,7 @@ Public Class frmReprocesoExistencias
             Cmd01.Parameters.AddWithValue("@Id_Empresa", Trim(Cbo_id_Empresa.Text))
             ' The movements are filtered by Id_Sucursal, so the row's company and Tienda are
             ' mapped to that id for each article.
-            Cmd01.Parameters.AddWithValue("@Id_Sucursal", CStr(pubTraerIdSucursal(CStr(Reg.Item("Id_Empresa")), CStr(Reg.Item("Tienda")))))
+            Cmd01.Parameters.AddWithValue("@Id_Sucursal", pubTraerIdSucursal(CStr(Reg.Item("Id_Empresa")), CStr(Reg.Item("Tienda"))))
             ' The cut-off is midnight after the month's last day, so all of that day counts.
             Cmd01.Parameters.AddWithValue("@Fecha", Format(CDate(FFin).AddDays(1), "yyyy/MM/dd"))
             Cmd01.Parameters.AddWithValue("@Articulo", Trim(CStr(Reg.Item("Articulo"))))
