@@ -193,8 +193,7 @@ Public Class FrmArticulosSinMovto
 
         Barra.Value = 0
         Dim Parametros As New List(Of SqlParameter)
-        Dim sql As String = EstableceSql(Parametros)
-        Dim Cmd As New SqlCommand(sql, Glb_cnnServer)
+        Dim Cmd As New SqlCommand(EstableceSql(Parametros), Glb_cnnServer)
         Cmd.Parameters.AddRange(Parametros.ToArray())
         Dim Dr As SqlDataReader = Cmd.ExecuteReader
         Dim Costo As Decimal

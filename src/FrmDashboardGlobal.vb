@@ -22,8 +22,7 @@ Public Class FrmDashboardGlobal
                 {"@Tipo", opc},
                 {"@Todo", todo}
             }
-        Dim consult = _consultasFillRate.GetConsultaSP(parametros)
-        Return consult
+        Return _consultasFillRate.GetConsultaSP(parametros)
     End Function
 
     ''' <summary>

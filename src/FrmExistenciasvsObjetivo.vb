@@ -150,8 +150,7 @@ Public Class FrmExistenciasvsObjetivo
         If e.RowIndex < 0 Then Exit Sub
         If nivel = 0 Then
             ' Column 0 of the branch result must hold the branch value expected by @Sucursal.
-            Dim valor As String = Me.dgv_Sucursales.Rows(e.RowIndex).Cells(0).Value.ToString()
-            nivelASKU(valor)
+            nivelASKU(Me.dgv_Sucursales.Rows(e.RowIndex).Cells(0).Value.ToString())
             ' Further double-clicks are ignored until the branch view is reloaded.
             nivel = 1
         End If

@@ -126,8 +126,7 @@ Public Class FrmSLAReporte
         Carga(True)
         ' The first column of the summary row must hold the branch value that the detail query
         ' expects.
-        Dim nSucursal As String = dgv_Cabecera.Rows(e.RowIndex).Cells(0).Value.ToString()
-        ObtieneDetalle(nSucursal)
+        ObtieneDetalle(dgv_Cabecera.Rows(e.RowIndex).Cells(0).Value.ToString())
         Carga(False)
     End Sub
 

@@ -14,8 +14,7 @@ Public Class frmInvArtPedResagados
     Private iOpcCbos As Integer = 0
     Private iSelectTab As Integer
     Private Sub FormateaGrid()
-        Dim Fuente As Font = New Font("Arial", 8.25, FontStyle.Regular)
-        Grid.DefaultCellStyle.Font = Fuente
+        Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub
 
     Private Sub frmInvArtPedResagados_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
