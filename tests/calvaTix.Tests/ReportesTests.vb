@@ -1,5 +1,5 @@
 ''' <summary>
-''' Stock reports, kardex, stock maintenance, dashboards and purchasing (part Reportes), driven
+''' Stock reports, kardex, stock maintenance, dashboards and purchasing, driven
 ''' through the forms as the main menu opens them, on the seed of db/40_reportes.sql.
 ''' </summary>
 Public Class ReportesTests
