@@ -219,31 +219,31 @@ Public Class FrmDashboardGlobal
                 ' Example: 40 rows with 30 on time, 34 complete and 27 both give 75.00%, 85.00%
                 ' and 67.50%, with 27 achieved and 13 failed. The on-time figure goes to lbl_NeSe
                 ' and the on-time-and-complete figure goes to lbl_otif.
-                Dim otif As Double = (ATiempo / consult.Rows.Count) * 100
+                Dim PorcATiempo As Double = (ATiempo / consult.Rows.Count) * 100
                 Dim Completo As Double = (AComplet / consult.Rows.Count) * 100
                 Dim atiempoCompleto As Double = (ATiempoCompl / consult.Rows.Count) * 100
-                lbl_NeSe.Text = otif.ToString("N2") & "%"
+                lbl_NeSe.Text = PorcATiempo.ToString("N2") & "%"
                 lbl_FillRate.Text = Completo.ToString("N2") & "%"
                 lbl_otif.Text = atiempoCompleto.ToString("N2") & "%"
                 lbl_logrados.Text = ATiempoCompl
                 lbl_Fallidos.Text = consult.Rows.Count - ATiempoCompl
 
                 ' Colores para NeSe
-                Dim vOtif As Double = otif
+                Dim vATiempo As Double = PorcATiempo
                 ' Both ends of each band are inclusive and the first match wins, so exactly 50
                 ' gets the darkest colour and exactly 90 gets the lighter green. A value outside 0
                 ' to 100 matches no branch and keeps the previous colour.
-                If vOtif >= 0 AndAlso vOtif <= 50 Then
+                If vATiempo >= 0 AndAlso vATiempo <= 50 Then
                     itm_NeSe.ForeColor = ColorTranslator.FromHtml("#340000")
-                ElseIf vOtif >= 50 AndAlso vOtif <= 65 Then
+                ElseIf vATiempo >= 50 AndAlso vATiempo <= 65 Then
                     itm_NeSe.ForeColor = ColorTranslator.FromHtml("#680000")
-                ElseIf vOtif >= 65 AndAlso vOtif <= 75 Then
+                ElseIf vATiempo >= 65 AndAlso vATiempo <= 75 Then
                     itm_NeSe.ForeColor = ColorTranslator.FromHtml("#c00000")
-                ElseIf vOtif >= 75 AndAlso vOtif <= 85 Then
+                ElseIf vATiempo >= 75 AndAlso vATiempo <= 85 Then
                     itm_NeSe.ForeColor = ColorTranslator.FromHtml("#ffc000")
-                ElseIf vOtif >= 85 AndAlso vOtif <= 90 Then
+                ElseIf vATiempo >= 85 AndAlso vATiempo <= 90 Then
                     itm_NeSe.ForeColor = ColorTranslator.FromHtml("#92d050")
-                ElseIf vOtif >= 90 AndAlso vOtif <= 100 Then
+                ElseIf vATiempo >= 90 AndAlso vATiempo <= 100 Then
                     itm_NeSe.ForeColor = ColorTranslator.FromHtml("#00af50")
                 Else
                 End If
@@ -469,7 +469,7 @@ Public Class FrmDashboardGlobal
             dataTableForMonth.ImportRow(row)
         Next
         Dim datosOrdenados As String() = dictionary.Keys.OrderBy(Function(key) key).ToArray()
-        Dim otifs As New List(Of Decimal)
+        Dim PorcsATiempo As New List(Of Decimal)
         Dim fillRates As New List(Of Decimal)
         Dim OTIF_FillRate As New List(Of Decimal)
         For Each mesAnio As String In datosOrdenados
@@ -479,10 +479,10 @@ Public Class FrmDashboardGlobal
                 Dim AComplet As Integer = tablaMes.AsEnumerable().Count(Function(row) row.Field(Of String)("Completo") = "SI")
                 Dim ATiempoCompl As Integer = tablaMes.AsEnumerable().Count(Function(row) row.Field(Of String)("A Tiempo") = "SI" AndAlso row.Field(Of String)("Completo") = "SI")
 
-                Dim otif As Double = (ATiempo / tablaMes.Rows.Count) * 100
+                Dim PorcATiempo As Double = (ATiempo / tablaMes.Rows.Count) * 100
                 Dim Completo As Double = (AComplet / tablaMes.Rows.Count) * 100
                 Dim atiempoCompleto As Double = (ATiempoCompl / tablaMes.Rows.Count) * 100
-                otifs.Add(otif)
+                PorcsATiempo.Add(PorcATiempo)
                 fillRates.Add(Completo)
                 OTIF_FillRate.Add(atiempoCompleto)
             End If
@@ -501,7 +501,7 @@ Public Class FrmDashboardGlobal
         ' three lists got one entry per month in the same order, so index i lines up across them.
         For i As Integer = 0 To datosOrdenados.Length - 1
             'Agregando
-            NeSe.Points.AddXY(i + 1, CDbl(otifs(i)))
+            NeSe.Points.AddXY(i + 1, CDbl(PorcsATiempo(i)))
             FillRate.Points.AddXY(i + 1, CDbl(fillRates(i)))
             SerieOTIF.Points.AddXY(i + 1, CDbl(OTIF_FillRate(i)))
 
