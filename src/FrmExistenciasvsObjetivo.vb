@@ -5,7 +5,7 @@ Public Class FrmExistenciasvsObjetivo
     ''' only drills down from 0.
     ''' </summary>
     Dim nivel As Integer = 0
-    Private _consultasGestionCompras As New GeneralNivelesInventario()
+    Private _consultasNivelesInventario As New GeneralNivelesInventario()
 
     Private Sub FrmExistenciasvsObjetivo_Load(sender As Object, e As EventArgs) Handles Me.Load
 
@@ -57,7 +57,7 @@ Public Class FrmExistenciasvsObjetivo
             ' "NA" requests the per-branch rows. Those rows are read by their "Sucursal" column.
             Consulta.Add("@Sucursal", "NA")
 
-            dt = _consultasGestionCompras.GetConsultaSP(Consulta)
+            dt = _consultasNivelesInventario.GetConsultaSP(Consulta)
 
             If dt.Rows.Count > 0 Then
                 Me.dgv_Sucursales.DataSource = dt
@@ -181,7 +181,7 @@ Public Class FrmExistenciasvsObjetivo
             Consulta.Add("@TipoC", IIf(chk_C.Checked, "C", "-"))
             Consulta.Add("@Sucursal", Sucursal)
 
-            dt = _consultasGestionCompras.GetConsultaSP(Consulta)
+            dt = _consultasNivelesInventario.GetConsultaSP(Consulta)
 
             If dt.Rows.Count > 0 Then
                 Me.dgv_Sucursales.DataSource = dt
@@ -260,13 +260,13 @@ Public Class FrmExistenciasvsObjetivo
             ' "T" requests the full report for export.
             Consulta.Add("@Sucursal", "T")
 
-            dt = _consultasGestionCompras.GetConsultaSP(Consulta)
+            dt = _consultasNivelesInventario.GetConsultaSP(Consulta)
 
             ' An empty result shows a message instead of exporting an empty sheet.
             If dt.Rows.Count > 0 Then
                 Me.dgv_Exportar.DataSource = dt
 
-                _consultasGestionCompras.ExportarGridAExcelConFormaTabla(Me.dgv_Exportar)
+                _consultasNivelesInventario.ExportarGridAExcelConFormaTabla(Me.dgv_Exportar)
             Else
                 ' Sin datos
                 MsgBox("No se encontraron datos para la semana seleccionada.")

@@ -4,7 +4,7 @@ Imports System.IO
 Imports System.Data.SqlClient
 Public Class frmImportaProyeccionVta
     Dim _modalInicio As New frm_modalCargando
-    Dim _consultasGestionCompras As New GeneralNivelesInventario
+    Dim _consultasNivelesInventario As New GeneralNivelesInventario
     Dim puedeCargar As Boolean = False
     Dim DTCarga As New DataTable
     Private Sub frmImportaProyeccionVta_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -150,7 +150,7 @@ Public Class frmImportaProyeccionVta
                         {"@msg", ""}
                     }
 
-            Dim dtResult As DataTable = _consultasGestionCompras.GetConsultaSP(ParamSQLEncabezado)
+            Dim dtResult As DataTable = _consultasNivelesInventario.GetConsultaSP(ParamSQLEncabezado)
             If dtResult.Rows.Count > 0 Then
                 Dim okAutoriza = dtResult.Rows(0)(0)
                 Dim esNumero As Integer
@@ -194,7 +194,7 @@ Public Class frmImportaProyeccionVta
                         {"@msg", ""}
                     }
 
-            Dim dtResult As DataTable = _consultasGestionCompras.GetConsultaSP(ParamSQLEncabezado)
+            Dim dtResult As DataTable = _consultasNivelesInventario.GetConsultaSP(ParamSQLEncabezado)
             If dtResult.Rows.Count > 0 Then
                 ' Only the exact text "CORRECTO" counts as a successful load.
                 If dtResult.Rows(0)(0).ToString = "CORRECTO" Then
