@@ -90,8 +90,8 @@ Public Class FrmDashboardxSucursal
 
     Private Sub BtnBuscaClienteConsulta_Click(sender As Object, e As EventArgs) Handles BtnBuscaClienteConsulta.Click
 
-        Using vista_previa As New frmSelCliente
-            vista_previa.ShowDialog()
+        Using Clientes As New frmSelCliente
+            Clientes.ShowDialog()
         End Using
         'obtine el codigo y nombre cliente
         txtCiiId.Text = Glb_IdCliente
@@ -143,18 +143,18 @@ Public Class FrmDashboardxSucursal
     End Sub
 
     Private Sub BusquedaPrincipal()
-        Dim dtCliente As New DataTable
-        dtCliente.Columns.Add("Campo1")
-        dtCliente.Columns.Add("Campo2")
-        dtCliente.Columns.Add("Campo3")
-        dtCliente.Columns.Add("Campo4")
-        dtCliente.Columns.Add("Campo5")
+        Dim dtSucursales As New DataTable
+        dtSucursales.Columns.Add("Campo1")
+        dtSucursales.Columns.Add("Campo2")
+        dtSucursales.Columns.Add("Campo3")
+        dtSucursales.Columns.Add("Campo4")
+        dtSucursales.Columns.Add("Campo5")
 
         ' Each selected branch goes into Campo1 and the other four columns stay empty. No
         ' selection sends a table with no rows.
         For i As Integer = 0 To lb2.SelectedItems.Count - 1
             Dim nombreSuc As String = lb2.SelectedItems(i)
-            dtCliente.Rows.Add(nombreSuc, "", "", "", "")
+            dtSucursales.Rows.Add(nombreSuc, "", "", "", "")
         Next
 
         ' 0 is range, 1 is weekly, and anything else is monthly.
@@ -181,7 +181,7 @@ Public Class FrmDashboardxSucursal
             ' Requires a selected company in lb1. Here a missing one is caught and shown as an
             ' error; the detail buttons check for it before opening.
             _paramatros.Add("@idEmpresa", lb1.SelectedValue.ToString)
-            _paramatros.Add("@Sucursales", dtCliente)
+            _paramatros.Add("@Sucursales", dtSucursales)
             ' opc 3 fills the grid. The detail buttons send the same parameters with opc 2 (order)
             ' and 1 (partition).
             _paramatros.Add("@opc", 3)
@@ -198,12 +198,12 @@ Public Class FrmDashboardxSucursal
                 dgv_Cabecera.DataSource = Nothing
                 dgv_Cabecera.Rows.Clear()
                 dgv_Cabecera.DataSource = _dt
-                Dim c0 As Integer = 3
+                Dim ColsPorcentaje As Integer = 3
                 ' Formats only the last three columns as percentages. With 10 columns that is 7, 8
                 ' and 9. The quoted '%' is literal, so 12.5 shows as 12.50% and is not multiplied
                 ' by 100. Fewer than three columns gives a negative index, which the Catch
                 ' handles.
-                For c As Integer = dgv_Cabecera.Columns.Count - c0 To dgv_Cabecera.Columns.Count - 1
+                For c As Integer = dgv_Cabecera.Columns.Count - ColsPorcentaje To dgv_Cabecera.Columns.Count - 1
                     With dgv_Cabecera.Columns(c)
                         .DefaultCellStyle.Format = "0.00'%'"
                         .DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -254,16 +254,16 @@ Public Class FrmDashboardxSucursal
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
-        Dim dtCliente As New DataTable
-        dtCliente.Columns.Add("Campo1")
-        dtCliente.Columns.Add("Campo2")
-        dtCliente.Columns.Add("Campo3")
-        dtCliente.Columns.Add("Campo4")
-        dtCliente.Columns.Add("Campo5")
+        Dim dtSucursales As New DataTable
+        dtSucursales.Columns.Add("Campo1")
+        dtSucursales.Columns.Add("Campo2")
+        dtSucursales.Columns.Add("Campo3")
+        dtSucursales.Columns.Add("Campo4")
+        dtSucursales.Columns.Add("Campo5")
 
         For i As Integer = 0 To lb2.SelectedItems.Count - 1
             Dim nombreSuc As String = lb2.SelectedItems(i)
-            dtCliente.Rows.Add(nombreSuc, "", "", "", "")
+            dtSucursales.Rows.Add(nombreSuc, "", "", "", "")
         Next
 
         Dim Period As Integer
@@ -280,7 +280,7 @@ Public Class FrmDashboardxSucursal
         _paramatros.Add("@FechaInicio", DtInicicio.Value)
         _paramatros.Add("@FechaFIn", DTFin.Value)
         _paramatros.Add("@Periodo", Period)
-        _paramatros.Add("@Sucursales", dtCliente)
+        _paramatros.Add("@Sucursales", dtSucursales)
         _paramatros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
         _paramatros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
         If lb1.SelectedValue Is Nothing Then
@@ -303,16 +303,16 @@ Public Class FrmDashboardxSucursal
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
-        Dim dtCliente As New DataTable
-        dtCliente.Columns.Add("Campo1")
-        dtCliente.Columns.Add("Campo2")
-        dtCliente.Columns.Add("Campo3")
-        dtCliente.Columns.Add("Campo4")
-        dtCliente.Columns.Add("Campo5")
+        Dim dtSucursales As New DataTable
+        dtSucursales.Columns.Add("Campo1")
+        dtSucursales.Columns.Add("Campo2")
+        dtSucursales.Columns.Add("Campo3")
+        dtSucursales.Columns.Add("Campo4")
+        dtSucursales.Columns.Add("Campo5")
 
         For i As Integer = 0 To lb2.SelectedItems.Count - 1
             Dim nombreSuc As String = lb2.SelectedItems(i)
-            dtCliente.Rows.Add(nombreSuc, "", "", "", "")
+            dtSucursales.Rows.Add(nombreSuc, "", "", "", "")
         Next
 
         Dim Period As Integer
@@ -329,7 +329,7 @@ Public Class FrmDashboardxSucursal
         _paramatros.Add("@FechaInicio", DtInicicio.Value)
         _paramatros.Add("@FechaFIn", DTFin.Value)
         _paramatros.Add("@Periodo", Period)
-        _paramatros.Add("@Sucursales", dtCliente)
+        _paramatros.Add("@Sucursales", dtSucursales)
         _paramatros.Add("@idCliente", IIf(String.IsNullOrWhiteSpace(txtCiiId.Text), "0", txtCiiId.Text))
         _paramatros.Add("@Articulo", IIf(String.IsNullOrWhiteSpace(TxtCodigoArticulo.Text), "0", TxtCodigoArticulo.Text))
         If lb1.SelectedValue Is Nothing Then
