@@ -154,7 +154,7 @@ Public Class FrmBitacoraPipas
     ''' EvaluarAcciones only runs for an "INCLUYENTE" profile (trimmed, case-insensitive). Other
     ''' profiles keep the button states set in the designer.
     ''' </summary>
-    Private Sub FrmMaquinaria_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmBitacoraPipas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Si Tiene acceso incluyente, Acitiva Opciones Para el Menu de Operaciones
         If UCase(Trim(Glb_TipoPerfil)) = "INCLUYENTE" Then
@@ -172,7 +172,7 @@ Public Class FrmBitacoraPipas
     ''' SSTab 574 - 80 - 40 = 454 and Grid 454 - 97 - 40 = 317. Errors are ignored, so a size that
     ''' can't be applied leaves the old layout.
     ''' </summary>
-    Private Sub FrmMaquinaria_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
+    Private Sub FrmBitacoraPipas_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.SizeChanged
         On Error Resume Next
 
         SSTab.Height = Me.Height - FrameOpciones.Height - 40
@@ -183,7 +183,7 @@ Public Class FrmBitacoraPipas
     ''' <summary>
     ''' The row is found by TxtId_Bitacora.Text and Glb_Id_Empresa, not by the argument.
     ''' </summary>
-    Private Function Modificar(ByVal IdMaquinaria As Integer) As Boolean
+    Private Function Modificar(ByVal IdBitacora As Integer) As Boolean
         On Error GoTo L0
         Dim sSql As String
         Dim iReg As Integer
@@ -947,7 +947,7 @@ L0:
     ''' <summary>
     ''' Filter article must be numeric. Any other text is cleared on leaving the box.
     ''' </summary>
-    Private Sub TxtIdMaquinariaFiltro_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtArticuloC.LostFocus
+    Private Sub TxtArticuloC_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtArticuloC.LostFocus
         If Not IsNumeric(TxtArticuloC.Text) Then
             TxtArticuloC.Text = ""
             Exit Sub

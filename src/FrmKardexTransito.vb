@@ -14,7 +14,7 @@ L0:     MsgBox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Erro
         Exit Sub
     End Sub
 
-    Private Sub frmKardex_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmKardexTransito_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         BtnCancelar = False
         FormateaGrid()
         pubRellenarCboEmpresas(Me.Cbo_Id_Empresa, True)
@@ -29,7 +29,7 @@ L0:     MsgBox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Erro
         End If
         pubRellenarCboSucursales(Cbo_Id_Sucursal, True)
     End Sub
-    Private Sub frmKardex_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub FrmKardexTransito_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' The tab area fills the form height less the bottom panel and 40. For example, a 639-high
         ' form with the 155 panel gives 444.

@@ -42,7 +42,7 @@ Public Class frmExistenciasSinInv
 
     End Sub
 
-    Private Sub frmConsultaDeExistencias_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmExistenciasSinInv_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' Example: a form 500 high with the 160-high frame gives a tab 290 high. Errors are
         ' ignored so a resize never interrupts the user.

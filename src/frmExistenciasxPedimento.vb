@@ -55,7 +55,7 @@ Public Class frmExistenciasxPedimento
     ''' Me.Height includes the title bar and borders; the 50 leaves room for them below the grid
     ''' tab. Any error while resizing is ignored.
     ''' </summary>
-    Private Sub frmConsultaDeExistencias_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmExistenciasxPedimento_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         SSTab.Height = Me.Height - FrameConsultas.Height - 50
     End Sub

@@ -26,7 +26,7 @@ Public Class frmImportaProyeccionVta
     ''' Handles the Importar button. It reads the chosen workbook, shows its rows and runs the six
     ''' checks.
     ''' </summary>
-    Private Sub CmdRevisar_Click(sender As Object, e As EventArgs) Handles cmdImportar.Click
+    Private Sub cmdImportar_Click(sender As Object, e As EventArgs) Handles cmdImportar.Click
 
         ' Hidden again after the Try/Catch, so the spinner clears on both success and error.
         PictureBoxLoading.Visible = True
@@ -177,7 +177,7 @@ Public Class frmImportaProyeccionVta
 
     End Sub
 
-    Private Sub CmdRevisar_Click_1(sender As Object, e As EventArgs) Handles CmdRevisar.Click
+    Private Sub CmdRevisar_Click(sender As Object, e As EventArgs) Handles CmdRevisar.Click
         ' Set only by a completed import with no rejected check.
         If puedeCargar = False Then
             MsgBox("Corrija los problemas antes de hacer la carga.")

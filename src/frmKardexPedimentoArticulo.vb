@@ -683,7 +683,7 @@ L0:
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub GridKardex_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellDoubleClick
+    Private Sub GridKardex_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellDoubleClick
 
         Dim FilaSel As Integer = e.RowIndex
         ' A negative row index is the column header.

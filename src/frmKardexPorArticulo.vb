@@ -849,7 +849,7 @@ L0:
     ''' them.
     ''' </summary>
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub GridKardex_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellDoubleClick
+    Private Sub GridKardex_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridKardex.CellDoubleClick
         Dim Mov As String
         Dim rc As Integer = e.RowIndex
         Dim sucursal As String

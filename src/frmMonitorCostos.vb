@@ -27,7 +27,7 @@ L0:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Error ( FormateaGrid )")
     End Sub
 
-    Private Sub frmKardex_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMonitorCostos_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BtnCancelar = False
 
         FormateaGrid()
@@ -47,7 +47,7 @@ L0:
 
     End Sub
 
-    Private Sub frmKardex_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub frmMonitorCostos_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         On Error Resume Next
         ' The tab control is docked at the top and the frame at the bottom. The tab control is
         ' sized to fill the height left over, less 40 for the window border.
