@@ -16,15 +16,13 @@ Public Class FrmArticulosAgrupados
             dgv_Info.Rows.Clear()
             dgv_Info.Columns.Clear()
 
-            Dim dicVariables As Dictionary(Of String, Object)
             Dim data_datos As DataTable
             Dim dicc1 As New Dictionary(Of String, Object)
             dicc1.Add("nameProcedure", "alm.ArticulosDetalleTransito")
             dicc1.Add("@bSKU", SKU)
             dicc1.Add("@iError", 0)
             dicc1.Add("@msg", "")
-            dicVariables = dicc1
-            data_datos = _consultasGestionCompras.GetConsultaSP(dicVariables)
+            data_datos = _consultasGestionCompras.GetConsultaSP(dicc1)
 
             ' An empty result leaves the grid with no rows or columns.
             If data_datos.Rows.Count > 0 Then

@@ -23,7 +23,6 @@ Public Class FrmDiasTransitoMod2
     Private Sub CmdAceptar_Click(sender As Object, e As EventArgs) Handles CmdAceptar.Click
         ' The form closes even when the save fails, after showing the error.
         Try
-            Dim dicVariables As Dictionary(Of String, Object)
             Dim data_datos As DataTable
             Dim dicc1 As New Dictionary(Of String, Object)
             dicc1.Add("nameProcedure", "alm.AsignacionTiemposSKU")
@@ -33,8 +32,7 @@ Public Class FrmDiasTransitoMod2
             dicc1.Add("@Dias", Convert.ToInt32(NumericUpDown1.Value))
             dicc1.Add("@iError", 0)
             dicc1.Add("@msg", "")
-            dicVariables = dicc1
-            data_datos = _consultasGestionCompras.GetConsultaSP(dicVariables)
+            data_datos = _consultasGestionCompras.GetConsultaSP(dicc1)
             Me.Close()
 
         Catch ex As Exception
