@@ -217,7 +217,7 @@ OcurrioError:
         End If
         ' The order, type, company and grid position all come from the row holding the current
         ' cell, so a cell must be selected.
-        AccionPedidos = 3
+        AccionPedidos = TipoAccionPedidos.Consultar
         sPedido = Trim(GridPedidos.Rows(GridPedidos.CurrentCell.RowIndex).Cells("ColPedido").Value.ToString)
         TipoPedido = Trim(GridPedidos.Rows(GridPedidos.CurrentCell.RowIndex).Cells("ColTipo").Value.ToString)
         sEmpresa = Trim(GridPedidos.Rows(GridPedidos.CurrentCell.RowIndex).Cells("Empresa").Value.ToString)
@@ -283,7 +283,7 @@ OcurrioError:
         End If
         ' The selection is read again here instead of reusing what a consult loaded, because this
         ' path can also be reached from ChecaPedido.
-        AccionPedidos = 6
+        AccionPedidos = TipoAccionPedidos.Actualizar
         sPedido = Trim(GridPedidos.Rows(GridPedidos.CurrentCell.RowIndex).Cells("ColPedido").Value.ToString)
         TipoPedido = Trim(GridPedidos.Rows(GridPedidos.CurrentCell.RowIndex).Cells("ColTipo").Value.ToString)
         sEmpresa = Trim(GridPedidos.Rows(GridPedidos.CurrentCell.RowIndex).Cells("Empresa").Value.ToString)

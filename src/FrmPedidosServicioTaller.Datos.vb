@@ -86,7 +86,7 @@ Partial Public Class FrmPedidosServicioTaller
             cmd.Parameters.AddWithValue("@Usuario", Trim(Glb_Usuario))
             cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
             cmd.Parameters.AddWithValue("@Articulo", If(row.Cells("ColArticulo").Value, ""))
-            iCantidad = CInt(cmd.ExecuteNonQuery())
+            iCantidad = cmd.ExecuteNonQuery()
             cmd = Nothing
 
             ' Zero rows means no detail line matches this Pedido and Articulo; the transaction is
@@ -121,7 +121,7 @@ Partial Public Class FrmPedidosServicioTaller
         cmd = New SqlCommand(sSql, Glb_cnnServer())
         cmd.Transaction = Trans
         cmd.Parameters.AddWithValue("@Pedido", Trim(Pedido))
-        iCantidad = CInt(cmd.ExecuteNonQuery())
+        iCantidad = cmd.ExecuteNonQuery()
         cmd = Nothing
         ' Zero rows means no PedidosTaller header exists for this Pedido.
         If iCantidad <= 0 Then
@@ -153,9 +153,9 @@ inf:
         Dim rs As SqlDataReader
         Dim iRegistros As Integer
         Dim sSql As String
-        Dim TotalArti As Decimal
-        Dim TotalCant As Decimal
-        Dim TotalCost As Decimal
+        Dim SumaCantidad As Decimal
+        Dim SumaCosto As Decimal
+        Dim SumaPrecioVenta As Decimal
         Dim EstatusPedido As String
         Dim EstatusConfirmo As String
         Dim EstatusFiltro As String
@@ -282,12 +282,11 @@ inf:
                  Format(rs.Item("fum"), "dd/MM/yyyy HH:mm:ss"),
                  Trim(rs.Item("Id_Usuario")))
 
-                ' TotalArti holds the sum of Cantidad, TotalCant of TotalCosto and TotalCost of
-                ' TotalPrecioVenta. They land at positions 11 to 13 of the totals row, under the
-                ' same values of the order rows.
-                TotalArti = TotalArti + CDec(rs.Item("Cantidad"))
-                TotalCant = TotalCant + CDec(rs.Item("TotalCosto"))
-                TotalCost = TotalCost + CDec(rs.Item("TotalPrecioVenta"))
+                ' The sums of Cantidad, TotalCosto and TotalPrecioVenta land at positions 11 to 13
+                ' of the totals row, under the same values of the order rows.
+                SumaCantidad = SumaCantidad + CDec(rs.Item("Cantidad"))
+                SumaCosto = SumaCosto + CDec(rs.Item("TotalCosto"))
+                SumaPrecioVenta = SumaPrecioVenta + CDec(rs.Item("TotalPrecioVenta"))
 
                 ' Art_Totales is this order's Articulos, compared with counts taken over the whole
                 ' movement. With 5 articles, 5 billed gives green, 2 billed and 3 pending gives
@@ -353,9 +352,9 @@ inf:
         ' The totals row is always appended, even when nothing was found, so the last row of
         ' GridPedidos is never an order. iRegistros doesn't count it.
         GridPedidos.Rows.Add("", "", "", "", "", "", "", "", "", "", "",
-               FormatNumber(TotalArti, 2),
-                FormatNumber(TotalCant, 2),
-                  FormatNumber(TotalCost, 2), "", "", "", "")
+               FormatNumber(SumaCantidad, 2),
+                FormatNumber(SumaCosto, 2),
+                  FormatNumber(SumaPrecioVenta, 2), "", "", "", "")
         GridPedidos.Rows(GridPedidos.Rows.Count - 1).DefaultCellStyle.BackColor = Color.LightCyan
 
         Me.Text = My.Application.Info.ProductName & " (" & iRegistros & ") Pedido De Taller de Servicio Encontrados "

@@ -206,7 +206,7 @@ L0:
     ''' Reports are generated only from the orders tab. Tab names are compared trimmed and
     ''' upper-case, so renaming a page stops this routing.
     ''' </summary>
-    Private Sub BtnReporteResumido_Click_1(sender As Object, e As EventArgs) Handles CmdReporte.Click
+    Private Sub CmdReporte_Click(sender As Object, e As EventArgs) Handles CmdReporte.Click
         Dim TabN As String = SSTab.SelectedTab.Name.Trim.ToUpper
         Select Case TabN
             Case "TABPEDIDOS"
