@@ -95,7 +95,7 @@ Error1:
     End Sub
 #End Region
 
-    Private Sub frmAgregarComentarioRPDet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmComentariosActividadCRM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FormateaGrid()
         ' TxtIdActividad must be filled by the caller before the form loads, because both queries
         ' read it.

@@ -372,14 +372,14 @@ Falla_local:
         Sql &= " Set Enterado = 0 "
         Sql &= " Where Id_Actividad= " & iId_Actividad
         '
-        Dim Sm_aD As SqlClient.SqlCommand
-        Sm_aD = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
-        Sm_aD.ExecuteNonQuery()
-        Sm_aD = Nothing
+        Dim ComandoSql As SqlClient.SqlCommand
+        ComandoSql = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
+        ComandoSql.ExecuteNonQuery()
+        ComandoSql = Nothing
         '
         Exit Sub
 Falla_Local:
-        Sm_aD = Nothing
+        ComandoSql = Nothing
         MsgBox(Err.Description, MsgBoxStyle.OkOnly, "Error (ActualizaTareaEnterado)")
     End Sub
 

@@ -7,7 +7,7 @@ Public Class frmResponderActividadCRM
     ''' The caller must set txtIdActividad before the form loads; its designer default is "0".
     ''' Status, title and description are read before the existence check runs.
     ''' </summary>
-    Private Sub frmCerrarActividad_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmResponderActividadCRM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         TxtFum.Text = Format(DateTime.Today, "dd/MM/yyyy")
         TxtUsuario.Text = Format(Glb_Usuario, "")
@@ -80,7 +80,7 @@ Public Class frmResponderActividadCRM
 
     End Sub
 
-    Private Sub OptCancelado_CheckedChanged(sender As Object, e As EventArgs) Handles OptActivo.CheckedChanged
+    Private Sub OptActivo_CheckedChanged(sender As Object, e As EventArgs) Handles OptActivo.CheckedChanged
 
     End Sub
 
