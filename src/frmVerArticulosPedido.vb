@@ -74,7 +74,7 @@ Public Class frmVerArticulosPedido
         Grid.DefaultCellStyle.Font = New Font("Arial", 8.25, FontStyle.Regular)
     End Sub
 
-    Private Function EstableceSqlBitacora(ByVal sServivioTaller As String) As String
+    Private Function EstableceSqlArticulosPedido(ByVal sServivioTaller As String) As String
 
         Dim Sql As String
 
@@ -104,7 +104,7 @@ Public Class frmVerArticulosPedido
 
     End Function
 
-    Private Sub MuestraBitacoraDet()
+    Private Sub MuestraArticulosPedidoDet()
 
         ' Any runtime error jumps to L0, which restores the cursor and shows the message. Rows
         ' added before the failure stay in the grid.
@@ -115,7 +115,7 @@ Public Class frmVerArticulosPedido
         Dim Dr As SqlClient.SqlDataReader
         Dim I As Integer
 
-        Sql = EstableceSqlBitacora(Trim(txtServicioTaller.Text))
+        Sql = EstableceSqlArticulosPedido(Trim(txtServicioTaller.Text))
 
         Me.Cursor = Cursors.WaitCursor
         ' The grid is cleared first so that a repeated call does not append to earlier rows.
@@ -213,7 +213,7 @@ L0:
 
                 TxtAsignadoA.Text = Trim(IIf(IsDBNull(Dr.Item("AsignadoA")) = True, "", Dr.Item("AsignadoA")))
 
-                ' This hidden box carries the workshop service into MuestraBitacoraDet, so it must
+                ' This hidden box carries the workshop service into MuestraArticulosPedidoDet, so it must
                 ' be filled before the grid query runs. A null service becomes an empty string.
                 txtServicioTaller.Text = Trim(IIf(IsDBNull(Dr.Item("ServicioTaller")) = True, "", Dr.Item("ServicioTaller")))
 
@@ -262,7 +262,7 @@ L0:
     End Function
 
 
-    Private Sub frmVerBitacora_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmVerArticulosPedido_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         FormateaGrid()
 
@@ -274,7 +274,7 @@ L0:
             Exit Sub
         End If
 
-        MuestraBitacoraDet()
+        MuestraArticulosPedidoDet()
 
     End Sub
 
