@@ -127,7 +127,7 @@ Public Class FrmSelArtSinInv
 
     End Sub
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         Dim row As Integer
 
         row = e.RowIndex
@@ -164,7 +164,7 @@ Public Class FrmSelArtSinInv
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter

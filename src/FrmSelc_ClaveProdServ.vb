@@ -128,7 +128,7 @@ Public Class FrmSelc_ClaveProdServ
     End Sub
 
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
 
         Dim rowIndex As Integer = e.RowIndex
 
@@ -159,7 +159,7 @@ Public Class FrmSelc_ClaveProdServ
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         ' esta función es para que dispare cuando haces Clicke Doble
         cmdAceptar_Click(sender, e)
     End Sub
@@ -170,7 +170,7 @@ Public Class FrmSelc_ClaveProdServ
     ''' </summary>
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
         ' esta función es para que cuando le des Enter en una celda me seleccione la clave del valor a pasar.
-        Grid_CellContentClick(sender, e)
+        Grid_CellClick(sender, e)
     End Sub
 
     ''' <summary>

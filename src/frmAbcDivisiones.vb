@@ -529,7 +529,7 @@ L0:
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         If Grid.Rows.Count < 1 Then
             MsgBox("Selecciona Una Celda Valida e Intenta de Nuevo La Funcion", vbOKOnly + vbInformation, "Celda Invalida")
             Exit Sub

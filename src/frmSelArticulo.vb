@@ -213,7 +213,7 @@ L0:
     ''' only close the form, so they return whatever row was last clicked.
     ''' </summary>
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         ' With no rows there is no current cell, so the globals are cleared instead.
         If Grid.Rows.Count >= 1 Then
             NetVariables.Glb_Articulo = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("ColArticulo").Value.ToString)
@@ -239,7 +239,7 @@ L0:
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 

@@ -123,7 +123,7 @@ Err_RellenaGrid:
     End Sub
 
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         If (Grid.Rows.Count() >= 1) Then
 
             ' Glb_IdCliente is set on every cell entry; Cancel clears it again.
@@ -141,7 +141,7 @@ Err_RellenaGrid:
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         Call cmdAceptar_Click(sender, e)
     End Sub
 
@@ -150,7 +150,7 @@ Err_RellenaGrid:
         If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving between cells with the keyboard updates the chosen customer too, not just
         ' clicking.
-        Call Grid_CellContentClick(sender, e)
+        Call Grid_CellClick(sender, e)
     End Sub
 
    

@@ -102,7 +102,7 @@ Public Class frmSelMaquinaria
             Me.Cursor = Cursors.WaitCursor
             While mDr.Read
                 ' The value order here must match the grid columns and the Cells(0) to Cells(4)
-                ' indices read in Grid_CellContentClick.
+                ' indices read in Grid_CellClick.
                 Me.Grid.Rows.Add(Convert.ToInt32(mDr.Item("Id_Maquinaria")), Trim(mDr.Item("Marca")), Trim(mDr.Item("Modelo")), Trim(mDr.Item("Serie")), Trim(mDr.Item("TipoMaquinaria")))
                 Cont = Cont + 1
                 ' Maximum is kept one above Cont, so setting Value to Cont never goes past
@@ -133,7 +133,7 @@ Err_RellenaGrid:
     End Sub
 
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
 
         If Grid.Rows.Count >= 1 Then
             iId_MaquinariaSel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells(0).Value.ToString)
@@ -158,7 +158,7 @@ Err_RellenaGrid:
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 
@@ -169,7 +169,7 @@ Err_RellenaGrid:
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
         ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
         If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
-        Grid_CellContentClick(sender, e)
+        Grid_CellClick(sender, e)
 
     End Sub
 

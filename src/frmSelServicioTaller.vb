@@ -122,7 +122,7 @@ Public Class frmSelServicioTaller
     End Sub
 
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         If Grid.Rows.Count >= 1 Then
 
             ' Cell indexes follow the column order set in the designer: 1 is Pedido, 2 is
@@ -148,7 +148,7 @@ Public Class frmSelServicioTaller
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 
@@ -157,7 +157,7 @@ Public Class frmSelServicioTaller
         If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving between cells also copies the row, so the shared values always follow the current
         ' row.
-        Grid_CellContentClick(sender, e)
+        Grid_CellClick(sender, e)
     End Sub
 
     Private Sub Grid_KeyDown(sender As Object, e As KeyEventArgs) Handles Grid.KeyDown

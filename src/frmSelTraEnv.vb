@@ -114,7 +114,7 @@ Public Class frmSelTraEnv
     End Sub
 
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellClick
         ' Also runs from CellEnter, so moving with the keyboard updates the selection too.
         If Grid.Rows.Count() >= 1 Then
             sTraEnv_Sel = Trim(Grid.Rows.Item(Grid.CurrentCell.RowIndex).Cells("Movimiento").Value.ToString)
@@ -140,14 +140,14 @@ Public Class frmSelTraEnv
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 
     Private Sub Grid_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.CellEnter
         ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
         If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
-        Grid_CellContentClick(sender, e)
+        Grid_CellClick(sender, e)
     End Sub
 
     Private Sub Grid_KeyDown(sender As Object, e As KeyEventArgs) Handles Grid.KeyDown

@@ -113,7 +113,7 @@ NotificaError:
     End Sub
 
     ' On any click in the cell: Mono raises CellContentClick only for button and check-box cells.
-    Private Sub Grid_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
+    Private Sub Grid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         If Grid.Rows.Count >= 1 Then
             ' Cells 1 and 2 are Clave and Nombre by designer column order; reordering the columns
             ' changes what the calling screen receives.
@@ -134,7 +134,7 @@ NotificaError:
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
-    Private Sub Grid_CellContentDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
+    Private Sub Grid_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellDoubleClick
         cmdAceptar_Click(sender, e)
     End Sub
 
@@ -142,7 +142,7 @@ NotificaError:
         ' Under Mono, Rows.Add(values) enters the new row before its values are set: that row is left alone.
         If Grid.Rows(e.RowIndex).Cells(0).Value Is Nothing Then Exit Sub
         ' Moving with the keyboard updates the selection the same way a click does.
-        Grid_CellContentClick(sender, e)
+        Grid_CellClick(sender, e)
     End Sub
 
     Private Sub Grid_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Grid.KeyDown
