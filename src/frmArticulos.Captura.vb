@@ -52,7 +52,7 @@ Partial Public Class frmArticulos
         QRY = QRY & " Division,        "
         QRY = QRY & " Depto,           "
         QRY = QRY & " Familia,           "
-        QRY = QRY & " iva,             "
+        QRY = QRY & " iva, IvaFron,    "
         QRY = QRY & " coalesce(generico1,'') as generico1,     "
         QRY = QRY & " coalesce(generico2,'') as generico2,     "
         QRY = QRY & " Marca,           "
@@ -111,6 +111,7 @@ Partial Public Class frmArticulos
                 txtCapacidadBase.Text = Rs!Capacidad_Operacion
                 txtComentarios.Text = Trim(Rs!Comentarios)
                 CmbIva.Text = Trim(UCase(Rs!Iva))
+                cmbIvaFron.Text = Trim(UCase(Rs!IvaFron))
                 CmbEstatus.Text = Trim(UCase(Rs!Estatus))
                 txtGenerico1.Text = Trim(UCase(Rs!Generico1))
                 txtGenerico2.Text = Trim(UCase(Rs!Generico2))

@@ -178,6 +178,22 @@ Public Class ArticulosTests
     End Sub
 
     <Fact>
+    Public Sub UnArticuloModificadoConservaSuIvaFrontera()
+        ' The article's frontier VAT (0) is loaded with it, so a modify that leaves it keeps it.
+        Programa.Valor("UPDATE alm.Articulos SET IvaFron = 0, c_TasaoCuotaFron = 0 WHERE Articulo = @p0", "000002")
+        Dim f = Articulos()
+        Elige(f.Grid, "000002")
+        Programa.Clic(f, "cmdModificar")
+        f.CmbUnidadCompra.Text = "PIEZA"
+        f.CmbUnidadBase.Text = "PIEZA"
+        Programa.Responde("OK")
+        Programa.Clic(f, "CmdAceptar")
+        Assert.Contains(Programa.Mensajes, Function(x) x.Contains("Se Modifico Correctamente"))
+        Assert.Equal(0D, CDec(Programa.Valor("SELECT IvaFron + c_TasaoCuotaFron FROM alm.Articulos WHERE Articulo = @p0", "000002")))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub UnArticuloConVentasNoSeDaDeBaja()
         Programa.Valor("INSERT INTO FacturasDet (Movimiento, Articulo, Cantidad) VALUES ('F-1', @p0, 1)", "000002")
         Dim f = Articulos()
