@@ -53,7 +53,7 @@ Partial Public Class frmArticulos
         Call CargaUnidadMedida(Me.CmbUnidadCompra, False)
         Call CargaUnidadMedida(Me.CmbUnidadBase, False)
 
-        ' These are default tax values for new entries; Reset sets CmbIva back to 16.
+        ' These are default tax values for new entries; Reset sets them back to 16 and 8.
         Me.CmbIva.Value = 16 'Valor Predeterminado.
         Me.cmbIvaFron.Value = 8 ' Valor Predeterminado
 
@@ -173,6 +173,7 @@ Partial Public Class frmArticulos
         Me.txtComentarios.Text = ""
         Me.TxtCodigo.Text = ""
         Me.CmbIva.Value = "16"
+        Me.cmbIvaFron.Value = "8"
         Me.pictureBox1.Refresh()
         Me.txtGenerico1.Text = ""
         Me.txtGenerico2.Text = ""
