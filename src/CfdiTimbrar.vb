@@ -1467,7 +1467,7 @@ Err_Recordar:
                 Else
                     ' The message shows the stamp XML that was returned, or an empty box when
                     ' stamping failed.
-                    MsgBox(TimbrarXmlv40(False, ArchivoXML + "\" + sMovmiento.Trim + ".XML"))
+                    MsgBox(TimbrarXmlv40(bPruebas, ArchivoXML + "\" + sMovmiento.Trim + ".XML"))
 
                     ' GuardarInfoCFDI runs even if stamping failed. It then finds no UUID in the
                     ' file and returns False, which brings up this message.
@@ -2302,7 +2302,7 @@ Err_Recordar:
 
                     ' The returned stamp, or an empty box on failure, is shown. The save that
                     ' follows needs a TimbreFiscalDigital in the file to write anything.
-                    MsgBox(TimbrarXmlv40(False, ArchivoXML + "\" + sMovmiento.Trim + ".XML"))
+                    MsgBox(TimbrarXmlv40(bPruebas, ArchivoXML + "\" + sMovmiento.Trim + ".XML"))
                     '   FINALMENTE GUARDA EN BD '
                     If GuardarInfoCFDI(ArchivoXML + "\" + sMovmiento.Trim + ".XML", sMovmiento.Trim, 1, "", "", "", 0) = False Then MsgBox("No se pudo Enviar informacion del timbrado a la BD,Revicelo con su administrador del sistema", MsgBoxStyle.Exclamation, "GuardarInfoCFDI ")
                     Return True
