@@ -262,7 +262,8 @@ Namespace CreacionCartaPorte
             _mercancia.RequiereNodoMaterialPeligroso = reg("RequiereNodoMaterialPeligroso")
             _mercancia.MaterialPeligroso = reg("MaterialPeligroso")
             _mercancia.CveMaterialPeligroso = reg("CveMaterialPeligroso").ToString()
-            _mercancia.DescMaterialPeligroso = reg("MaterialPeligroso").ToString
+            Dim catalogos As New CatalogosController()
+            _mercancia.DescMaterialPeligroso = catalogos.ObtenDescripcionCatalogo(_mercancia.CveMaterialPeligroso, catalogos.CATALOGO_SAT_DESCRIPCION_MATERIAL_PELIGROSO)
             _mercancia.CveEmbalaje = reg("Embalaje").ToString()
             _mercancia.DescEmbalaje = reg("DescripcionEmbalaje").ToString()
             _mercancia.Peso = Decimal.Parse(reg("PesoEnKg"))

@@ -285,4 +285,19 @@ Public Class CartaPorteTests
         m.Close()
     End Sub
 
+    ''' <summary>A hazardous goods line, loaded again, carries its material's description from the SAT catalogue.</summary>
+    <Fact>
+    Public Sub UnaMercanciaPeligrosaCargadaTraeLaDescripcionDeSuMaterial()
+        CfdiTests.PreparaCfdi()
+        Dim llave = CStr(Programa.Valor("SELECT parcadllavecartaporte FROM ccp.UbicacionGuarda(parcadusuario => 'ADMIN', parcadempresaentorno => 'EAGLE', parbitesorigen => true)"))
+        Dim controlador As New CreacionCartaPorte.CartaPorteController(CStr(Programa.Valor("SELECT LlaveGeneradaTraslado FROM ccp.trasladoCartaPorteTab WHERE LlaveGeneradaCartaPorte = @p0", llave)), llave)
+        Dim m = controlador.MercanciaNueva()
+        m.ClaveProdServ = "24101500" : m.DescripcionArticulo = "Amoniaco" : m.Cantidad = 1 : m.ClaveUnidad = "H87" : m.Peso = 10 : m.Valor = 100
+        m.MaterialPeligroso = True : m.CveMaterialPeligroso = "1005" : m.CveEmbalaje = "4G"
+        Dim msg As String = ""
+        Assert.True(controlador.MercanciaGuarda(m, msg), msg)
+        Dim id = CLng(Programa.Valor("SELECT IdInterno FROM ccp.Mercancias WHERE LlaveGeneradaCartaPorte = @p0", llave))
+        Assert.Equal("Amoniaco anhidro", controlador.MercanciaDetalle(id).DescMaterialPeligroso)
+    End Sub
+
 End Class
