@@ -169,7 +169,7 @@ Partial Public Class CFDI_x4
         Errores = SellarXML(KeyFile, Pass, CerFile, DoceXML, NoCertificado)
         ' The sealed document overwrites the file only when SellarXML returned an empty error
         ' string.
-        If Errores = String.Empty Then cTrue = True : DoceXML.Save(mPath)
+        If Errores = String.Empty Then cTrue = True : CadenaOriginal = NetVariables.XmlCadenaOriginal : DoceXML.Save(mPath)
 
             Return cTrue
     End Function
