@@ -260,7 +260,8 @@ L0:
 
             ExAnterior = rd("Ex_Ant")
             Saldo = rd("CostoProm")
-            Debe = UniExi * Saldo
+            Debe = ExAnterior * Saldo
+            CostoAct = Debe
             UniExi_ant = rd("Ex_Ant")
 
             Me.GridKardex.Rows.Add(New String() { _
@@ -678,6 +679,8 @@ L0:
 
         If MesCons = 1 Then
             EjerCons = EjerCons - 1
+            ' January's previous month is December, so MesCons - 1 below gives 12.
+            MesCons = 13
         End If
 
         If ChkMensual.Checked = True Then

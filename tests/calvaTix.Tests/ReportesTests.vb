@@ -90,6 +90,11 @@ Public Class ReportesTests
         f.CmbPeriodo.Text = "MARZO"
         Clic(f, "CmdRefrescar")
         Assert.Equal({20D, 15D, 12D}, Enumerable.Range(0, 3).Select(Function(i) CDec(Celda(g, i, "ColExistencia"))))
+        ' Its opening value is those 20 at the cost of 110, and the first movement starts from it.
+        Assert.Equal({2200D, 2200D}, {CDec(Celda(g, 0, "ColCosto_Act")), CDec(Celda(g, 1, "ColCostoAnt"))})
+        ' The monthly report of January opens on the last day of the December before.
+        f.CmbPeriodo.Text = "ENERO"
+        Assert.Equal("2023/12/31", CStr(Reporte(f).Rows(0)("Fecha")))
         f.Close()
     End Sub
 
