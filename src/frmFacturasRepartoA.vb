@@ -163,6 +163,7 @@ Public Class frmFacturasRepartoA
 
             Loop
         End If
+        rs.Close()
 
         Me.Cursor = Cursors.Default
 
@@ -339,7 +340,8 @@ Public Class frmFacturasRepartoA
                 If Transito = "CLIENTE" Then
 
                     ' Unmarking a delivered invoice needs supervisor approval under
-                    ' DESMARCAR_FACT_REPARTO. If it is refused, the cell is put back to True.
+                    ' DESMARCAR_FACT_REPARTO. If it is refused, the cell is put back to True; once
+                    ' approved, the unmark is saved and the grid reloaded.
                     If Cliente Then
                         If MsgBox("La Factura " & Movto & " del Cliente " & Grid.CurrentRow.Cells("ColNomCliente").Value & " ha sido marcada como entregada , deseas desmarcarla ?", MsgBoxStyle.OkCancel, "Desmarcar Registro") = MsgBoxResult.Ok Then
                             frmSupervisor.txtPermisoAutorizacion.Text = "DESMARCAR_FACT_REPARTO"
@@ -349,7 +351,16 @@ Public Class frmFacturasRepartoA
                                 Grid.CurrentRow.Cells("ColCliente").Value = True
                                 Exit Sub
                             Else
+                                Dim aParamDesmarca(1) As String
+                                aParamDesmarca(0) = Movto
+                                aParamDesmarca(1) = 0
+                                If Val(ALM_SP_EntregaFacturaCliente(aParamDesmarca)(0)) <> 0 Then
+                                    MsgBox("No fue posible  Actualizar el registro, verifique informacion e intente nuevamente ", MsgBoxStyle.Information, "")
+                                    Exit Sub
+                                End If
                                 Grid.CurrentRow.Cells("ColCliente").Value = False
+                                RellenaGrid()
+                                Exit Sub
                             End If
                         Else
                             Exit Sub

@@ -148,6 +148,27 @@ Public Class RepartoOrdenesTests
         Reporte().Close()
     End Sub
 
+    <Fact>
+    Public Sub FacturaEntregadaSeDesmarcaConAutorizacionDelSupervisor()
+        Programa.Valor("UPDATE facturas SET iCliente = 1, Estatus_Reparto = 'ENTREGADA' WHERE Movimiento = 'RP0005'")
+        Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Facturas en Reparto"), frmFacturasRepartoA)
+        Programa.Clic(f, "cmdRefrescar")
+        Programa.Responde("OK", "OK")
+        Programa.AlMostrar = AddressOf AutorizaSupervisor
+        ClicCelda(f.Grid, "CellContentClick", "ColCliente", Fila(f.Grid, "ColMovimiento", "RP0005"))
+        Assert.Equal(0, CInt(Programa.Valor("SELECT iCliente FROM facturas WHERE Movimiento = 'RP0005'")))
+        Assert.False(CBool(f.Grid.Rows(Fila(f.Grid, "ColMovimiento", "RP0005")).Cells("ColCliente").Value))
+    End Sub
+
+    <Fact>
+    Public Sub RefrescarLasFacturasEnRepartoNoDejaSuLecturaAbierta()
+        Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Facturas en Reparto"), frmFacturasRepartoA)
+        Programa.Clic(f, "cmdRefrescar")
+        ' The connection's own list of the readers still open on it.
+        Dim interna = GetType(SqlClient.SqlConnection).GetProperty("InnerConnection", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Conexiones.Glb_cnnServer)
+        Assert.Null(interna.GetType().GetMethod("FindLiveReader", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(interna, {Nothing}))
+    End Sub
+
     ' ---- drivers -------------------------------------------------------------------------------
 
     <Fact>
