@@ -84,7 +84,8 @@ Public Class FrmDimensionesReparto
         If valor.Equals("-01") Then Exit Sub
         idTipoMedida = Integer.Parse(valor)
         med = _vr.ObtenMedida(idTipoMedida)
-        med.ValorMaximo = txtValor.Text
+        ' An empty or non-numeric value is stored as 0, as the yield is in Guardar.
+        med.ValorMaximo = If(IsNumeric(txtValor.Text), CDec(txtValor.Text), 0)
         med.Usuario = Glb_Usuario
         med.Fum = Date.Now
     End Sub
@@ -117,6 +118,7 @@ Public Class FrmDimensionesReparto
         End If
         Dim ventana As New RegistroReparto.Configuracion.VentanaTiempo(horaInicio, horaFin)
         _vr.AnadeHorario(ventana)
+        BindGridHorarios()
     End Sub
 
     Private Sub EliminaHorario()
@@ -125,6 +127,7 @@ Public Class FrmDimensionesReparto
         Dim horaFin As String = dgvHorarios.SelectedRows(0).Cells("DgvHorariosFin").Value.ToString
         Dim ventana As New RegistroReparto.Configuracion.VentanaTiempo(horaInicio, horaFin)
         _vr.Horarios.Remove(ventana)
+        BindGridHorarios()
     End Sub
 
     Private Sub Guardar()

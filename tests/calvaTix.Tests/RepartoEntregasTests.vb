@@ -293,6 +293,36 @@ Public Class RepartoEntregasTests
     End Sub
 
     <Fact>
+    Public Sub ElHorarioAnadidoYQuitadoSeVeEnLaLista()
+        Programa.Valor("DELETE FROM regrep.VehiculoHorarios WHERE id_vehiculo = 12")
+        Dim forma As New FrmDimensionesReparto(12)
+        Programa.Principal().AbreForma(forma)
+        Espera()
+        forma.txtHoraInicio.Text = "08:00"
+        forma.txtHoraFin.Text = "14:00"
+        forma.btnAnadeHorario.PerformClick()
+        Assert.Equal(1, forma.dgvHorarios.Rows.Count)
+        Selecciona(forma.dgvHorarios, "DgvHorariosInicio", "08:00")
+        forma.btnEliminaHorario.PerformClick()
+        Assert.Equal(0, forma.dgvHorarios.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UnValorDeMedidaBorradoSeGuardaEnCero()
+        Dim forma As New FrmDimensionesReparto(12)
+        Programa.Principal().AbreForma(forma)
+        Espera()
+        forma.cbMedida.SelectedValue = "1"
+        For Each texto In {"7", ""}
+            forma.txtValor.Text = texto
+            Dispara(forma.txtValor, "Leave", EventArgs.Empty)
+        Next
+        forma.btnGuardar.PerformClick()
+        Espera()
+        Assert.Equal(0D, CDec(Programa.Valor("SELECT valorMaximo FROM regrep.VehiculoMedidas WHERE tipo = 'P' AND id_vehiculo = 12 AND renglon = 1")))
+    End Sub
+
+    <Fact>
     Public Sub UnVehiculoDeRentaSeGuardaYSeIniciaSuRenta()
         Programa.Valor("DELETE FROM regrep.VehiculosRenta WHERE placas = 'RNT-777'")
         Dim renta = CType(Programa.AbreDesdeMenu("Reparto", "Vehículos de renta"), frmVehiculosRenta)
