@@ -70,7 +70,7 @@ Public Class frmSalidasPrincipal
             AccionesDetalle(True)
         ElseIf TabControl1.SelectedIndex = TabManual.TabIndex Then
             AccionesIndice(False)
-            AccionesDetalle(True)
+            AccionesDetalle(False)
         End If
     End Sub
 

@@ -185,6 +185,21 @@ Public Class RepartoEntregasTests
     End Sub
 
     <Fact>
+    Public Sub EnLaCapturaManualLosBotonesDelDetalleNoActuan()
+        Dim principal = AbreSalidas()
+        Dim id = NuevaSalida(principal)
+        Programa.Valor("INSERT INTO regrep.SalidasFacturas (idSalida, idMovimiento) VALUES (@p0, 'RE0003')", id)
+        Dim detalle = VerDetalle(principal, id)
+        detalle.txtHoraSalida.Text = "09:15"
+        detalle.txtKmSalida.Text = "1000"
+        principal.btnNuevaSalida.PerformClick()
+        Espera()
+        principal.btnMarcarSalidaOcurre.PerformClick()
+        Espera()
+        Assert.Equal("PROGRAMADA", EstatusSalida(id))
+    End Sub
+
+    <Fact>
     Public Sub UnaSalidaSinFacturasNoSale()
         Dim principal = AbreSalidas()
         Dim id = NuevaSalida(principal)
