@@ -121,10 +121,10 @@ Public Class frmConfiguracionOpciones
         ' Any tab other than Medida reloads Skill, so this must be called only from the Medida or
         ' Skill tab.
         If TabMedidasSkill.SelectedTab Is TabMedida Then
-            lista = _controller.AbcSkillsMedidas("MEDIDA", String.Empty, False)
+            lista = _controller.AbcSkillsMedidas("MEDIDA", nombre, mostrarInactivos)
             BindGridMedidas(lista)
         Else
-            lista = _controller.AbcSkillsMedidas("SKILL", String.Empty, False)
+            lista = _controller.AbcSkillsMedidas("SKILL", nombre, mostrarInactivos)
             BindGridSkills(lista)
         End If
 

@@ -185,6 +185,21 @@ Public Class RepartoEntregasTests
     End Sub
 
     <Fact>
+    Public Sub EnConfiguracionSeRefrescaConElFiltroDeNombreYLosInactivos()
+        Programa.Valor("UPDATE regrep.Medidas SET activo = true WHERE nombre = 'LARGO'")
+        Dim opciones = CType(Programa.AbreDesdeMenu("Reparto", "Configuración de reparto"), frmConfiguracionOpciones)
+        Espera()
+        Selecciona(opciones.dgvMedidas, "DgvMedidasNombre", "LARGO")
+        opciones.btnDesactivar.PerformClick()
+        opciones.txtNombre.Text = "LARGO"
+        opciones.cbxInactivos.Checked = True
+        opciones.btnRefrescar.PerformClick()
+        Dim nombres = opciones.dgvMedidas.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("DgvMedidasNombre").Value.ToString).ToArray
+        Programa.Valor("UPDATE regrep.Medidas SET activo = true WHERE nombre = 'LARGO'")
+        Assert.Equal({"LARGO"}, nombres)
+    End Sub
+
+    <Fact>
     Public Sub EnLaCapturaManualLosBotonesDelDetalleNoActuan()
         Dim principal = AbreSalidas()
         Dim id = NuevaSalida(principal)
