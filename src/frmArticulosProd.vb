@@ -342,10 +342,9 @@ L0:
             Sql = Sql + " And AR.Nombre Like '%" & Replace(Trim(TxtFiltro.Text), "'", "''") & "%' "
         End If
 
-        ' Once iArticuloProd is nonzero, this clause also narrows the main list in RellenaGrid to
-        ' that single entry. It stays narrowed until the field returns to 0, and nothing shown
-        ' resets it.
-        If iArticuloProd <> 0 Then
+        ' Only TraerDatosServicio passes an article, and only its query is narrowed to the entry
+        ' iArticuloProd. The main list in RellenaGrid passes none and shows every entry.
+        If iArticuloProd <> 0 And ArticuloProd <> "" Then
             Sql = Sql + " And AP.Id_ArtProd = " & iArticuloProd
         End If
 
@@ -676,7 +675,7 @@ L0:
             Exit Sub
         Else
             sArticuloProd = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("articulofinal").Value.ToString())
-            ' Selecting a row stores its ids, which the next RellenaGrid then uses as a filter.
+            ' Selecting a row stores its ids.
             iArticuloProd = Trim(Grid.Rows(Grid.CurrentCell.RowIndex).Cells("id_artprod").Value.ToString())
         End If
 

@@ -104,5 +104,26 @@ Public Class TallerTests
         f.Close()
     End Sub
 
-End Class
+    <Fact>
+    Public Sub LaListaDeArticulosDeProduccionMuestraTodasLasListasDeMateriales()
+        Programa.Valor("DELETE FROM articulos_prod WHERE articulo_final IN ('CAB-10', 'ELEC-1')")
+        Dim f = Programa.AbreDesdeMenu("Catálogos", "Articulos de Produccion")
+        For Each Articulo In {"CAB-10", "ELEC-1"}
+            Programa.Responde()
+            Programa.AlMostrar = Sub(d)
+                                     Programa.Ctl(Of TextBox)(d, "txtFiltro").Text = Articulo
+                                     Programa.Clic(d, "cmdRefrescar")
+                                     Dim s = Programa.Ctl(Of DataGridView)(d, "Grid")
+                                     Programa.ClicCelda(s, "CellClick", "ColArticulo", Programa.Fila(s, "ColArticulo", Articulo))
+                                     Programa.Clic(d, "cmdAceptar")
+                                 End Sub
+            Programa.Clic(f, "CmdArticuloFiltro")
+            Programa.Clic(f, "CmdAgregarArtProd")
+        Next
+        ' Adding the second one still lists the first.
+        Dim g = Programa.Ctl(Of DataGridView)(f, "Grid")
+        Assert.Equal({"CAB-10", "ELEC-1"}, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) Trim(CStr(r.Cells("articulofinal").Value))).Where(Function(x) x = "CAB-10" Or x = "ELEC-1").OrderBy(Function(x) x))
+        f.Close()
+    End Sub
 
+End Class
