@@ -1,7 +1,15 @@
 Imports System.Data.SqlClient
 
 Public Class frmSelServicioTaller
+    Dim Aceptado As Boolean
+
     Private Sub frmSelServicioTaller_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Only Aceptar hands the row back; closing the window any other way clears it, as Cancelar does.
+        If Not Aceptado Then
+            sPedidoServicioTaller = ""
+            sDesripcionMO = ""
+            sCodigoArticuloMO = ""
+        End If
         txtFiltro.Text = ""
         cmbEstatus.Text = "ACTIVO"
         Grid.Rows.Clear()
@@ -144,7 +152,9 @@ Public Class frmSelServicioTaller
     Private Sub cmdAceptar_Click(sender As Object, e As EventArgs) Handles cmdAceptar.Click
         If Len(sPedidoServicioTaller) = 0 Then sPedidoServicioTaller = ""
 
+        Aceptado = True
         Me.Close()
+        Aceptado = False
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.

@@ -126,4 +126,26 @@ Public Class TallerTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub ElSelectorDeServiciosCerradoSinAceptarNoDevuelveServicio()
+        Programa.Valor("INSERT INTO RecepcionMaquinaria (Movimiento, Id_Maquinaria, Estatus) VALUES ('RM-200', 1, 'SERVICIO') ON CONFLICT DO NOTHING")
+        Programa.Valor("DELETE FROM MovtosTallerDet WHERE Movimiento = 'RM-200'")
+        Programa.Valor("INSERT INTO MovtosTallerDet (Movimiento, Pedido, Articulo, Descripcion) VALUES ('RM-200', 'PS-200', 'MO', 'MANO DE OBRA')")
+        Dim Elige = Sub(Boton As String)
+                        Programa.Responde()
+                        Programa.AlMostrar = Sub(d)
+                                                 Programa.Clic(d, "cmdRefrescar")
+                                                 Dim s = Programa.Ctl(Of DataGridView)(d, "Grid")
+                                                 Programa.ClicCelda(s, "CellClick", "ColPedido", Programa.Fila(s, "ColPedido", "PS-200"))
+                                                 If Boton = "" Then d.Close() Else Programa.Clic(d, Boton)
+                                             End Sub
+                        Global.calvaTix.My.MyProject.Forms.frmSelServicioTaller.ShowDialog()
+                    End Sub
+        Elige("cmdAceptar")
+        Assert.Equal("PS-200", NetVariables.sPedidoServicioTaller)
+        ' Closed with the window's close box: nothing was chosen.
+        Elige("")
+        Assert.Equal("", NetVariables.sPedidoServicioTaller)
+    End Sub
+
 End Class
