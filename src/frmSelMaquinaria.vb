@@ -3,11 +3,14 @@
 ''' serial and type for the rest of the program.
 ''' </summary>
 Public Class frmSelMaquinaria
+    Dim Aceptado As Boolean
 
     ''' <summary>
-    ''' The filter text and the rows are cleared on close, but the selection values are kept.
+    ''' The filter text and the rows are cleared on close, and so is the selection unless Aceptar
+    ''' closed the window.
     ''' </summary>
     Private Sub frmSelMaquinaria_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If Not Aceptado Then Me.Reset()
         txtFiltro.Text = ""
         Me.Grid.Rows.Clear()
     End Sub
@@ -154,7 +157,9 @@ Err_RellenaGrid:
     End Sub
 
     Private Sub cmdAceptar_Click(sender As Object, e As EventArgs) Handles cmdAceptar.Click
+        Aceptado = True
         Me.Close()
+        Aceptado = False
     End Sub
 
     ' On the cell's double-click: Mono never raises CellContentDoubleClick.
@@ -180,7 +185,7 @@ Err_RellenaGrid:
     End Sub
 
     ''' <summary>
-    ''' Only Cancelar clears the selection. Closing the window any other way keeps the last row
+    ''' Cancelar clears the selection, as closing the window does. Only Aceptar keeps the last row
     ''' entered.
     ''' </summary>
     Private Sub cmdCancelar_Click(sender As Object, e As EventArgs) Handles cmdCancelar.Click

@@ -148,4 +148,24 @@ Public Class TallerTests
         Assert.Equal("", NetVariables.sPedidoServicioTaller)
     End Sub
 
+    <Fact>
+    Public Sub ElSelectorDeMaquinariaCerradoSinAceptarNoDevuelveMaquina()
+        Dim Elige = Sub(Boton As String)
+                        Programa.Responde()
+                        Programa.AlMostrar = Sub(d)
+                                                 Programa.Clic(d, "cmdRefrescar")
+                                                 Dim s = Programa.Ctl(Of DataGridView)(d, "Grid")
+                                                 Programa.ClicCelda(s, "CellClick", "ColSerie", Programa.Fila(s, "ColSerie", "U1234567"))
+                                                 If Boton = "" Then d.Close() Else Programa.Clic(d, Boton)
+                                             End Sub
+                        Global.calvaTix.My.MyProject.Forms.frmSelMaquinaria.TxtEstatusTaller.Text = "TODOS"
+                        Global.calvaTix.My.MyProject.Forms.frmSelMaquinaria.ShowDialog()
+                    End Sub
+        Elige("cmdAceptar")
+        Assert.Equal(1, NetVariables.iId_MaquinariaSel)
+        ' Closed with the window's close box: nothing was chosen.
+        Elige("")
+        Assert.Equal(0, NetVariables.iId_MaquinariaSel)
+    End Sub
+
 End Class
