@@ -126,45 +126,40 @@ Public Class TallerTests
         f.Close()
     End Sub
 
+    ''' <summary>Opens a picker, refreshes it, clicks the row whose Columna holds Valor and closes it with Boton, or with the close box when Boton is empty.</summary>
+    Private Shared Sub EligeEnSelector(ByVal Selector As Form, ByVal Columna As String, ByVal Valor As String, ByVal Boton As String)
+        Programa.Responde()
+        Programa.AlMostrar = Sub(d)
+                                 Programa.Clic(d, "cmdRefrescar")
+                                 Dim s = Programa.Ctl(Of DataGridView)(d, "Grid")
+                                 Programa.ClicCelda(s, "CellClick", Columna, Programa.Fila(s, Columna, Valor))
+                                 If Boton = "" Then d.Close() Else Programa.Clic(d, Boton)
+                             End Sub
+        Selector.ShowDialog()
+    End Sub
+
     <Fact>
     Public Sub ElSelectorDeServiciosCerradoSinAceptarNoDevuelveServicio()
         Programa.Valor("INSERT INTO RecepcionMaquinaria (Movimiento, Id_Maquinaria, Estatus) VALUES ('RM-200', 1, 'SERVICIO') ON CONFLICT DO NOTHING")
         Programa.Valor("DELETE FROM MovtosTallerDet WHERE Movimiento = 'RM-200'")
         Programa.Valor("INSERT INTO MovtosTallerDet (Movimiento, Pedido, Articulo, Descripcion) VALUES ('RM-200', 'PS-200', 'MO', 'MANO DE OBRA')")
-        Dim Elige = Sub(Boton As String)
-                        Programa.Responde()
-                        Programa.AlMostrar = Sub(d)
-                                                 Programa.Clic(d, "cmdRefrescar")
-                                                 Dim s = Programa.Ctl(Of DataGridView)(d, "Grid")
-                                                 Programa.ClicCelda(s, "CellClick", "ColPedido", Programa.Fila(s, "ColPedido", "PS-200"))
-                                                 If Boton = "" Then d.Close() Else Programa.Clic(d, Boton)
-                                             End Sub
-                        Global.calvaTix.My.MyProject.Forms.frmSelServicioTaller.ShowDialog()
-                    End Sub
-        Elige("cmdAceptar")
+        Dim Selector = Global.calvaTix.My.MyProject.Forms.frmSelServicioTaller
+        EligeEnSelector(Selector, "ColPedido", "PS-200", "cmdAceptar")
         Assert.Equal("PS-200", NetVariables.sPedidoServicioTaller)
         ' Closed with the window's close box: nothing was chosen.
-        Elige("")
+        EligeEnSelector(Selector, "ColPedido", "PS-200", "")
         Assert.Equal("", NetVariables.sPedidoServicioTaller)
     End Sub
 
     <Fact>
     Public Sub ElSelectorDeMaquinariaCerradoSinAceptarNoDevuelveMaquina()
-        Dim Elige = Sub(Boton As String)
-                        Programa.Responde()
-                        Programa.AlMostrar = Sub(d)
-                                                 Programa.Clic(d, "cmdRefrescar")
-                                                 Dim s = Programa.Ctl(Of DataGridView)(d, "Grid")
-                                                 Programa.ClicCelda(s, "CellClick", "ColSerie", Programa.Fila(s, "ColSerie", "U1234567"))
-                                                 If Boton = "" Then d.Close() Else Programa.Clic(d, Boton)
-                                             End Sub
-                        Global.calvaTix.My.MyProject.Forms.frmSelMaquinaria.TxtEstatusTaller.Text = "TODOS"
-                        Global.calvaTix.My.MyProject.Forms.frmSelMaquinaria.ShowDialog()
-                    End Sub
-        Elige("cmdAceptar")
+        Dim Selector = Global.calvaTix.My.MyProject.Forms.frmSelMaquinaria
+        Selector.TxtEstatusTaller.Text = "TODOS"
+        EligeEnSelector(Selector, "ColSerie", "U1234567", "cmdAceptar")
         Assert.Equal(1, NetVariables.iId_MaquinariaSel)
         ' Closed with the window's close box: nothing was chosen.
-        Elige("")
+        Selector.TxtEstatusTaller.Text = "TODOS"
+        EligeEnSelector(Selector, "ColSerie", "U1234567", "")
         Assert.Equal(0, NetVariables.iId_MaquinariaSel)
     End Sub
 
