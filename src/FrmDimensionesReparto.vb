@@ -85,7 +85,7 @@ Public Class FrmDimensionesReparto
         idTipoMedida = Integer.Parse(valor)
         med = _vr.ObtenMedida(idTipoMedida)
         ' An empty or non-numeric value is stored as 0, as the yield is in Guardar.
-        med.ValorMaximo = If(IsNumeric(txtValor.Text), CDec(txtValor.Text), 0)
+        If Not Decimal.TryParse(txtValor.Text, med.ValorMaximo) Then med.ValorMaximo = 0
         med.Usuario = Glb_Usuario
         med.Fum = Date.Now
     End Sub
