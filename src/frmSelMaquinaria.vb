@@ -185,11 +185,10 @@ Err_RellenaGrid:
     End Sub
 
     ''' <summary>
-    ''' Cancelar clears the selection, as closing the window does. Only Aceptar keeps the last row
-    ''' entered.
+    ''' Cancelar clears the selection through FormClosing, as closing the window does. Only Aceptar
+    ''' keeps the last row entered.
     ''' </summary>
     Private Sub cmdCancelar_Click(sender As Object, e As EventArgs) Handles cmdCancelar.Click
-        Me.Reset()
         Me.Close()
     End Sub
 

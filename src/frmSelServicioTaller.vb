@@ -4,7 +4,7 @@ Public Class frmSelServicioTaller
     Dim Aceptado As Boolean
 
     Private Sub frmSelServicioTaller_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Only Aceptar hands the row back; closing the window any other way clears it, as Cancelar does.
+        ' Only Aceptar hands the row back; closing the window any other way, Cancelar included, clears it.
         If Not Aceptado Then
             sPedidoServicioTaller = ""
             sDesripcionMO = ""
@@ -177,11 +177,7 @@ Public Class frmSelServicioTaller
     End Sub
 
     Private Sub cmdCancelar_Click(sender As Object, e As EventArgs) Handles cmdCancelar.Click
-        ' The values are cleared so the caller sees no selection after a cancel.
-        sPedidoServicioTaller = ""
-        sDesripcionMO = ""
-        sCodigoArticuloMO = ""
-
+        ' Closing without Aceptar clears the values, so the caller sees no selection after a cancel.
         Me.Close()
     End Sub
 
