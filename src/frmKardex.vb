@@ -452,6 +452,7 @@ L0:
 
                 ' SaldoEn keeps the balance from before this row is applied.
                 SaldoEn = CostoFinalAnterior
+                Costo = Valor(Rs("CostoNeto"))
 
                 StockAcumulado = ((StockAcumulado + Valor(Rs("Entrada"))) - Valor(Rs("Salida")))
 

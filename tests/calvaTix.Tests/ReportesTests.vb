@@ -133,6 +133,8 @@ Public Class ReportesTests
         Assert.Equal({"RPK0000001", "RPK0000002", "RPK0000003", "RPK0000004"}, movs)
         Dim r = Reporte(f)
         Assert.Equal(12D, CDec(r.Rows(r.Rows.Count - 1)("Existencia")))
+        ' Each row carries its movement's cost.
+        Assert.Equal({100D, 120D, 110D, 110D}, r.Rows.Cast(Of DataRow).Select(Function(x) CDec(x("Costo"))).Take(4))
         f.Close()
     End Sub
 
