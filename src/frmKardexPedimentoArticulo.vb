@@ -507,6 +507,8 @@ L0:
 
         If CMes = 1 Then
             CEjercicio -= 1
+            ' January's previous month is December, so CMes - 1 below gives 12.
+            CMes = 13
         End If
 
         If ChkMensual.Checked = True Then

@@ -159,6 +159,8 @@ Public Class ReportesTests
         f.CmbPeriodo.Text = "ENERO"
         Clic(f, "CmdRefrescar")
         Assert.Equal(10D, CDec(Celda(f.GridKardex, 1, "ColExistencia")))
+        ' Its report opens on the last day of the December before.
+        Assert.Equal("2023/12/31", CStr(Reporte(f).Rows(0)("Fecha")))
         f.Close()
     End Sub
 
