@@ -572,11 +572,9 @@ Module CfdiTimbrar
                 xmlAcuse.LoadXml(sArchivo)
                 Dim nsManager As System.Xml.XmlNamespaceManager = New System.Xml.XmlNamespaceManager(xmlAcuse.NameTable)
                 nsManager.AddNamespace("cancela", "http://cancelacfd.sat.gob.mx")
-                ' In XPath 1.0 an unprefixed name matches only elements in no namespace. The
-                ' "cancela" prefix registered above therefore takes no part in these lookups, and
-                ' Folios, UUID and EstatusUUID must be unqualified in the acuse for anything to be
-                ' found.
-                Dim folios As System.Xml.XmlNodeList = xmlAcuse.DocumentElement.SelectNodes("//Folios", nsManager)
+                ' Folios, UUID and EstatusUUID are in the acuse's cancellation namespace, so they
+                ' are looked up through the "cancela" prefix registered above.
+                Dim folios As System.Xml.XmlNodeList = xmlAcuse.DocumentElement.SelectNodes("//cancela:Folios", nsManager)
 
                 If folios.Count = 0 Then
                     Console.WriteLine("El acuse de cancelacion se encuentra incompleto")
@@ -585,8 +583,8 @@ Module CfdiTimbrar
                     Dim folio As System.Xml.XmlNode = folios.Item(0)
                     ' InnerXml keeps any markup inside the node. For plain text content it equals
                     ' the text.
-                    Dim UUIDcancelar As String = folio.SelectSingleNode("UUID", nsManager).InnerXml
-                    Dim codigoRespuesta As String = folio.SelectSingleNode("EstatusUUID", nsManager).InnerXml
+                    Dim UUIDcancelar As String = folio.SelectSingleNode("cancela:UUID", nsManager).InnerXml
+                    Dim codigoRespuesta As String = folio.SelectSingleNode("cancela:EstatusUUID", nsManager).InnerXml
 
                     '' GUARDAR EN ARCHIVO EL ACUSE DE CANCELACIÓN
                     If Pruebas = False Then

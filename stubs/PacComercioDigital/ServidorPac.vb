@@ -153,7 +153,7 @@ Public Class ServidorPac
         ctx.Response.Headers.Add("codigo", "0")
         ctx.Response.Headers.Add("errmsg", "")
         Return "<?xml version=""1.0"" encoding=""utf-8""?><Acuse Fecha=""" & fecha & """ RfcEmisor=""" & SecurityElementEscape(If(v.ContainsKey("RFCE"), v("RFCE"), "")) & """>" &
-            "<Folios><UUID>" & SecurityElementEscape(v("UUID")) & "</UUID><EstatusUUID>" & estatus & "</EstatusUUID></Folios>" &
+            "<Folios xmlns=""http://cancelacfd.sat.gob.mx""><UUID>" & SecurityElementEscape(v("UUID")) & "</UUID><EstatusUUID>" & estatus & "</EstatusUUID></Folios>" &
             "<Signature><SignatureValue>" & firma & "</SignatureValue></Signature></Acuse>"
     End Function
 
