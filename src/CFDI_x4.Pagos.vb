@@ -210,9 +210,9 @@ Partial Public Class CFDI_x4
                 ' TipoCadPago is written only when non-empty.
                 obj.TipoCadPagoSpecified = IIf(TipoCadPago <> "", True, False)
                 obj.CertPago = CertPago
-                ' Each pipe in the chain is replaced with the literal text "&#124;" before
-                ' serialization.
-                obj.CadPago = CadPago.Replace("|", "&#124;")
+                ' The chain is kept as given; the serializer escapes what XML needs, and its
+                ' pipes are written as they are.
+                obj.CadPago = CadPago
                 obj.SelloPago = SelloPago
 
                 obj.ImpuestosP = PagosImpuestosP
