@@ -607,6 +607,7 @@ Partial Public Class CFDI_x4
         Dim rsaPublicKey As New CHILKATRSALib.ChilkatRsa()
         success = rsaPublicKey.ImportPublicKey(pubKey.GetXml())
         If success = 0 Then
+            Errores = rsaPublicKey.LastErrorText
             GoTo FinSellar
         End If
 
@@ -617,6 +618,7 @@ Partial Public Class CFDI_x4
         ' algorithm.
         success = rsaPublicKey.VerifyStringENC(CadenaOriginal, AlgoritmoFirmado, mySignature)
         If success = 0 Then
+            Errores = rsaPublicKey.LastErrorText
             GoTo FinSellar
         End If
         KeyFile = Nothing
