@@ -480,10 +480,11 @@ Partial Public Class CFDI_x4
     ''' Unlike shipTo, the name and address here are single strings, not arrays. Each call
     ''' overwrites the previous invoice-creator data.
     ''' </summary>
-    Public Sub CreaNodo_detallista_InvoiceCreator(gln As String, tipo As detallistaInvoiceCreatorAlternatePartyIdentificationType, Name As String, city As String, postalCode As String, streetAddressOne As String)
+    Public Sub CreaNodo_detallista_InvoiceCreator(gln As String, tipo As detallistaInvoiceCreatorAlternatePartyIdentificationType, Valor$, Name As String, city As String, postalCode As String, streetAddressOne As String)
         Nodo_detallista_InvoiceCreator.gln = gln
         Dim Nodo_alternatePartyIdentification As New detallistaInvoiceCreatorAlternatePartyIdentification
         Nodo_alternatePartyIdentification.type = tipo
+        Nodo_alternatePartyIdentification.Value = Valor
 
 
         Nodo_detallista_InvoiceCreator.alternatePartyIdentification = Nodo_alternatePartyIdentification

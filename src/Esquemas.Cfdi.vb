@@ -1334,6 +1334,7 @@ Namespace Global.eReglas.classComprobante.Schemma
     <System.Xml.Serialization.XmlType(AnonymousType:=True, Namespace:="http://www.sat.gob.mx/detallista")>
     Partial Public Class detallistaInvoiceCreatorAlternatePartyIdentification
         <System.Xml.Serialization.XmlAttribute()> Public Property [type] As detallistaInvoiceCreatorAlternatePartyIdentificationType
+        <System.Xml.Serialization.XmlText()> Public Property [Value] As String
     End Class
 
     <System.Xml.Serialization.XmlType(Namespace:="http://www.sat.gob.mx/detallista")>
