@@ -38,10 +38,9 @@ Partial Public Class frmArticulos
         Sql += " capacidad_empaque     =@capacidad_empaque ,"
         Sql += " unidad_operacion      = @unidad_operacion ,"
         Sql += " capacidad_operacion     =@capacidad_operacion ,"
-        ' The product/service key is copied from the family row, not from the form. Coalesce
-        ' stores '' when no family row matches. A.familia is the row's value before this UPDATE,
-        ' because SQL Server evaluates every SET expression against the old row.
-        Sql += " c_ClaveProdServ     = Coalesce((Select f.c_ClaveProdServ From alm.familias f where f.familia = A.familia ),'') ,"
+        ' The product/service key is copied from the row of the family being saved, not from the
+        ' form. Coalesce stores '' when no family row matches.
+        Sql += " c_ClaveProdServ     = Coalesce((Select f.c_ClaveProdServ From alm.familias f where f.familia = @Familia ),'') ,"
         Sql += " Inventariable     =@Inventariable , "
         Sql += " Iva            =@Iva ,"
         Sql += " IvaFron        =@IvaFron ,"

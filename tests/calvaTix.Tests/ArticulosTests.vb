@@ -143,14 +143,19 @@ Public Class ArticulosTests
     <Fact>
     Public Sub UnArticuloSeModificaYSeDaDeBaja()
         Dim Codigo = "000001"
-        ' A run before left it INACTIVO, out of the list.
-        Programa.Valor("UPDATE alm.Articulos SET Estatus = 'ACTIVO' WHERE Articulo = @p0", Codigo)
+        ' A run before left it INACTIVO, out of the list, and moved to the ELECTRODOS family.
+        Programa.Valor("UPDATE alm.Articulos SET Estatus = 'ACTIVO', Division = '01', Depto = '01', Familia = '01-01-01' WHERE Articulo = @p0", Codigo)
         Dim f = Articulos()
 
-        ' Modify: the frontier VAT is saved from its own box, the user id is the user's.
+        ' Modify: the frontier VAT is saved from its own box, the user id is the user's, and the
+        ' SAT key follows the family it is moved to.
         Elige(f.Grid, Codigo)
         Programa.Clic(f, "cmdModificar")
         f.cmbIvaFron.Value = 0
+        f.CmbDivision.SelectedValue = "02"
+        f.CmbDepartamento.SelectedValue = "02"
+        Pierde(f, "CmbDepartamento")
+        f.CmbFamilia.SelectedValue = "02-02-01"
         ' The seeded article has no purchase or base unit yet: the form asks for them.
         f.CmbUnidadCompra.Text = "PIEZA"
         f.CmbUnidadBase.Text = "PIEZA"
@@ -160,6 +165,7 @@ Public Class ArticulosTests
         Assert.Equal(16D, CDec(Programa.Valor("SELECT Iva FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal(0D, CDec(Programa.Valor("SELECT IvaFron FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
         Assert.Equal("ADMIN", CStr(Programa.Valor("SELECT Id_Usuario FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
+        Assert.Equal("23271700", CStr(Programa.Valor("SELECT c_ClaveProdServ FROM alm.Articulos WHERE Articulo = @p0", Codigo)))
 
         ' Delete: soft, the status turns INACTIVO.
         Elige(f.Grid, Codigo)
