@@ -37,7 +37,7 @@ Public Class frmNuevaFamila
                 MsgBox("La Familia : " & Trim(TxtFamilia.Text) & " Se Registro Correctamente", MsgBoxStyle.Information, "Familia Registrada Correctamente")
                 ' Only a successful insert updates aMarca and clears inputs; on failure the values
                 ' stay for correction.
-                aMarca = Trim(TxtFamilia.Text)
+                aMarca = Trim(TxtNombre.Text)
                 TxtFamilia.Text = ""
                 TxtNombre.Text = ""
                 TxtFamilia.Focus()
@@ -52,7 +52,7 @@ Public Class frmNuevaFamila
     End Sub
 
     Private Sub frmNuevaFamila_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Reset on load so an earlier code is not read as new.
+        ' Reset on load so an earlier name is not read as new.
         aMarca = ""
         NetVariables.BtnCancelar = False
         CargaDivisiones(CmbDivision, False)

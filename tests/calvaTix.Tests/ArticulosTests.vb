@@ -64,6 +64,20 @@ Public Class ArticulosTests
         f.CmbDivision.SelectedValue = "01"
         f.CmbDepartamento.SelectedValue = "01"
         Pierde(f, "CmbDepartamento")
+        ' A family made with Nueva Familia comes back chosen in the list.
+        Dim Familia = "FAMILIA " & Now.Ticks
+        Programa.Responde("OK")
+        Programa.AlMostrar = Sub(d)
+                                 CType(d, frmNuevaFamila).CmbDivision.SelectedValue = "01"
+                                 CType(d, frmNuevaFamila).CmbDeptos.SelectedValue = "01"
+                                 CType(d, frmNuevaFamila).TxtFamilia.Text = CStr(Now.Ticks Mod 100000)
+                                 CType(d, frmNuevaFamila).TxtNombre.Text = Familia
+                                 Programa.Clic(d, "CmdAceptar")
+                                 d.Close()
+                             End Sub
+        Programa.Clic(f, "BtnNuevaMarca")
+        Programa.AlMostrar = Nothing
+        Assert.Equal(Familia, f.CmbFamilia.Text)
         f.CmbFamilia.SelectedValue = "01-01-01"
         f.CmbMarca.SelectedIndex = 0
         f.CmbUnidadVta.SelectedValue = "H87"
