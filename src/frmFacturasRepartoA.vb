@@ -10,6 +10,7 @@ Public Class frmFacturasRepartoA
 
     ''' <summary>
     ''' These hold the filter values from the last refresh or report, with "" meaning no filter.
+    ''' sSucursal is also set when a branch is chosen.
     ''' </summary>
     Dim sSucursal As String = ""
     Dim sCliente As String = ""
@@ -301,6 +302,11 @@ Public Class frmFacturasRepartoA
 
     Private Sub CboSucursalConsulta_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboSucursalConsulta.SelectedIndexChanged
         If iOpc = 1 Then
+            If Trim(UCase(CboSucursalConsulta.Text)) = "TODOS" Or Trim(UCase(CboSucursalConsulta.Text)) = "TODAS" Or Trim(UCase(CboSucursalConsulta.Text)) = "0" Then
+                sSucursal = ""
+            Else
+                sSucursal = CboSucursalConsulta.Text
+            End If
             Conexiones.pubRellenarCboVendedores(CboVendedor, True, "", sSucursal)
             Conexiones.pubRellenarCboRepartidores(CboRepartidor, True, sSucursal)
         End If
@@ -327,7 +333,9 @@ Public Class frmFacturasRepartoA
             Transito = Trim(Grid.CurrentRow.Cells("ColTipo").Value)
             ' The flags are keyed by column, not by their names. COL_E_FAC_ALM gates the receipt
             ' below, COL_R_FAC_ALM stops a second receipt, and COL_E_ALM_FAC stops a second send.
-            ' COL_R_ALM_FAC is read but never tested.
+            ' COL_R_ALM_FAC is read but never tested. COLREPARTO (goods on the route) blocks the
+            ' receipt.
+            iSoloImprime = Grid.CurrentRow.Cells("ColReparto").Value
             iDoctoImpEnviado = Grid.CurrentRow.Cells("Col_E_Fac_Alm").Value
             iDoctoImpEntregado = Grid.CurrentRow.Cells("Col_R_Alm_Fac").Value
             sEntregaDocImpreso = Grid.CurrentRow.Cells("Col_R_Fac_Alm").Value
@@ -390,7 +398,7 @@ Public Class frmFacturasRepartoA
             End If
 
             ' The printed document can be received only after it was sent. A second receipt does
-            ' nothing, and no change is allowed once the goods are delivered.
+            ' nothing, and no change is allowed once the goods are on the route or delivered.
             If Grid.Columns(e.ColumnIndex).Name.ToUpper = "COL_R_FAC_ALM" Then
                 If Not iDoctoImpEnviado Then
                     MsgBox("No es posible Recibir el documento impreso , si aun no se Entrega", MsgBoxStyle.Information, "Recepcion de Documento Impreso")

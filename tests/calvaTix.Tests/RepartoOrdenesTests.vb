@@ -129,6 +129,14 @@ Public Class RepartoOrdenesTests
     Public Sub FacturaEntregadaAlClienteYRelacionDeDocumentos()
         Programa.Valor("UPDATE facturas SET iCliente = 0, iR_Fac_Alm = 0, Estatus_Reparto = 'PROCESO' WHERE Movimiento = 'RP0005'")
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Facturas en Reparto"), frmFacturasRepartoA)
+        ' While the goods are on the delivery route, the printed document's receipt is refused.
+        Programa.Valor("UPDATE facturas SET iReparto = 1 WHERE Movimiento = 'RP0005'")
+        Programa.Clic(f, "cmdRefrescar")
+        Programa.Responde("OK", "OK")
+        ClicCelda(f.Grid, "CellContentClick", "Col_R_Fac_Alm", Fila(f.Grid, "ColMovimiento", "RP0005"))
+        Assert.Contains(Programa.Mensajes, Function(m) m.Contains("una vez en Reparto"))
+        Assert.Equal(0, CInt(Programa.Valor("SELECT iR_Fac_Alm FROM facturas WHERE Movimiento = 'RP0005'")))
+        Programa.Valor("UPDATE facturas SET iReparto = 0 WHERE Movimiento = 'RP0005'")
         Programa.Clic(f, "cmdRefrescar")
         ' The printed document of RP0005 reaches the warehouse, then the goods the customer.
         Programa.Responde("OK")
@@ -164,6 +172,9 @@ Public Class RepartoOrdenesTests
     Public Sub RefrescarLasFacturasEnRepartoNoDejaSuLecturaAbierta()
         Dim f = DirectCast(Programa.AbreDesdeMenu("Reparto", "Facturas en Reparto"), frmFacturasRepartoA)
         Programa.Clic(f, "cmdRefrescar")
+        ' The branch chosen after the refresh gives the driver list its own drivers only.
+        f.CboSucursalConsulta.Text = "SALTILLO"
+        Assert.Equal({"TODOS", "PEDRO RUIZ (REPARTO)"}, f.CboRepartidor.Items.Cast(Of Object).Select(Function(x) f.CboRepartidor.GetItemText(x)).ToArray)
         ' The connection's own list of the readers still open on it.
         Dim interna = GetType(SqlClient.SqlConnection).GetProperty("InnerConnection", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Conexiones.Glb_cnnServer)
         Assert.Null(interna.GetType().GetMethod("FindLiveReader", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(interna, {Nothing}))
