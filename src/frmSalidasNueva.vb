@@ -454,8 +454,8 @@ Public Class frmSalidasNueva
 #End Region
 
     ''' <summary>
-    ''' Runs on every TextChanged, so each keystroke in the vehicle id costs one catalog lookup. An
-    ''' empty id clears the description without a lookup.
+    ''' Runs when the code sets the vehicle id and when the user leaves the box after typing it, so
+    ''' no lookup is made at each keystroke. An empty id clears the description without a lookup.
     ''' </summary>
     Private Sub CargaDetalleVehiculo()
         Dim idVehiculo As String = _utils.ObtenValor(txtIdVehiculo)
@@ -506,7 +506,7 @@ Public Class frmSalidasNueva
     End Sub
 
     Private Sub txtIdVehiculo_TextChanged(sender As Object, e As EventArgs) Handles txtIdVehiculo.TextChanged
-        CargaDetalleVehiculo()
+        If Not txtIdVehiculo.Focused Then CargaDetalleVehiculo()
     End Sub
 
     Private Sub btnGuardarModificaciones_Click(sender As Object, e As EventArgs) Handles btnGuardarModificaciones.Click
@@ -514,5 +514,6 @@ Public Class frmSalidasNueva
     End Sub
 
     Private Sub txtIdVehiculo_Leave(sender As Object, e As EventArgs) Handles txtIdVehiculo.Leave
+        CargaDetalleVehiculo()
     End Sub
 End Class

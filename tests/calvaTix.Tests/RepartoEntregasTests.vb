@@ -85,6 +85,19 @@ Public Class RepartoEntregasTests
     <Fact>
     Public Sub SalidaManualConDosFacturasSaleYRegresa()
         Dim principal = AbreSalidas()
+        ' A vehicle id typed digit by digit (no vehicle 4) warns of nothing and loads vehicle 40 on leaving the box.
+        Programa.Valor("INSERT INTO ActFijos_Vehiculo (Id_Vehiculo, Id_Empresa, Sucursal, Marca, Modelo, Matricula) VALUES (40, 'EAGLE', 'TIENDA', 'HINO', '300', 'RE-040') ON CONFLICT DO NOTHING")
+        Programa.Valor("INSERT INTO regrep.VehiculoReparto (id_vehiculo, esVehiculoReparto, idDomicilio, rendimiento) VALUES (40, true, 'TIENDA', 8) ON CONFLICT DO NOTHING")
+        principal.btnNuevaSalida.PerformClick()
+        Espera()
+        Dim tecleo = principal.TabManual.Controls.OfType(Of frmSalidasNueva).Single
+        tecleo.txtIdVehiculo.Focus()
+        tecleo.txtIdVehiculo.Text = "4"
+        tecleo.txtIdVehiculo.Text = "40"
+        tecleo.txtHoraInicio.Focus()
+        Espera()
+        Assert.DoesNotContain(Mensajes, Function(m) m.Contains("no encontrado"))
+        Assert.Contains("RE-040", tecleo.txtDescripcionVehiculo.Text)
         Dim id = NuevaSalida(principal)
         Assert.True(id > 0, String.Join(" | ", Mensajes))
         Assert.Equal(12, CInt(Programa.Valor("SELECT idVehiculo FROM regrep.Salidas WHERE idSalida = @p0", id)))
