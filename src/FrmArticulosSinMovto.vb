@@ -15,6 +15,7 @@ Public Class FrmArticulosSinMovto
     Dim TotalVentaGen As Decimal
     Dim TotalUtilidadGen As Decimal
     Dim RowTemp As DataRow
+    Dim DtReporte As DataTable
 
     Private Sub FormateaGrid()
         Grid.Columns("ColArticulo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -294,6 +295,7 @@ L0:
             If GeneraReporteExistencias() Then
                 Dim Frm As New FrmReporte
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtReporte)
                 ' Formula values are wrapped in single quotes so Crystal reads them as string
                 ' literals. A quote inside the value would end the literal early, so the address has
                 ' its quotes doubled.
@@ -315,7 +317,11 @@ L0:
         GeneraReporteExistencias = False
         Dim cmd As New SqlCommand(sql, Glb_cnnServer)
         cmd.Parameters.AddRange(Parametros.ToArray())
-        Dim Dr As SqlDataReader = cmd.ExecuteReader
+        Dim Dr As Common.DbDataReader = cmd.ExecuteReader
+        ' The filtered rows are kept for the report.
+        DtReporte = New DataTable
+        DtReporte.Load(Dr)
+        Dr = DtReporte.CreateDataReader
 
         Cursor = Cursors.WaitCursor
 
