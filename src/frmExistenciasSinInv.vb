@@ -14,6 +14,7 @@ Public Class frmExistenciasSinInv
     Private TotalVentaGen As Decimal
     Private TotalUtilidadGen As Decimal
     Private RowTemp As DataRow
+    Private DtReporte As DataTable
     Private ParametrosSql As New List(Of SqlClient.SqlParameter)
 
     Private Sub FormateaGrid()
@@ -326,6 +327,7 @@ L0:     Me.Cursor = Cursors.Default
                 Dim frm As New FrmReporte
                 ' The report file path is the reports folder, then Glb_Modulo, then the file name.
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtReporte)
                 ' Each value is wrapped in single quotes so Crystal reads it as a string literal.
                 ' A quote inside the value would end that literal early, so the address has its
                 ' quotes doubled.
@@ -354,7 +356,11 @@ L0:     Me.Cursor = Cursors.Default
         Dim Comando As New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         Comando.Parameters.AddRange(ParametrosSql.ToArray())
         Comando.CommandTimeout = 600
-        Dim Rs As SqlClient.SqlDataReader = Comando.ExecuteReader
+        Dim Rs As Common.DbDataReader = Comando.ExecuteReader
+        ' The filtered rows are kept for the report.
+        DtReporte = New DataTable
+        DtReporte.Load(Rs)
+        Rs = DtReporte.CreateDataReader
         Me.Cursor = Cursors.WaitCursor
         TotalUltimo = 0
 
@@ -401,7 +407,7 @@ L0:     Me.Cursor = Cursors.Default
             Dim Sucursal As String = Grid.Rows(e.RowIndex).Cells("Col_Id_Sucursal").Value
             Dim Nombre As String = Grid.Rows(e.RowIndex).Cells("Col_Nombre").Value
             Dim CveSuc As String
-            CveSuc = Grid.Rows(e.RowIndex).Cells("ColCveSuc").Value
+            CveSuc = Grid.Rows(e.RowIndex).Cells("Col_Id_Sucursal").Value
 
             If Grid.Columns(e.ColumnIndex).Name.ToUpper.Trim = "COLPEDIDA" And Grid.CurrentCell.RowIndex <= Grid.Rows.Count - 1 And Grid.Rows.Count >= 1 Then
                 With frmArticulosFincados
@@ -437,11 +443,11 @@ L0:     Me.Cursor = Cursors.Default
                 On Error GoTo L0
                 Dim Sql As String
                 Sql = ""
-                Sql = Sql & " Update Existencias "
+                Sql = Sql & " Update ExistenciasSinInv "
                 Sql = Sql & " set Arancel = @Arancel"
                 Sql = Sql & " where articulo = @Articulo"
                 Sql = Sql & " and Id_Empresa = @Empresa"
-                Sql = Sql & " and tienda = @Tienda"
+                Sql = Sql & " and Id_Sucursal = @Tienda"
                 Dim Cmd As New SqlClient.SqlCommand(Sql, Glb_cnnServer)
                 Cmd.Parameters.AddWithValue("@Arancel", Arancel)
                 Cmd.Parameters.AddWithValue("@Articulo", If(Articulo, ""))

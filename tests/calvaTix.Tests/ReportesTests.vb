@@ -221,6 +221,31 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
+    Public Sub ExistenciasSinInventarioCambiaElArancelQueMuestra()
+        Dim f = CType(Abre("Reportes", "Existencias de artículos sin inventario"), frmExistenciasSinInv)
+        f.CmbSucursal.Text = "MATRIZ"
+        Programa.Responde()
+        Clic(f, "CmdRefrescar")
+        Assert.Empty(Programa.Mensajes)
+        Dim Renglon = Fila(f.Grid, "ColArticulo", "SI0001")
+        Assert.Equal("C-01", Celda(f.Grid, Renglon, "ColArancel"))
+        ' The report holds the rows of the grid's filters.
+        Assert.Equal(Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")), Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        ' The user double-clicks the Arancel, confirms and types the new one: the grid shows it.
+        Programa.Responde("Yes", "OK")
+        Programa.AlMostrar = Sub(d)
+                                 d.Controls.OfType(Of TextBox).First().Text = "C-02"
+                                 d.AcceptButton.PerformClick()
+                             End Sub
+        ClicCelda(f.Grid, "CellDoubleClick", "ColArancel", Renglon)
+        Programa.AlMostrar = Nothing
+        Assert.Equal("C-02", Celda(f.Grid, Fila(f.Grid, "ColArticulo", "SI0001"), "ColArancel"))
+        Assert.Equal("C-02", CStr(Programa.Valor("SELECT Arancel FROM ExistenciasSinInv WHERE Id_Empresa = 'EAGLE' AND Id_Sucursal = 'MATRIZ' AND Articulo = 'SI0001'")))
+        Programa.Valor("UPDATE ExistenciasSinInv SET Arancel = 'C-01' WHERE Articulo = 'SI0001'")
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ArticulosEnTransitoMuestraElEnvioSinRecibir()
         Dim f = CType(Abre("Reportes", "Artículos en tránsito"), FrmArticulosEnTransito)
         Clic(f, "cmdRefrescar")
