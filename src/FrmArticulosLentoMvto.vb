@@ -8,6 +8,7 @@ Public Class FrmArticulosLentoMvto
     Dim Contador As Integer
     Dim UltimoCosto As Decimal, TotalUltimo As Decimal, CostoPromedio As Decimal, TotalPromedio As Decimal, TotalUltimoGen As Decimal, TotalManualGen As Decimal, TotalPromedioGen As Decimal, TotalVentaGen As Decimal, TotalUtilidadGen As Decimal
     Dim RowTemp As DataRow
+    Dim DtReporte As DataTable
     Dim iOptRpt As Integer
 
 
@@ -190,6 +191,7 @@ L0:     Cursor = Cursors.Default
                 Dim frm As New FrmReporte
                 ' The report file is looked up under the reports folder, then the module folder.
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtReporte)
                 ' Values are wrapped in single quotes so Crystal reads them as string literals, so a
                 ' single quote in the address is doubled.
                 Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
@@ -207,7 +209,7 @@ L0:     Cursor = Cursors.Default
     ''' </summary>
     Private Function GeneraReporteExistencias() As Boolean
         On Error GoTo L0
-        Dim Rs As SqlDataReader
+        Dim Rs As Common.DbDataReader
         Dim SucursalSel As String, DivisionSel As String, DeptoSel As String, FamiliaSel As String, CodigoSDKSel As String
         GeneraReporteExistencias = False
 
@@ -222,6 +224,10 @@ L0:     Cursor = Cursors.Default
         Else
             Rs = ALM_SP_RPT_ART_LENTO_MOVTO_RR(Glb_Id_Empresa, SucursalSel, CodigoSDKSel, Trim(txtFiltro.Text), DivisionSel, DeptoSel, FamiliaSel)
         End If
+        ' The rows are kept for the report.
+        DtReporte = New DataTable
+        DtReporte.Load(Rs)
+        Rs = DtReporte.CreateDataReader
 
         Cursor = Cursors.WaitCursor
         TotalUltimo = 0

@@ -187,7 +187,8 @@ Public Class ReportesTests
         Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
         Assert.Contains("900002", arts)
         Assert.DoesNotContain("900001", arts)
-        Reporte(f)
+        ' The report holds the rows of the grid's filters.
+        Assert.Equal(arts, Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
         f.Close()
     End Sub
 
