@@ -15,6 +15,7 @@ Public Class FrmMaxMin
     Dim TotalVentaGen As Decimal
     Dim TotalUtilidadGen As Decimal
     Dim RowTemp As DataRow
+    Dim DtReporte As DataTable
     Dim ParametrosSql As New List(Of SqlClient.SqlParameter)
 
     Private Sub FormateaGrid()
@@ -322,6 +323,7 @@ L0:
             If GeneraReporteExistencias() Then
                 Dim ChildForm As New FrmReporte
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtReporte)
                 ' The values are wrapped in single quotes so that Crystal reads them as string
                 ' literals.
                 Reporte.DataDefinition.FormulaFields.Item("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
@@ -343,7 +345,7 @@ L0:
         On Error GoTo L0
         Dim Sql As String
         Dim cmdsql As SqlClient.SqlCommand
-        Dim RsSql As SqlClient.SqlDataReader
+        Dim RsSql As Common.DbDataReader
 
 
         Sql = EstableceSql()
@@ -352,6 +354,10 @@ L0:
         cmdsql = New SqlClient.SqlCommand(Sql, Glb_cnnServer)
         cmdsql.Parameters.AddRange(ParametrosSql.ToArray)
         RsSql = cmdsql.ExecuteReader
+        ' The filtered rows are kept for the report.
+        DtReporte = New DataTable
+        DtReporte.Load(RsSql)
+        RsSql = DtReporte.CreateDataReader
         Me.Cursor = Cursors.WaitCursor
         TotalUltimo = 0
         If RsSql.HasRows Then

@@ -218,6 +218,8 @@ Public Class ReportesTests
         Assert.Equal(5D, CDec(Celda(f.Grid, fila, "ColVentas")))
         ' Maximo is the daily sale (5 / 12 / 30) times 30 receiving days plus 30 grace days.
         Assert.Equal(0.83D, CDec(Celda(f.Grid, fila, "ColMax")))
+        ' The report holds the rows of the grid's filters.
+        Assert.Equal(Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")), Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
         f.Close()
     End Sub
 
