@@ -14,6 +14,7 @@ Public Class frmExistenciasxPedimento
     Dim TotalVentaGen As Decimal
     Dim TotalUtilidadGen As Decimal
     Dim RowTemp As DataRow
+    Dim DtReporte As DataTable
     Dim iOpc As Integer
 
 
@@ -361,6 +362,7 @@ L0:
             If GeneraReporteExistencias() Then
                 Dim f As New FrmReporte
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtReporte)
                 ' Crystal formula text needs a string literal, hence the single quotes around each
                 ' value.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
@@ -378,7 +380,7 @@ L0:
 
     Private Function GeneraReporteExistencias() As Boolean
         On Error GoTo L0
-        Dim Dr As SqlDataReader
+        Dim Dr As Common.DbDataReader
         Dim Cmb As SqlCommand
         Dim Buscar_Sql As String
         Buscar_Sql = EstableceSql()
@@ -386,6 +388,10 @@ L0:
         Cmb = New SqlClient.SqlCommand(Buscar_Sql, Glb_cnnServer)
         AsignaParametros(Cmb)
         Dr = Cmb.ExecuteReader()
+        ' The filtered rows are kept for the report.
+        DtReporte = New DataTable
+        DtReporte.Load(Dr)
+        Dr = DtReporte.CreateDataReader
         Me.Cursor = Cursors.WaitCursor
         TotalUltimo = 0
         If Dr.HasRows = True Then

@@ -174,6 +174,12 @@ Public Class ReportesTests
         Dim fila = Enumerable.Range(0, g.Rows.Count).First(Function(i) Celda(g, i, "ColPedimento") = "24-47-3001-4000123")
         Assert.Equal("900001", Celda(g, fila, "ColArticulo"))
         Assert.Equal({"LUBRICANTES", "ACEITES", "HIDRAULICOS"}, {Celda(g, fila, "Col_Division"), Celda(g, fila, "Col_Depto"), Celda(g, fila, "Col_Familia")})
+        ' The report holds the rows of the grid's filters.
+        f.txtPedimento.Text = "4000123"
+        Clic(f, "CmdRefrescar")
+        Dim r = Reporte(f)
+        Assert.Equal(Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "ColPedimento")), r.Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Pedimento")))))
+        Assert.Contains("24-47-3001-4000123", r.Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Pedimento")))))
         f.Close()
     End Sub
 
