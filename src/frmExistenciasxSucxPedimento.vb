@@ -15,6 +15,7 @@ Public Class frmExistenciasxSucxPedimento
     Dim TotalVentaGen As Decimal
     Dim TotalUtilidadGen As Decimal
     Dim RowTemp As DataRow
+    Dim DtReporte As DataTable
     ''' <summary>
     ''' EstableceSql clears this list and fills it with new SqlParameter objects on every call. A
     ''' SqlParameter cannot sit in two commands' collections at once, so the report and the grid
@@ -378,6 +379,7 @@ L0:
                 Dim frm As New FrmReporte
                 ' The report file is read from the report path, under the module folder.
                 Reporte.Load(GlbRutaAccesoReportes & "\" & Glb_Modulo & "\" & NombreReporteCrystal)
+                Reporte.SetDataSource(DtReporte)
                 ' Formula fields take Crystal expressions, so text values are wrapped in single
                 ' quotes.
                 Reporte.DataDefinition.FormulaFields("Empresa").Text = "'" & Trim(Glb_Id_Empresa) & "'"
@@ -397,7 +399,7 @@ L0:
     Private Function GeneraReporteExistencias() As Boolean
         On Error GoTo L0
         Dim Sql As String
-        Dim dRdo As SqlDataReader
+        Dim dRdo As Common.DbDataReader
         Dim Sqlcmd As SqlCommand
         GeneraReporteExistencias = False
         Sql = EstableceSql()
@@ -405,6 +407,10 @@ L0:
         Sqlcmd.Parameters.AddRange(ParametrosSql.ToArray())
         Sqlcmd.CommandTimeout = 600
         dRdo = Sqlcmd.ExecuteReader
+        ' The filtered rows are kept for the report.
+        DtReporte = New DataTable
+        DtReporte.Load(dRdo)
+        dRdo = DtReporte.CreateDataReader
         Cursor = Cursors.WaitCursor
         TotalUltimo = 0
         If dRdo.HasRows Then

@@ -255,6 +255,20 @@ Public Class ReportesTests
     End Sub
 
     <Fact>
+    Public Sub ExistenciasPorSucursalReportaLoQueMuestra()
+        Dim f = CType(Abre("Reportes", "Existencias por sucursal"), frmExistenciasxSucxPedimento)
+        f.CmbSucursal.Text = "MATRIZ"
+        Programa.Responde()
+        Clic(f, "CmdRefrescar")
+        Assert.Empty(Programa.Mensajes)
+        Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
+        Assert.Contains("900001", arts)
+        ' The report holds the rows of the grid's filters.
+        Assert.Equal(arts, Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ArticulosEnTransitoMuestraElEnvioSinRecibir()
         Dim f = CType(Abre("Reportes", "Artículos en tránsito"), FrmArticulosEnTransito)
         Clic(f, "cmdRefrescar")
