@@ -54,6 +54,12 @@ Public Class ReportesTests
         Return If(Datos.Count > 0, Datos(0), New DataTable)
     End Function
 
+    ''' <summary>The form's report holds the articles its grid shows, in the same order.</summary>
+    Private Shared Sub ReporteTraeLaRejilla(ByVal F As Form)
+        Dim g = Ctl(Of DataGridView)(F, "Grid")
+        Assert.Equal(Enumerable.Range(0, g.Rows.Count).Select(Function(i) Celda(g, i, "ColArticulo")), Reporte(F).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+    End Sub
+
     ''' <summary>The rows of the modal dialog a click on the form's button opens (its grid), closing it.</summary>
     Private Shared Function Modal(ByVal F As Form, ByVal Boton As String, ByVal Grid As String) As DataGridView
         Dim g As DataGridView = Nothing
@@ -193,8 +199,7 @@ Public Class ReportesTests
         Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
         Assert.Contains("900002", arts)
         Assert.DoesNotContain("900001", arts)
-        ' The report holds the rows of the grid's filters.
-        Assert.Equal(arts, Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        ReporteTraeLaRejilla(f)
         f.Close()
     End Sub
 
@@ -206,8 +211,7 @@ Public Class ReportesTests
         Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
         Assert.Contains("900003", arts)
         Assert.DoesNotContain("900001", arts)
-        ' The report holds the rows of the grid's filters.
-        Assert.Equal(arts, Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        ReporteTraeLaRejilla(f)
         f.Close()
     End Sub
 
@@ -224,8 +228,7 @@ Public Class ReportesTests
         Assert.Equal(5D, CDec(Celda(f.Grid, fila, "ColVentas")))
         ' Maximo is the daily sale (5 / 12 / 30) times 30 receiving days plus 30 grace days.
         Assert.Equal(0.83D, CDec(Celda(f.Grid, fila, "ColMax")))
-        ' The report holds the rows of the grid's filters.
-        Assert.Equal(Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")), Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        ReporteTraeLaRejilla(f)
         f.Close()
     End Sub
 
@@ -238,8 +241,7 @@ Public Class ReportesTests
         Assert.Empty(Programa.Mensajes)
         Dim Renglon = Fila(f.Grid, "ColArticulo", "SI0001")
         Assert.Equal("C-01", Celda(f.Grid, Renglon, "ColArancel"))
-        ' The report holds the rows of the grid's filters.
-        Assert.Equal(Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")), Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        ReporteTraeLaRejilla(f)
         ' The user double-clicks the Arancel, confirms and types the new one: the grid shows it.
         Programa.Responde("Yes", "OK")
         Programa.AlMostrar = Sub(d)
@@ -263,8 +265,7 @@ Public Class ReportesTests
         Assert.Empty(Programa.Mensajes)
         Dim arts = Enumerable.Range(0, f.Grid.Rows.Count).Select(Function(i) Celda(f.Grid, i, "ColArticulo")).ToList
         Assert.Contains("900001", arts)
-        ' The report holds the rows of the grid's filters.
-        Assert.Equal(arts, Reporte(f).Rows.Cast(Of DataRow).Select(Function(x) Trim(CStr(x("Articulo")))))
+        ReporteTraeLaRejilla(f)
         f.Close()
     End Sub
 
