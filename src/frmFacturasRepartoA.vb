@@ -10,7 +10,6 @@ Public Class frmFacturasRepartoA
 
     ''' <summary>
     ''' These hold the filter values from the last refresh or report, with "" meaning no filter.
-    ''' sSucursal is also set when a branch is chosen.
     ''' </summary>
     Dim sSucursal As String = ""
     Dim sCliente As String = ""
@@ -302,13 +301,8 @@ Public Class frmFacturasRepartoA
 
     Private Sub CboSucursalConsulta_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboSucursalConsulta.SelectedIndexChanged
         If iOpc = 1 Then
-            If Trim(UCase(CboSucursalConsulta.Text)) = "TODOS" Or Trim(UCase(CboSucursalConsulta.Text)) = "TODAS" Or Trim(UCase(CboSucursalConsulta.Text)) = "0" Then
-                sSucursal = ""
-            Else
-                sSucursal = CboSucursalConsulta.Text
-            End If
-            Conexiones.pubRellenarCboVendedores(CboVendedor, True, "", sSucursal)
-            Conexiones.pubRellenarCboRepartidores(CboRepartidor, True, sSucursal)
+            Conexiones.pubRellenarCboVendedores(CboVendedor, True, "", CboSucursalConsulta.Text)
+            Conexiones.pubRellenarCboRepartidores(CboRepartidor, True, CboSucursalConsulta.Text)
         End If
     End Sub
 
