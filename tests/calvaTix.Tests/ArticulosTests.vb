@@ -68,10 +68,12 @@ Public Class ArticulosTests
         Dim Familia = "FAMILIA " & Now.Ticks
         Programa.Responde("OK")
         Programa.AlMostrar = Sub(d)
-                                 CType(d, frmNuevaFamila).CmbDivision.SelectedValue = "01"
-                                 CType(d, frmNuevaFamila).CmbDeptos.SelectedValue = "01"
-                                 CType(d, frmNuevaFamila).TxtFamilia.Text = CStr(Now.Ticks Mod 100000)
-                                 CType(d, frmNuevaFamila).TxtNombre.Text = Familia
+                                 With CType(d, frmNuevaFamila)
+                                     .CmbDivision.SelectedValue = "01"
+                                     .CmbDeptos.SelectedValue = "01"
+                                     .TxtFamilia.Text = CStr(Now.Ticks Mod 100000)
+                                     .TxtNombre.Text = Familia
+                                 End With
                                  Programa.Clic(d, "CmdAceptar")
                                  d.Close()
                              End Sub
